@@ -1,0 +1,49 @@
+Partial Class Amortitzacions
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents DSGralDades As DataSetGeneral.DatasetGral
+    Friend WithEvents DSAmortitzacions As DataSetGeneral.DatasetGral
+    Friend WithEvents TBEines As System.Windows.Forms.ToolStrip
+    Friend WithEvents UGAmortitzacions As Infragistics.Win.UltraWinGrid.UltraGrid
+    Friend WithEvents TXTNumAmortitzacio As ControlsNetHermes.G2MaskedTextBox
+    Friend WithEvents TXTNumeroMesos As ControlsNetHermes.G2MaskedTextBox
+    Friend WithEvents TXTCuotaMensual As ControlsNetHermes.G2MaskedTextBox
+    Friend WithEvents TxtValor As ControlsNetHermes.G2MaskedTextBox
+    Friend WithEvents DGMesosRecuperats As System.Windows.Forms.DataGridView
+    Friend WithEvents DGResumAmortitzacio As System.Windows.Forms.DataGridView
+    Friend WithEvents DataInicial As System.Windows.Forms.DateTimePicker
+    Friend WithEvents DataFinal As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents TBTNou As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TBTGuardar As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TBTBorrar As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents TBTAjudaRef As System.Windows.Forms.ToolStripButton
+    Friend WithEvents CBTipus As System.Windows.Forms.ComboBox
+    Friend WithEvents CBLineal As System.Windows.Forms.ComboBox
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents TXTCompte As ControlsNetHermes.G2MaskedTextBox
+    Friend WithEvents TXTDescCompte As ControlsNetHermes.G2MaskedTextBox
+    Friend WithEvents TXTDescriptiu As ControlsNetHermes.G2MaskedTextBox
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents GBDivises As System.Windows.Forms.GroupBox
+    Friend WithEvents TxtValorB As G2NETControls.G2TextBox
+    Friend WithEvents TXTValorA As G2NETControls.G2TextBox
+    Friend WithEvents LDivB As System.Windows.Forms.Label
+    Friend WithEvents LdivA As System.Windows.Forms.Label
+    Friend WithEvents CbDivisa As System.Windows.Forms.ComboBox
+    Friend WithEvents Ldivisa As System.Windows.Forms.Label
+    Friend WithEvents CBDivB As System.Windows.Forms.ComboBox
+    Friend WithEvents Lcanvis As System.Windows.Forms.Label
+    Friend WithEvents DSGralDades2 As DataSetGeneral.DatasetGral
+    Friend WithEvents TxtEstat As System.Windows.Forms.ComboBox
+    Friend WithEvents txtExercici As System.Windows.Forms.TextBox
+    Friend WithEvents LExercici As System.Windows.Forms.Label
+    Friend WithEvents LEstat As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,57 @@
+Partial Class ConciliacioCompte
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents GBComptes As System.Windows.Forms.GroupBox
+    Friend WithEvents BTAjuda2 As System.Windows.Forms.Button
+    Friend WithEvents BtAjuda1 As System.Windows.Forms.Button
+    Friend WithEvents TxtDescComp2 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtDescComp1 As System.Windows.Forms.TextBox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents TxtCompteMax As ControlsNetHermes.G2MaskedTextBox
+    Friend WithEvents TxtCompteMin As ControlsNetHermes.G2MaskedTextBox
+    Friend WithEvents CbDivisa As System.Windows.Forms.ComboBox
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents DsGeneral As DsDades
+    Friend WithEvents DGVisor As System.Windows.Forms.DataGridView
+    Friend WithEvents ToolStrip1 As System.Windows.Forms.ToolStrip
+    Friend WithEvents RdPuntAuto As System.Windows.Forms.RadioButton
+    Friend WithEvents RDPuntMan As System.Windows.Forms.RadioButton
+    Friend WithEvents txtMarca As System.Windows.Forms.TextBox
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents BTCarregar As System.Windows.Forms.Button
+    Friend WithEvents MarcarOKO As System.Windows.Forms.CheckBox
+    Friend WithEvents DataGridViewTextBoxColumn1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn2 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn3 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn4 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn5 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn6 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn7 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn8 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn9 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn10 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn11 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn12 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn13 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn14 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn15 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn16 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn17 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn18 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn19 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn20 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn21 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents BtGuardar As System.Windows.Forms.Button
+    Friend WithEvents RdTreuConcilAuto As System.Windows.Forms.RadioButton
+    Friend WithEvents RdTreuConcilMan As System.Windows.Forms.RadioButton
+    Friend WithEvents TBTNou As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TBTCarregarDades As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TBTMarcaGuarda As System.Windows.Forms.ToolStripButton
+    Friend WithEvents DsTaulaTemp As DsDades
+    Friend WithEvents BDSComptes As System.Windows.Forms.BindingSource
+    Friend WithEvents TotalDebit As ControlsNetHermes.G2MaskedTextBox
+    Friend WithEvents TotalCredit As ControlsNetHermes.G2MaskedTextBox
+    Friend WithEvents BTMarcarOKO As System.Windows.Forms.Button
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+End Class

@@ -1,0 +1,62 @@
+Partial Class Extractes
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ToolStrip1 As System.Windows.Forms.ToolStrip
+    Friend WithEvents GBComptes As System.Windows.Forms.GroupBox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents TxtCompteMax As ControlsNetHermes.G2MaskedTextBox
+    Friend WithEvents TxtCompteMin As ControlsNetHermes.G2MaskedTextBox
+    Friend WithEvents TxtDescComp2 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtDescComp1 As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents TxtOpMax As ControlsNetHermes.G2MaskedTextBox
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents TxtOpMin As ControlsNetHermes.G2MaskedTextBox
+    Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox4 As System.Windows.Forms.GroupBox
+    Friend WithEvents RbNum As System.Windows.Forms.RadioButton
+    Friend WithEvents RbData As System.Windows.Forms.RadioButton
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents CbDivisa As System.Windows.Forms.ComboBox
+    Friend WithEvents GroupBox5 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox6 As System.Windows.Forms.GroupBox
+    Friend WithEvents RbSalNo As System.Windows.Forms.RadioButton
+    Friend WithEvents RbSalSi As System.Windows.Forms.RadioButton
+    Friend WithEvents RbCompost As System.Windows.Forms.RadioButton
+    Friend WithEvents RbComplert As System.Windows.Forms.RadioButton
+    Friend WithEvents TBTNou As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TBTVisualitzar As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TBTImprimir As System.Windows.Forms.ToolStripButton
+    Friend WithEvents DsGeneral As DiariMajor.DsDades
+    Friend WithEvents CbDiaris As System.Windows.Forms.ComboBox
+    Friend WithEvents TBTExportar As System.Windows.Forms.ToolStripButton
+    Friend WithEvents RDComptesSaldo As System.Windows.Forms.RadioButton
+    Friend WithEvents RDComptesMoviment As System.Windows.Forms.RadioButton
+    Friend WithEvents RDTotsElsComptes As System.Windows.Forms.RadioButton
+    Friend WithEvents BTAjuda2 As System.Windows.Forms.Button
+    Friend WithEvents BtAjuda1 As System.Windows.Forms.Button
+    Friend WithEvents DataMax As System.Windows.Forms.DateTimePicker
+    Friend WithEvents DataMin As System.Windows.Forms.DateTimePicker
+    Friend WithEvents DataMaxOp As System.Windows.Forms.DateTimePicker
+    Friend WithEvents DataMinOp As System.Windows.Forms.DateTimePicker
+    Friend WithEvents BtVisualitzar As System.Windows.Forms.Button
+    Friend WithEvents BtImprimir As System.Windows.Forms.Button
+    Friend WithEvents BtExportar As System.Windows.Forms.Button
+    Friend WithEvents CBCentreCost As System.Windows.Forms.ComboBox
+    Friend WithEvents LCentreCost As System.Windows.Forms.Label
+    Friend WithEvents DatasetGral As DataSetGeneral.DatasetGral
+    Friend WithEvents BTRefAjuda As System.Windows.Forms.ToolStripButton
+
+    Friend WithEvents GroupBox7 As System.Windows.Forms.GroupBox
+    Friend WithEvents RBColumnesCredit As System.Windows.Forms.RadioButton
+    Friend WithEvents RBColumnesDebit As System.Windows.Forms.RadioButton
+    Friend WithEvents RBColumnesComplert As System.Windows.Forms.RadioButton
+    Friend WithEvents PrintDialog As System.Windows.Forms.PrintDialog
+    Friend WithEvents BTGuardarPresentacio As System.Windows.Forms.Button
+    Friend WithEvents BTGraellaApunts As System.Windows.Forms.Button
+End Class

@@ -1,0 +1,69 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class ImpVisorExtractes
+    Inherits System.Windows.Forms.Form
+
+    'Form reemplaza a Dispose para limpiar la lista de componentes.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Requerido por el Diseñador de Windows Forms
+    Private components As System.ComponentModel.IContainer
+
+    'NOTA: el Diseñador de Windows Forms necesita el siguiente procedimiento
+    'Se puede modificar usando el Diseñador de Windows Forms.  
+    'No lo modifique con el editor de código.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+    Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(ImpVisorExtractes))
+    Me.CRVisor = New CrystalDecisions.Windows.Forms.CrystalReportViewer()
+    Me.ImpExtractes1 = New DiariMajor.ImpExtractes()
+    Me.DsGral = New DiariMajor.DsDades()
+    CType(Me.DsGral, System.ComponentModel.ISupportInitialize).BeginInit()
+    Me.SuspendLayout()
+    '
+    'CRVisor
+    '
+    Me.CRVisor.ActiveViewIndex = 0
+    Me.CRVisor.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+                Or System.Windows.Forms.AnchorStyles.Left) _
+                Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+    Me.CRVisor.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+    Me.CRVisor.Cursor = System.Windows.Forms.Cursors.Default
+    Me.CRVisor.Location = New System.Drawing.Point(12, 12)
+    Me.CRVisor.Name = "CRVisor"
+    Me.CRVisor.ReportSource = Me.ImpExtractes1
+    Me.CRVisor.ShowCloseButton = False
+    Me.CRVisor.ShowGroupTreeButton = False
+    Me.CRVisor.ShowLogo = False
+    Me.CRVisor.Size = New System.Drawing.Size(992, 717)
+    Me.CRVisor.TabIndex = 7
+    Me.CRVisor.ToolPanelView = CrystalDecisions.Windows.Forms.ToolPanelViewType.None
+    '
+    'DsGral
+    '
+    Me.DsGral.DataSetName = "DsDades"
+    Me.DsGral.SchemaSerializationMode = System.Data.SchemaSerializationMode.IncludeSchema
+    '
+    'ImpVisorExtractes
+    '
+    Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+    Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+    Me.ClientSize = New System.Drawing.Size(1016, 741)
+    Me.Controls.Add(Me.CRVisor)
+    Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
+    Me.Name = "ImpVisorExtractes"
+    Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+    Me.Text = "Visor Extracte"
+    CType(Me.DsGral, System.ComponentModel.ISupportInitialize).EndInit()
+    Me.ResumeLayout(False)
+
+  End Sub
+    Friend WithEvents CRVisor As CrystalDecisions.Windows.Forms.CrystalReportViewer
+    Friend WithEvents ImpExtractes1 As DiariMajor.ImpExtractes
+  Friend WithEvents DsGral As DiariMajor.DsDades
+End Class

@@ -1,0 +1,5 @@
+''' <summary>
+''' Renaming namespace or .rpt file breaks the embedded FullResourceName lookup.
+''' </summary>
+Public Class ImpOpPredefiPendents
+End Class

@@ -1,0 +1,55 @@
+Partial Class OperacionsPredef
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents DsMajorEdit As EntradaApunts.DsMajor
+    Friend WithEvents TBEines As System.Windows.Forms.ToolStrip
+    Friend WithEvents TBTNou As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TBTGuardar As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TBTBorrar As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents TBTDesfer As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TBTImprimir As System.Windows.Forms.ToolStripButton
+    Friend WithEvents CMBorrar As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents GBDivises As System.Windows.Forms.GroupBox
+    Friend WithEvents LDivB As System.Windows.Forms.Label
+    Friend WithEvents LdivA As System.Windows.Forms.Label
+    Friend WithEvents CbDivisa As System.Windows.Forms.ComboBox
+    Friend WithEvents Ldivisa As System.Windows.Forms.Label
+    Friend WithEvents CBDivB As System.Windows.Forms.ComboBox
+    Friend WithEvents Lcanvis As System.Windows.Forms.Label
+    Friend WithEvents GB1 As System.Windows.Forms.GroupBox
+    Friend WithEvents Lop As System.Windows.Forms.Label
+    Friend WithEvents txtExercici As System.Windows.Forms.TextBox
+    Friend WithEvents LUsr As System.Windows.Forms.Label
+    Friend WithEvents LExercici As System.Windows.Forms.Label
+    Friend WithEvents LEstat As System.Windows.Forms.Label
+    Friend WithEvents txtUsr As System.Windows.Forms.TextBox
+    Friend WithEvents DtFecha As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Ldata As System.Windows.Forms.Label
+    Friend WithEvents TxtSaldoCredit As System.Windows.Forms.TextBox
+    Friend WithEvents TxtSumCredit As System.Windows.Forms.TextBox
+    Friend WithEvents TxtSumDebit As System.Windows.Forms.TextBox
+    Friend WithEvents txtSaldo As System.Windows.Forms.TextBox
+    Friend WithEvents BorrarApuntToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DsDivA As EntradaApunts.DsMajor
+    Friend WithEvents DsConceptes As EntradaApunts.DsMajor
+    Friend WithEvents DsPlaCompte As EntradaApunts.DsMajor
+    Friend WithEvents TBTDiari As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TBTExtractes As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TxtEstat As System.Windows.Forms.ComboBox
+    Friend WithEvents TxtValor As G2NETControls.G2TextBox
+    Friend WithEvents TxtValorB As G2NETControls.G2TextBox
+    Friend WithEvents TxtOp As G2NETControls.G2TextBox
+    Friend WithEvents TimerStopEvents As System.Windows.Forms.Timer
+    Friend WithEvents TbtVisualSaldos As System.Windows.Forms.ToolStripButton
+    Friend WithEvents DGVisor As System.Windows.Forms.DataGridView
+    Friend WithEvents TBTOpesZaltalin As System.Windows.Forms.ToolStripButton
+    Friend WithEvents DsZaltalin As EntradaApunts.DsMajorSp
+    Friend WithEvents DGVEditable As Infragistics.Win.UltraWinGrid.UltraGrid
+    Friend WithEvents CalcManager As Infragistics.Win.UltraWinCalcManager.UltraCalcManager
+    Friend WithEvents TBTVisualitzar As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents TBTExportar As System.Windows.Forms.ToolStripButton
+    Friend WithEvents BindingSource1 As System.Windows.Forms.BindingSource
+    Friend WithEvents ToolStrip1 As System.Windows.Forms.ToolStrip
+End Class

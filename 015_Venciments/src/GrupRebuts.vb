@@ -1,0 +1,10 @@
+Option Strict Off
+Option Explicit On
+
+''' <summary>
+''' Receipts that share the key clau; rebuts is a 1-based Collection.
+''' </summary>
+Friend Class GrupRebuts
+    Public clau As String
+    Public rebuts As New Collection
+End Class
