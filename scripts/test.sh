@@ -10,7 +10,7 @@ if [ -z "$DISPLAY" ]; then
   Xvfb :99 -screen 0 1280x1024x24 >/dev/null 2>&1 &
   export DISPLAY=:99
 fi
-HERMES_DB_RESET=1 bash scripts/db.sh
+HERMES_DB_RESET=${HERMES_DB_RESET:-1} bash scripts/db.sh
 dotnet build Hermes.slnx -nologo -v q -clp:ErrorsOnly
 runner=$(ls -d ~/.nuget/packages/nunit.consolerunner/3.16.3/tools/nunit3-console.exe)
 cd "$out/bin"
