@@ -308,7 +308,7 @@ Partial Public Class EntradaDades
         Me.Refresh()
     End Sub
 
-    Private Sub DGVEditable_AfterEnterEditMode(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub DGVEditable_AfterEnterEditMode(ByVal sender As Object, ByVal e As System.EventArgs) Handles DGVEditable.AfterEnterEditMode
         Try
             Dim idxStart As Integer = 0
             Dim idxEnd As Integer = 0
@@ -378,7 +378,7 @@ Partial Public Class EntradaDades
 
         End Try
     End Sub
-    Private Sub DGVEditable_BeforePerformAction(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.BeforeUltraGridPerformActionEventArgs)
+    Private Sub DGVEditable_BeforePerformAction(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.BeforeUltraGridPerformActionEventArgs) Handles DGVEditable.BeforePerformAction
         Try
             If e.UltraGridAction = CType(43, Infragistics.Win.UltraWinGrid.UltraGridAction) Then
                 ' Fcus is True only when the action about to run is action 43. Every other action

@@ -18,7 +18,7 @@ Partial Public Class EntradaDades
     ''' locking rules in order, each overriding the last. A missing ActiveRow throws and is caught
     ''' by the outer Catch, which also skips mostraResumIGI.
     ''' </summary>
-    Private Sub DGVEditable_AfterRowActivate(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub DGVEditable_AfterRowActivate(ByVal sender As Object, ByVal e As System.EventArgs) Handles DGVEditable.AfterRowActivate
         Try
             ' Keeps only the date part of FechaTemp on every activation; a failure is ignored.
             DtFecha.Value = FechaTemp.Date

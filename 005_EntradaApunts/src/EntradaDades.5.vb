@@ -420,7 +420,7 @@ Partial Public Class EntradaDades
         End Try
     End Sub
 
-    Private Sub BTTornaGraella_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BTTornaGraella_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BTTornaGraella.Click
 
         ' Toggles the read-only grid. Save, new, undo, delete and attach stay disabled while it is
         ' shown and are re-enabled when it closes.
@@ -560,17 +560,17 @@ Partial Public Class EntradaDades
 
     End Sub
 
-    Private Sub TBTDuplicar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TBTDuplicar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TBTDuplicar.Click
 
         obrirDuplicacio()
 
     End Sub
 
-    Private Sub btnDuplicar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnDuplicar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDuplicar.Click
         obrirDuplicacio()
     End Sub
 
-    Private Sub DGVEditable_DoubleClickCell(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.DoubleClickCellEventArgs)
+    Private Sub DGVEditable_DoubleClickCell(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.DoubleClickCellEventArgs) Handles DGVEditable.DoubleClickCell
 
         Try
 

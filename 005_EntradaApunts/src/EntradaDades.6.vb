@@ -50,11 +50,11 @@ Partial Public Class EntradaDades
     End Sub
 
 
-    Private Sub DGVEditable_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub DGVEditable_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles DGVEditable.Leave
         infoIGI(False, 0)
     End Sub
 
-    Private Sub bCobraments_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub bCobraments_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bCobraments.Click
         ' Each click creates a new window. The WithEvents field then follows only the newest one,
         ' so onCobramentFet from an earlier window still open is no longer handled.
         fCobraments = New frmPagCobr(con)
@@ -62,7 +62,7 @@ Partial Public Class EntradaDades
         fCobraments.Show(Me)
     End Sub
 
-    Private Sub bPagaments_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub bPagaments_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bPagaments.Click
         fPagaments = New frmPagCobr(con)
         fPagaments.inicialitza(frmPagCobr.eTipus.pagament)
         fPagaments.Show(Me)
@@ -120,7 +120,7 @@ Partial Public Class EntradaDades
         If Not dtDesp Then 'No canviem la data
 
             If Not comprovarExercici(DtFecha.Value.ToString("dd/MM/yyyy")) Then
-                MsgBox("La data seleccionada està dins del exercici")
+                MsgBox("La data seleccionada està fora del exercici")
                 e.Cancel = True
                 Exit Sub
             Else

@@ -195,7 +195,7 @@ Partial Public Class EntradaDades
             Try
                 ' Val turns the operation text into a number for the SQL, so text that is not
                 ' numeric becomes 0. "12abc" gives 12.
-                Dim operacio As String = Val(TxtOp.Text).ToString(Globalization.CultureInfo.InvariantCulture)
+                Dim operacio As String = Microsoft.VisualBasic.Val(TxtOp.Text).ToString(Globalization.CultureInfo.InvariantCulture)
                 Dim exercici As String = MySqlHelper.EscapeString(GV.GVNomExercici)
 
                 ' The operation number is kept only when some changed line has a due date.

@@ -112,13 +112,13 @@ Partial Public Class OperacionsPredef
 
         Try
             ' An empty sqlTxt loads every operation of the company ordered by number; a custom
-            ' query must return the columns of LlibreOpePredefi.
+            ' query must return the columns of LlibreOpePreDalvanix.
             If sqlTxt = "" Then
                 DtTaula = New MySqlDataAdapter("Select * From opepredefi Where  IdEmpresa=" & IdEmpresa & "  Order by Operacio", con.myCon)
-                DtTaula.Fill(DsInca, "LlibreOpePredefi")
+                DtTaula.Fill(DsInca, "LlibreOpePreDalvanix")
             Else
                 DtTaula = New MySqlDataAdapter(sqlTxt, con.myCon)
-                DtTaula.Fill(DsInca, "LlibreOpePredefi")
+                DtTaula.Fill(DsInca, "LlibreOpePreDalvanix")
             End If
             DtTaula = New MySqlDataAdapter("Select * From configuracio Where IdEmpresa=" & IdEmpresa, con.myCon)
             DtTaula.Fill(DsInca, "Configuracio")
@@ -384,7 +384,7 @@ Partial Public Class OperacionsPredef
 
     End Function
 
-    Private Sub DGOpMes_CellContentClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub DGOpMes_CellContentClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DGOpMes.CellContentClick
         ' Columns 2 to 13 are the twelve months, and column 15 holds the exercise name of the row.
         Dim columna As Integer = DGOpMes.CurrentCell.ColumnIndex
         Dim fila As Integer = DGOpMes.CurrentRow.Index

@@ -76,7 +76,7 @@ Partial Public Class OperacionsPredef
         DsInca.Clear()
     End Sub
 
-    Private Sub TXTSQLCanvi_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TXTSQLCanvi_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxtSqlCanvi.TextChanged
         ' BtRelacio empties this box before showing the selection dialog, which gets the box
         ' itself, so an empty value is skipped here.
         If Not String.IsNullOrEmpty(TxtSqlCanvi.Text) Then
@@ -103,7 +103,7 @@ Partial Public Class OperacionsPredef
         End If
     End Sub
 
-    Private Sub BindingNavigatorMoveNextItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BindingNavigatorMoveNextItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TBTSeguent.Click
         ' Errors here, such as an empty list, are ignored, and the operation then loads from
         ' whatever TxtOp already holds.
         Try
@@ -118,7 +118,7 @@ Partial Public Class OperacionsPredef
         MarcaOpePredefi()
     End Sub
 
-    Private Sub BindingNavigatorMovePreviousItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BindingNavigatorMovePreviousItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TBTAnterior.Click
         Try
             ' At the last position the step back happens only while TxtOp is editable.
             If (BindingSource1.Position() = BindingSource1.List.Count - 1) Then
@@ -141,7 +141,7 @@ Partial Public Class OperacionsPredef
         MarcaOpePredefi()
     End Sub
 
-    Private Sub BindingNavigatorMoveFirstItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BindingNavigatorMoveFirstItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TBTPrimer.Click
         Try
             BindingSource1.MoveFirst()
             TxtOp.Text = DirectCast(BindingSource1(BindingSource1.Position), DataRowView).Row.Item("Operacio")
@@ -153,7 +153,7 @@ Partial Public Class OperacionsPredef
         MarcaOpePredefi()
     End Sub
 
-    Private Sub BindingNavigatorMoveLastItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BindingNavigatorMoveLastItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TBTUltim.Click
         Try
             BindingSource1.MoveLast()
             TxtOp.Text = DirectCast(BindingSource1(BindingSource1.Position), DataRowView).Row.Item("Operacio")
@@ -166,7 +166,7 @@ Partial Public Class OperacionsPredef
     End Sub
 
 
-    Private Sub TBTAdjuntarArxiu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TBTAdjuntarArxiu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TBTAdjuntarArxiu.Click
         guardarFitxer()
     End Sub
 
@@ -182,11 +182,11 @@ Partial Public Class OperacionsPredef
                 End If
                 ' Without an overwrite argument, CopyFile throws when the name already exists; the
                 ' catch below reports it and no row is added.
-                My.Computer.FileSystem.CopyFile(OFDFitxerAdj.FileName, My.Application.Info.DirectoryPath & "\FitxersAjunts\" & nomS)
+                My.Computer.FileSystem.CopyFile(OFDFitxerAdj.FileName, My.Application.Info.DirectoryPath & "\FitxersAdjunts\" & nomS)
 
                 ' Nothing leaves the first column to its default; the row stores the operation,
                 ' the file name, the full path and the company.
-                dsFitx.FitxersOperacions.Rows.Add(Nothing, TxtOp.Text, nomS, My.Application.Info.DirectoryPath & "\FitxersAjunts\" & nomS, IdEmpresa).EndEdit()
+                dsFitx.FitxersOperacions.Rows.Add(Nothing, TxtOp.Text, nomS, My.Application.Info.DirectoryPath & "\FitxersAdjunts\" & nomS, IdEmpresa).EndEdit()
                 If dsFitx.HasChanges Then
                     ' Writes the new row to the database straight away.
                     DtFitx.Update(dsFitx, "FitxersOperacions")
@@ -199,7 +199,7 @@ Partial Public Class OperacionsPredef
         End Try
     End Sub
 
-    Private Sub DataMax_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub DataMax_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DataMax.LostFocus
         ' The dates are compared as zero-padded year/month/day strings, so text order matches date
         ' order and the time of day is ignored.
         Dim data As String = DtFecha.Value.ToString("yyyy/MM/dd")
@@ -253,7 +253,7 @@ Partial Public Class OperacionsPredef
         FechaTemp = DtFecha.Value
     End Sub
 
-    Private Sub DataMax_Validated(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub DataMax_Validated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DataMax.Validated
         Dim nExistei As Integer = 0
         Dim existei As Boolean = False
         If Not TxtOp.ReadOnly Then
@@ -262,7 +262,7 @@ Partial Public Class OperacionsPredef
 
                     Try
                         If Not DsMajorEdit.OpePredefi.Rows(i)("DataMax") Is DBNull.Value Then
-                            If DtFecha.Value = DsMajorEdit.OpePredefi.Rows(i)("DataMax") Then
+                            If DataMax.Value = DsMajorEdit.OpePredefi.Rows(i)("DataMax") Then
                                 existei = True
                             Else
                                 existei = False
@@ -326,16 +326,16 @@ Partial Public Class OperacionsPredef
         End If
     End Sub
 
-    Private Sub BtRefAjuda_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtRefAjuda_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtRefAjuda.Click
         Dim a As New ReferenciaAplicacio("OperacionsPredefi.rtf")
         a.ShowDialog()
     End Sub
 
-    Private Sub TbTCalculadora_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TbTCalculadora_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TbTCalculadora.Click
         obrirCalc()
     End Sub
 
-    Private Sub BtRelacio_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtRelacio_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtRelacio.Click
         TxtSqlCanvi.Text = ""
         DGVisor.Visible = False
         Try

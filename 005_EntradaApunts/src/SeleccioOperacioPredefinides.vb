@@ -65,7 +65,7 @@ Public Class SeleccioOperacioPredefinides
         dsinca.EnforceConstraints = False
         Try
             dCmd = New MySqlDataAdapter(sqlTxt, con.myCon)
-            dCmd.Fill(dsinca, "LlibreOpePredefi")
+            dCmd.Fill(dsinca, "LlibreOpePreDalvanix")
             dCmd = New MySqlDataAdapter("Select * From configuracio Where IdEmpresa=" & GV.GVIdEmpresa, con.myCon)
             dCmd.Fill(dsinca, "Configuracio")
             dCmd.Dispose()

@@ -18,7 +18,6 @@ Partial Public Class frmPagCobr
     ''' </summary>
     Dim IGIBanc As Decimal = 9.5D
     Dim aplicaIGI As Boolean = False
-    Dim seleccionantTots = False
 
     Public Sub New(ByVal connexio As ClassesBd.UtilitatsBD)
         InitializeComponent()
@@ -231,15 +230,15 @@ Partial Public Class frmPagCobr
         End If
 
         If dtInici.Checked And dtFi.Checked Then
-            ' Dates are compared through str_to_Date with a two-digit year. Comparing the raw
-            ' strings would order them by day, not chronologically.
-            consulta = consulta + "  and str_to_Date(data, '%d/%m/%y') between str_to_Date(@dataInici, '%d/%m/%y') and str_to_Date(@dataFi, '%d/%m/%y')"
+            ' Dates are compared through str_to_Date. Comparing the raw strings would order them by
+            ' day, not chronologically.
+            consulta = consulta + "  and str_to_Date(data, '%d/%m/%Y') between str_to_Date(@dataInici, '%d/%m/%Y') and str_to_Date(@dataFi, '%d/%m/%Y')"
         Else
             If dtInici.Checked And Not dtFi.Checked Then
-                consulta = consulta + "  and str_to_Date(data, '%d/%m/%y') >= str_to_Date(@dataInici, '%d/%m/%y')"
+                consulta = consulta + "  and str_to_Date(data, '%d/%m/%Y') >= str_to_Date(@dataInici, '%d/%m/%Y')"
             Else
                 If Not dtInici.Checked And dtFi.Checked Then
-                    consulta = consulta + "  and str_to_Date(data, '%d/%m/%y') <= str_to_Date(@dataFi, '%d/%m/%y')"
+                    consulta = consulta + "  and str_to_Date(data, '%d/%m/%Y') <= str_to_Date(@dataFi, '%d/%m/%Y')"
                 End If
 
             End If
@@ -247,7 +246,7 @@ Partial Public Class frmPagCobr
         End If
 
         ' Rows come back in date order, parsed the same way as the filter.
-        consulta = consulta & " order by str_to_Date(data, '%d/%m/%y') "
+        consulta = consulta & " order by str_to_Date(data, '%d/%m/%Y') "
 
         DsMajor.SeleccioVenciments.Clear()
         ' Constraints are switched off before the fill, so rows that break the typed dataset's
@@ -290,13 +289,13 @@ Partial Public Class frmPagCobr
         ' The whole chart for the company and year is loaded into DsMajor.placompte, so
         ' FindByCompte can resolve the code picked in the dialog.
         OmplirdsPlaCompte("")
-        Dim ajudaCompte As AjudaCompte
+        Dim ajudaCompte As AjudesPetites.AjudaCompte
 
         ' If an account number is typed, spaces are dropped and codes starting with it are listed.
         ' If not, a typed description is matched anywhere in Designacio. If neither is typed, the
         ' whole chart is listed.
         If Not String.IsNullOrEmpty(TxtCompte.Text.Replace(" ", "")) Then
-            ajudaCompte = New AjudaCompte(con, _
+            ajudaCompte = New AjudesPetites.AjudaCompte(con, _
                                        "Select * From placompte Where NomExercici='" & GV.GVNomExercici & _
                                        "' and idEmpresa=" & GV.GVIdEmpresa & " And cast(Compte as char) like'" & _
                                        MySql.Data.MySqlClient.MySqlHelper.EscapeString(TxtCompte.Text.Replace(" ", "")) & "%'", CInt(TxtCompte.Text.Replace(" ", "")))
@@ -312,7 +311,7 @@ Partial Public Class frmPagCobr
             End If
         Else
             If Not String.IsNullOrEmpty(TxtDescCompte.Text) Then
-                ajudaCompte = New AjudaCompte(con)
+                ajudaCompte = New AjudesPetites.AjudaCompte(con)
                 ajudaCompte.OmplirDsPlCompteTemp("Select * From placompte Where NomExercici='" & _
                                                   GV.GVNomExercici & "' and Designacio Like'%" & _
                                                   MySql.Data.MySqlClient.MySqlHelper.EscapeString(TxtDescCompte.Text) & "%' and idEmpresa=" & GV.GVIdEmpresa)
@@ -328,7 +327,7 @@ Partial Public Class frmPagCobr
                 End If
 
             Else
-                ajudaCompte = New AjudaCompte(con)
+                ajudaCompte = New AjudesPetites.AjudaCompte(con)
                 ajudaCompte.OmplirDsPlCompteTemp("Select * From placompte Where NomExercici='" & GV.GVNomExercici & "' and idEmpresa=" & GV.GVIdEmpresa)
                 ajudaCompte.ShowDialog()
                 If Not DsMajor.placompte.FindByCompte(Valors.getCompte) Is Nothing Then

@@ -263,7 +263,7 @@ Partial Public Class frmPagCobr
         '-----------------------------------------------------
         If hihaError Then
             trans.Rollback()
-            MessageBox.Show("S'ha produït un error al cobrar els venciments", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show("S'ha produït un error al pagar els venciments", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Return False
         Else
             trans.Commit()
@@ -362,7 +362,7 @@ Partial Public Class frmPagCobr
 
                     'Apunt de despeses bancàries
                     If importDespesesUnitaria <> 0 Then
-                        If Not generarApunt(numOperacio, 2, txtCompteDespeses.Text, txtCompteDespesesDesc.Text, _
+                        If Not generarApunt(numOperacio, 3, txtCompteDespeses.Text, txtCompteDespesesDesc.Text, _
                                             concepte:="Despeses bancàries", _
                                             Debit:=importDespesesUnitaria, Credit:=0, Clau:="V", BaseImp:=0, _
                                             pIGI:=0) Then
@@ -375,7 +375,7 @@ Partial Public Class frmPagCobr
                     If importIGIUnitari <> 0 Then
                         ' The tax line uses key I3 and records its base (the unit charges) and the
                         ' rate IGIBanc.
-                        If Not generarApunt(numOperacio, 2, txtCompteIGIBanc.Text, txtCompteIGIBancDesc.Text, _
+                        If Not generarApunt(numOperacio, 4, txtCompteIGIBanc.Text, txtCompteIGIBancDesc.Text, _
                             concepte:="Impostos", _
                             Debit:=importIGIUnitari, _
                             Credit:=0, _
@@ -457,7 +457,7 @@ Partial Public Class frmPagCobr
             ' The IGI line is written only when the bank applies IGI, because otherwise importIGI
             ' is zero.
             If importIGI <> 0 Then
-                If Not generarApunt(numOperacio, noCompte + 2, txtCompteIGIBanc.Text, txtCompteIGIBancDesc.Text, _
+                If Not generarApunt(numOperacio, noCompte + 3, txtCompteIGIBanc.Text, txtCompteIGIBancDesc.Text, _
                                     concepte:="IGI Despeses bancàries", _
                                     Debit:=importIGI, Credit:=0, Clau:="I3", BaseImp:=importDespeses, pIGI:=IGIBanc) Then
                     'Hi ha hagut un error al generar l'apunt

@@ -101,7 +101,7 @@ Public Class GestioPermisos
                     ' A normal user sees only their own row, and block disables the context menu.
                     OmplirDsUsuaris("Select * From usuaris Where Codi_Usuari=" & GlobalVars.GV.GVIdUsuari & " AND Codi_Usuari<>53")
                     block = True
-                Case "3-Reservat ALLATRO"
+                Case "3-Reservat G2"
             End Select
         End If
     End Sub
@@ -113,7 +113,7 @@ Public Class GestioPermisos
         DsGral.NivellUsuaris.Clear()
         DsGral.NivellUsuaris.Rows.Add(1, "1-Normal").EndEdit()
         DsGral.NivellUsuaris.Rows.Add(2, "2-Administrador").EndEdit()
-        DsGral.NivellUsuaris.Rows.Add(3, "3-Reservat ALLATRO").EndEdit()
+        DsGral.NivellUsuaris.Rows.Add(3, "3-Reservat G2").EndEdit()
     End Sub
 
     Public Sub OmplirDsUsrEmp()

@@ -20,8 +20,6 @@ Partial Public Class MenuPral
     Private WithEvents fMantExercicis As MantenimentExercicis
     Private WithEvents fTancament As Tancament.Tancament
     Public exercici As Integer = 0
-    Dim banderaSeleccio = 0
-    Dim empIndexSel = 0
     Private missatgeSortirOKO As Boolean = True
     ''' <summary>
     ''' VB bounds are inclusive: 1000 gives 1001 slots, indexed 0 to 1000.
@@ -30,12 +28,12 @@ Partial Public Class MenuPral
     Dim submen(1000) As Label
     Dim idio As String = "ca"
     Dim GaletaActiva As Boolean = False
-    Dim LabPos As Integer = 0, xPos As Integer = 0
-    Dim LabPosSub As Integer = 0, xPosSub As Integer = 0
+    Dim LabPos As Integer = 0
+    Dim LabPosSub As Integer = 0
     Dim SubOko As Boolean = False
 
 
-    Dim altura As Integer = 0, i As Integer = 0, x As Integer = 0, y As Integer = 0
+    Dim altura As Integer = 0
     Dim ErrorAct As Boolean = False
     Dim msgErr As String = ""
     Dim FlagActuaErr As Boolean = False
@@ -115,4 +113,77 @@ Partial Public Class MenuPral
     End Sub
 
 #End Region
+
+    ''' <summary>
+    ''' True when the activation must be asked for: configuracio (IdEmpresa 0) holds no activation key
+    ''' that passes activaProducte's check.
+    ''' </summary>
+    Private Function calComprovarAutentificacio() As Boolean
+        Dim clauActivacio As String = ""
+        Dim codiClient As String = ""
+        Try
+            If lector IsNot Nothing Then lector.Close()
+            lector = con.executaSelect("Select NumSerie From configuracio Where IdEmpresa=0")
+            If lector.Read() AndAlso Not lector.IsDBNull(0) Then
+                clauActivacio = lector.GetString(0)
+            End If
+            lector.Close()
+        Catch ex As Exception
+            If lector IsNot Nothing Then lector.Close()
+            Return True
+        End Try
+        Return Not Rutina.activaProducte(clauActivacio, codiClient)
+    End Function
+
+    ''' <summary>
+    ''' When the activation must be checked the key is asked for with frmActivaClau; a refused or
+    ''' cancelled key returns False and the start stops.
+    ''' </summary>
+    Private Function controlUsuarisEmpreses(ByVal comprovarAutentificacio As Boolean) As Boolean
+        If Not comprovarAutentificacio Then Return True
+        Dim fActivaClau As New frmActivaClau(Rutina)
+        Return fActivaClau.ShowDialog() = Windows.Forms.DialogResult.OK
+    End Function
+
+    ''' <summary>
+    ''' Fills LlEmpresa with the companies of the login, in the same order as its list, and selects
+    ''' the one chosen there; the selection draws the menu and loads the fiscal years.
+    ''' </summary>
+    Private Sub MenuPral_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+        ' Closing the login window without accepting ends the program.
+        If ValidarUsuari.tanca Then End
+        DtFecha.Value = GV.GVDates
+        LlEmpresa.Items.Clear()
+        For Each item As Object In ValidarUsuari.CBEmpreses.Items
+            LlEmpresa.Items.Add(item)
+        Next
+        LlEmpresa.SelectedIndex = ValidarUsuari.CBEmpreses.SelectedIndex
+        activarIconesTeldaren()
+        StartAC(Application.StartupPath)
+    End Sub
+
+    ''' <summary>
+    ''' Asks before leaving the program.
+    ''' </summary>
+    Private Sub MenuPral_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        If missatgeSortirOKO Then
+            If MsgBox("Vol sortir del programa?", MsgBoxStyle.YesNo) = MsgBoxResult.No Then
+                e.Cancel = True
+            End If
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Enter opens the highlighted option of the submenu, as a click does.
+    ''' </summary>
+    Private Sub MenuPral_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+        If e.KeyCode = Keys.Enter Then
+            For Each opcio As Label In submen
+                If opcio IsNot Nothing AndAlso Not opcio.IsDisposed AndAlso opcio.Enabled AndAlso opcio.ForeColor = Color.Red Then
+                    obrirOpcions(opcio, e)
+                    Exit For
+                End If
+            Next
+        End If
+    End Sub
 End Class

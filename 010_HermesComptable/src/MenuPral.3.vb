@@ -72,6 +72,49 @@ Partial Public Class MenuPral
         Next i
         i = 0
     End Sub
+    ''' <summary>Dibuixa les opcions principals del menu (NumOpcio=0) a la columna de l'esquerra.
+    ''' Cada etiqueta porta al nom el seu IdOpc i al Tag la seva posició; el clic crida Procedimiento.
+    ''' </summary>
+    Public Sub DibuMenupral()
+        Dim top As Integer = 0
+        ' The submenu and the options of the previous company go first.
+        BorrarControls(0)
+        For Each opcio As Label In prov
+            If opcio IsNot Nothing Then opcio.Dispose()
+        Next
+        If lector IsNot Nothing Then
+            lector.Close()
+        End If
+        Try
+            lector = con.executaSelect("Select IdOpc, " & MenuPral.ValidarUsuari.idioma & " From opcionsmenu Where NumOpcio=0 Order by IdOpc")
+            While lector.Read()
+                prov(top) = New Label
+                prov(top).Name = lector.GetInt32(0)
+                If Not lector.IsDBNull(1) Then
+                    prov(top).Text = lector.GetString(1)
+                End If
+                prov(top).Tag = top
+                prov(top).Left = 30
+                prov(top).Top = AmuntLeft.Bottom + 30 + top * 30
+                prov(top).Font = New Font("Swis721 BT", 12, FontStyle.Bold)
+                prov(top).AutoSize = True
+                prov(top).BackColor = Color.Transparent
+                AddHandler prov(top).Click, AddressOf Procedimiento
+                AddHandler prov(top).MouseEnter, AddressOf Me.resaltar
+                AddHandler prov(top).MouseLeave, AddressOf Me.resaltarOff
+                Me.Controls.Add(prov(top))
+                prov(top).BringToFront()
+                top = top + 1
+            End While
+        Catch ex As MySqlException
+            MsgBox("Error en l'aplicació" & ex.Message)
+        End Try
+        lector.Close()
+    End Sub
+    ''' <summary>Títol de la finestra amb l'empresa i l'usuari actius.</summary>
+    Private Sub dibuixaFons()
+        Me.Text = "HermesG2 - " & con.getNomEmpresa() & " - " & MenuPral.ValidarUsuari.usuari
+    End Sub
     ''' <summary>Dibuixa el menu , recordar que jo el menu que dibuixo y el submenu 
     ''' (fill del menu)que al guardarlo en el array (submen)tambien esto es el
     ''' menu que tenia ses cames 
@@ -536,18 +579,17 @@ Partial Public Class MenuPral
             'ja no obre més menus fins que es tanqui un.''''''''''''''''
             i = Application.OpenForms.Count - 1
             ' The loop walks from the end because each Close removes the form from OpenForms.
-            ' Index 0 is never visited.
-            While i > 0
+            While i >= 0
                 Try
                     If My.Application.OpenForms.Item(i).Name <> Me.Name Then
                         My.Application.OpenForms.Item(i).Close()
-                        i = i - 1
                     End If
 
                 Catch ex As System.ArgumentOutOfRangeException
 
                 Catch ex As System.IndexOutOfRangeException
                 End Try
+                i = i - 1
 
             End While
         End If

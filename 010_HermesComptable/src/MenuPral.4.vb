@@ -78,8 +78,7 @@ Partial Public Class MenuPral
         End Try
     End Sub
     ''' <summary>
-    ''' Closes every other open form before switching years. Index 0 is never closed, because the
-    ''' loop stops at i &gt; 0.
+    ''' Closes every other open form before switching years.
     ''' </summary>
     Private Sub canviaExercici(ByVal idExercici As Integer)
         Try
@@ -87,18 +86,18 @@ Partial Public Class MenuPral
                 Dim i As Integer
                 i = 0
                 i = System.Windows.Forms.Application.OpenForms.Count - 1
-                While i > 0
+                While i >= 0
                     Try
 
                         If Not My.Application.OpenForms(i).Name = Me.Name Then
                             My.Application.OpenForms(i).Close()
-                            i = i - 1
                         End If
                     Catch ex As ArgumentOutOfRangeException
 
                     Catch ex As IndexOutOfRangeException
 
                     End Try
+                    i = i - 1
                 End While
             Catch ex As Exception
 
@@ -393,8 +392,8 @@ Partial Public Class MenuPral
         If RutaHermes <> "" Then
             rutaHG = RutaHermes
             If LLegirVersio(RutaHermes, 1) Then
-                If LLegirVersio("C:\Temp\HermesG2", 2) Then
-                    RutaCV = "C:\Temp\HermesG2"
+                If LLegirVersio(My.Settings.RutaDescarrega, 2) Then
+                    RutaCV = My.Settings.RutaDescarrega
                     q = True
                 Else
 
@@ -410,10 +409,11 @@ Partial Public Class MenuPral
                     ' The row with idEmpresa 0 holds NRT. If it is missing it is created once; if
                     ' it is still missing, the process stops.
                     dr = con.executaSelect("Select NRT From configuracio where idEmpresa = 0")
-                    If dr Is Nothing Then
+                    If Not dr.HasRows Then
+                        dr.Close()
                         con.ExecutaInsert("insert into configuracio (Multimoneda, idEmpresa) values (0,0)")
                         dr = con.executaSelect("Select NRT From configuracio where idEmpresa = 0")
-                        If dr Is Nothing Then
+                        If Not dr.HasRows Then
                             MsgBox("Error 10: base de dades local mal configurada", MsgBoxStyle.Critical)
                             System.Diagnostics.Process.GetCurrentProcess.Kill()
                         End If

@@ -277,7 +277,7 @@ Partial Public Class MenuPral
     ''' The caller passes the id of the year that follows the closed one. It is selected after the
     ''' list is reloaded.
     ''' </summary>
-    Private Sub fTancament_canviExerciciDespresTancament(idExerciciSeguent As Integer)
+    Private Sub fTancament_canviExerciciDespresTancament(idExerciciSeguent As Integer) Handles fTancament.canviExerciciDespresTancament
         actualitzaExercicisEmpresa(GV.GVIdEmpresa)
         CBSELExercicis.SelectedValue = idExerciciSeguent
     End Sub

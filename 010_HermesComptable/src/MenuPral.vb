@@ -70,8 +70,6 @@ Partial Public Class MenuPral
     Friend WithEvents LManualUsr As System.Windows.Forms.Label
 
     Private myJsonWS As JSONWebServices
-    Private banderaSeleccio As Integer
-    Private empIndexSel As Integer
     Dim lector As MySqlDataReader
     Dim dt As MySqlDataAdapter
     Dim Q As Label 'contenidor temporal per moure la lletra

@@ -4,7 +4,8 @@ Imports System.Runtime.Serialization.Json
 
 Class JSONWebServices
     Public Const SERVER As String = "www.obvevo.example"
-    Public Const WEBSERVICES As String = "https://www.obvevo.example/HermesG2/Tablets/index.php/"
+    ' The NRT register's address is a setting of the program (My.Settings.ServeiWebNRT).
+    Public Shared ReadOnly WEBSERVICES As String = My.Settings.ServeiWebNRT
     Private _connectionString As String
     Public ReadOnly Property connectionString As String
         Get

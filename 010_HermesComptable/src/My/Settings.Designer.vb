@@ -58,6 +58,24 @@ Namespace My
                 Return CType(Me("ordenacióEmpreses"),Byte)
             End Get
         End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("/tmp/HermesG2")>  _
+        Public ReadOnly Property RutaDescarrega() As String
+            Get
+                Return CType(Me("RutaDescarrega"),String)
+            End Get
+        End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://localhost:18765/HermesG2/Tablets/index.php/")>  _
+        Public ReadOnly Property ServeiWebNRT() As String
+            Get
+                Return CType(Me("ServeiWebNRT"),String)
+            End Get
+        End Property
     End Class
 End Namespace
 

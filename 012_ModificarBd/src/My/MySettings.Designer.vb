@@ -43,5 +43,14 @@ Namespace My
                 Return defaultInstance
             End Get
         End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://localhost:18765/HermesG2/Tablets/index.php/")>  _
+        Public ReadOnly Property ServeiWebNRT() As String
+            Get
+                Return CType(Me("ServeiWebNRT"),String)
+            End Get
+        End Property
     End Class
 End Namespace

@@ -1,0 +1,131 @@
+Imports NUnit.Framework
+Imports ClassesBd
+Imports GlobalVars
+Imports HermesComptable
+
+Namespace Principal
+
+    ''' <summary>Users, permissions, the company list, the update check and the NRT entry.</summary>
+    <TestFixture>
+    Public Class GestioTests
+        Private con As UtilitatsBD
+        Private d As Dialegs
+
+        <SetUp>
+        Public Sub Preparar()
+            con = New UtilitatsBD()
+            Prepara(con)
+            d = New Dialegs()
+            MenuPral.ValidarUsuari = Entra(con, "9010", "clau10")
+            GV.GVIdEmpresa = 9010
+        End Sub
+
+        <TearDown>
+        Public Sub Netejar()
+            d.Dispose()
+            Dim obertes(Application.OpenForms.Count - 1) As Form
+            CType(Application.OpenForms, ICollection).CopyTo(obertes, 0)
+            For Each f As Form In obertes
+                f.Dispose()
+            Next
+            Esborra(con)
+            con.TancaCon()
+        End Sub
+
+        <Test>
+        Public Sub GestioUsuaris_SavesANewUserWithItsCompanyAndEveryOption()
+            Dim g As New GestioUsuaris()
+            g.passarCon(con)
+            Application.DoEvents()
+            Invoca(g, "NouUsuari_Click", g, EventArgs.Empty)
+            g.txtCodiUsr.Text = "9011"
+            g.TxtNom.Text = "Nou 9011"
+            g.TxtPwd.Text = "p9011"
+            g.TxtVPwd.Text = "p9011"
+            g.Llempreses.SetItemChecked(g.Llempreses.Items.IndexOf("Empresa prova 9011"), True)
+            Invoca(g, "TBTGuardar_Click", g, EventArgs.Empty)
+            CollectionAssert.Contains(d.Missatges, "Usuari guardat correctament.")
+            Assert.AreEqual("1-Normal", Escalar(con, "Select Nivell_Usuari From usuaris Where Codi_Usuari=9011"))
+            Assert.AreEqual(Escalar(con, "Select count(*) From opcionsmenu"),
+                            Escalar(con, "Select count(*) From menuempresausuari m, empresausuari e Where m.IdUsrEmp=e.IdOpcions_Prohibides And e.Codi_Usuari=9011 And e.Codi_Empresa=9011"))
+        End Sub
+
+        <Test>
+        Public Sub GestioUsuaris_DeletesAUserAfterThePasswordButNeverUser53()
+            con.ExecutaInsert("Insert Into usuaris Values (9011, 'Esborrar', 'x', '1-Normal', 'E', 'Catala')")
+            con.ExecutaInsert("Insert Into empresausuari (Codi_Empresa, Codi_Usuari) Values (9010, 9011)")
+            d.Accio = Sub(f)
+                          If TypeOf f Is ValidacioUsrTasques.UsrValidacio Then
+                              CType(Camp(f, "TxtPwd"), TextBox).Text = "clau10"
+                              Invoca(f, "BTAcceptar_Click", f, EventArgs.Empty)
+                          End If
+                      End Sub
+            Dim g As New GestioUsuaris()
+            g.passarCon(con)
+            Application.DoEvents()
+            g.txtCodiUsr.Text = "53"
+            Invoca(g, "TBTBorrar_Click", g, EventArgs.Empty)
+            CollectionAssert.Contains(d.Missatges, "Aquest Usuari no es pot suprimir.")
+            g.txtCodiUsr.Text = "9011"
+            Invoca(g, "TBTBorrar_Click", g, EventArgs.Empty)
+            Assert.AreEqual(0L, Escalar(con, "Select count(*) From usuaris Where Codi_Usuari=9011"))
+            Assert.AreEqual(0L, Escalar(con, "Select count(*) From empresausuari Where Codi_Usuari=9011"))
+        End Sub
+
+        <Test>
+        Public Sub GestioUsuaris_ListsTheUsersInItsReport()
+            Dim g As New GestioUsuaris()
+            g.passarCon(con)
+            Application.DoEvents()
+            Invoca(g, "Visualitzar")
+            Dim visor As ImpVisorUsuaris = Application.OpenForms.OfType(Of ImpVisorUsuaris)().Single()
+            Assert.IsTrue(visor.CRVisor.Visible)
+            Assert.AreEqual(CLng(Escalar(con, "Select count(*) From usuaris")), CType(Camp(visor, "DsGral"), DataSet).Tables("Usuaris").Rows.Count)
+        End Sub
+
+        <Test>
+        Public Sub ImpVisorEmpreses_ShowsTheCompanyList()
+            Dim ds As New DsGeneral()
+            ds.EnforceConstraints = False
+            Dim adaptador As New MySql.Data.MySqlClient.MySqlDataAdapter("Select * From empreses Where Codi_Empresa In (9010,9011)", con.myCon)
+            adaptador.Fill(ds, "Empreses")
+            Dim visor As New ImpVisorEmpreses(con, ds)
+            Assert.IsTrue(visor.CRVisor.Visible)
+            Assert.AreEqual("Empresa prova 9011", ds.Empreses.FindByCodi_Empresa(9011).Nom_Empresa)
+            Assert.AreSame(visor.ImpEmpreses1, visor.CRVisor.ReportSource)
+        End Sub
+
+        <Test>
+        Public Sub EntrarNRT_TheRegisterRefusesTheNumber()
+            Dim servidor = NRTServer.ServidorNRT.Inicia(HermesComptable.My.MySettings.Default.ServeiWebNRT)
+            Try
+                Dim nrt As New EntrarNRT()
+                nrt.txtNRT.Text = "12345678"
+                Assert.IsFalse(nrt.validarNIF())
+                CollectionAssert.Contains(d.Missatges, "Aquest NRT no apreix al nostre registre de clients d'Hermes G2.")
+            Finally
+                servidor.Stop()
+            End Try
+        End Sub
+
+        <Test>
+        Public Sub StartAC_OffersTheDownloadedVersionOnlyWhenItIsNewer()
+            Dim instal As String = IO.Path.Combine(IO.Path.GetTempPath(), "hg9010inst")
+            Dim descarrega As String = IO.Path.Combine(IO.Path.GetTempPath(), "hg9010desc")
+            IO.Directory.CreateDirectory(instal)
+            IO.Directory.CreateDirectory(descarrega)
+            IO.File.WriteAllText(IO.Path.Combine(instal, "ControlVersio.xml"), "<Versions><Versio>4.1</Versio><Data>01/01/2024</Data><FlagError></FlagError></Versions>")
+            IO.File.WriteAllText(IO.Path.Combine(descarrega, "ControlVersio.xml"), "<Versions><Versio>4.1</Versio><Data>01/01/2024</Data><FlagError></FlagError></Versions>")
+            HermesComptable.My.MySettings.Default("RutaDescarrega") = descarrega
+            Dim m As MenuPral = CreaMenu(con)
+            d.Resposta = DialogResult.No
+            Invoca(m, "StartAC", instal)
+            Assert.AreEqual(0, d.Missatges.Count)
+            StringAssert.StartsWith("Versió: 4.1  01-01-2024", m.LVersio.Text)
+            IO.File.WriteAllText(IO.Path.Combine(descarrega, "ControlVersio.xml"), "<Versions><Versio>4.2</Versio><Data>01/06/2024</Data><FlagError></FlagError></Versions>")
+            Invoca(m, "StartAC", instal)
+            StringAssert.StartsWith("Hi ha una actualització pendent a: " & descarrega, d.Missatges.Single())
+        End Sub
+    End Class
+
+End Namespace

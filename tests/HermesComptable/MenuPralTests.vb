@@ -1,0 +1,141 @@
+Imports NUnit.Framework
+Imports ClassesBd
+Imports GlobalVars
+Imports HermesComptable
+
+Namespace Principal
+
+    ''' <summary>
+    ''' The start behind the activation check: the login, the main menu drawn from opcionsmenu and
+    ''' menuempresausuari, opening forms, company, year and date switches, help and exit.
+    ''' </summary>
+    <TestFixture>
+    Public Class MenuPralTests
+        Private con As UtilitatsBD
+        Private d As Dialegs
+
+        <SetUp>
+        Public Sub Preparar()
+            con = New UtilitatsBD()
+            Prepara(con)
+            d = New Dialegs()
+            MenuPral.ValidarUsuari = Entra(con, "9010", "clau10")
+        End Sub
+
+        <TearDown>
+        Public Sub Netejar()
+            d.Dispose()
+            Dim obertes(Application.OpenForms.Count - 1) As Form
+            CType(Application.OpenForms, ICollection).CopyTo(obertes, 0)
+            For Each f As Form In obertes
+                f.Dispose()
+            Next
+            Esborra(con)
+            con.TancaCon()
+        End Sub
+
+        <Test>
+        Public Sub Login_RefusesWrongCodeOrPasswordAndAcceptsTheFirstInstallUser()
+            Dim v As ValidarUsuari = Entra(con, "9010", "mala")
+            Assert.IsFalse(v.BtAceptar.Visible)
+            Assert.AreEqual(0, v.CBEmpreses.Items.Count)
+            CollectionAssert.Contains(d.Missatges, "Contrasenya incorrecta.")
+            Entra(con, "987654", "x")
+            CollectionAssert.Contains(d.Missatges, "El codi d'usuari no existeix.")
+
+            v = Entra(con, "1", "admin")
+            Assert.IsTrue(v.CBEmpreses.Items.Count > 0)
+            Assert.AreEqual(1, GV.GVIdUsuari)
+            Assert.AreEqual("Catala", v.idioma)
+            Assert.IsFalse(v.tanca)
+        End Sub
+
+        <Test>
+        Public Sub Activacio_WithoutAKeyTheStartAsksForItAndRefusesAWrongOne()
+            Dim m As MenuPral = CreaMenu(con)
+            Assert.IsTrue(CBool(Invoca(m, "calComprovarAutentificacio")))
+            d.Accio = Sub(f)
+                          If TypeOf f Is frmActivaClau Then
+                              Dim a As frmActivaClau = CType(f, frmActivaClau)
+                              a.txtClau1.Text = "0A1B2" : a.txtClau2.Text = "C3D4E" : a.txtClau3.Text = "5F607" : a.txtClau4.Text = "18293"
+                              Invoca(a, "bAcceptar_Click", a, EventArgs.Empty)
+                          End If
+                      End Sub
+            Assert.IsFalse(CBool(Invoca(m, "controlUsuarisEmpreses", True)))
+            CollectionAssert.Contains(d.Missatges, "La clau d'activació del producte no és correcta!")
+            Assert.IsTrue(CBool(Invoca(m, "calComprovarAutentificacio")))
+        End Sub
+
+        <Test>
+        Public Sub Menu_DrawsTheOptionsAndEnablesTheSubmenuByPermission()
+            Dim m As MenuPral = CreaMenu(con)
+            m.Show()
+            Assert.AreEqual(2, m.LlEmpresa.Items.Count)
+            Assert.AreEqual(9010, GV.GVIdEmpresa)
+            Assert.AreEqual("9010A", GV.GVNomExercici)
+            Dim fitxers As Control = m.Controls.Find("1", False)(0)
+            Assert.AreEqual("Fitxers", fitxers.Text)
+            Invoca(m, "Procedimiento", fitxers, EventArgs.Empty)
+            Dim opcions = Submenu(m).ToDictionary(Function(l) l.Name)
+            Assert.IsTrue(opcions("101").Enabled)
+            Assert.IsFalse(opcions("102").Enabled)
+            Assert.IsTrue(opcions("103").Enabled)
+        End Sub
+
+        <Test>
+        Public Sub Menu_OpensAFormByItsNomFormAndOnlyOneOfTheExclusiveWindows()
+            Dim m As MenuPral = CreaMenu(con)
+            m.Show()
+            Invoca(m, "Procedimiento", m.Controls.Find("8", False)(0), EventArgs.Empty)
+            Invoca(m, "obrirOpcions", Submenu(m).First(Function(l) l.Name = "801"), EventArgs.Empty)
+            Assert.IsNotNull(Application.OpenForms("GestioUsuaris"))
+
+            Dim config As New Form With {.Name = "ProgConfig"}
+            config.Show()
+            Assert.IsFalse(m.ComprovarFinestresOpen("EntradaApunts.EntradaDades"))
+            CollectionAssert.Contains(d.Missatges, "La finestra ja està operativa, no es pot tornar a obrir.")
+            Assert.IsTrue(m.ComprovarFinestresOpen("Tancament.Tancament"))
+        End Sub
+
+        <Test>
+        Public Sub Menu_CompanySwitchClosesTheOtherFormsAndLoadsItsYear()
+            Dim m As MenuPral = CreaMenu(con)
+            m.Show()
+            Dim altra As New Form With {.Name = "Altra"}
+            altra.Show()
+            m.LlEmpresa.SelectedIndex = 1
+            Assert.AreEqual(9011, GV.GVIdEmpresa)
+            Assert.AreEqual("9011A", GV.GVNomExercici)
+            Assert.IsTrue(altra.IsDisposed)
+            Assert.AreEqual(New Date(2021, 1, 1), CDate(Escalar(con, "Select IniExercici From configuracio Where IdEmpresa=9011")))
+            ' The submenu of the new company follows its own permissions.
+            Invoca(m, "Procedimiento", m.Controls.Find("1", False)(0), EventArgs.Empty)
+            Assert.IsTrue(Submenu(m).First(Function(l) l.Name = "102").Enabled)
+            Assert.IsFalse(Submenu(m).First(Function(l) l.Name = "101").Enabled)
+        End Sub
+
+        <Test>
+        Public Sub Menu_WorkingDateStaysInsideTheYear()
+            Dim m As MenuPral = CreaMenu(con)
+            m.Show()
+            m.DtFecha.Value = New Date(2030, 5, 5)
+            Assert.AreEqual(New Date(2020, 12, 31), GV.GVDates)
+            m.DtFecha.Value = New Date(2020, 3, 3)
+            Assert.AreEqual(New Date(2020, 3, 3), GV.GVDates)
+        End Sub
+
+        <Test>
+        Public Sub Menu_ExitAsksFirst()
+            Dim m As MenuPral = CreaMenu(con)
+            m.Show()
+            d.Resposta = DialogResult.No
+            Invoca(m, "Procedimiento", m.Controls.Find("9", False)(0), EventArgs.Empty)
+            Assert.IsFalse(m.IsDisposed)
+            CollectionAssert.Contains(d.Missatges, "Vol sortir del programa?")
+            d.Resposta = DialogResult.Yes
+            Invoca(m, "Procedimiento", m.Controls.Find("9", False)(0), EventArgs.Empty)
+            Assert.IsTrue(m.IsDisposed)
+        End Sub
+    End Class
+
+End Namespace
