@@ -12,6 +12,7 @@ bash "$root/scripts/db.sh"
 if [ -z "$DISPLAY" ]; then
   Xvfb :99 -screen 0 1280x1024x24 >/dev/null 2>&1 &
   export DISPLAY=:99
+  for i in $(seq 20); do [ -e /tmp/.X11-unix/X99 ] && break; sleep 0.5; done
 fi
 cd "$out/bin"
 exec mono "$prog.exe" "$@"

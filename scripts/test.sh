@@ -9,6 +9,7 @@ export LANG=es_ES.UTF-8 LC_ALL=es_ES.UTF-8 MONO_IOMAP=all
 if [ -z "$DISPLAY" ]; then
   Xvfb :99 -screen 0 1280x1024x24 >/dev/null 2>&1 &
   export DISPLAY=:99
+  for i in $(seq 20); do [ -e /tmp/.X11-unix/X99 ] && break; sleep 0.5; done
 fi
 HERMES_DB_RESET=${HERMES_DB_RESET:-1} bash scripts/db.sh
 dotnet build Hermes.slnx -nologo -v q -clp:ErrorsOnly

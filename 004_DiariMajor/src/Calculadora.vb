@@ -6,7 +6,7 @@ Public Class Calculadora
 
     Dim calculFinalitzat As Boolean = False
     ''' <summary>
-    ''' Set to 1..6 by the constructor. It selects which caller receives the result; only the
+    ''' Set to 1..7 by the constructor. It selects which caller receives the result; only the
     ''' matching form's field is set.
     ''' </summary>
     Dim tipusForm As Integer = 0
@@ -16,6 +16,7 @@ Public Class Calculadora
     Dim formSS As SeguimentSaldos
     Dim formCC As ConciliacioCompte
     Dim formPB As PunteigBancari
+    Dim formG As Form
 
     Public Sub New(ByRef form As Diari)
         InitializeComponent()
@@ -51,6 +52,15 @@ Public Class Calculadora
         InitializeComponent()
         Me.formPB = form
         tipusForm = 6
+    End Sub
+
+    ''' <summary>
+    ''' Any other caller, such as the entry forms of EntradaApunts.
+    ''' </summary>
+    Public Sub New(ByRef form As Form)
+        InitializeComponent()
+        Me.formG = form
+        tipusForm = 7
     End Sub
 
     ''' <summary>
@@ -166,6 +176,8 @@ Public Class Calculadora
                     formCC.ActiveControl.Text = Math.Round(Convert.ToDouble(lblResultat.Text), 2)
                 Case 6
                     formPB.ActiveControl.Text = Math.Round(Convert.ToDouble(lblResultat.Text), 2)
+                Case 7
+                    formG.ActiveControl.Text = Math.Round(Convert.ToDouble(lblResultat.Text), 2)
             End Select
         Catch
         End Try

@@ -415,7 +415,7 @@ Partial Public Class EntradaDades
             Calculadora.Hide()
             Calculadora.Show()
         Catch ex As Exception
-            Calculadora = New Calculadora(Me)
+            Calculadora = New DiariMajor.Calculadora(Me)
             Calculadora.Show()
         End Try
     End Sub

@@ -225,7 +225,7 @@ Partial Public Class EntradaDades
         For i As Integer = DsMajorEdit.LlibreMajor.Rows.Count - 1 To 0 Step -1
             Dim fila As DataRow = DsMajorEdit.LlibreMajor.Rows(i)
             If fila.RowState = DataRowState.Deleted Then Continue For
-            If String.IsNullOrEmpty(fila("Compte").ToString.Trim) AndAlso Val(fila("Debit").ToString) = 0 AndAlso Val(fila("Credit").ToString) = 0 Then
+            If String.IsNullOrEmpty(fila("Compte").ToString.Trim) AndAlso Microsoft.VisualBasic.Val(fila("Debit").ToString) = 0 AndAlso Microsoft.VisualBasic.Val(fila("Credit").ToString) = 0 Then
                 If fila.RowState = DataRowState.Added Then DsMajorEdit.LlibreMajor.Rows.RemoveAt(i) Else fila.Delete()
             End If
         Next
@@ -309,7 +309,7 @@ Partial Public Class EntradaDades
         Dim compte As String = ""
         If Not DGVEditable.ActiveRow.Cells("Compte").Value Is DBNull.Value Then compte = DGVEditable.ActiveRow.Cells("Compte").Value.ToString.Replace(" ", "")
         AjudPlC = New AjudaCompte(con, "Select * From placompte Where NomExercici='" & MySqlHelper.EscapeString(GV.GVNomExercici) & "' and idEmpresa=" & GV.GVIdEmpresa & _
-                                  " And cast(Compte as char) like '" & MySqlHelper.EscapeString(compte) & "%'", CInt(Val(compte)))
+                                  " And cast(Compte as char) like '" & MySqlHelper.EscapeString(compte) & "%'", CInt(Microsoft.VisualBasic.Val(compte)))
         AjudPlC.ShowDialog()
         If Not ajuda(0) = "" Then
             DGVEditable.ActiveRow.Cells("Compte").Value = ajuda(0)
@@ -417,7 +417,7 @@ Partial Public Class EntradaDades
             fila.Delete()
         Next
         dtAdapter.Update(DsMajorEdit, "LlibreMajor")
-        Dim op As String = Val(TxtOp.Text).ToString(Globalization.CultureInfo.InvariantCulture)
+        Dim op As String = Microsoft.VisualBasic.Val(TxtOp.Text).ToString(Globalization.CultureInfo.InvariantCulture)
         con.ExecutaInsert("Delete From venciment Where IdEmpresa=" & GV.GVIdEmpresa & " And NomExercici='" & MySqlHelper.EscapeString(GV.GVNomExercici) & "' And Operacio=" & op)
         Log.escriuLiniaLog("DELOP", "Operacio " & op)
         ini(0)

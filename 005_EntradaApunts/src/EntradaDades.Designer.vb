@@ -174,7 +174,7 @@ Partial Class EntradaDades
     Private AjudaCon As AjudaConceptes
     Private AjudaCC As AjudaCentreCost
     Private GestVenciment As Venciment
-    Private Calculadora As Calculadora
+    Private Calculadora As DiariMajor.Calculadora
     Private Duplicacio As DuplicarOpers
     Private CB1 As Infragistics.Win.UltraWinEditors.EditorButton
     Private CB3 As Infragistics.Win.UltraWinEditors.EditorButton

@@ -234,7 +234,7 @@ Partial Public Class OperacionsPredef
                     Try
                         ' A non-numeric account makes CInt throw InvalidCastException, which is
                         ' reported as a badly defined account.
-                        eExtractes = New DiariMajor.Extractes(con, CInt(DGVEditable.ActiveRow.Cells("Compte").Value), False)
+                        eExtractes = New DiariMajor.Extractes(con, CInt(DGVEditable.ActiveRow.Cells("Compte").Value), False, Nothing)
                         eExtractes.ShowDialog()
                     Catch exception As InvalidCastException
                         MsgBox("No es pot visualitzar aquest extracte perque el compte no esta definit correctament")

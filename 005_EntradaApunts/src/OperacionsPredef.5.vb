@@ -188,7 +188,7 @@ Partial Public Class OperacionsPredef
             Calculadora.Hide()
             Calculadora.Show()
         Catch
-            Calculadora = New Calculadora(Me)
+            Calculadora = New DiariMajor.Calculadora(Me)
             Calculadora.Show()
         End Try
     End Sub

@@ -148,7 +148,7 @@ Partial Public Class OperacionsPredef
     Private DtFitx As MySql.Data.MySqlClient.MySqlDataAdapter
     Private cbFitx As MySql.Data.MySqlClient.MySqlCommandBuilder
     Private AjudaCC As AjudaCentreCost
-    Private Calculadora As Calculadora
+    Private Calculadora As DiariMajor.Calculadora
     ''' <summary>
     ''' In VB.NET a shared As clause types every name in the list, so CB1 and CB3 are both
     ''' EditorButton references, and both are Nothing until assigned.

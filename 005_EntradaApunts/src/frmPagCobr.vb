@@ -1,3 +1,4 @@
+Imports ClassesBd
 Imports ClassesBd.RutinesUtilitaris
 Imports ClassesBd.UtilitatsBD
 

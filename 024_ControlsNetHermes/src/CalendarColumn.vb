@@ -10,6 +10,8 @@ Public Class CalendarColumn
     End Sub
 End Class
 
+''' <summary>A plain cell that paints its own text: Mono's DataGridViewTextBoxCell would edit with its own
+''' TextBox instead of the EditType.</summary>
 Public Class CalendarCell
     Inherits DataGridViewCell
 
@@ -22,6 +24,17 @@ Public Class CalendarCell
         Else
             ctl.Value = Date.Today
         End If
+    End Sub
+
+    ''' <summary>Paints the date as text, as a text cell does.</summary>
+    Protected Overrides Sub Paint(ByVal graphics As Graphics, ByVal clipBounds As Rectangle, ByVal cellBounds As Rectangle, ByVal rowIndex As Integer, ByVal cellState As DataGridViewElementStates, ByVal value As Object, ByVal formattedValue As Object, ByVal errorText As String, ByVal cellStyle As DataGridViewCellStyle, ByVal advancedBorderStyle As DataGridViewAdvancedBorderStyle, ByVal paintParts As DataGridViewPaintParts)
+        Dim seleccionada As Boolean = (cellState And DataGridViewElementStates.Selected) <> 0
+        Using fons As New SolidBrush(If(seleccionada, cellStyle.SelectionBackColor, cellStyle.BackColor))
+            graphics.FillRectangle(fons, cellBounds)
+        End Using
+        PaintBorder(graphics, clipBounds, cellBounds, cellStyle, advancedBorderStyle)
+        TextRenderer.DrawText(graphics, Convert.ToString(formattedValue), cellStyle.Font, cellBounds, _
+                              If(seleccionada, cellStyle.SelectionForeColor, cellStyle.ForeColor), TextFormatFlags.VerticalCenter Or TextFormatFlags.Left)
     End Sub
 
     Public Overrides ReadOnly Property FormattedValueType As Type

@@ -172,9 +172,9 @@ Namespace AdvancedDataGridView
             _IsExpanded = True
             Dim grid = Arbre
             If grid IsNot Nothing AndAlso DataGridView Is grid Then
-                Dim index As Integer = Index + 1
+                Dim fila As Integer = Index + 1
                 For Each fill In Nodes.Vius()
-                    index = grid.MostraFiles(fill, index)
+                    fila = grid.MostraFiles(fill, fila)
                 Next
                 InvalidateCell()
             End If

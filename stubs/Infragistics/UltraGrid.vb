@@ -160,6 +160,12 @@ Namespace Infragistics.Win.UltraWinGrid
             Next
         End Sub
 
+        Friend Function ColumnType(key As String, fallback As Type) As Type
+            Dim t = BandTable()
+            If t IsNot Nothing AndAlso t.Columns.Contains(key) Then Return t.Columns(key).DataType
+            Return fallback
+        End Function
+
         Private Function IsBoundKey(key As String) As Boolean
             Dim t = BandTable()
             Return t IsNot Nothing AndAlso t.Columns.Contains(key)
@@ -359,7 +365,7 @@ Namespace Infragistics.Win.UltraWinGrid
             Return v
         End Function
 
-        Private Shared Function ConvertTo(value As Object, t As Type) As Object
+        Friend Shared Function ConvertTo(value As Object, t As Type) As Object
             If value Is Nothing OrElse value Is DBNull.Value Then Return DBNull.Value
             If t Is GetType(Object) OrElse t.IsInstanceOfType(value) Then Return value
             Dim s = TryCast(value, String)
@@ -757,6 +763,11 @@ Namespace Infragistics.Win.UltraWinGrid
             PlaceCellButton()
         End Sub
 
+        Protected Overrides Sub OnColumnAdded(e As DataGridViewColumnEventArgs)
+            If TypeOf e.Column Is DataGridViewTextBoxColumn AndAlso Not TypeOf e.Column.CellTemplate Is TextCell Then e.Column.CellTemplate = New TextCell
+            MyBase.OnColumnAdded(e)
+        End Sub
+
         Protected Overrides Sub OnDataError(displayErrorDialogIfNoHandler As Boolean, e As DataGridViewDataErrorEventArgs)
             MyBase.OnDataError(False, e)
         End Sub
@@ -887,6 +898,23 @@ Namespace Infragistics.Win.UltraWinGrid
         End Sub
 #End Region
 
+    End Class
+
+    ''' <summary>A text cell whose typed text is read with the current culture (thousands
+    ''' separators allowed); an empty text gives DBNull.</summary>
+    Friend Class TextCell
+        Inherits DataGridViewTextBoxCell
+
+        Public Overrides Function ParseFormattedValue(formattedValue As Object, cellStyle As DataGridViewCellStyle, formattedValueTypeConverter As TypeConverter, valueTypeConverter As TypeConverter) As Object
+            Dim s = TryCast(formattedValue, String)
+            Dim t = ValueType
+            Dim grid = TryCast(DataGridView, UltraGrid)
+            If grid IsNot Nothing AndAlso OwningColumn IsNot Nothing Then t = grid.ColumnType(OwningColumn.Name, t)
+            If s Is Nothing OrElse t Is Nothing OrElse t Is GetType(String) OrElse t Is GetType(Object) Then
+                Return MyBase.ParseFormattedValue(formattedValue, cellStyle, formattedValueTypeConverter, valueTypeConverter)
+            End If
+            Return UltraGrid.ConvertTo(s, If(System.Nullable.GetUnderlyingType(t), t))
+        End Function
     End Class
 
 End Namespace
