@@ -136,10 +136,9 @@ Public Class Calculadora
                 For index = concImportNumero.Length - 1 To 0 Step -1
                     importNet = concImportNumero(index) + importNet
                     ' Groups are cut from the right. A dot is inserted each time the built string
-                    ' reaches 3, 7, 11… characters, counting the dots already added. The length
-                    ' test prevents a leading dot when the digit count is a multiple of 3:
-                    ' "123456" reaches 7 characters with no digit left, so it stays "123.456".
-                    If importNet.Length Mod posicio = 0 And importNet.Length <= concImportNumero.Length Then
+                    ' reaches 3, 7, 11… characters, counting the dots already added. No dot goes
+                    ' before the first digit: "123456" stays "123.456".
+                    If importNet.Length Mod posicio = 0 And index > 0 Then
                         posicio = posicio + 4
                         importNet = "." + importNet
                     End If

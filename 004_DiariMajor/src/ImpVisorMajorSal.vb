@@ -2,6 +2,8 @@ Imports MySql.Data.MySqlClient
 Imports GlobalVars.GlobalVars
 Imports GlobalVars.GV
 
+Imports ClassesBd
+Imports GlobalVars
 Imports ClassesBd.ClassesBd
 Imports ClassesBd.RutinesUtilitaris
 Imports ClassesBd.ExportarDadesCRV

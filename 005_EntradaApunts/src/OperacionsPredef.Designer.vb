@@ -464,14 +464,14 @@ Partial Class OperacionsPredef
         '
         'CbDivisa
         '
-        Me.CbDivisa.DataSource = Me.DsDivA
-        Me.CbDivisa.DisplayMember = "Divises.NomMoneda"
+        Me.CbDivisa.DataSource = Me.DsDivA.Divises
+        Me.CbDivisa.DisplayMember = "NomMoneda"
         Me.CbDivisa.FormattingEnabled = True
         Me.CbDivisa.Location = New System.Drawing.Point(29, 29)
         Me.CbDivisa.Name = "CbDivisa"
         Me.CbDivisa.Size = New System.Drawing.Size(77, 21)
         Me.CbDivisa.TabIndex = 4
-        Me.CbDivisa.ValueMember = "Divises.id"
+        Me.CbDivisa.ValueMember = "id"
         '
         'DsDivA
         '
@@ -489,14 +489,14 @@ Partial Class OperacionsPredef
         '
         'CBDivB
         '
-        Me.CBDivB.DataSource = Me.DsDivA
-        Me.CBDivB.DisplayMember = "Divises2.NomMoneda"
+        Me.CBDivB.DataSource = Me.DsDivA.Divises2
+        Me.CBDivB.DisplayMember = "NomMoneda"
         Me.CBDivB.FormattingEnabled = True
         Me.CBDivB.Location = New System.Drawing.Point(29, 56)
         Me.CBDivB.Name = "CBDivB"
         Me.CBDivB.Size = New System.Drawing.Size(77, 21)
         Me.CBDivB.TabIndex = 6
-        Me.CBDivB.ValueMember = "Divises2.id"
+        Me.CBDivB.ValueMember = "id"
         '
         'Lcanvis
         '

@@ -19,7 +19,7 @@ Partial Public Class PlaComptes
     Dim CompteXEA As Integer = 0
 
     Dim accesDadesOpcionals As Boolean = False
-    Dim formIBAN As frmIBAN = New frmIBAN, saveing As Boolean
+    Dim formIBAN As frmIBAN = New frmIBAN
 
     Public Sub passarCon(ByVal connectar As ClassesBd.UtilitatsBD)
         'Transmissio de dades de l'empresa actual:

@@ -1,5 +1,3 @@
-Imports System.ComponentModel
-
 ''' <summary>
 ''' The typed DataSet that the parts share. The forms fill its tables with a MySqlDataAdapter
 ''' (Fill(ds, "Taula")). Each table declares the columns that the code reads by name, binds, adds by
@@ -137,7 +135,6 @@ Partial Public Class DatasetGral
             End If
         End Sub
 
-        <Browsable(False)>
         Public ReadOnly Property Count As Integer
             Get
                 Return Rows.Count

@@ -296,7 +296,7 @@ Namespace Infragistics.Win.UltraWinGrid
             Me.Key = key
             Me.SummaryType = summaryType
             Me.Formula = formula
-            SourceColumnKey = sourceColumnKey
+            Me.SourceColumnKey = sourceColumnKey
             SummaryPosition = position
         End Sub
 

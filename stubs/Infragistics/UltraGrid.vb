@@ -35,6 +35,13 @@ Namespace Infragistics.Win.UltraWinGrid
         Public Shadows Event LostFocus As EventHandler
 
         Public ReadOnly Property DisplayLayout As UltraGridLayout
+
+        ''' <summary>True while the grid or one of its cell editors has the focus.</summary>
+        Public Shadows ReadOnly Property Focused As Boolean
+            Get
+                Return ContainsFocus
+            End Get
+        End Property
         Public Property CalcManager As UltraWinCalcManager.UltraCalcManager
         Public Property ImageList As ImageList
 
@@ -45,6 +52,7 @@ Namespace Infragistics.Win.UltraWinGrid
         Private _inBeforeCell As Integer
         Private _redirect As UltraGridCell
         Private _hosted As UltraGridCell
+        Private _hostedText As String
         Private ReadOnly _rowMap As New Dictionary(Of Object, UltraGridRow)
         Private ReadOnly _hooked As New HashSet(Of Control)
         Private ReadOnly _summaryValues As New Dictionary(Of String, Object)
@@ -52,6 +60,9 @@ Namespace Infragistics.Win.UltraWinGrid
         Private ReadOnly _cellButton As New Label With {.Text = "...", .Visible = False, .BorderStyle = BorderStyle.FixedSingle, .TextAlign = ContentAlignment.MiddleCenter, .BackColor = SystemColors.Control}
         Private _summaryPending As Boolean
         Friend Hierarchical As Boolean
+        ''' <summary>AllowAddNew: going below the last row (Tab, Down, BelowCell, a click under the
+        ''' rows) adds an empty row to the band's table, as the grid's add-row did.</summary>
+        Private AddRowAllowed As Boolean
         Friend ReadOnly TopList As New List(Of UltraGridRow)
         Private _treeDirty As Boolean
         Private ReadOnly _treeTables As New List(Of DataTable)
@@ -61,6 +72,7 @@ Namespace Infragistics.Win.UltraWinGrid
             EditMode = DataGridViewEditMode.EditProgrammatically
             AutoGenerateColumns = True
             MultiSelect = False
+            AllowUserToAddRows = False
             Controls.Add(_footer)
             Controls.Add(_cellButton)
             AddHandler _cellButton.Click, Sub() If ActiveCell IsNot Nothing Then RaiseEvent ClickCellButton(Me, New CellEventArgs(ActiveCell))
@@ -94,7 +106,8 @@ Namespace Infragistics.Win.UltraWinGrid
         Private Sub EndInit() Implements ISupportInitialize.EndInit
             _initializing = False
             Dim o = DisplayLayout.Override
-            AllowUserToAddRows = o.AllowAddNew = AllowAddNew.Yes OrElse o.AllowAddNew = AllowAddNew.FixedAddRowOnTop OrElse
+            AllowUserToAddRows = False
+            AddRowAllowed = o.AllowAddNew = AllowAddNew.Yes OrElse o.AllowAddNew = AllowAddNew.FixedAddRowOnTop OrElse
                 (o.AllowAddNew = AllowAddNew.Default AndAlso DisplayLayout.Bands(0).Override.AllowAddNew <> AllowAddNew.No AndAlso DisplayLayout.Bands(0).Override.AllowAddNew <> AllowAddNew.Default)
             AllowUserToDeleteRows = o.AllowDelete <> DefaultableBoolean.False
             RowHeadersVisible = o.RowSelectors <> DefaultableBoolean.False
@@ -242,10 +255,14 @@ Namespace Infragistics.Win.UltraWinGrid
             Next
         End Sub
 
+        Private Function FirstVisibleColumn() As DataGridViewColumn
+            Return Columns.Cast(Of DataGridViewColumn)().Where(Function(c) c.Visible).OrderBy(Function(c) c.DisplayIndex).FirstOrDefault()
+        End Function
+
         Protected Overrides Sub OnCellPainting(e As DataGridViewCellPaintingEventArgs)
             MyBase.OnCellPainting(e)
             If Not Hierarchical OrElse e.RowIndex < 0 OrElse e.ColumnIndex < 0 OrElse Not Columns(e.ColumnIndex).Visible Then Return
-            If Columns.GetFirstColumn(DataGridViewElementStates.Visible).Index <> e.ColumnIndex Then Return
+            If FirstVisibleColumn() IsNot Columns(e.ColumnIndex) Then Return
             Dim node = TryCast(MyBase.Rows(e.RowIndex).Tag, UltraGridRow)
             If node Is Nothing Then Return
             Dim indent = node.Level * 16 + 18
@@ -434,7 +451,7 @@ Namespace Infragistics.Win.UltraWinGrid
             If ri < 0 Then Return
             Dim ci = CurrentCellAddress.X
             If ci < 0 OrElse Not Columns(ci).Visible Then
-                Dim first = Columns.GetFirstColumn(DataGridViewElementStates.Visible)
+                Dim first = FirstVisibleColumn()
                 If first Is Nothing Then Return
                 ci = first.Index
             End If
@@ -516,7 +533,7 @@ Namespace Infragistics.Win.UltraWinGrid
                 If CurrentCellAddress.X = columnIndex AndAlso CurrentCellAddress.Y = rowIndex Then
                     RaiseEvent AfterCellActivate(Me, EventArgs.Empty)
                 End If
-                If CurrentCellAddress.X = columnIndex AndAlso CurrentCellAddress.Y = rowIndex AndAlso Not IsEditing(ActiveCell) Then EnterEditMode()
+                If ContainsFocus AndAlso CurrentCellAddress.X = columnIndex AndAlso CurrentCellAddress.Y = rowIndex AndAlso Not IsEditing(ActiveCell) Then EnterEditMode()
             Finally
                 _apiDepth -= 1
             End Try
@@ -546,7 +563,7 @@ Namespace Infragistics.Win.UltraWinGrid
             If ed IsNot Nothing Then
                 Dim text = ed.Text
                 ed.Visible = False
-                If Not String.Equals(Convert.ToString(cell.Value), text) Then
+                If Not String.Equals(_hostedText, text) Then
                     cell.Value = text
                     RaiseEvent AfterCellUpdate(Me, New CellEventArgs(cell))
                 End If
@@ -571,6 +588,7 @@ Namespace Infragistics.Win.UltraWinGrid
                 Dim v = cell.Value
                 ed.Text = If(v Is DBNull.Value, "", Convert.ToString(v, CultureInfo.CurrentCulture))
                 _hosted = cell
+                _hostedText = ed.Text
                 ed.Visible = True
                 ed.BringToFront()
                 ed.Focus()
@@ -628,7 +646,7 @@ Namespace Infragistics.Win.UltraWinGrid
                         Return MoveNext(True, False)
                     Case UltraGridAction.BelowCell
                         Dim ci = CurrentCellAddress.X, ri = CurrentCellAddress.Y
-                        If ci < 0 OrElse ri + 1 >= MyBase.Rows.Count Then Return False
+                        If ci < 0 OrElse (ri + 1 >= MyBase.Rows.Count AndAlso Not AddTemplateRow(False)) Then Return False
                         MoveTo(ci, ri + 1)
                         Return CurrentCellAddress.Y = ri + 1
                 End Select
@@ -654,7 +672,7 @@ Namespace Infragistics.Win.UltraWinGrid
                     pos = cols.Count - 1
                     ri -= 1
                 End If
-                If ri < 0 OrElse ri >= MyBase.Rows.Count Then Return False
+                If ri < 0 OrElse (ri >= MyBase.Rows.Count AndAlso Not AddTemplateRow(False)) Then Return False
                 Dim cell = CellFromDgv(ri, cols(pos).Index)
                 If cell Is Nothing OrElse cell.EffectiveActivation = Activation.Disabled Then Continue Do
                 If tabStops AndAlso Not cell.IsTabStop Then Continue Do
@@ -685,12 +703,14 @@ Namespace Infragistics.Win.UltraWinGrid
         End Function
 
         Protected Overrides Function ProcessDataGridViewKey(e As KeyEventArgs) As Boolean
+            If e.KeyCode = Keys.Down AndAlso CurrentCellAddress.Y = MyBase.Rows.Count - 1 AndAlso AddRowAllowed Then Return PerformAction(UltraGridAction.BelowCell)
             If e.KeyCode = Keys.Tab AndAlso Not e.Control Then Return ProcessDialogKey(e.KeyData)
             Return MyBase.ProcessDataGridViewKey(e)
         End Function
 
         Protected Overrides Sub OnMouseDown(e As MouseEventArgs)
             If Not ContainsFocus Then Focus()
+            If e.Button = MouseButtons.Left AndAlso HitTest(e.X, e.Y).Type = DataGridViewHitTestType.None AndAlso AddTemplateRow(True) Then Return
             MyBase.OnMouseDown(e)
         End Sub
 
@@ -758,8 +778,8 @@ Namespace Infragistics.Win.UltraWinGrid
         End Sub
 
         Protected Overrides Sub OnScroll(e As ScrollEventArgs)
-            CommitHosted()
             MyBase.OnScroll(e)
+            If _hosted IsNot Nothing Then _hosted.EditorControl.Bounds = GetCellDisplayRectangle(CurrentCellAddress.X, CurrentCellAddress.Y, False)
             PlaceCellButton()
         End Sub
 
@@ -787,6 +807,25 @@ Namespace Infragistics.Win.UltraWinGrid
 #End Region
 
 #Region "Row commit and delete"
+        ''' <summary>Adds an empty row to the band's table; with activate, makes it active.</summary>
+        Private Function AddTemplateRow(activate As Boolean) As Boolean
+            Dim t = BandTable()
+            If Not AddRowAllowed OrElse Hierarchical OrElse t Is Nothing OrElse Not CommitEdit() Then Return False
+            Dim r = t.NewRow()
+            Try
+                t.Rows.Add(r)
+            Catch ex As Exception When TypeOf ex Is ConstraintException OrElse TypeOf ex Is NoNullAllowedException
+                Return False
+            End Try
+            If activate Then
+                Dim first = FirstVisibleColumn()
+                For i = 0 To MyBase.Rows.Count - 1
+                    If first IsNot Nothing AndAlso DgvKey(i) Is r Then MoveTo(first.Index, i)
+                Next
+            End If
+            Return True
+        End Function
+
         Friend Function UpdateRow(row As UltraGridRow) As Boolean
             Dim ri = RowIndexInDgv(row)
             If ri = CurrentCellAddress.Y AndAlso Not CommitEdit() Then Return False
@@ -861,7 +900,7 @@ Namespace Infragistics.Win.UltraWinGrid
         ''' manager), shows them in the footer and raises SummaryValueChanged for each change.</summary>
         Friend Sub RecalcSummaries()
             _summaryPending = False
-            If DisplayLayout.Bands.Count = 0 OrElse Hierarchical Then Return
+            If DisplayLayout.Bands.Count = 0 OrElse Hierarchical OrElse Columns.Count = 0 Then Return
             Dim band = DisplayLayout.Bands(0)
             If band.Summaries.Count = 0 Then Return
             Dim values As New Dictionary(Of String, Decimal)(StringComparer.OrdinalIgnoreCase)
