@@ -53,6 +53,7 @@ Namespace Infragistics.Win.UltraWinGrid
         Private _redirect As UltraGridCell
         Private _hosted As UltraGridCell
         Private _hostedText As String
+        Private _cellChanges As Integer
         Private ReadOnly _rowMap As New Dictionary(Of Object, UltraGridRow)
         Private ReadOnly _hooked As New HashSet(Of Control)
         Private ReadOnly _summaryValues As New Dictionary(Of String, Object)
@@ -60,8 +61,8 @@ Namespace Infragistics.Win.UltraWinGrid
         Private ReadOnly _cellButton As New Label With {.Text = "...", .Visible = False, .BorderStyle = BorderStyle.FixedSingle, .TextAlign = ContentAlignment.MiddleCenter, .BackColor = SystemColors.Control}
         Private _summaryPending As Boolean
         Friend Hierarchical As Boolean
-        ''' <summary>AllowAddNew: going below the last row (Tab, Down, BelowCell, a click under the
-        ''' rows) adds an empty row to the band's table, as the grid's add-row did.</summary>
+        ''' <summary>The add-row (AllowAddNew FixedAddRowOnTop): going below the last row (Tab, Down,
+        ''' BelowCell, a click under the rows) adds an empty row to the band's table.</summary>
         Private AddRowAllowed As Boolean
         Friend ReadOnly TopList As New List(Of UltraGridRow)
         Private _treeDirty As Boolean
@@ -106,9 +107,7 @@ Namespace Infragistics.Win.UltraWinGrid
         Private Sub EndInit() Implements ISupportInitialize.EndInit
             _initializing = False
             Dim o = DisplayLayout.Override
-            AllowUserToAddRows = False
-            AddRowAllowed = o.AllowAddNew = AllowAddNew.Yes OrElse o.AllowAddNew = AllowAddNew.FixedAddRowOnTop OrElse
-                (o.AllowAddNew = AllowAddNew.Default AndAlso DisplayLayout.Bands(0).Override.AllowAddNew <> AllowAddNew.No AndAlso DisplayLayout.Bands(0).Override.AllowAddNew <> AllowAddNew.Default)
+            AddRowAllowed = o.AllowAddNew = AllowAddNew.FixedAddRowOnTop AndAlso o.AllowUpdate <> DefaultableBoolean.False
             AllowUserToDeleteRows = o.AllowDelete <> DefaultableBoolean.False
             RowHeadersVisible = o.RowSelectors <> DefaultableBoolean.False
             Bind()
@@ -248,7 +247,7 @@ Namespace Infragistics.Win.UltraWinGrid
             node.DgvIndexCache = i
             Dim rels = r.Table.ChildRelations
             For k = 0 To rels.Count - 1
-                node.ChildBands(k).Rows.GetType()
+                node.Children.Add(New List(Of UltraGridRow))
                 For Each child In r.GetChildRows(rels(k))
                     AddNode(child, level + 1, node, node.Children(k))
                 Next
@@ -592,7 +591,7 @@ Namespace Infragistics.Win.UltraWinGrid
                 ed.Visible = True
                 ed.BringToFront()
                 ed.Focus()
-            Else
+            ElseIf Not TypeOf CurrentCell Is DataGridViewCheckBoxCell Then
                 If Not MyBase.BeginEdit(True) Then Return False
             End If
             RaiseEvent AfterEnterEditMode(Me, EventArgs.Empty)
@@ -716,14 +715,25 @@ Namespace Infragistics.Win.UltraWinGrid
 
         Protected Overrides Sub OnCellClick(e As DataGridViewCellEventArgs)
             MyBase.OnCellClick(e)
-            If e.RowIndex = CurrentCellAddress.Y AndAlso e.ColumnIndex = CurrentCellAddress.X AndAlso Not IsEditing(ActiveCell) Then
-                _apiDepth += 1
-                Try
-                    EnterEditMode()
-                Finally
-                    _apiDepth -= 1
-                End Try
-            End If
+            If e.RowIndex <> CurrentCellAddress.Y OrElse e.ColumnIndex <> CurrentCellAddress.X Then Return
+            _apiDepth += 1
+            Try
+                If Not IsEditing(ActiveCell) AndAlso Not TypeOf CurrentCell Is DataGridViewCheckBoxCell Then EnterEditMode()
+            Finally
+                _apiDepth -= 1
+            End Try
+        End Sub
+
+        ''' <summary>A click on an editable check box cell flips it.</summary>
+        Protected Overrides Sub OnMouseUp(e As MouseEventArgs)
+            MyBase.OnMouseUp(e)
+            Dim h = HitTest(e.X, e.Y)
+            If e.Button <> MouseButtons.Left OrElse h.RowIndex <> CurrentCellAddress.Y OrElse h.ColumnIndex <> CurrentCellAddress.X Then Return
+            Dim cell = ActiveCell
+            If Not TypeOf CurrentCell Is DataGridViewCheckBoxCell OrElse Not CanEdit(cell) Then Return
+            Dim v = cell.Value
+            cell.Value = Not (v IsNot DBNull.Value AndAlso CBool(v))
+            RaiseCellChange()
         End Sub
 
         Protected Overrides Sub OnCellDoubleClick(e As DataGridViewCellEventArgs)
@@ -734,7 +744,7 @@ Namespace Infragistics.Win.UltraWinGrid
 
         Protected Overrides Sub OnCellValueChanged(e As DataGridViewCellEventArgs)
             MyBase.OnCellValueChanged(e)
-            If e.RowIndex < 0 OrElse e.ColumnIndex < 0 OrElse _apiDepth < 0 Then Return
+            If e.RowIndex < 0 OrElse e.ColumnIndex < 0 Then Return
             Dim cell = CellFromDgv(e.RowIndex, e.ColumnIndex)
             If cell IsNot Nothing Then RaiseEvent AfterCellUpdate(Me, New CellEventArgs(cell))
             RecalcSummaries()
@@ -742,7 +752,12 @@ Namespace Infragistics.Win.UltraWinGrid
 
         Protected Overrides Sub OnCurrentCellDirtyStateChanged(e As EventArgs)
             MyBase.OnCurrentCellDirtyStateChanged(e)
-            If IsCurrentCellDirty AndAlso ActiveCell IsNot Nothing Then RaiseEvent CellChange(Me, New CellEventArgs(ActiveCell))
+            If IsCurrentCellDirty Then RaiseCellChange()
+        End Sub
+
+        Private Sub RaiseCellChange()
+            _cellChanges += 1
+            If ActiveCell IsNot Nothing Then RaiseEvent CellChange(Me, New CellEventArgs(ActiveCell))
         End Sub
 
         Protected Overrides Sub OnEditingControlShowing(e As DataGridViewEditingControlShowingEventArgs)
