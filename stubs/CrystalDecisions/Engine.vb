@@ -21,6 +21,9 @@ Namespace CrystalDecisions.CrystalReports.Engine
         ''' <summary>Raised when the file name, the data or a parameter changes (the viewer redraws).</summary>
         Friend Event Canviat As EventHandler
 
+        ''' <summary>Declared for the forms that handle it; nothing raises it (there is no report engine).</summary>
+        Public Event InitReport As EventHandler
+
         Public Sub New()
         End Sub
 
