@@ -458,8 +458,8 @@ Partial Public Class Amortitzacions
     Private Sub PosarDatesExercici()
         ' Runs only in new-entry mode, marked by the read-only number box.
         If Me.TXTNumAmortitzacio.ReadOnly Then
-            Me.DataInicial.Value = donamDataMinExer()
-            Me.DataFinal.Value = donamDataMaxExer()
+            Me.DataInicial.Value = Rutina.donamDataMinExer()
+            Me.DataFinal.Value = Rutina.donamDataMaxExer()
             Me.DataCompra.Value = Me.DataInicial.Value
         End If
     End Sub
@@ -484,8 +484,8 @@ Partial Public Class Amortitzacions
         Me.CBTipus.SelectedIndex = 2
         Me.CBLineal.SelectedIndex = 0
         Me.TxtEstat.SelectedIndex = 1
-        Me.DataInicial.Value = donamDataMinExer()
-        Me.DataFinal.Value = getUltimDiaMes(donamDataMaxExer())
+        Me.DataInicial.Value = Rutina.donamDataMinExer()
+        Me.DataFinal.Value = getUltimDiaMes(Rutina.donamDataMaxExer())
         Me.DataCompra.Value = Me.DataInicial.Value
 
         cbxParada.Checked = False

@@ -231,7 +231,7 @@ Partial Public Class Amortitzacions
                         vali -= 1
                         Continue Do
                     End If
-                ElseIf DSAmortitzacions.Amortitzacions.Rows(vali).Item("Clau") Is DBNull.Value Then
+                ElseIf DSAmortitzacions.Amortitzacions.Rows(vali).Item("Compte") Is DBNull.Value Then
                     If String.IsNullOrEmpty(DSAmortitzacions.Amortitzacions.Rows(vali).Item("Clau")) Then
                         vali -= 1
                         Continue Do
@@ -296,7 +296,7 @@ Partial Public Class Amortitzacions
         Catch ex As Exception
         End Try
         Try
-            DSAmortitzacions.Amortitzacions.Rows(NumFil)("Canvi") = DSGralDades.Moneda.Select("Id=" & Me.DSAmortitzacions.Amortitzacions.Rows(NumFil)("Moneda"), "")
+            DSAmortitzacions.Amortitzacions.Rows(NumFil)("Canvi") = DSGralDades.Moneda.Select("Id=" & Me.DSAmortitzacions.Amortitzacions.Rows(NumFil)("Moneda"), "")(0)("Valor")
         Catch ex As Exception
             ' If the lookup fails, the exchange rate falls back to 1.
             DSAmortitzacions.Amortitzacions.Rows(NumFil)("Canvi") = 1

@@ -254,7 +254,7 @@ Partial Public Class Amortitzacions
             End Try
 
             Try
-                Me.UGAmortitzacions.ActiveRow.Cells("DescCompte").Value = Me.DSGralDades.PlaCompte.Select("Compte=" & AjudesPetites.Valors.getCompte, "")(0).Item("DescCompte")
+                Me.UGAmortitzacions.ActiveRow.Cells("DescCompte").Value = Me.DSGralDades.PlaCompte.Select("Compte=" & AjudesPetites.Valors.getCompte, "")(0).Item("Designacio")
             Catch ex As Exception
                 Me.UGAmortitzacions.ActiveRow.Cells("DescCompte").Value = ""
             End Try

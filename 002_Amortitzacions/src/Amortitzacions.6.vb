@@ -285,16 +285,14 @@ Partial Public Class Amortitzacions
                         ' A value still containing "#" is never offered to the chart-of-accounts
                         ' form, and the function then returns False.
                         If Not UGAmortitzacions.Rows(indx).Cells("Compte").Value.ToString.Contains("#") Then
-                            Dim PComptes As Fitxers.PlaComptes = New Fitxers.PlaComptes(UGAmortitzacions.Rows(indx).Cells("Compte").Value)
+                            Dim PComptes As Fitxers.PlaComptes = New Fitxers.PlaComptes(con, UGAmortitzacions.Rows(indx).Cells("Compte").Value, True)
                             If PComptes.ShowDialog() = Windows.Forms.DialogResult.No Then
                                 Return False
                             End If
-                            'Si pla de comptes està buit, llavors demanem que ens el carregui
-                            If DSGralDades.PlaCompte.Rows.Count <= 0 Then
-                                If Not omplirdsplacompte("") Then
-                                    MsgBox("No hi ha pla comptable.")
-                                    Exit Function
-                                End If
+                            ' The chart is loaded again so that the account just created is found.
+                            If Not omplirdsplacompte("") Then
+                                MsgBox("No hi ha pla comptable.")
+                                Exit Function
                             End If
                             ' The recursive call looks the account up again so DescCompte is
                             ' filled from the newly created account; its result is not used and

@@ -258,7 +258,7 @@ Partial Public Class Amortitzacions
 
                     Try
                         If Not DSAmortitzacions.Amortitzacions.Rows(cont)("DataMax") Is DBNull.Value Then
-                            If (DataInicial.Value = DSAmortitzacions.Amortitzacions.Rows(cont)("DataMax")) Then
+                            If (DataFinal.Value = DSAmortitzacions.Amortitzacions.Rows(cont)("DataMax")) Then
                                 flag = True
 
                             Else
@@ -299,16 +299,16 @@ Partial Public Class Amortitzacions
     End Sub
 
     ''' <summary>
-    ''' Only raises DataMax, never lowers it. A row ending 2020-01-31 with a start of 2020-03-01
-    ''' becomes 2020-03-01, and rows already ending later are untouched.
+    ''' Only raises DataMax, never lowers it. A row ending 2020-01-31 with an end date of 2020-03-31
+    ''' becomes 2020-03-31, and rows already ending later are untouched.
     ''' </summary>
     Private Sub posarDatesM()
 
         Dim cont As Int32 = 0
 
         For cont = 0 To DSAmortitzacions.Amortitzacions.Rows.Count - 1
-            If DSAmortitzacions.Amortitzacions.Rows(cont)("DataMax") < DataInicial.Value Then
-                DSAmortitzacions.Amortitzacions.Rows(cont)("DataMax") = DataInicial.Value
+            If DSAmortitzacions.Amortitzacions.Rows(cont)("DataMax") < DataFinal.Value Then
+                DSAmortitzacions.Amortitzacions.Rows(cont)("DataMax") = DataFinal.Value
 
                 DSAmortitzacions.Amortitzacions.Rows(cont).EndEdit()
             End If

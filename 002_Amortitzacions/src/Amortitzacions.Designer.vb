@@ -1037,15 +1037,15 @@ Partial Class Amortitzacions
         '
         'CbDivisa
         '
-        Me.CbDivisa.DataSource = Me.DSGralDades
-        Me.CbDivisa.DisplayMember = "Moneda.NomMoneda"
+        Me.CbDivisa.DataSource = Me.DSGralDades.Moneda
+        Me.CbDivisa.DisplayMember = "NomMoneda"
         Me.CbDivisa.FormattingEnabled = True
         Me.CbDivisa.Location = New System.Drawing.Point(29, 27)
         Me.CbDivisa.Name = "CbDivisa"
         Me.CbDivisa.Size = New System.Drawing.Size(77, 21)
         Me.CbDivisa.TabIndex = 9
         Me.CbDivisa.TabStop = False
-        Me.CbDivisa.ValueMember = "Moneda.id"
+        Me.CbDivisa.ValueMember = "id"
         '
         'Ldivisa
         '
@@ -1058,15 +1058,15 @@ Partial Class Amortitzacions
         '
         'CBDivB
         '
-        Me.CBDivB.DataSource = Me.DSGralDades2
-        Me.CBDivB.DisplayMember = "Moneda.NomMoneda"
+        Me.CBDivB.DataSource = Me.DSGralDades2.Moneda
+        Me.CBDivB.DisplayMember = "NomMoneda"
         Me.CBDivB.FormattingEnabled = True
         Me.CBDivB.Location = New System.Drawing.Point(29, 54)
         Me.CBDivB.Name = "CBDivB"
         Me.CBDivB.Size = New System.Drawing.Size(77, 21)
         Me.CBDivB.TabIndex = 11
         Me.CBDivB.TabStop = False
-        Me.CBDivB.ValueMember = "Moneda.id"
+        Me.CBDivB.ValueMember = "id"
         '
         'Lcanvis
         '

@@ -24,7 +24,7 @@ Partial Class ImpVisorAmortitzacions
     Private Sub InitializeComponent()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(ImpVisorAmortitzacions))
         Me.CRVisor = New CrystalDecisions.Windows.Forms.CrystalReportViewer()
-        Me.ImpAmortitzacions1 = New Amortitzacions.ImpAmortitzacions()
+        Me.ImpAmortitzacions1 = New Global.Amortitzacions.ImpAmortitzacions()
         Me.SuspendLayout()
         '
         'CRVisor
@@ -59,5 +59,5 @@ Partial Class ImpVisorAmortitzacions
     End Sub
 
     Friend WithEvents CRVisor As CrystalDecisions.Windows.Forms.CrystalReportViewer
-    Friend WithEvents ImpAmortitzacions1 As Amortitzacions.ImpAmortitzacions
+    Friend WithEvents ImpAmortitzacions1 As Global.Amortitzacions.ImpAmortitzacions
 End Class

@@ -24,7 +24,7 @@ Partial Class ImpVisorResumAmortitzacions
     Private Sub InitializeComponent()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(ImpVisorResumAmortitzacions))
         Me.CRVisor = New CrystalDecisions.Windows.Forms.CrystalReportViewer()
-        Me.ResumAmortitzacionsProva1 = New Amortitzacions.ImpResumAmortitzacionsNormal()
+        Me.ResumAmortitzacionsProva1 = New Global.Amortitzacions.ImpResumAmortitzacionsNormal()
         Me.SuspendLayout()
         '
         'CRVisor
@@ -60,5 +60,5 @@ Partial Class ImpVisorResumAmortitzacions
     End Sub
 
     Friend WithEvents CRVisor As CrystalDecisions.Windows.Forms.CrystalReportViewer
-    Friend WithEvents ResumAmortitzacionsProva1 As Amortitzacions.ImpResumAmortitzacionsNormal
+    Friend WithEvents ResumAmortitzacionsProva1 As Global.Amortitzacions.ImpResumAmortitzacionsNormal
 End Class

@@ -1,7 +1,7 @@
 Partial Class CreacioBalanc
     Inherits System.Windows.Forms.Form
 
-    Friend WithEvents DsGral As DataSetGeneral.DsGeneral
+    Friend WithEvents DsGral As DsGeneral
     Friend WithEvents ToolStrip1 As System.Windows.Forms.ToolStrip
     Friend WithEvents TbtNou As System.Windows.Forms.ToolStripButton
     Friend WithEvents TBTVisualitzar As System.Windows.Forms.ToolStripButton

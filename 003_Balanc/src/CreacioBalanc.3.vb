@@ -275,7 +275,7 @@ Partial Public Class CreacioBalanc
                     Try
                         ' If no row matches the current name, indexing (0) throws. The exception
                         ' is swallowed and the dataset is left unchanged.
-                        Me.DsGral.Balanc.Select("Balanc='" & Me.txtNom.Text.Replace("'", "''") & "'", "idEmpresa=" & GV.GVIdEmpresa)(0).Item("CentreCost") = Me.TXTCodiCCost.Text
+                        Me.DsGral.Balanc.Select("Balanc='" & Me.txtNom.Text.Replace("'", "''") & "' And idEmpresa=" & GV.GVIdEmpresa)(0).Item("CentreCost") = Me.TXTCodiCCost.Text
                     Catch ex As Exception
                     End Try
                 Else

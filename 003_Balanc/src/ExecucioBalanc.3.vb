@@ -262,7 +262,7 @@ Partial Public Class ExecucioBalanc
         If txtNom.Text <> "" Then
             ' Esborrem
             If DsGral.Balanc.Rows.Count > 0 Then
-                DsGral.Balanc.Rows.RemoveAt(0)
+                DsGral.Balanc.Rows(0).Delete()
             End If
             GuardaActuaDel()
             netejaTot()

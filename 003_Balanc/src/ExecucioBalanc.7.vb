@@ -32,6 +32,10 @@ Partial Public Class ExecucioBalanc
         impressio
         exportacio
         generarXML
+        veureLlistat = vistaPrevia
+        imprimir = impressio
+        exportar = exportacio
+        xmlXBRL = generarXML
     End Enum
 
 End Class

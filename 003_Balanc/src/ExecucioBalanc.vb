@@ -32,7 +32,7 @@ Partial Public Class ExecucioBalanc
     ''' old object and attaches them to the new one. Replacing these fields at run time therefore
     ''' moves every event hookup with it.
     ''' </summary>
-    Friend WithEvents DsGral As DataSetGeneral.DsGeneral
+    Friend WithEvents DsGral As DsGeneral
     Friend WithEvents ToolStrip1 As System.Windows.Forms.ToolStrip
     Friend WithEvents TbtNou As System.Windows.Forms.ToolStripButton
     Friend WithEvents TBTVisualitzar As System.Windows.Forms.ToolStripButton

@@ -40,7 +40,7 @@ Public Class VisorBalanc
       Cursor.Current = Cursors.WaitCursor
       ExportarDadesCRV.HandleExport(CRVisor, AddressOf Export_Click)
       Try
-         IdEmpresa = GV.GVIdEmpresa()
+         IdEmpresa = GV.GVIdEmpresa
          ' The viewer stays hidden while data is loaded. It is shown from the Shown handler.
          CRVisor.Visible = False
          CumSal = opcTip4
@@ -618,7 +618,7 @@ Public Class VisorBalanc
             End If
             IdPare = DsGral.Placompte.Select("Compte='" & DsGral.ImpressioBalanc.Rows(cont).Item("CompteSuperior") & "'", "Compte")(0).Item("CompteSuperior")
 
-      If DsGral.ImpressioBalanc.Select("Compte='" & IdCompte & "'", "Compte").Length > 0 Then
+      If DsGral.ImpressioBalanc.Select("Compte='" & IdPare & "'", "Compte").Length > 0 Then
 
       Else
         DsGral.ImpressioBalanc.Rows.Add(DsGral.Placompte.Select("Compte='" & IdPare & "'", "Compte")(0).Item("CompteSuperior"), IdPare, DsGral.Placompte.Select("Compte='" & IdPare & "'", "")(0).Item("Designacio")).EndEdit()
@@ -805,7 +805,7 @@ Public Class VisorBalanc
             End If
             IdPare = DsGral.Placompte.Select("Compte='" & DsGral.ImpressioBalanc2.Rows(cont).Item("CompteSuperior") & "'", "Compte")(0).Item("CompteSuperior")
 
-            If DsGral.ImpressioBalanc2.Select("Compte='" & IdCompte & "'", "Compte").Length <= 0 Then
+            If DsGral.ImpressioBalanc2.Select("Compte='" & IdPare & "'", "Compte").Length <= 0 Then
                DsGral.ImpressioBalanc2.Rows.Add(DsGral.Placompte.Select("Compte='" & IdPare & "'", "Compte")(0).Item("CompteSuperior"), IdPare, DsGral.Placompte.Select("Compte='" & IdPare & "'", "")(0).Item("Designacio")).EndEdit()
             End If
 
@@ -1106,9 +1106,9 @@ Public Class VisorBalanc
             If val Is DBNull.Value Then
                If Not (val2 Is DBNull.Value) Then
                   If sim = "-" Then
-                     DsGral.Tables(nt).Rows(idx).Item(Camp) = -CDec(val2)
-                  Else
                      DsGral.Tables(nt).Rows(idx).Item(Camp) = CDec(val2)
+                  Else
+                     DsGral.Tables(nt).Rows(idx).Item(Camp) = -CDec(val2)
                   End If
 
                End If
@@ -1131,9 +1131,9 @@ Public Class VisorBalanc
             If val Is DBNull.Value Then
                If Not (val2 Is DBNull.Value) Then
                   If sim = "-" Then
-                     DsGral.Tables(nt).Rows(idx).Item(Camp) -= CDec(val2)
-                  Else
                      DsGral.Tables(nt).Rows(idx).Item(Camp) += CDec(val2)
+                  Else
+                     DsGral.Tables(nt).Rows(idx).Item(Camp) -= CDec(val2)
                   End If
 
                End If

@@ -547,7 +547,7 @@ Partial Public Class ConciliacioCompte
         End If
     End Sub
 
-    Private Sub btnConcil2J_Click(sender As Object, e As EventArgs) Handles btnConcil2J.Click, btnConcilAux.Click
+    Private Sub btnConcil2J_Click(sender As Object, e As EventArgs) Handles btnConcil2J.Click, btnConcilAux.Click, BTMarcarOKO.Click, BTMarcarOKO2.Click, TBTMarcaGuarda.Click, MarcarOKO.Click, BtGuardar.Click
         If Not LCompte.Text = "" Then
             If RDPuntMan.Checked Then
                 conciliarMan()
@@ -560,7 +560,7 @@ Partial Public Class ConciliacioCompte
         End If
     End Sub
 
-    Private Sub btnStopConcilJ_Click(sender As Object, e As EventArgs) Handles btnStopConcilJ.Click
+    Private Sub btnStopConcilJ_Click(sender As Object, e As EventArgs) Handles btnStopConcilJ.Click, BTStop.Click, TBTStop.Click
         ' The flag is only read by carregarDadesCompte, so an automatic run stops before the next
         ' account, not in the middle of one.
         pararConciliacio = True

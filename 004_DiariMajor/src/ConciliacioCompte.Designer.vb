@@ -319,15 +319,15 @@ Partial Class ConciliacioCompte
         '
         'CbDivisa
         '
-        Me.CbDivisa.DataSource = Me.DsGeneral
-        Me.CbDivisa.DisplayMember = "Divises.NomMoneda"
+        Me.CbDivisa.DataSource = Me.DsGeneral.Divises
+        Me.CbDivisa.DisplayMember = "NomMoneda"
         Me.CbDivisa.FormattingEnabled = True
         Me.CbDivisa.Location = New System.Drawing.Point(666, 19)
         Me.CbDivisa.Margin = New System.Windows.Forms.Padding(4)
         Me.CbDivisa.Name = "CbDivisa"
         Me.CbDivisa.Size = New System.Drawing.Size(86, 21)
         Me.CbDivisa.TabIndex = 11
-        Me.CbDivisa.ValueMember = "Divises.id"
+        Me.CbDivisa.ValueMember = "id"
         '
         'Label3
         '
@@ -1046,7 +1046,7 @@ Partial Class ConciliacioCompte
         '
         'ToolStripContainer1.TopToolStripPanel
         '
-        Me.ToolStripContainer1.TopToolStripPanel.BackColor = System.Drawing.Color.Transparent
+        ' The top panel shows the container's colour: Mono's ToolStripPanel refuses a Transparent BackColor.
         '
         'DGVisor
         '

@@ -266,15 +266,15 @@ Partial Class Diari
         '
         'CBCentreCost
         '
-        Me.CBCentreCost.DataSource = Me.DatasetGral
-        Me.CBCentreCost.DisplayMember = "CentreCost.Designacio"
+        Me.CBCentreCost.DataSource = Me.DatasetGral.CentreCost
+        Me.CBCentreCost.DisplayMember = "Designacio"
         Me.CBCentreCost.DropDownWidth = 200
         Me.CBCentreCost.FormattingEnabled = True
         Me.CBCentreCost.Location = New System.Drawing.Point(390, 175)
         Me.CBCentreCost.Name = "CBCentreCost"
         Me.CBCentreCost.Size = New System.Drawing.Size(121, 21)
         Me.CBCentreCost.TabIndex = 15
-        Me.CBCentreCost.ValueMember = "CentreCost.Codi"
+        Me.CBCentreCost.ValueMember = "Codi"
         '
         'DatasetGral
         '
@@ -396,15 +396,15 @@ Partial Class Diari
         '
         'CBDiari
         '
-        Me.CBDiari.DataSource = Me.DsGeneral
-        Me.CBDiari.DisplayMember = "Diaris.Nom"
+        Me.CBDiari.DataSource = Me.DsGeneral.Diaris
+        Me.CBDiari.DisplayMember = "Nom"
         Me.CBDiari.DropDownWidth = 308
         Me.CBDiari.FormattingEnabled = True
         Me.CBDiari.Location = New System.Drawing.Point(133, 175)
         Me.CBDiari.Name = "CBDiari"
         Me.CBDiari.Size = New System.Drawing.Size(164, 21)
         Me.CBDiari.TabIndex = 14
-        Me.CBDiari.ValueMember = "Diaris.Diari"
+        Me.CBDiari.ValueMember = "Diari"
         '
         'Label11
         '
@@ -502,14 +502,14 @@ Partial Class Diari
         '
         'CbDivisa
         '
-        Me.CbDivisa.DataSource = Me.DsGeneral
-        Me.CbDivisa.DisplayMember = "Divises.NomMoneda"
+        Me.CbDivisa.DataSource = Me.DsGeneral.Divises
+        Me.CbDivisa.DisplayMember = "NomMoneda"
         Me.CbDivisa.FormattingEnabled = True
         Me.CbDivisa.Location = New System.Drawing.Point(133, 69)
         Me.CbDivisa.Name = "CbDivisa"
         Me.CbDivisa.Size = New System.Drawing.Size(80, 21)
         Me.CbDivisa.TabIndex = 6
-        Me.CbDivisa.ValueMember = "Divises.id"
+        Me.CbDivisa.ValueMember = "id"
         '
         'TxtImpMax
         '

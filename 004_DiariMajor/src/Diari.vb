@@ -17,8 +17,7 @@ Public Class Diari
     ''' </summary>
     Dim Sql As String = ""
     ''' <summary>
-    ''' Set only through the constructor, and only for values above 0. In MuntarSql it only decides
-    ''' whether the amount clause gets a leading " And ".
+    ''' Set only through the constructor, and only for values above 0.
     ''' </summary>
     Dim Opes As Integer = 0
     ''' <summary>
@@ -291,11 +290,11 @@ Public Class Diari
         If RdDates.Checked = True Then
             ' a.Dates is text in day/month/year order. Characters 7-10 give the year, 4-5 the
             ' month and 1-2 the day. They are rebuilt as year-month-day so that the value casts to
-            ' a date.
-            SqlData = "(cast(concat(substring(a.Dates,7,4),'-',substring(a.Dates,4,2),'-',Substring(a.Dates,1,2))as date) between " &
+            ' a date. The two alternatives make one clause, in one pair of parentheses.
+            SqlData = "((cast(concat(substring(a.Dates,7,4),'-',substring(a.Dates,4,2),'-',Substring(a.Dates,1,2))as date) between " &
                 "cast('" & DataMin.Value.ToString("yyyy/MM/dd") & "' as date) And cast('" & DataMax.Value.ToString("yyyy/MM/dd") & "' as date)) " &
                 " or (cast(concat(substring(a.Dates,7,4),'-',substring(a.Dates,4,2),'-',Substring(a.Dates,1,2))as date) between " &
-                "cast('" & DataMin.Value.ToString("dd/MM/yyyy") & "' as date) And cast('" & DataMax.Value.ToString("dd/MM/yyyy") & "' as date)) "
+                "cast('" & DataMin.Value.ToString("dd/MM/yyyy") & "' as date) And cast('" & DataMax.Value.ToString("dd/MM/yyyy") & "' as date))) "
         End If
         If Not (SqlCompte = "") And Not (SqlData = "") Then
             Sql = "(" & Sql & " And " & SqlData & ")"
@@ -317,7 +316,8 @@ Public Class Diari
         Catch ex As NullReferenceException
 
         End Try
-
+        ' "Totes" adds no clause, so the clauses below must not count it.
+        If SqlMoneda = "0" Then SqlMoneda = ""
 
         If compte2 = "" Then
             If (Not SqlCompte = "" Or Not SqlData = "" Or Not SqlMoneda = "") And Not (compte = "") Then
@@ -341,24 +341,25 @@ Public Class Diari
         End If
 
         If cbUsuari.Text <> "" Then
-            Sql &= " And a.Usuari='" & MySqlHelper.EscapeString(cbUsuari.Text) & "' "
+            If Not Sql = "" Then Sql &= " And "
+            Sql &= " a.Usuari='" & MySqlHelper.EscapeString(cbUsuari.Text) & "' "
         End If
 
         SqlDescr = TxtDescripcio.Text
-        If (Not SqlCompte = "" Or Not SqlData = "" Or Not SqlMoneda = "" Or Not compte = "" Or Not SqlConcepte = "") And Not SqlDescr = "" Then
+        If Not Sql = "" And Not SqlDescr = "" Then
             Sql &= " And (a.Concepte like'%" & MySqlHelper.EscapeString(SqlDescr) & "%') "
         Else
             If Not SqlDescr = "" Then Sql &= " (a.Concepte like'%" & MySqlHelper.EscapeString(SqlDescr) & "%') "
         End If
 
         SqlDiari = CBDiari.SelectedValue
-        If (Not SqlCompte = "" Or Not SqlData = "" Or Not SqlMoneda = "" Or Not compte = "" Or Not SqlConcepte = "") And Not SqlDiari = "" Then
+        If Not Sql = "" And Not SqlDiari = "" Then
             ' Journal filter: keeps entries whose concept key belongs to the selected journal in
-            ' the concepte table.
-            Sql &= " And a.Clau in (Select Clau From concepte Where Diari=" & SqlDiari & ")"
+            ' the concepte table of the company and year.
+            Sql &= " And a.Clau in (Select Clau From concepte Where Diari=" & SqlDiari & " And IdEmpresa=" & GV.GVIdEmpresa & " And NomExercici='" & MySqlHelper.EscapeString(GV.GVNomExercici) & "')"
         Else
             If Not SqlDiari = "" Then
-                Sql &= " a.Clau in (Select Clau From concepte Where Diari=" & SqlDiari & ")"
+                Sql &= " a.Clau in (Select Clau From concepte Where Diari=" & SqlDiari & " And IdEmpresa=" & GV.GVIdEmpresa & " And NomExercici='" & MySqlHelper.EscapeString(GV.GVNomExercici) & "')"
             End If
         End If
 
@@ -384,7 +385,7 @@ Public Class Diari
 
         'ULL
         If Not (TxtImpMin.Text = "") Or Not (TxtImpMax.Text = "") Then
-            If Not (Opes = 0) Or Not (SqlData = "") Or Not (SqlMoneda = "") Or Not (compte = "") Or Not (SqlConcepte = "") Or Not (SqlDiari = "") Then
+            If Not (SqlCompte = "") Or Not (SqlData = "") Or Not (SqlMoneda = "") Or Not (compte = "") Or Not (SqlConcepte = "") Or Not (SqlDiari = "") Then
                 Sql &= " And " & SqlImports
             Else
                 If Not Sql = "" Then

@@ -4670,6 +4670,63 @@ Partial Public Class DsDades
 
     End Class
 
+    Partial Public Class PunteigBancXmlRow
+        Inherits Global.System.Data.DataRow
+
+        Public Property Concepte() As String
+            Get
+                Try 
+                    Return CType(Me(Me.tablePunteigBancXml.ConcepteColumn),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("El valor de la columna 'Concepte' de la tabla 'PunteigBancXml' es DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tablePunteigBancXml.ConcepteColumn) = value
+            End Set
+        End Property
+
+        Public Property Verificat() As Boolean
+            Get
+                Try 
+                    Return CType(Me(Me.tablePunteigBancXml.VerificatColumn),Boolean)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("El valor de la columna 'Verificat' de la tabla 'PunteigBancXml' es DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tablePunteigBancXml.VerificatColumn) = value
+            End Set
+        End Property
+
+        Public Property DataIni() As Date
+            Get
+                Try 
+                    Return CType(Me(Me.tablePunteigBancXml.DataIniColumn),Date)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("El valor de la columna 'DataIni' de la tabla 'PunteigBancXml' es DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tablePunteigBancXml.DataIniColumn) = value
+            End Set
+        End Property
+
+        Public Property DataFi() As Date
+            Get
+                Try 
+                    Return CType(Me(Me.tablePunteigBancXml.DataFiColumn),Date)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("El valor de la columna 'DataFi' de la tabla 'PunteigBancXml' es DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tablePunteigBancXml.DataFiColumn) = value
+            End Set
+        End Property
+
+    End Class
+
     Public Delegate Sub DivisesRowChangeEventHandler(ByVal sender As Object, ByVal e As DivisesRowChangeEvent)
 
     '''<summary>

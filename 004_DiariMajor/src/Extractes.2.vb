@@ -100,13 +100,12 @@ Partial Public Class Extractes
         End If
     End Sub
     ''' <summary>
-    ''' This shows the form at once. Extractes_Shown reads Compte, EASql and the visibility of
-    ''' BTGraellaApunts, which the longer constructors set only after this returns.
+    ''' The caller shows the form (Show or ShowDialog) once the constructor has set Compte, EASql
+    ''' and the visibility of BTGraellaApunts, which Extractes_Shown reads.
     ''' </summary>
     Sub passarCon(connectar As UtilitatsBD)
         con = connectar
         Rutines = New RutinesUtilitaris(connectar)
-        Me.Show()
     End Sub
 
     Private Sub Extractes_Shown(sender As Object, e As EventArgs) Handles Me.Shown

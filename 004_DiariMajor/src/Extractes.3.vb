@@ -67,7 +67,7 @@ Partial Public Class Extractes
         End If
 
         Try
-            If GetIsMultiMoneda() Then
+            If Rutines.GetIsMultiMoneda() Then
                 sql4 = CbDivisa.SelectedValue
                 Try
                     If DsGeneral.Divises.Rows.Count > 0 Then
@@ -386,8 +386,8 @@ Partial Public Class Extractes
     End Function
 
     Private Sub iniConf()
-        DataMin.Value = donamDataMinExer()
-        DataMax.Value = donamDataMaxExer()
+        DataMin.Value = Rutines.donamDataMinExer()
+        DataMax.Value = Rutines.donamDataMaxExer()
 
         DataMaxOp.Value = DataMax.Value
         DataMinOp.Value = DataMin.Value
@@ -402,7 +402,7 @@ Partial Public Class Extractes
         End If
 
         Try
-            If GetIsMultiMoneda() Then
+            If Rutines.GetIsMultiMoneda() Then
                 CbDivisa.Visible = True
                 Label12.Visible = True
                 Try
@@ -420,7 +420,7 @@ Partial Public Class Extractes
         End Try
 
         Try
-            If GetIsMultiMoneda() Then
+            If Rutines.GetIsMultiMoneda() Then
                 CbDivisa.Visible = True
                 Label12.Visible = True
                 Try

@@ -98,6 +98,8 @@ Partial Public Class Extractes
             If cbSenseSdoAnt.Checked Then
                 outSql = "(" & outSql & ")" & retornaSqlOrdre()
             Else
+                ' The opening balance reads the years of the range (retornaSqlExercicisRang).
+                quinsExercicisDinsInterval()
                 outSql = "(" & retornaSqlSdoAnt() & ") UNION (" & outSql & ")" & retornaSqlOrdre()
             End If
         Else

@@ -438,15 +438,15 @@ Partial Class Extractes
         '
         'CBCentreCost
         '
-        Me.CBCentreCost.DataSource = Me.DatasetGral
-        Me.CBCentreCost.DisplayMember = "CentreCost.Designacio"
+        Me.CBCentreCost.DataSource = Me.DatasetGral.CentreCost
+        Me.CBCentreCost.DisplayMember = "Designacio"
         Me.CBCentreCost.DropDownWidth = 200
         Me.CBCentreCost.FormattingEnabled = True
         Me.CBCentreCost.Location = New System.Drawing.Point(99, 225)
         Me.CBCentreCost.Name = "CBCentreCost"
         Me.CBCentreCost.Size = New System.Drawing.Size(122, 23)
         Me.CBCentreCost.TabIndex = 24
-        Me.CBCentreCost.ValueMember = "CentreCost.Codi"
+        Me.CBCentreCost.ValueMember = "Codi"
         '
         'DatasetGral
         '
@@ -485,8 +485,8 @@ Partial Class Extractes
         '
         'CbDiaris
         '
-        Me.CbDiaris.DataSource = Me.DsGeneral
-        Me.CbDiaris.DisplayMember = "Diaris.Diari"
+        Me.CbDiaris.DataSource = Me.DsGeneral.Diaris
+        Me.CbDiaris.DisplayMember = "Diari"
         Me.CbDiaris.DropDownWidth = 308
         Me.CbDiaris.FormattingEnabled = True
         Me.CbDiaris.Location = New System.Drawing.Point(212, 164)
@@ -494,7 +494,7 @@ Partial Class Extractes
         Me.CbDiaris.Name = "CbDiaris"
         Me.CbDiaris.Size = New System.Drawing.Size(55, 23)
         Me.CbDiaris.TabIndex = 23
-        Me.CbDiaris.ValueMember = "Diaris.Diari"
+        Me.CbDiaris.ValueMember = "Diari"
         Me.CbDiaris.Visible = False
         '
         'DsGeneral
@@ -562,15 +562,15 @@ Partial Class Extractes
         '
         'CbDivisa
         '
-        Me.CbDivisa.DataSource = Me.DsGeneral
-        Me.CbDivisa.DisplayMember = "Divises.NomMoneda"
+        Me.CbDivisa.DataSource = Me.DsGeneral.Divises
+        Me.CbDivisa.DisplayMember = "NomMoneda"
         Me.CbDivisa.FormattingEnabled = True
         Me.CbDivisa.Location = New System.Drawing.Point(99, 195)
         Me.CbDivisa.Margin = New System.Windows.Forms.Padding(4)
         Me.CbDivisa.Name = "CbDivisa"
         Me.CbDivisa.Size = New System.Drawing.Size(122, 23)
         Me.CbDivisa.TabIndex = 22
-        Me.CbDivisa.ValueMember = "Divises.id"
+        Me.CbDivisa.ValueMember = "id"
         '
         'Label12
         '

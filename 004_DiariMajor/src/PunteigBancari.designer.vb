@@ -202,7 +202,7 @@ Partial Class PunteigBancari
         'BancsBindingSource
         '
         Me.BancsBindingSource.DataMember = "Bancs"
-        Me.BancsBindingSource.DataSource = Me.DsGralBindingSource
+        Me.BancsBindingSource.DataSource = Me.DsGral
         '
         'DsGralBindingSource
         '
@@ -438,14 +438,14 @@ Partial Class PunteigBancari
         'CBDivises
         '
         Me.CBDivises.BackColor = System.Drawing.Color.White
-        Me.CBDivises.DataSource = Me.DsGral
-        Me.CBDivises.DisplayMember = "Divises.NomMoneda"
+        Me.CBDivises.DataSource = Me.DsGral.Divises
+        Me.CBDivises.DisplayMember = "NomMoneda"
         Me.CBDivises.FormattingEnabled = True
         Me.CBDivises.Location = New System.Drawing.Point(606, 15)
         Me.CBDivises.Name = "CBDivises"
         Me.CBDivises.Size = New System.Drawing.Size(80, 21)
         Me.CBDivises.TabIndex = 4
-        Me.CBDivises.ValueMember = "Divises.id"
+        Me.CBDivises.ValueMember = "id"
         '
         'BtComprovar
         '

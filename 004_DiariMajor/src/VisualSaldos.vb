@@ -43,8 +43,6 @@ Public Class VisualSaldos
     Public Sub passarCon(ByVal connectar As UtilitatsBD)
         con = connectar
         Rutines = New RutinesUtilitaris(connectar)
-        'Obrim formulari
-        Me.Show()
 
     End Sub
 

@@ -86,7 +86,7 @@ Public Class DuplicarOpers
             If Integer.TryParse(part.Trim(" "c), numOper) Then llistaOper.Add(numOper.ToString)
         Next
         ' The source operations are read from the current exercise, not the target one.
-        OmplirDsOperacions("SELECT * FROM major WHERE IdEmpresa=" & GVIdEmpresa & " AND NomExercici='" & NullsObj(GVNomExercici, 2) & "' AND Operacio IN (" & String.Join(",", llistaOper) & ")")
+        OmplirDsOperacions("SELECT * FROM major WHERE IdEmpresa=" & GVIdEmpresa & " AND NomExercici='" & NullsObj(GVNomExercici, 2) & "' AND Operacio IN (" & String.Join(",", llistaOper) & ") ORDER BY Operacio, Apunt")
         If dsDuplicar.LlibreMajor.Rows.Count <= 0 Then
             MsgBox("No s'ha seleccionat cap apunt a duplicar, revisi les operacions introduides")
             tbOperacions.Focus()

@@ -8,7 +8,7 @@ Imports System.Text.RegularExpressions
 Partial Public Class EntradaDades
     Inherits System.Windows.Forms.Form
 
-    Public Shared ajuda() As String
+    Public Shared ajuda(1) As String
 
     Private Function AfegirApuntsMultimoneda(Estat As Boolean) As Boolean
         Dim valor As String = ""

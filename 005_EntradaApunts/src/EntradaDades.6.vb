@@ -12,9 +12,9 @@ Partial Public Class EntradaDades
     Public Delegate Sub Graella(ByVal txtSql As String)
 
     Private Sub revisaDebitImportIGI(ByVal idx As Integer)
-        proposantImport = True
         ' idx must be a valid row index. For a larger idx nothing is written.
         If DGVEditable.Rows.Count - 1 < idx Then Exit Sub
+        proposantImport = True
 
         Dim impIGI As Decimal
         Dim base As Decimal
@@ -33,8 +33,8 @@ Partial Public Class EntradaDades
     End Sub
 
     Private Sub revisaCreditImportIGI(ByVal idx As Integer)
-        proposantImport = True
         If DGVEditable.Rows.Count - 1 < idx Then Exit Sub
+        proposantImport = True
 
         Dim impIGI As Decimal
         Dim base As Decimal

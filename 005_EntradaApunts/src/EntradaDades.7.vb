@@ -20,8 +20,7 @@ Partial Public Class EntradaDades
         dsFitx = New DatasetGral
         dsAllFitx = New DatasetGral
         ReDim DtDiv(3)
-        ReDim ajuda(1)
-        charAjuda = "*"c
+        charAjuda = " "c
         Config()
         OmplirDivises()
         OmplirConceptes()
@@ -34,7 +33,7 @@ Partial Public Class EntradaDades
     ''' Starts over on a new operation, with the operations list reloaded (after a payment or a
     ''' collection has posted its own operations, the next number moves on).
     ''' </summary>
-    Private Sub ini(ByVal fila As Integer)
+    Private Sub ini(ByVal modus As Integer)
         blockControls()
         novaOperacio()
         mostraResumIGI()
@@ -59,8 +58,9 @@ Partial Public Class EntradaDades
 #Region "Omplir"
     Private Function OmplirDivises() As Boolean
         DsDivA.EnforceConstraints = False
-        DtDiv(0) = New MySqlDataAdapter("Select * from moneda Where NomExercici=@NomExercici and IdEmpresa=" & GV.GVIdEmpresa & " Order By id", con.myCon)
+        DtDiv(0) = New MySqlDataAdapter("Select * from moneda Where NomExercici=@NomExercici and IdEmpresa=@IdEmpresa Order By id", con.myCon)
         DtDiv(0).SelectCommand.Parameters.AddWithValue("@NomExercici", GV.GVNomExercici)
+        DtDiv(0).SelectCommand.Parameters.AddWithValue("@IdEmpresa", GV.GVIdEmpresa)
         DtDiv(1) = New MySqlDataAdapter(DtDiv(0).SelectCommand.Clone())
         DtDiv(1).Fill(DsDivA, "Divises2")
         Return DtDiv(0).Fill(DsDivA, "Divises") > 0
@@ -69,8 +69,9 @@ Partial Public Class EntradaDades
     Private Function OmplirConceptes() As Boolean
         DsConceptes.Conceptes.Clear()
         DsConceptes.EnforceConstraints = False
-        DtConcepte = New MySqlDataAdapter("Select * from concepte Where NomExercici=@NomExercici And idEmpresa=" & GV.GVIdEmpresa, con.myCon)
+        DtConcepte = New MySqlDataAdapter("Select * from concepte Where NomExercici=@NomExercici And idEmpresa=@IdEmpresa", con.myCon)
         DtConcepte.SelectCommand.Parameters.AddWithValue("@NomExercici", GV.GVNomExercici)
+        DtConcepte.SelectCommand.Parameters.AddWithValue("@IdEmpresa", GV.GVIdEmpresa)
         Return DtConcepte.Fill(DsConceptes, "Conceptes") > 0
     End Function
 
@@ -78,6 +79,8 @@ Partial Public Class EntradaDades
         DsConceptes.OperacionsMajor.Clear()
         Try
             DTM = New MySqlDataAdapter(Consulta, con.myCon)
+            DTM.SelectCommand.Parameters.AddWithValue("@NomExercici", GV.GVNomExercici)
+            DTM.SelectCommand.Parameters.AddWithValue("@IdEmpresa", GV.GVIdEmpresa)
             Return DTM.Fill(DsConceptes, "OperacionsMajor") > 0
         Catch ex As MySqlException
             MsgBox("No s'ha pogut carregar les dades temporals de les operacions")
@@ -88,7 +91,8 @@ Partial Public Class EntradaDades
     Private Sub OmplirDsCentreCost()
         DsPlaCompte.CentreCost.Clear()
         DsPlaCompte.EnforceConstraints = False
-        DtPlCompte = New MySqlDataAdapter("Select * From centrecostos Where IdEmpresa=" & GV.GVIdEmpresa, con.myCon)
+        DtPlCompte = New MySqlDataAdapter("Select * From centrecostos Where IdEmpresa=@IdEmpresa", con.myCon)
+        DtPlCompte.SelectCommand.Parameters.AddWithValue("@IdEmpresa", GV.GVIdEmpresa)
         DtPlCompte.Fill(DsPlaCompte, "CentreCost")
     End Sub
 
@@ -99,10 +103,12 @@ Partial Public Class EntradaDades
         DsInca.Llibre.Clear()
         DsInca.EnforceConstraints = False
         If sqlTxt = "" Then
-            sqlTxt = "Select * From major Where IdEmpresa=" & GV.GVIdEmpresa & " And NomExercici='" & MySqlHelper.EscapeString(GV.GVNomExercici) & "' And EstatOperacio='Esborrany' Order by Operacio, Apunt"
+            sqlTxt = "Select * From major Where IdEmpresa=@IdEmpresa And NomExercici=@NomExercici And EstatOperacio='Esborrany' Order by Operacio, Apunt"
         End If
         Try
             Dim da As New MySqlDataAdapter(sqlTxt, con.myCon)
+            da.SelectCommand.Parameters.AddWithValue("@NomExercici", GV.GVNomExercici)
+            da.SelectCommand.Parameters.AddWithValue("@IdEmpresa", GV.GVIdEmpresa)
             da.Fill(DsInca, "Llibre")
             calculsaldo()
             DGVisor.Visible = True
@@ -115,16 +121,21 @@ Partial Public Class EntradaDades
     End Sub
 
     ''' <summary>
-    ''' Loads the lines that sql selects into the entry grid, with the adapter and command builder
+    ''' Loads the lines of operation op into the entry grid, with the adapter and command builder
     ''' that saveActuDel writes them back through.
     ''' </summary>
-    Private Sub OmplirDsGrid(ByVal sql As String)
+    Private Sub OmplirDsGrid(ByVal op As Integer)
         DsMajorEdit.LlibreMajor.Clear()
         DsMajorEdit.EnforceConstraints = False
-        dtAdapter = New MySqlDataAdapter(sql, con.myCon)
+        dtAdapter = New MySqlDataAdapter("Select * From major Where IdEmpresa=@IdEmpresa And NomExercici=@NomExercici And Operacio=@Operacio Order by Apunt", con.myCon)
+        dtAdapter.SelectCommand.Parameters.AddWithValue("@IdEmpresa", GV.GVIdEmpresa)
+        dtAdapter.SelectCommand.Parameters.AddWithValue("@NomExercici", GV.GVNomExercici)
+        dtAdapter.SelectCommand.Parameters.AddWithValue("@Operacio", op)
         cb = New MySqlCommandBuilder(dtAdapter)
         cb.SetAllValues = True
         dtAdapter.Fill(DsMajorEdit, "LlibreMajor")
+        ' A line the user adds carries the operation's date (the date picker is bound to it).
+        DsMajorEdit.LlibreMajor.Columns("Dates").DefaultValue = DtFecha.Value.ToString("dd/MM/yyyy")
     End Sub
 #End Region
 
@@ -133,7 +144,7 @@ Partial Public Class EntradaDades
     ''' A blank operation with the next free number and two empty lines.
     ''' </summary>
     Private Sub novaOperacio()
-        OmplirDsGrid("Select * From major Where IdEmpresa=" & GV.GVIdEmpresa & " And NomExercici='" & MySqlHelper.EscapeString(GV.GVNomExercici) & "' And Operacio=-1")
+        OmplirDsGrid(-1)
         TxtOp.Text = getMaxOper() + 1
         TxtOp.ForeColor = Color.Black
         TxtOp.ReadOnly = True
@@ -142,7 +153,6 @@ Partial Public Class EntradaDades
         For i As Integer = 0 To 1
             afegirLinia()
         Next
-        DsMajorEdit.LlibreMajor.AcceptChanges()
         omplirFitxers()
         calculaTotals()
     End Sub
@@ -162,7 +172,7 @@ Partial Public Class EntradaDades
     ''' Loads operation op of the exercise for editing.
     ''' </summary>
     Private Sub carregaOperacio(ByVal op As Integer)
-        OmplirDsGrid("Select * From major Where IdEmpresa=" & GV.GVIdEmpresa & " And NomExercici='" & MySqlHelper.EscapeString(GV.GVNomExercici) & "' And Operacio=" & op & " Order by Apunt")
+        OmplirDsGrid(op)
         TxtOp.Text = op
         TxtOp.ReadOnly = DsMajorEdit.LlibreMajor.Rows.Count = 0
         If DsMajorEdit.LlibreMajor.Rows.Count > 0 Then
@@ -186,18 +196,15 @@ Partial Public Class EntradaDades
     End Sub
 
     ''' <summary>
-    ''' True when the operation goes to the journal: state Diari and debit equal to credit. An
+    ''' True when the operation goes to the journal (Diari): its debit equals its credit. An
     ''' unbalanced operation is kept as a draft (Esborrany).
     ''' </summary>
     Private Function estatOp() As Boolean
         calculaTotals()
-        If TxtEstat.SelectedIndex = 1 Then Return False
-        If TotalSumary <> 0 Then
-            MsgBox("L'operació no quadra (diferència " & Format(TotalSumary, "#,##0.00") & "), es desa com a esborrany")
-            TxtEstat.SelectedIndex = 1
-            Return False
-        End If
-        Return True
+        If TotalSumary = 0 Then Return True
+        MsgBox("L'operació no quadra (diferència " & Format(TotalSumary, "#,##0.00") & "), es desa com a esborrany")
+        TxtEstat.SelectedIndex = 1
+        Return False
     End Function
 
     ''' <summary>
@@ -288,9 +295,17 @@ Partial Public Class EntradaDades
     End Sub
 
     ''' <summary>
-    ''' A concept key fills the line's concept text, account and IGI rate from the concept.
+    ''' Entering the concept: a concept key fills the line's concept text, account and IGI rate.
     ''' </summary>
     Private Sub afegirConcepte(ByVal idx As Integer)
+        If DGVEditable.Rows(idx).Cells("Concepte").EditorControl Is Nothing Then
+            ' The concept is typed in an editor whose button opens the concepts lookup.
+            UltraMask2 = New Infragistics.Win.UltraWinMaskedEdit.UltraMaskedEdit
+            AddHandler UltraMask2.EditorButtonClick, AddressOf ajudaConcepte
+            CB3 = New Infragistics.Win.UltraWinEditors.EditorButton
+            UltraMask2.ButtonsRight.Add(CB3)
+            DGVEditable.Rows(idx).Cells("Concepte").EditorControl = UltraMask2
+        End If
         Dim c As DsMajor.ConceptesRow = Nothing
         Try
             c = DsConceptes.Conceptes.FindByClau(DGVEditable.Rows(idx).Cells("Clau").Value)
@@ -417,9 +432,12 @@ Partial Public Class EntradaDades
             fila.Delete()
         Next
         dtAdapter.Update(DsMajorEdit, "LlibreMajor")
-        Dim op As String = Microsoft.VisualBasic.Val(TxtOp.Text).ToString(Globalization.CultureInfo.InvariantCulture)
-        con.ExecutaInsert("Delete From venciment Where IdEmpresa=" & GV.GVIdEmpresa & " And NomExercici='" & MySqlHelper.EscapeString(GV.GVNomExercici) & "' And Operacio=" & op)
-        Log.escriuLiniaLog("DELOP", "Operacio " & op)
+        Dim cmd As New MySqlCommand("Delete From venciment Where IdEmpresa=@IdEmpresa And NomExercici=@NomExercici And Operacio=@Operacio", con.myCon)
+        cmd.Parameters.AddWithValue("@IdEmpresa", GV.GVIdEmpresa)
+        cmd.Parameters.AddWithValue("@NomExercici", GV.GVNomExercici)
+        cmd.Parameters.AddWithValue("@Operacio", TxtOp.Text)
+        cmd.ExecuteNonQuery()
+        Log.escriuLiniaLog("DELOP", "Operacio " & TxtOp.Text)
         ini(0)
     End Sub
 
@@ -435,7 +453,7 @@ Partial Public Class EntradaDades
     End Sub
 
     Private Sub TBTPrimer_Click(ByVal sender As Object, ByVal e As EventArgs) Handles TBTPrimer.Click
-        OmplirDsOperacions("Select Operacio,IdEmpresa,EstatOperacio,Usuari From major Where NomExercici='" & MySqlHelper.EscapeString(GV.GVNomExercici) & "' and IdEmpresa=" & GV.GVIdEmpresa & " Group by operacio order by operacio")
+        OmplirDsOperacions("Select Operacio,IdEmpresa,EstatOperacio,Usuari From major Where NomExercici=@NomExercici and IdEmpresa=@IdEmpresa Group by operacio order by operacio")
         mouOperacio(-2)
     End Sub
 
@@ -448,7 +466,7 @@ Partial Public Class EntradaDades
     End Sub
 
     Private Sub TBTUltim_Click(ByVal sender As Object, ByVal e As EventArgs) Handles TBTUltim.Click
-        OmplirDsOperacions("Select Operacio,IdEmpresa,EstatOperacio,Usuari From major Where NomExercici='" & MySqlHelper.EscapeString(GV.GVNomExercici) & "' and IdEmpresa=" & GV.GVIdEmpresa & " Group by operacio order by operacio")
+        OmplirDsOperacions("Select Operacio,IdEmpresa,EstatOperacio,Usuari From major Where NomExercici=@NomExercici and IdEmpresa=@IdEmpresa Group by operacio order by operacio")
         mouOperacio(2)
     End Sub
 
@@ -462,6 +480,7 @@ Partial Public Class EntradaDades
 
     Private Sub DtFecha_Validated(ByVal sender As Object, ByVal e As EventArgs) Handles DtFecha.Validated
         FechaTemp = DtFecha.Value
+        DsMajorEdit.LlibreMajor.Columns("Dates").DefaultValue = DtFecha.Value.ToString("dd/MM/yyyy")
     End Sub
 
     Private Sub CbDivisa_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles CbDivisa.SelectedIndexChanged

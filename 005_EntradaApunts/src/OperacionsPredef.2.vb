@@ -306,13 +306,13 @@ Partial Public Class OperacionsPredef
     Private Sub revisaDebitImportIGI(idx As Integer)
         ' proposantImport stays True while these cells are written by code rather than by the
         ' user.
-        proposantImport = True
         Dim base As decimal
         Dim import As decimal
         ' An index past the last row ends the method before any cell is touched.
         If DGVEditable.Rows.Count - 1 < idx Then
             Exit Sub
         End If
+        proposantImport = True
         ' Tax is computed only on rows that carry an IGIValor.
         If Not DGVEditable.Rows(idx).Cells("IGIValor").Value Is DBNull.Value Then
             If DGVEditable.Rows(idx).Cells("IGIValor").Value <> Nothing Or DGVEditable.Rows(idx).Cells("IGIValor").Value <> 0 Then
@@ -333,12 +333,12 @@ Partial Public Class OperacionsPredef
     End Sub
 
     Private Sub revisaCreditImportIGI(idx As Integer)
-        proposantImport = True
         Dim base As decimal
         Dim import As decimal
         If DGVEditable.Rows.Count - 1 < idx Then
             Exit Sub
         End If
+        proposantImport = True
         If Not DGVEditable.Rows(idx).Cells("IGIValor").Value Is DBNull.Value Then
             If DGVEditable.Rows(idx).Cells("IGIValor").Value <> Nothing Or DGVEditable.Rows(idx).Cells("IGIValor").Value <> 0 Then
                 ' This is the credit version of revisaDebitImportIGI, with the base taken from the

@@ -20,7 +20,7 @@ Partial Public Class OperacionsPredef
         DsExer = New DsMajorSp
         dsFitx = New DatasetGral
         ReDim DtDiv(3)
-        charAjuda = "*"c
+        charAjuda = " "c
         ConceptFree = Rutines.GetConcepteLliure()
         CCVisible = Rutines.getEstatCC()
         CCostDefecte = If(Rutines.getCodiCentreCost() >= 0, CStr(Rutines.getCodiCentreCost()), "")
@@ -114,16 +114,27 @@ Partial Public Class OperacionsPredef
         FechaTemp2 = DataMax.Value
         DsMajorEdit.OpePredefi.Clear()
         DsMajorEdit.EnforceConstraints = False
-        dtAdapter = New MySqlDataAdapter("Select * From opepredefi Where IdEmpresa=" & IdEmpresa & " And Operacio=-1", con.myCon)
+        dtAdapter = New MySqlDataAdapter("Select * From opepredefi Where IdEmpresa=@IdEmpresa And Operacio=-1", con.myCon)
+        dtAdapter.SelectCommand.Parameters.AddWithValue("@IdEmpresa", IdEmpresa)
         cb = New MySqlCommandBuilder(dtAdapter)
         cb.SetAllValues = True
         dtAdapter.Fill(DsMajorEdit, "OpePredefi")
+        datesPerDefecte()
+    End Sub
+
+    ''' <summary>
+    ''' A line the user adds carries the operation's dates (the date pickers are bound to them).
+    ''' </summary>
+    Private Sub datesPerDefecte()
+        DsMajorEdit.OpePredefi.Columns("Dates").DefaultValue = DtFecha.Value.ToString("dd/MM/yyyy")
+        DsMajorEdit.OpePredefi.Columns("DataMax").DefaultValue = DataMax.Value.ToString("dd/MM/yyyy")
     End Sub
 
     ''' <summary>
     ''' Reloads the operation whose number TxtOp holds, with its dates and attachments.
     ''' </summary>
     Private Sub netejaTot()
+        datesPerDefecte()
         OmplirDsGrid("Select * From opepredefi Where IdEmpresa=" & IdEmpresa & " And Operacio=" & CInt(Microsoft.VisualBasic.Val(TxtOp.Text)) & " Order by Apunt")
         If DsMajorEdit.OpePredefi.Rows.Count > 0 Then
             Dim d As Date

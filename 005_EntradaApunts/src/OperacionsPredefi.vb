@@ -185,8 +185,8 @@ Partial Public Class OperacionsPredef
                 My.Computer.FileSystem.CopyFile(OFDFitxerAdj.FileName, My.Application.Info.DirectoryPath & "\FitxersAdjunts\" & nomS)
 
                 ' Nothing leaves the first column to its default; the row stores the operation,
-                ' the file name, the full path and the company.
-                dsFitx.FitxersOperacions.Rows.Add(Nothing, TxtOp.Text, nomS, My.Application.Info.DirectoryPath & "\FitxersAdjunts\" & nomS, IdEmpresa).EndEdit()
+                ' the file name, the full path, the company and the exercise.
+                dsFitx.FitxersOperacions.Rows.Add(Nothing, TxtOp.Text, nomS, My.Application.Info.DirectoryPath & "\FitxersAdjunts\" & nomS, IdEmpresa, GlobalVars.GV.GVNomExercici).EndEdit()
                 If dsFitx.HasChanges Then
                     ' Writes the new row to the database straight away.
                     DtFitx.Update(dsFitx, "FitxersOperacions")

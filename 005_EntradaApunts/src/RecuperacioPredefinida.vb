@@ -18,9 +18,9 @@ Public Class RecuperacioPredefinida
     Private Ope, MaxOpe As Integer, ContOpeMax As Integer = 0, contarOpePredefi As Integer = 0
 
     Public Sub passarCon(ByVal connectar As ClassesBd.UtilitatsBD)
-        Me.Show()
         con = connectar
         Rutines = New ClassesBd.RutinesUtilitaris(connectar)
+        Me.Show()
     End Sub
 
 #Region "Amortitzacions"
@@ -173,13 +173,13 @@ Public Class RecuperacioPredefinida
                 End Try
                 Try
                     llip("Debit") = dsAmo.Amortitzacions.Rows(idx).Item("Debit")
-                    llip("Import") = llip("Debit")
+                    If llip("Debit") <> 0 Then llip("Import") = llip("Debit")
                 Catch ex As Exception
 
                 End Try
                 Try
                     llip("Credit") = dsAmo.Amortitzacions.Rows(idx).Item("Credit")
-                    llip("Import") = llip("Credit")
+                    If llip("Credit") <> 0 Then llip("Import") = llip("Credit")
                 Catch ex As Exception
 
                 End Try
@@ -235,15 +235,15 @@ Public Class RecuperacioPredefinida
         Array.Resize(Opes, DsGralMajor.LlibreMajor.Columns.Count)
         For i = 0 To DgOperacions.SelectedRows.Count - 1
             If DsGral.MarcaOpePredefi.Rows.Count > 0 Then
-                If DsGral.MarcaOpePredefi.Select("(Operacio=" & DgOperacions.Rows(i).Cells.Item(0).Value & " And Ano=" & Dates.Value.Year & ") And (IdEmpresa=" & GV.GVIdEmpresa & " And " & SeleccioMes(Dates.Value.Month) & "=0)", "Ano").Length > 0 Then
+                If DsGral.MarcaOpePredefi.Select("(Operacio=" & DgOperacions.SelectedRows(i).Cells.Item(0).Value & " And Ano=" & Dates.Value.Year & ") And (IdEmpresa=" & GV.GVIdEmpresa & " And " & SeleccioMes(Dates.Value.Month) & "=0)", "Ano").Length > 0 Then
 
-                    If DsGralTemp.OpePredefi.Select("Operacio=" & DgOperacions.Rows(i).Cells.Item(0).Value & " And IdEmpresa=" & GV.GVIdEmpresa, "Compte").Length > 0 Then
+                    If DsGralTemp.OpePredefi.Select("Operacio=" & DgOperacions.SelectedRows(i).Cells.Item(0).Value & " And IdEmpresa=" & GV.GVIdEmpresa, "Compte").Length > 0 Then
                         MaxOpe += 1
                         contarOpePredefi += 1
                     End If
-                    For Each LinietxtTemp As DataRow In DsGralTemp.OpePredefi.Select("Operacio=" & DgOperacions.Rows(i).Cells.Item(0).Value & " And IdEmpresa=" & GV.GVIdEmpresa, "Compte")
+                    For Each LinietxtTemp As DataRow In DsGralTemp.OpePredefi.Select("Operacio=" & DgOperacions.SelectedRows(i).Cells.Item(0).Value & " And IdEmpresa=" & GV.GVIdEmpresa, "Compte")
 
-                        Console.WriteLine(DsGralTemp.OpePredefi.Select("Operacio=" & DgOperacions.Rows(i).Cells.Item(0).Value & " And IdEmpresa=" & GV.GVIdEmpresa, "Compte").Length)
+                        Console.WriteLine(DsGralTemp.OpePredefi.Select("Operacio=" & DgOperacions.SelectedRows(i).Cells.Item(0).Value & " And IdEmpresa=" & GV.GVIdEmpresa, "Compte").Length)
                         If (Dates.Value.ToString("yyyy/MM/dd") >= CDate(DsGralTemp.OpePredefi.Select("Operacio=" & LinietxtTemp.Item("Operacio"), "Compte")(0).Item("Dates")).ToString("yyyy/MM/dd")) And Dates.Value.ToString("yyyy/MM/dd") <= CDate(DsGralTemp.OpePredefi.Select("Operacio=" & LinietxtTemp.Item("Operacio"), "Compte")(0).Item("DataMax")).ToString("yyyy/MM/dd") Then
                             LinietxtTemp.Item("Dates") = Dates.Value.ToShortDateString
                             LinietxtTemp.Item("Operacio") = MaxOpe

@@ -21,6 +21,8 @@ Partial Public Class frmPagCobr
 
     Public Sub New(ByVal connexio As ClassesBd.UtilitatsBD)
         InitializeComponent()
+        ' The bank list is read before the form is shown, so it needs its binding context now.
+        BindingContext = New BindingContext()
         con = connexio
         Rutina = New ClassesBd.RutinesUtilitaris(con)
     End Sub

@@ -145,7 +145,32 @@ Partial Public Class frmPagCobr
         End If
     End Sub
 
-    Private Sub txtDebitDespeses_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtDebitDespeses.KeyPress
+    ''' <summary>
+    ''' The charge of each due date can be typed over too; the totals follow it.
+    ''' </summary>
+    Private Sub txtDespeses_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtDespeses.Validated
+        Dim valor As Decimal
+        If Decimal.TryParse(txtDespeses.Text, valor) AndAlso valor <> importDespesesUnitaria Then
+            importDespesesUnitaria = valor
+            If aplicaIGI Then importIGIUnitari = Decimal.Round(importDespesesUnitaria * IGIBanc / 100, 2)
+            actualitzaTotals(True)
+        End If
+    End Sub
+
+    Private Sub TxtCompte_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtCompte.LostFocus
+        If TxtCompte.Text.Trim <> "" Then TxtDescCompte.Text = getDescCompte(TxtCompte.Text.Trim)
+    End Sub
+
+    Private Sub despeses_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtDebitDespeses.GotFocus, txtDespeses.GotFocus
+        CType(sender, TextBox).SelectAll()
+    End Sub
+
+    Private Sub despeses_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtDebitDespeses.LostFocus, txtDespeses.LostFocus
+        Dim valor As Decimal
+        If Decimal.TryParse(CType(sender, TextBox).Text, valor) Then CType(sender, TextBox).Text = Format(valor, "#,##0.00")
+    End Sub
+
+    Private Sub txtDebitDespeses_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtDebitDespeses.KeyPress, txtDespeses.KeyPress
         If e.KeyChar = "." Then e.KeyChar = ","
         If Not Char.IsDigit(e.KeyChar) And Not Char.IsControl(e.KeyChar) And e.KeyChar <> "," Then e.KeyChar = ""
     End Sub

@@ -855,7 +855,7 @@ Partial Class frmPagCobr
         Me.Seleccio.AutoSizeMode = System.Windows.Forms.DataGridViewAutoSizeColumnMode.Fill
         Me.Seleccio.DataPropertyName = "Seleccio"
         Me.Seleccio.FillWeight = 90.0!
-        Me.Seleccio.FlatStyle = System.Windows.Forms.FlatStyle.Popup
+        Me.Seleccio.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.Seleccio.HeaderText = "Selecció"
         Me.Seleccio.MinimumWidth = 65
         Me.Seleccio.Name = "Seleccio"

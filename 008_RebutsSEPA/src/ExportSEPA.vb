@@ -359,8 +359,12 @@ Public Class ExportSEPA
                 With .PmtInf(numInfPag)
                     .PmtInfId = infPagID
                     .PmtMtd = PaymentMethod2Code.DD   ' Direct Debit
-                    .NbOfTxs = ds.Venciments.Rows.Count
-                    Dim csum As String = sumImports.ToString("####0.00") '   El format 0.00 es injecta de manera incorrecte
+                    .NbOfTxs = rebuts.Count
+                    Dim sumGrup As Decimal = 0
+                    For Each ixD As Integer In rebuts
+                        sumGrup += deutors.Item(ixD).Item("import")
+                    Next
+                    Dim csum As String = sumGrup.ToString("####0.00") '   El format 0.00 es injecta de manera incorrecte
                     .CtrlSum = csum.Replace(",", ".")
                     .CtrlSumSpecified = True
                     '
@@ -384,7 +388,7 @@ Public Class ExportSEPA
                     End With
                     '
 
-                    .ReqdColltnDt = dataVenciment
+                    .ReqdColltnDt = dataVencInt
                     '
                     ' Creditor
                     '

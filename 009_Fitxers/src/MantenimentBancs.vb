@@ -154,6 +154,10 @@ Public Class MantenimentBancs
             End With
 
             dt.Fill(DSGralpro, "Bancs")
+            ' Mono's grid, bound while the table was empty, shows the filled rows only once its
+            ' new-row placeholder is made again.
+            DGVisorBancs.AllowUserToAddRows = False
+            DGVisorBancs.AllowUserToAddRows = True
         Catch ex As Exception
 
         End Try
@@ -615,7 +619,8 @@ Public Class MantenimentBancs
 
         For Each fila In DGVisorBancs.Rows
             ' Exactly one highlighted row matches the rule that guardar enforces.
-            If CBool(fila.Cells("PerDefecte").Value) Then
+            ' A NULL PerDefecte, or the new row's DBNull under Mono, counts as not default.
+            If fila.Cells("PerDefecte").Value IsNot DBNull.Value AndAlso CBool(fila.Cells("PerDefecte").Value) Then
                 'Canviem el color a tota la fila per a que visualment es destaqui que el compte està per defecte.
                 fila.DefaultCellStyle.BackColor = Color.FromArgb(255, 255, 192)
             Else

@@ -303,10 +303,10 @@ Public Class MantenimentDivi
                 If Not Me.con.Existeix("Select * from placompte Where (idempresa=" & GlobalVars.GV.GVIdEmpresa & " and NomExercici='" & GlobalVars.GV.GVNomExercici & "') and compte=" + c + "0" & row("Id")) Then
                     Dim nomParam As String = "@p" & valors.Count
                     If ss = "" Then
-                        ss = "(" + c + "0" & row("Id") & "," & nomParam & "," & c & ",1" & ",'Actiu',NULL,NULL,NULL,NULL," & GlobalVars.GV.GVIdEmpresa.ToString & ",NULL,NULL," & GlobalVars.GV.GVNomExercici & ",NULL,20,NULL,NULL,NULL,NULL,NULL,NULL,NULL)"
+                        ss = "(" + c + "0" & row("Id") & "," & nomParam & "," & c & ",1" & ",'Actiu',NULL,NULL,NULL,NULL," & GlobalVars.GV.GVIdEmpresa.ToString & ",NULL,NULL,'" & GlobalVars.GV.GVNomExercici & "',NULL,20,NULL,NULL,NULL,NULL,NULL,NULL,NULL)"
                         valors.Add(d & " " & row("NomMoneda") & " ")
                     Else
-                        ss = ss + ",(" + c + "0" & row("Id") & "," & nomParam & "," & c & ",1" & ",'Actiu',NULL,NULL,NULL,NULL," & GlobalVars.GV.GVIdEmpresa.ToString & ",NULL,NULL," & GlobalVars.GV.GVNomExercici & ",NULL,20,NULL,NULL,NULL,NULL,NULL,NULL,NULL)"
+                        ss = ss + ",(" + c + "0" & row("Id") & "," & nomParam & "," & c & ",1" & ",'Actiu',NULL,NULL,NULL,NULL," & GlobalVars.GV.GVIdEmpresa.ToString & ",NULL,NULL,'" & GlobalVars.GV.GVNomExercici & "',NULL,20,NULL,NULL,NULL,NULL,NULL,NULL,NULL)"
                         valors.Add(d & " " & row("NomMoneda"))
                     End If
                 End If
@@ -318,7 +318,6 @@ Public Class MantenimentDivi
 
         If ss <> "" Then
             Try
-                Clipboard.SetText("Insert into placompte VALUES" + ss)
                 executaAmbParametres("Insert into placompte VALUES" + ss, valors.ToArray())
             Catch ex As Exception
                 MsgBox("Error al crear els comptes de moneda.")

@@ -96,7 +96,7 @@ Partial Public Class PlaComptes
     End Sub
     Private Sub omplirDades(ByVal id As String)
         If lector IsNot Nothing Then lector.Close()
-        If Not lector2 Is Nothing Then lector.Close()
+        If Not lector2 Is Nothing Then lector2.Close()
         lector = con.executaSelect("Select * From placompte Where Compte='" & _
                                     EscapaSql(id) & "' And NomExercici='" & EscapaSql(GVNomExercici) & "' and IdEmpresa=" & GVIdEmpresa & " For Update")
         Dim iban As String
@@ -169,7 +169,7 @@ Partial Public Class PlaComptes
 
         End Try
         If Not lector Is Nothing Then lector.Close() 'Tanquem lector
-        If Not lector2 Is Nothing Then lector.Close() 'Tanquem lector
+        If Not lector2 Is Nothing Then lector2.Close() 'Tanquem lector
     End Sub
     Private Sub BorrarDades(ByVal id As String)
 
@@ -177,7 +177,7 @@ Partial Public Class PlaComptes
         Dim confirmacioFamilia As Integer
         Dim estic As String
         If Not lector Is Nothing Then lector.Close()
-        If Not lector2 Is Nothing Then lector.Close()
+        If Not lector2 Is Nothing Then lector2.Close()
 
         confirmacio = MsgBox("Supressió d'aquest Compte?", MsgBoxStyle.OkCancel)
 
@@ -193,28 +193,33 @@ Partial Public Class PlaComptes
                     If estic <> "" Then
                         MsgBox("Supressió prohibida, compte relacionat a: " & vbNewLine & vbNewLine & estic)
                         If Not lector Is Nothing Then lector.Close()
-                        If Not lector2 Is Nothing Then lector.Close()
+                        If Not lector2 Is Nothing Then lector2.Close()
                         Exit Sub
                     End If
                     lector2 = con.executaSelect("Select * From placompte Where CompteSuperior='" & EscapaSql(id) & "' And NomExercici='" & EscapaSql(GVNomExercici) & "' and IdEmpresa=" & idEmpresa)
-                    If lector2.HasRows Then
+                    ' The subaccounts are read first: TeMoviment runs its own queries on the same
+                    ' connection, which allows one open reader.
+                    Dim subcomptes As New List(Of String)
+                    Do While lector2.Read
+                        If Not lector2.IsDBNull(0) Then subcomptes.Add(lector2.GetString(0))
+                    Loop
+                    lector2.Close()
+                    If subcomptes.Count > 0 Then
                         Try
-                            Do While lector2.Read
-                                If Not lector2.IsDBNull(0) Then
+                            For Each subcompte As String In subcomptes
                                     ' Only direct subaccounts are checked here. Deeper descendants
                                     ' are caught by the ledger prefix check that follows.
-                                    estic = TeMoviment(lector2.GetString(0))
+                                    estic = TeMoviment(subcompte)
                                     If estic <> "" Then
                                         MsgBox("Supressió prohibida, subcomptes relacionats a: " & vbNewLine & vbNewLine & estic)
                                         If Not lector Is Nothing Then lector.Close()
-                                        If Not lector2 Is Nothing Then lector.Close()
+                                        If Not lector2 Is Nothing Then lector2.Close()
                                         ' Marks the request as refused, and returns before the
                                         ' grid is reloaded.
                                         confirmacio = 2
                                         Exit Sub
                                     End If
-                                End If
-                            Loop
+                            Next
                             ' Ledger check by text prefix on the typed number, with spaces, dots
                             ' and commas stripped. For example, 430 is blocked by a ledger entry
                             ' on 4300001.
@@ -269,14 +274,14 @@ Partial Public Class PlaComptes
         TrComptes.Refresh()
         TrComptes.Visible = True
         If Not lector Is Nothing Then lector.Close()
-        If Not lector2 Is Nothing Then lector.Close()
+        If Not lector2 Is Nothing Then lector2.Close()
         netejaTot(True)
     End Sub
 
     Private Function OmplirDsExercicis() As Boolean
         Dim trobat As Boolean = False
         If Not lector Is Nothing Then lector.Close()
-        If Not lector2 Is Nothing Then lector.Close()
+        If Not lector2 Is Nothing Then lector2.Close()
         Try
             ' Only fiscal years starting after the current year's end date are taken. Any error
             ' counts as none found.
@@ -290,13 +295,13 @@ Partial Public Class PlaComptes
             trobat = False
         End Try
         If Not lector Is Nothing Then lector.Close()
-        If Not lector2 Is Nothing Then lector.Close()
+        If Not lector2 Is Nothing Then lector2.Close()
         Return trobat
     End Function
     Private Function OmplirDsPlcompteTemp(ByVal TxtSql As String) As Boolean
         Dim trobat As Boolean = False
         If Not lector Is Nothing Then lector.Close()
-        If Not lector2 Is Nothing Then lector.Close()
+        If Not lector2 Is Nothing Then lector2.Close()
         Try
             dt = New MySqlDataAdapter(TxtSql, con.myCon)
             ' Fill returns the rows added by this call only. The result reflects this query even
@@ -310,7 +315,7 @@ Partial Public Class PlaComptes
             trobat = False
         End Try
         If Not lector Is Nothing Then lector.Close()
-        If Not lector2 Is Nothing Then lector.Close()
+        If Not lector2 Is Nothing Then lector2.Close()
         Return trobat
     End Function
 
@@ -322,7 +327,7 @@ Partial Public Class PlaComptes
     Private Sub DuplicarCompte(ByVal txtSql As String, ByVal txtSql2 As String)
         Dim fila As DataRow
         If Not lector Is Nothing Then lector.Close()
-        If Not lector2 Is Nothing Then lector.Close()
+        If Not lector2 Is Nothing Then lector2.Close()
 
         If OmplirDsExercicis() Then
             For Each fila In DsMySql1.Tables("Exercicis1").Rows
@@ -333,7 +338,7 @@ Partial Public Class PlaComptes
             Next
         End If
         If Not lector Is Nothing Then lector.Close()
-        If Not lector2 Is Nothing Then lector.Close()
+        If Not lector2 Is Nothing Then lector2.Close()
     End Sub
 #End Region
 End Class

@@ -13,7 +13,7 @@ Partial Public Class PlaComptes
     Private Sub ActualitzaDades(ByVal id As String)
 
         If Not lector Is Nothing Then lector.Close()
-        If Not lector2 Is Nothing Then lector.Close()
+        If Not lector2 Is Nothing Then lector2.Close()
 
         ' A blank state is replaced by the first item before saving, so Actiu always gets a listed
         ' value.
@@ -63,7 +63,7 @@ Partial Public Class PlaComptes
         netejaTot()
 
         If Not lector Is Nothing Then lector.Close()
-        If Not lector2 Is Nothing Then lector.Close()
+        If Not lector2 Is Nothing Then lector2.Close()
 
     End Sub
 
@@ -82,7 +82,7 @@ Partial Public Class PlaComptes
     Private Sub netejaTot(Optional ByVal netejaNumCompte As Boolean = True)
         Dim errNumIOF As System.IndexOutOfRangeException
         If Not lector Is Nothing Then lector.Close()
-        If Not lector2 Is Nothing Then lector.Close()
+        If Not lector2 Is Nothing Then lector2.Close()
 
         formaPagamentDefecte()
 
@@ -243,14 +243,14 @@ Partial Public Class PlaComptes
     Private Sub guardActua()
         Dim Num As String = ""
         If Not lector Is Nothing Then lector.Close()
-        If Not lector2 Is Nothing Then lector.Close()
+        If Not lector2 Is Nothing Then lector2.Close()
 
         ' Si existeix el número de compte
         If Not String.IsNullOrEmpty(TxtNumCompte.Text) And Not TxtNumCompte.Text.StartsWith("0") Then
             If TxtNumCompte.Text.Length > 8 Then
-                ' Numbers longer than 8 characters keep the 8 characters after the first. For
-                ' example "123456789" becomes "23456789".
-                TxtNumCompte.Text = TxtNumCompte.Text.Substring(1, 8)
+                ' Numbers longer than 8 characters keep their first 8 characters. For example
+                ' "123456789" becomes "12345678".
+                TxtNumCompte.Text = TxtNumCompte.Text.Substring(0, 8)
             End If
             Num = TxtNumCompte.Text
             'validem el número i si ja existeix fem el update, si no, l''inserim
@@ -307,7 +307,7 @@ Partial Public Class PlaComptes
         ActualitzaTree = False
 
         If Not lector Is Nothing Then lector.Close()
-        If Not lector2 Is Nothing Then lector.Close()
+        If Not lector2 Is Nothing Then lector2.Close()
     End Sub
 
     Private Sub Multimoneda_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Multimoneda.KeyDown

@@ -173,6 +173,44 @@ Partial Public Class PlaComptes
     Private Sub btnMiniGuardar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMiniGuardar.Click
         guardar()
     End Sub
+
+    ''' <summary>
+    ''' Inserts the new account Num for the current exercise and company from the form's fields, in
+    ''' the table's column order. Its CompteSuperior is the longest existing account that Num begins
+    ''' with (0 at the top). The same row goes to the later exercises that lack it (DuplicarCompte),
+    ''' so the statement is split before the exercise name and after the payment form.
+    ''' </summary>
+    Private Sub GuardarDades(ByVal Num As String)
+        Dim superior As Object
+        Dim txtSql As String
+        Dim txtSql2 As String
+        If Not lector Is Nothing Then lector.Close()
+        If Not lector2 Is Nothing Then lector2.Close()
+        If EstatCompte.SelectedIndex = -1 Then EstatCompte.SelectedIndex = 0
+
+        Using cmd As New MySqlCommand("Select Compte From placompte Where IdEmpresa=@IdEmpresa And NomExercici=@NomExercici And Compte<>@Compte And @Compte Like Concat(Compte,'%') Order By Length(Compte) Desc Limit 1", con.myCon)
+            cmd.Parameters.AddWithValue("@IdEmpresa", idEmpresa)
+            cmd.Parameters.AddWithValue("@NomExercici", GlobalVars.GV.GVNomExercici)
+            cmd.Parameters.AddWithValue("@Compte", ValorCompte(Num))
+            superior = cmd.ExecuteScalar()
+        End Using
+        If superior Is Nothing OrElse IsDBNull(superior) Then superior = 0
+
+        txtSql = "Insert Into placompte Values(" & ValorCompte(Num) & "," & FltrNulls(fltrSql(TxtDesignacio.Text)) & "," & superior & _
+                 "," & Multimoneda.Checked & "," & FltrNulls(EstatCompte.SelectedItem.ToString) & _
+                 "," & FltrNulls(fltrSql(TxtAdreca.Text)) & "," & FltrNulls(fltrSql(TxtPoblacio.Text)) & _
+                 "," & FltrNulls(fltrSql(cbPaís.SelectedValue)) & "," & FltrNulls(fltrSql(CbBanc.SelectedValue)) & "," & idEmpresa & _
+                 "," & FltrNulls(fltrSql(txtIBAN.Text)) & "," & FltrNulls(fltrSql(txtSwift.Text)) & ",'"
+        txtSql2 = "," & FltrNulls(fltrSql(TxtTelefon.Text)) & "," & FltrNulls(fltrSql(TxtMobil.Text)) & "," & FltrNulls(fltrSql(TxtFax.Text)) & _
+                  "," & FltrNulls(fltrSql(TxtMail.Text)) & "," & FltrNulls(fltrSql(TxtComentari.Text)) & _
+                  "," & FltrNulls(fltrSql(TxtNRT.Text)) & "," & FltrNulls(fltrSql(txtNomFiscal.Text)) & ")"
+        con.ExecutaInsert(txtSql & fltrSql(GlobalVars.GV.GVNomExercici) & "',null," & donamFormaPagament() & txtSql2)
+
+        DuplicarCompte(txtSql, txtSql2)
+        ActualitzaMajor()
+        marcaMajorSaveOK = True
+        ActualitzaTree = True
+    End Sub
 #End Region 'Guardar
 
 #Region "Control Designacio Provisional"

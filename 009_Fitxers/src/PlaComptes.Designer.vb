@@ -505,15 +505,15 @@ Partial Class PlaComptes
         '
         'cbPaís
         '
-        Me.cbPaís.DataSource = Me.DsMySql1
-        Me.cbPaís.DisplayMember = "Països.Nom"
+        Me.cbPaís.DataSource = Me.DsMySql1.Països
+        Me.cbPaís.DisplayMember = "Nom"
         Me.cbPaís.FormattingEnabled = True
         Me.cbPaís.Location = New System.Drawing.Point(127, 120)
         Me.cbPaís.MaxLength = 150
         Me.cbPaís.Name = "cbPaís"
         Me.cbPaís.Size = New System.Drawing.Size(179, 21)
         Me.cbPaís.TabIndex = 13
-        Me.cbPaís.ValueMember = "Països.CodiPais"
+        Me.cbPaís.ValueMember = "CodiPais"
         '
         'DsMySql1
         '
@@ -681,15 +681,15 @@ Partial Class PlaComptes
         '
         'CbBanc
         '
-        Me.CbBanc.DataSource = Me.DsMySql1
-        Me.CbBanc.DisplayMember = "Bancs.NomBanc"
+        Me.CbBanc.DataSource = Me.DsMySql1.Bancs
+        Me.CbBanc.DisplayMember = "NomBanc"
         Me.CbBanc.FormattingEnabled = True
         Me.CbBanc.Location = New System.Drawing.Point(127, 203)
         Me.CbBanc.MaxLength = 150
         Me.CbBanc.Name = "CbBanc"
         Me.CbBanc.Size = New System.Drawing.Size(179, 21)
         Me.CbBanc.TabIndex = 6
-        Me.CbBanc.ValueMember = "Bancs.CodiBanc"
+        Me.CbBanc.ValueMember = "CodiBanc"
         '
         'TxtPoblacio
         '

@@ -92,7 +92,7 @@ Public Class frmIBAN
                 resposta = "Codi de país no conegut."
             Else
                 If sortidaIBAN = 2 Then
-                    resposta = "Llargada IBAN no vàlida per codi país '" & txtCheckIBAN.Text.Substring(0, 2) & "'"
+                    resposta = "Llargada IBAN no vàlida per codi país '" & getIBANformat().Substring(0, 2) & "'"
                 Else
                     If sortidaIBAN = 3 Then
                         resposta = "Codi IBAN no vàlid."

@@ -384,9 +384,11 @@ Public Class ImpFormatBancs
 
                 If fitxerOk = True Then                               ' procedim a generar el fitxer XML
 
-                    ' seInst is typed as Object, so generaFitxer is bound at run time.
-                    Dim seInst As Object = New RebutsSEPA.ExportSEPA(con, TxtGen)
+                    ' seInst is typed as Object, so generaFitxer is bound at run time. RebutsSEPA uses
+                    ' this part's DsGeneral and GrupRebuts, so it is reached by name, as the menu does.
+                    Dim seInst As Object = Activator.CreateInstance(Type.GetType("RebutsSEPA.ExportSEPA, RebutsSEPA", True), con, TxtGen)
                     fitxerOk = seInst.generaFitxer(deutors, creedor, totalOpers, txtsql, RutaFitx, NomFitx)
+                    If fitxerOk Then NomFitx = "REM_" & NomFitx
 
                 End If
 
@@ -396,6 +398,7 @@ Public Class ImpFormatBancs
                 fitxerOk = checkFieldsSEPA(dates)
                 If fitxerOk = True Then
                     fitxerOk = generaSEPAtransfe(strError, TIPUS_SEPA.TS_1914_COR1, RutaFitx, NomFitx)
+                    If fitxerOk Then NomFitx = "TRF_" & NomFitx
                 End If
             End If
 
@@ -524,10 +527,10 @@ Public Class ImpFormatBancs
 
         Try
             ' completat is set whenever a record builder returned "" after showing its message.
-            ' The partial file is then deleted.
+            ' The partial file is then deleted and nothing counts as generated.
             If completat Then   ' No s ha afegit cap bloc en el fitxer important esborrar-lo
                 Kill(Ruta & "\" & NomFitx)
-                Return write
+                Return False
             End If
 
         Catch ex As Exception

@@ -116,7 +116,7 @@ Public Class ImpVisorXecs
             Try
                 ' An empty or non-numeric currency id makes the filter invalid or match no row. In
                 ' either case the symbol becomes empty.
-                moneda = ds.Divises.Select("Id=" & moneda, "").Item(0).Item("Simbol")
+                moneda = ds.Divises.Select("Id=" & moneda, "")(0)("Simbol")
             Catch ex As Exception
                 moneda = ""
             End Try
@@ -162,7 +162,7 @@ Public Class ImpVisorXecs
             Try
                 ' The bank follows the same rule: an empty SelBanc or an unknown code leaves the
                 ' name and account empty.
-                ImpXec1.SetParameterValue("PNomBanc", ds.Bancs.Select("CodiBanc=" & SelBanc, "").Item(0).Item("NomBanc"))
+                ImpXec1.SetParameterValue("PNomBanc", ds.Bancs.Select("CodiBanc=" & SelBanc, "")(0)("NomBanc"))
             Catch ex As Exception
                 Try
                     ImpXec1.SetParameterValue("PNomBanc", "")
@@ -172,7 +172,7 @@ Public Class ImpVisorXecs
 
             End Try
             Try
-                ImpXec1.SetParameterValue("PCompteBanc", ds.Bancs.Select("CodiBanc=" & SelBanc, "").Item(0).Item("Compte"))
+                ImpXec1.SetParameterValue("PCompteBanc", ds.Bancs.Select("CodiBanc=" & SelBanc, "")(0)("Compte"))
             Catch ex As Exception
                 Try
                     ImpXec1.SetParameterValue("PCompteBanc", "")

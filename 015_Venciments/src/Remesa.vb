@@ -695,6 +695,7 @@ Public Class Remesa
         dt.Fill(DsGral, "Bancs")
     End Sub
     Sub omplirDsBanc(ByVal codiBanc As Integer)
+        DSGenAuto.Bancs.Clear()
         dt = New MySqlDataAdapter("Select * From bancs Where IdEmpresa=" & GVIdEmpresa & " And CodiBanc=" & codiBanc, con.myCon)
         dt.Fill(DSGenAuto, "Bancs")
     End Sub

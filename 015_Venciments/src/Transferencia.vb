@@ -1189,6 +1189,7 @@ Public Class Transferencia
     ''' the credit entries.
     ''' </summary>
     Public Sub omplirDsBanc(ByVal codiBanc As Integer)
+        DSGenAuto.Bancs.Clear()
         dt = New MySql.Data.MySqlClient.MySqlDataAdapter("Select * From bancs Where IdEmpresa=" & GlobalVars.GVIdEmpresa & " And CodiBanc=" & codiBanc, con.myCon)
         dt.Fill(DSGenAuto, "Bancs")
     End Sub

@@ -135,7 +135,7 @@ Public Class VisuaVenciment
         MuntarSql()
         escriuLiniaLog("VENCI", sql)
         Dim CompteMin As String = TxtCompte.Text
-        Dim CompteMax As String = TxtCompte.Text
+        Dim CompteMax As String = TxtCompte2.Text
         Dim DataMini As String
         Dim DataMaxim As String
         Dim formapag As String
@@ -192,7 +192,7 @@ Public Class VisuaVenciment
         MuntarSql()
 
         Dim CompteMin As String = TxtCompte.Text
-        Dim CompteMax As String = TxtCompte.Text
+        Dim CompteMax As String = TxtCompte2.Text
         Dim DataMini As String
         Dim DataMaxim As String
         Dim formapag As String
@@ -251,7 +251,7 @@ Public Class VisuaVenciment
         MuntarSql()
 
         Dim CompteMin As String = TxtCompte.Text
-        Dim CompteMax As String = TxtCompte.Text
+        Dim CompteMax As String = TxtCompte2.Text
         Dim DataMini As String
         Dim DataMaxim As String
         Dim formapag As String

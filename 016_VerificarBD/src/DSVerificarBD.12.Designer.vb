@@ -92,6 +92,8 @@ Partial Public Class DSVerificarBD
             Me.columnConcepte.MaxLength = 51
             Me.columnClau.MaxLength = 46
             Me.columnDescCompte.MaxLength = 51
+            ' Columns of db/schema.sql this table lacked.
+            MyBase.Columns.Add(New Global.System.Data.DataColumn("NomExercici", GetType(String), Nothing, Global.System.Data.MappingType.Element) With {.MaxLength = 11})
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _

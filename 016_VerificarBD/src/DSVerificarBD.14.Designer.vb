@@ -326,6 +326,9 @@ Partial Public Class DSVerificarBD
             Me.columnConciliat.MaxLength = 2
             Me.columnDescCompte.MaxLength = 51
             Me.columnDocument.MaxLength = 51
+            ' Columns of db/schema.sql this table lacked.
+            MyBase.Columns.Add(New Global.System.Data.DataColumn("IGIValor", GetType(Double), Nothing, Global.System.Data.MappingType.Element))
+            MyBase.Columns.Add(New Global.System.Data.DataColumn("BaseImponible", GetType(Double), Nothing, Global.System.Data.MappingType.Element))
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _

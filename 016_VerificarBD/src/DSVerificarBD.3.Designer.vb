@@ -393,6 +393,13 @@ Partial Public Class DSVerificarBD
             Me.columnLink.MaxLength = 255
             Me.columnLogo.MaxLength = 255
             Me.columnActivat.DefaultValue = false
+            ' Columns of db/schema.sql this table lacked.
+            MyBase.Columns.Add(New Global.System.Data.DataColumn("Swift", GetType(String), Nothing, Global.System.Data.MappingType.Element) With {.MaxLength = 11})
+            MyBase.Columns.Add(New Global.System.Data.DataColumn("PerDefecte", GetType(Boolean), Nothing, Global.System.Data.MappingType.Element) With {.DefaultValue = false})
+            MyBase.Columns.Add(New Global.System.Data.DataColumn("Despeses", GetType(Double), Nothing, Global.System.Data.MappingType.Element))
+            MyBase.Columns.Add(New Global.System.Data.DataColumn("IGI", GetType(Boolean), Nothing, Global.System.Data.MappingType.Element) With {.DefaultValue = false})
+            MyBase.Columns.Add(New Global.System.Data.DataColumn("ComptePontDebit", GetType(String), Nothing, Global.System.Data.MappingType.Element) With {.MaxLength = 9})
+            MyBase.Columns.Add(New Global.System.Data.DataColumn("ComptePontCredit", GetType(String), Nothing, Global.System.Data.MappingType.Element) With {.MaxLength = 9})
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _

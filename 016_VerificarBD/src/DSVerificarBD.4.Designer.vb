@@ -191,6 +191,8 @@ Partial Public Class DSVerificarBD
             Me.columnid.AllowDBNull = false
             Me.columnid.Unique = true
             Me.columnNomExercici.MaxLength = 11
+            ' Columns of db/schema.sql this table lacked.
+            MyBase.Columns.Add(New Global.System.Data.DataColumn("IGIValor", GetType(Double), Nothing, Global.System.Data.MappingType.Element))
         End Sub
 
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _

@@ -350,6 +350,11 @@ Partial Public Class DSVerificarBD
             Me.columnDesglosOberturaCC.DefaultValue = CType(false,Boolean)
             Me.columnNumSerie.MaxLength = 200
             Me.columnNRT.MaxLength = 10
+            ' Columns of db/schema.sql this table lacked.
+            MyBase.Columns.Add(New Global.System.Data.DataColumn("Balancos", GetType(String), Nothing, Global.System.Data.MappingType.Element) With {.MaxLength = 255})
+            MyBase.Columns.Add(New Global.System.Data.DataColumn("CompteICompresImportacio", GetType(Integer), Nothing, Global.System.Data.MappingType.Element))
+            MyBase.Columns.Add(New Global.System.Data.DataColumn("CompteDespesesBanc", GetType(Integer), Nothing, Global.System.Data.MappingType.Element))
+            MyBase.Columns.Add(New Global.System.Data.DataColumn("CompteIGIDespesesBanc", GetType(Integer), Nothing, Global.System.Data.MappingType.Element))
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _

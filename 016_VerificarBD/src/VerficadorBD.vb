@@ -99,7 +99,8 @@ Public Class VerficadorBD
     '  * @return void
     '  */
     Private Sub OmplirTaulesBalAP()
-        Dim PConf As New ProgConf.ProgConfig
+        ' ProgConf references this part, so ProgConfig is reached late-bound, as the menu opens its forms.
+        Dim PConf As Object = AppDomain.CurrentDomain.CreateInstanceAndUnwrap("ProgConf", "ProgConf.ProgConfig")
         Dim arrayID, arrayNu As New ArrayList
         Dim contador As Integer = 0
         Dim rCon As MySql.Data.MySqlClient.MySqlDataReader
@@ -222,29 +223,28 @@ Public Class VerficadorBD
         autoIncr = ""
         creada = False
 
-        Insert = "CREATE TABLE " & DsVT.Tables(Taula).TableName
+        ' The other statements name the tables in lower case.
+        Insert = "CREATE TABLE " & DsVT.Tables(Taula).TableName.ToLower
 
-        ' * Verificar les Primary Keys
+        ' * Verificar les Primary Keys: la clau primària de la taula, d'una o de diverses columnes
+        ' (venciment: id i Apunt), va al final, després de totes les columnes.
+        For Each camps As System.Data.DataColumn In DsVT.Tables(Taula).PrimaryKey
+            primarys = primarys + If(primarys = "", vbCrLf + ",PRIMARY KEY(`", "`,`") + camps.ColumnName
+        Next
+        If primarys <> "" Then primarys = primarys + "`)"
         For Each camps As System.Data.DataColumn In DsVT.Tables(Taula).Columns
-            ' Only a column that is unique and not nullable gets a PRIMARY KEY clause. It is
-            ' appended right after that column's definition and then cleared, so it is written
-            ' once. For example, `id` Integer NOT NULL Auto_Increment followed by ,PRIMARY
-            ' KEY(`id`).
-            If camps.Unique And Not camps.AllowDBNull Then primarys = vbCrLf + ",PRIMARY KEY(`" + camps.ColumnName + "`)"
             If camps.AutoIncrement Then autoIncr = " Auto_Increment " Else autoIncr = ""
             If String.IsNullOrEmpty(ValorsCamps) Then
                 ' * Primer camp
-                ValorsCamps = "(`" + camps.ColumnName + "` " + columnTD(camps) + autoIncr + primarys
-                If primarys <> "" Then primarys = ""
+                ValorsCamps = "(`" + camps.ColumnName + "` " + columnTD(camps) + autoIncr
             Else
-                ValorsCamps = ValorsCamps + vbCrLf + ",`" + camps.ColumnName + "` " + columnTD(camps) + autoIncr + primarys
-                If primarys <> "" Then primarys = ""
+                ValorsCamps = ValorsCamps + vbCrLf + ",`" + camps.ColumnName + "` " + columnTD(camps) + autoIncr
             End If
             ' Counted before CREATE runs, so columns of a table that fails to create are counted
             ' too.
             CAfegits += 1
         Next
-        ValorsCamps = ValorsCamps + ")"
+        ValorsCamps = ValorsCamps + primarys + ")"
 
         Try
             con.hihaErrors = False
@@ -272,6 +272,10 @@ Public Class VerficadorBD
             Case System.TypeCode.Boolean
                 resultat = "Boolean"
             Case System.TypeCode.Byte
+                resultat = "TINYINT UNSIGNED"
+            Case System.TypeCode.Object
+                ' Byte(): imatges i fitxers
+                If ColTip.DataType Is GetType(Byte()) Then resultat = "BLOB"
             Case System.TypeCode.Int16
                 ' Fem que el TinyInt(0) sigui Boolean.
                 resultat = "TINYINT(1)"

@@ -188,7 +188,9 @@ Partial Public Class DatasetGral
     Public Class BancsDataTable
         Inherits TaulaGral(Of DataRow)
         Public Sub New()
-            MyBase.New("Bancs", "CodiBanc:Int64,IdEmpresa:Int64,PerDefecte:Boolean,Despeses:Double")
+            MyBase.New("Bancs", "CodiBanc:Int64,NomBanc:String,IdEmpresa:Int64,Compte:String,ABA:String,ComptePlaCompte:String,Ruta:String," &
+                "Lliurador:String,Id:Int64,Link:String,Logo:String,Activat:Boolean,Swift:String,PerDefecte:Boolean,Despeses:Double,IGI:Boolean," &
+                "ComptePontDebit:String,ComptePontCredit:String")
         End Sub
     End Class
 
@@ -433,7 +435,8 @@ Partial Public Class DatasetGral
     Public Class VencimentDataTable
         Inherits TaulaGral(Of DataRow)
         Public Sub New()
-            MyBase.New("Venciment", "compte:Int64,Xec:Int16")
+            MyBase.New("Venciment", "id:Int64,compte:Int64,Data:String,Operacio:Int64,Apunt:String,Concepte:String,Debit:Double,Credit:Double,Xec:Int16," &
+                "Clau:String,DescCompte:String,Divisa:Int64,Import:Double,IdEmpresa:Int32,FormaPagament:Int32,NumXec:String")
         End Sub
     End Class
 End Class

@@ -14,6 +14,7 @@ Namespace Infragistics.Win.UltraWinGrid
         Implements ISupportInitialize
 
         Public Event BeforeRowDeactivate(sender As Object, e As CancelEventArgs)
+        Public Event BeforeCellDeactivate(sender As Object, e As CancelEventArgs)
         Public Event BeforeRowActivate(sender As Object, e As RowEventArgs)
         Public Event AfterRowActivate(sender As Object, e As EventArgs)
         Public Event BeforeCellActivate(sender As Object, e As CancelableCellEventArgs)
@@ -490,6 +491,11 @@ Namespace Infragistics.Win.UltraWinGrid
             If Not CommitEdit() Then Return False
             Dim rowChanges = rowIndex <> oldRow
             Dim target = RowFromDgv(rowIndex)
+            If oldCol >= 0 AndAlso oldRow >= 0 AndAlso oldRow < MyBase.Rows.Count Then
+                Dim cd As New CancelEventArgs
+                RaiseEvent BeforeCellDeactivate(Me, cd)
+                If cd.Cancel Then Return False
+            End If
             If rowChanges AndAlso oldRow >= 0 AndAlso oldRow < MyBase.Rows.Count Then
                 Dim ce As New CancelEventArgs
                 RaiseEvent BeforeRowDeactivate(Me, ce)

@@ -40,7 +40,7 @@ Namespace ProvesEntradaApunts
         End Sub
 
         Public Sub Esborra()
-            For Each t As String In {"major", "opepredefi", "marcaopepredefi", "venciment", "fitxersoperacions", "concepte", "placompte", "moneda", "exercicis", "configuracio"}
+            For Each t As String In {"major", "opepredefi", "marcaopepredefi", "venciment", "fitxersoperacions", "centrecostos", "concepte", "placompte", "moneda", "exercicis", "configuracio"}
                 con.ExecutaInsert("Delete From " & t & " Where IdEmpresa=9005")
             Next
             con.ExecutaInsert("Delete From usuaris Where Codi_Usuari=9005")
@@ -85,10 +85,15 @@ Namespace ProvesEntradaApunts
     Public Module Graella
         Public Sub Escriu(ByVal g As Infragistics.Win.UltraWinGrid.UltraGrid, ByVal fila As Integer, ByVal columna As String, ByVal text As String)
             g.Focus()
-            g.Rows(fila).Cells(columna).Activated = True
-            g.BeginEdit(True)
-            g.EditingControl.Text = text
-            g.EndEdit()
+            Dim cela As Infragistics.Win.UltraWinGrid.UltraGridCell = g.Rows(fila).Cells(columna)
+            cela.Activated = True
+            If cela.EditorControl IsNot Nothing Then
+                cela.EditorControl.Text = text
+            Else
+                g.BeginEdit(True)
+                g.EditingControl.Text = text
+                g.EndEdit()
+            End If
             Application.DoEvents()
         End Sub
     End Module
@@ -129,6 +134,11 @@ Namespace ProvesEntradaApunts
             Assert.AreEqual(0.0, CDbl(e.Valor("Select Sum(IfNull(Debit,0)-IfNull(Credit,0)) From major Where IdEmpresa=9005 And Operacio=1")))
             Assert.AreEqual("Client prova", e.Valor("Select DescCompte From major Where IdEmpresa=9005 And Compte='4300001'"))
             Assert.AreEqual("2", f.TxtOp.Text)
+            ' The next operation starts blank and goes to the journal too.
+            Linia(0, "6290001", "Despesa", "10", "")
+            Linia(1, "5720001", "Despesa", "", "10")
+            f.TBTGuardar.PerformClick()
+            Assert.AreEqual(2L, CLng(e.Valor("Select count(*) From major Where IdEmpresa=9005 And Operacio=2 And EstatOperacio='Diari'")))
         End Sub
 
         <Test>
@@ -138,6 +148,96 @@ Namespace ProvesEntradaApunts
             f.TBTGuardar.PerformClick()
             Assert.AreEqual(2L, CLng(e.Valor("Select count(*) From major Where IdEmpresa=9005 And Operacio=1 And EstatOperacio='Esborrany'")))
             Assert.IsTrue(e.Missatges.Exists(Function(m) m.Contains("no quadra")))
+        End Sub
+    End Class
+
+    <TestFixture>
+    Public Class AltresFeinesTests
+        Private e As Entorn
+
+        <SetUp>
+        Public Sub Preparar()
+            e = New Entorn()
+        End Sub
+
+        <TearDown>
+        Public Sub Netejar()
+            e.Dispose()
+        End Sub
+
+        Private Sub Predefinida()
+            e.con.ExecutaInsert("Insert Into opepredefi (Operacio, Apunt, Dates, DataMax, Moneda, Canvi, Compte, Clau, Debit, Credit, EstatOperacio, Usuari, NomExercici, Concepte, DescCompte, IdEmpresa) Values " &
+                                "(1, 1, '01/01/2025', '31/12/2025', '1', 1, '6290001', 'Q', 25, Null, 'Diari', 'P', '9005', 'Quota', 'Despeses', 9005), " &
+                                "(1, 2, '01/01/2025', '31/12/2025', '1', 1, '5720001', 'Q', Null, 25, 'Diari', 'P', '9005', 'Quota', 'Banc prova', 9005)")
+        End Sub
+
+        <Test>
+        Public Sub OperacioPredefinida_EsDesaAmbElsSeusMesos()
+            Dim f As New OperacionsPredef()
+            f.passarCon(e.con)
+            f.Show()
+            Application.DoEvents()
+            Escriu(f.DGVEditable, 0, "Compte", "6290001")
+            Escriu(f.DGVEditable, 0, "Concepte", "Lloguer")
+            Escriu(f.DGVEditable, 0, "Debit", "500")
+            Escriu(f.DGVEditable, 1, "Compte", "5720001")
+            Escriu(f.DGVEditable, 1, "Concepte", "Lloguer")
+            Escriu(f.DGVEditable, 1, "Credit", "500")
+            f.TBTGuardar.PerformClick()
+            Assert.AreEqual(2L, CLng(e.Valor("Select count(*) From opepredefi Where IdEmpresa=9005 And Operacio=1 And Dates='01/01/2025' And DataMax='31/12/2025'")))
+            Assert.AreEqual(500.0, CDbl(e.Valor("Select Sum(Debit) From opepredefi Where IdEmpresa=9005")))
+            ' The list of predefined operations shows the saved one.
+            f.TBTOpesInca.PerformClick()
+            Assert.AreEqual(2, f.DsInca.LlibreOpePreDalvanix.Rows.Count)
+        End Sub
+
+        <Test>
+        Public Sub Recuperacio_PassaLesPredefinidesDelMesAlDiari()
+            Predefinida()
+            Dim f As New RecuperacioPredefinida()
+            f.passarCon(e.con)
+            Application.DoEvents()
+            f.BTOk.PerformClick()
+            Assert.AreEqual(2L, CLng(e.Valor("Select count(*) From major Where IdEmpresa=9005 And Usuari='Predefinides' And Dates='30/06/2025' And Operacio=1")))
+            Assert.AreEqual(1L, CLng(e.Valor("Select Juny From marcaopepredefi Where IdEmpresa=9005 And Operacio=1 And Ano=2025")))
+            ' The month is marked: a second recovery posts nothing more.
+            f = New RecuperacioPredefinida()
+            f.passarCon(e.con)
+            Application.DoEvents()
+            f.BTOk.PerformClick()
+            Assert.AreEqual(2L, CLng(e.Valor("Select count(*) From major Where IdEmpresa=9005")))
+        End Sub
+
+        <Test>
+        Public Sub Duplicar_CopiaLOperacioAUnaDataNova()
+            e.con.ExecutaInsert("Insert Into major (Operacio, Apunt, Dates, Moneda, Canvi, Compte, Clau, Debit, Credit, EstatOperacio, Usuari, NomExercici, Concepte, DescCompte, IdEmpresa) Values " &
+                                "(7, 1, '10/02/2025', '1', 1, '6290001', 'L', 40, Null, 'Tancat', 'P', '9005', 'Reparacio', 'Despeses', 9005), " &
+                                "(7, 2, '10/02/2025', '1', 1, '5720001', 'L', Null, 40, 'Tancat', 'P', '9005', 'Reparacio', 'Banc prova', 9005)")
+            Dim d As New DuplicarOpers(e.con, "7", "Prova", 600, 400)
+            d.Show()
+            d.dtpData.Value = #3/20/2025#
+            d.btnDuplicar.PerformClick()
+            Assert.AreEqual(8, d.lastOperacioDup, String.Join("|", e.Missatges))
+            Assert.AreEqual(2L, CLng(e.Valor("Select count(*) From major Where IdEmpresa=9005 And Operacio=8 And Dates='20/03/2025' And EstatOperacio='Diari' And Document='DupliOp.7'")))
+        End Sub
+
+        <Test>
+        Public Sub Cobrament_GeneraLOperacioIEsborraElVenciment()
+            e.con.ExecutaInsert("Insert Into bancs (CodiBanc, NomBanc, IdEmpresa, ComptePlaCompte, PerDefecte, Despeses, IGI) Values (1, 'Banc prova', 9005, '5720001', 1, 0, 0)")
+            e.con.ExecutaInsert("Insert Into venciment (compte, Data, Operacio, Apunt, Concepte, Debit, Credit, Clau, DescCompte, Divisa, Import, IdEmpresa, NomExercici) Values " &
+                                "(4300001, '30/06/2025', 3, '1', 'Factura 3', 121, Null, 'V', 'Client prova', 1, 121, 9005, '9005')")
+            Dim f As New frmPagCobr(e.con)
+            f.inicialitza(frmPagCobr.eTipus.cobrament)
+            f.Show()
+            Application.DoEvents()
+            Assert.AreEqual(1, f.gVenciments.Rows.Count)
+            f.bTots.PerformClick()
+            Assert.AreEqual("121,00", f.tImportTotal.Text)
+            f.bPagCobr.PerformClick()
+            Assert.AreEqual(121.0, CDbl(e.Valor("Select Debit From major Where IdEmpresa=9005 And Compte='5720001'")))
+            Assert.AreEqual(121.0, CDbl(e.Valor("Select Credit From major Where IdEmpresa=9005 And Compte='4300001'")))
+            Assert.AreEqual(0L, CLng(e.Valor("Select count(*) From venciment Where IdEmpresa=9005")))
+            e.con.ExecutaInsert("Delete From bancs Where IdEmpresa=9005")
         End Sub
     End Class
 

@@ -1,0 +1,43 @@
+Option Strict Off
+Option Explicit On
+
+Imports CrystalDecisions.CrystalReports.Engine
+Imports CrystalDecisions.ReportSource
+Imports CrystalDecisions.Shared
+Imports System
+
+''' <summary>
+''' Typed report for the depreciation plans and their monthly marks (ImpAmortitzacions.RPT), shown by
+''' ImpVisorAmortitzacions.
+''' </summary>
+Public Class ImpAmortitzacions
+    Inherits ReportClass
+
+    Public Overrides Property ResourceName() As String
+        Get
+            Return "ImpAmortitzacions.rpt"
+        End Get
+        Set(ByVal value As String)
+            ' Do nothing
+        End Set
+    End Property
+
+    Public Overrides Property NewGenerator() As Boolean
+        Get
+            Return True
+        End Get
+        Set(ByVal value As Boolean)
+            ' Do nothing
+        End Set
+    End Property
+
+    Public Overrides Property FullResourceName() As String
+        Get
+            Return "Amortitzacions.ImpAmortitzacions.rpt"
+        End Get
+        Set(ByVal value As String)
+            ' Do nothing
+        End Set
+    End Property
+
+End Class

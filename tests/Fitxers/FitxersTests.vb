@@ -1,0 +1,158 @@
+Imports NUnit.Framework
+Imports ClassesBd
+Imports Fitxers
+
+Namespace ProvesFitxers
+
+    ''' <summary>Cost centres, banks with their IBAN, currencies and the chart listing of company 9009.</summary>
+    <TestFixture>
+    Public Class FitxersTests
+        Private con As UtilitatsBD
+        Private dialegs As Dialegs
+        Private ReadOnly forms As New List(Of Form)
+
+        <SetUp>
+        Public Sub Preparar()
+            con = Prova.Prepara(multimoneda:=1)
+            dialegs = New Dialegs()
+        End Sub
+
+        <TearDown>
+        Public Sub Netejar()
+            dialegs.Dispose()
+            For Each f In forms
+                f.Dispose()
+            Next
+            forms.Clear()
+            con.ExecutaInsert("Delete From bancs Where IdEmpresa=9009")
+            Prova.Esborra(con)
+            con.TancaCon()
+        End Sub
+
+        Private Function Obre(Of T As {Form, New})() As T
+            Dim f As New T()
+            forms.Add(f)
+            Invoca(f, "passarCon", con)
+            If Not f.Visible Then f.Show()
+            Espera()
+            Return f
+        End Function
+
+        <Test>
+        Public Sub CentreCost_CreaIRefusaEsborrarElQueUsaElMajor()
+            Dim f = Obre(Of CentreCost)()
+            f.TxtCodi.Text = "12"
+            f.TxtDesignacio.Text = "Botiga"
+            f.BtGuardar.PerformClick()
+            Assert.AreEqual("Botiga", Escalar(con, "Select Designacio From centrecostos Where IdEmpresa=9009 And Codi='12'"))
+            Assert.AreEqual(1, f.DsCCostos.CCostos.Rows.Count)
+
+            con.ExecutaInsert("Insert Into major (Operacio, Apunt, Dates, Compte, Debit, EstatOperacio, NomExercici, IdEmpresa, CentreCost) Values (1, 1, '01/02/2026', '60000001', 5, 'Diari', '9009', 9009, '12')")
+            f.TxtCodi.Text = "12"
+            Invoca(f, "BorrarConcepte_Click", f, EventArgs.Empty)
+            Assert.IsTrue(dialegs.Missatges.Any(Function(m) m.Contains("s'utilitza en el llibre major")))
+            Assert.AreEqual(1L, CLng(Escalar(con, "Select Count(*) From centrecostos Where IdEmpresa=9009")))
+        End Sub
+
+        ''' <summary>A bank of the company gets its IBAN through frmIBAN and becomes the default one.</summary>
+        <Test>
+        Public Sub Bancs_IBANEntratAFrmIBANIBancPerDefecte()
+            con.ExecutaInsert("Insert Into bancs (CodiBanc, NomBanc, IdEmpresa, PerDefecte) Values (900901, 'Banc prova', 9009, 0)")
+            Dim f = Obre(Of MantenimentBancs)()
+            Assert.AreEqual("Banc prova", f.DGVisorBancs.Rows(0).Cells("DGVNomBanc").Value)
+            dialegs.Accio = Sub(d As Form)
+                                If TypeOf d Is frmIBAN Then
+                                    CType(d, frmIBAN).txtCheckIBAN.Text = "AD1200012030200359100100"
+                                    CType(d, frmIBAN).btnOk.PerformClick()
+                                End If
+                            End Sub
+            Invoca(f, "DGVisorBancs_CellContentClick", f.DGVisorBancs, New DataGridViewCellEventArgs(4, 0))
+            Invoca(f, "DGVisorBancs_CellContentClick", f.DGVisorBancs, New DataGridViewCellEventArgs(f.DGVisorBancs.Columns("PerDefecte").Index, 0))
+            f.BtGuardar.PerformClick()
+
+            Assert.AreEqual("AD1200012030200359100100", Escalar(con, "Select Compte From bancs Where IdEmpresa=9009 And CodiBanc=900901"))
+            Assert.AreNotEqual(0L, CLng(Escalar(con, "Select PerDefecte From bancs Where IdEmpresa=9009 And CodiBanc=900901")))
+        End Sub
+
+        <Test>
+        Public Sub Bancs_SenseBancPerDefecteNoEsDesa()
+            con.ExecutaInsert("Insert Into bancs (CodiBanc, NomBanc, IdEmpresa, PerDefecte) Values (900901, 'Banc prova', 9009, 0)")
+            Dim f = Obre(Of MantenimentBancs)()
+            f.DGVisorBancs.Rows(0).Cells("Swift").Value = "BACAADAD"
+            dialegs.Resposta = DialogResult.No
+            f.BtGuardar.PerformClick()
+            Assert.IsTrue(dialegs.Missatges.Any(Function(m) m.Contains("banc per defecte")))
+            Assert.IsTrue(IsDBNull(Escalar(con, "Select Swift From bancs Where IdEmpresa=9009")))
+        End Sub
+
+        <Test>
+        Public Sub FrmIBAN_AcceptaElValidIRefusaElsErronis()
+            Dim f As New frmIBAN
+            forms.Add(f)
+            Assert.AreEqual("ok", f.checkIBAN("ES91 2100 0418 4502 0005 1332"))
+            Assert.AreEqual("ES9121000418450200051332", frmIBAN.getIBANformat())
+            Assert.AreEqual("Codi IBAN no vàlid.", f.checkIBAN("ES91 2100 0418 4502 0005 1333"))
+            Assert.AreEqual("Format codi IBAN no vàlid.", f.checkIBAN("ES91"))
+            ' A right checksum with the wrong length names the code's own country.
+            Assert.AreEqual("Llargada IBAN no vàlida per codi país 'ES'", f.checkIBAN("ES98 2100 0418 4502 0005 133"))
+        End Sub
+
+        <Test>
+        Public Sub Divisa_NovaCreaElComptedeDiferenciesDeCanvi()
+            con.ExecutaInsert("Insert Into moneda Values (1, 'EUR', 'Euro', 1, '2026-01-01', 'Masculi', 9009, '9009')")
+            Dim f = Obre(Of MantenimentDivi)()
+            Invoca(f, "netejar")
+            f.txtCodiDivisa.Text = "2"
+            Invoca(f, "txtCodiDivisa_LostFocus", f, EventArgs.Empty)
+            f.TxtNomDiv.Text = "Dòlar"
+            f.TxtSimbol.Text = "USD"
+            f.TxtValorCanvi.Text = "1,08"
+            Invoca(f, "guardar")
+
+            Assert.AreEqual(1.08, CDbl(Escalar(con, "Select Valor From moneda Where IdEmpresa=9009 And NomExercici='9009' And id=2")), 0.000001)
+            Assert.AreEqual("DIFERÈNCIES NEGATIVES DE CANVI Dòlar", Escalar(con, "Select Designacio From placompte Where IdEmpresa=9009 And NomExercici='9009' And Compte=66800002"))
+            Assert.AreEqual(668000L, CLng(Escalar(con, "Select CompteSuperior From placompte Where IdEmpresa=9009 And Compte=66800002")))
+            Assert.AreEqual(1L, CLng(Escalar(con, "Select Count(*) From placompte Where IdEmpresa=9009 And Compte=66800001")))
+        End Sub
+
+        <Test>
+        Public Sub Divisa_UsadaAlMajorNoEsBorra()
+            con.ExecutaInsert("Insert Into moneda Values (2, 'USD', 'Dòlar', 1.1, '2026-01-01', 'Masculi', 9009, '9009')")
+            con.ExecutaInsert("Insert Into major (Operacio, Apunt, Dates, Compte, Debit, EstatOperacio, NomExercici, IdEmpresa, Moneda) Values (1, 1, '01/02/2026', '57000001', 5, 'Diari', '9009', 9009, '2')")
+            Dim f = Obre(Of MantenimentDivi)()
+            f.txtCodiDivisa.Text = "2"
+            Invoca(f, "BorrarDivisa_Click", f, EventArgs.Empty)
+            Assert.IsTrue(dialegs.Missatges.Any(Function(m) m.Contains("te moviment dintre del major")))
+            Assert.AreEqual(1L, CLng(Escalar(con, "Select Count(*) From moneda Where IdEmpresa=9009")))
+        End Sub
+
+        ''' <summary>The filter of PlaComptes' print button shows the range's accounts in ImpInformes.</summary>
+        <Test>
+        Public Sub LlistatPlaComptes_MostraElsComptesDelRang()
+            Prova.Compte(con, 43, 0)
+            Prova.Compte(con, 43000001, 43)
+            Prova.Compte(con, 57, 0)
+            Dim ds As New DSMySql
+            Dim f As New FiltreComptes(ds, con)
+            forms.Add(f)
+            f.Show()
+            Espera()
+            f.TxtCompteMin.Text = "43"
+            f.TxtCompteMax.Text = "43"
+            f.btnVisualitzar.PerformClick()
+            Espera()
+            Dim visor = Application.OpenForms.OfType(Of ImpInformes)().Single()
+            forms.Add(visor)
+            Dim fitxer As String = IO.Path.GetTempFileName()
+            visor.ImpComptes.ExportOptions.DestinationOptions = New CrystalDecisions.Shared.DiskFileDestinationOptions With {.DiskFileName = fitxer}
+            visor.ImpComptes.Export()
+            Dim text As String = IO.File.ReadAllText(fitxer)
+            IO.File.Delete(fitxer)
+            StringAssert.EndsWith("ImpPlaCompte.rpt", visor.ImpComptes.FileName)
+            StringAssert.Contains("43000001", text)
+            StringAssert.DoesNotContain("Compte 57", text)
+            StringAssert.Contains("Peu 9009", text)
+        End Sub
+    End Class
+
+End Namespace

@@ -1,0 +1,204 @@
+Imports NUnit.Framework
+Imports ClassesBd
+Imports Venciments
+
+Namespace ProvesVenciments
+
+    ''' <summary>The due-date jobs of company 9015, run through the menu's forms.</summary>
+    <TestFixture>
+    Public Class VencimentsTests
+        Private con As UtilitatsBD
+        Private dialegs As Dialegs
+        Private ReadOnly forms As New List(Of Form)
+
+        <SetUp>
+        Public Sub Preparar()
+            con = Prova.Prepara()
+            dialegs = New Dialegs()
+        End Sub
+
+        <TearDown>
+        Public Sub Netejar()
+            dialegs.Dispose()
+            IO.File.AppendAllText("/tmp/venc015t/msgs.txt", TestContext.CurrentContext.Test.Name & vbLf & String.Join(vbLf, dialegs.Missatges) & vbLf)
+            For Each f In Application.OpenForms.Cast(Of Form).ToList()
+                If f.GetType().Assembly Is GetType(Remesa).Assembly Then f.Dispose()
+            Next
+            For Each f In forms
+                f.Dispose()
+            Next
+            forms.Clear()
+            Prova.Esborra(con)
+            con.TancaCon()
+        End Sub
+
+        Private Function Obre(Of T As {Form, New})() As T
+            Dim f As New T()
+            forms.Add(f)
+            Invoca(f, "passarCon", con)
+            f.Show()
+            Espera()
+            Return f
+        End Function
+
+        Private Function Quants(ByVal sql As String) As Long
+            Return CLng(Escalar(con, sql))
+        End Function
+
+        <Test>
+        Public Sub MantenimentVenciments_DesaIEsborraUnVenciment()
+            Dim f = Obre(Of MantenimentVenciments)()
+            f.TxtCompte.Text = "43000001"
+            f.TxtDescCompte.Text = "Client u"
+            f.DataVenciment.Value = New Date(2026, 3, 15)
+            f.TxtConcepte.Text = "Fra 7"
+            f.TxtDebit.Text = "150,25"
+            f.TBTGuardar.PerformClick()
+            Espera()
+            Assert.AreEqual(1L, Quants("Select Count(*) From venciment Where IdEmpresa=9015 And compte=43000001 And Data Like '15/03/2026%' And Debit=150.25 And Import=150.25 And Credit Is Null"))
+
+            Dim fila = f.DGVisor.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells("CompteDGV").Value) = "43000001")
+            f.DGVisor.CurrentCell = fila.Cells("CompteDGV")
+            f.TbtBorrarVenciment.PerformClick()
+            Espera()
+            Assert.AreEqual(0L, Quants("Select Count(*) From venciment Where IdEmpresa=9015"))
+        End Sub
+
+        <Test>
+        Public Sub VisuaVenciment_DonaAlVisorElsVencimentsDelRangIElCompteMaxim()
+            Venciment(con, 43000001, "10/02/2026", 100, 0)
+            Venciment(con, 43000002, "11/02/2026", 200, 0)
+            Venciment(con, 40000001, "12/02/2026", 0, 300)
+            Dim f = Obre(Of VisuaVenciment)()
+            f.TxtCompte.Text = "43000001"
+            f.TxtCompte2.Text = "43000002"
+            f.BtVisualitzar.PerformClick()
+            Espera()
+            Dim vis = Formulari(Of ImpVisorVenciments)()
+            Assert.AreEqual({43000001L, 43000002L}, vis.DsGral.Venciments.Select(Function(r) r.compte).OrderBy(Function(c) c).ToArray())
+            Dim text = vis.CRVisor.Controls.OfType(Of TextBox)().Single().Text
+            StringAssert.Contains("ImpVenciment.rpt", text)
+            StringAssert.Contains("CompteMin = 43000001", text)
+            StringAssert.Contains("CompteMax = 43000002", text)
+        End Sub
+
+        ''' <summary>Loads a Remesa, Transferencia or VisuaXecs grid and ticks every row.</summary>
+        Private Sub MarcaTot(ByVal f As Form)
+            CType(Camp(f, "_BtCarregar"), Button).PerformClick()
+            Espera()
+            Dim tot = CType(Camp(f, "_CBXSeleccionarTot"), CheckBox)
+            tot.Checked = True
+            Invoca(f, "CBXSeleccionarTot_Click", tot, EventArgs.Empty)
+        End Sub
+
+        ''' <summary>Answers the bank dialog with the bank given, the viewers by closing them and the posting dialog with OK.</summary>
+        Private Sub TriaBanc(ByVal codi As Long, Optional ByVal ajuntar As Boolean = True)
+            dialegs.Accio = Sub(d As Form)
+                                If TypeOf d Is ImpFormatBancs Then
+                                    Dim b = CType(d, ImpFormatBancs)
+                                    b.LLBancs.SelectedValue = codi
+                                    b.BTAcceptar.PerformClick()
+                                ElseIf TypeOf d Is frmGeneraApunts Then
+                                    Dim g = CType(d, frmGeneraApunts)
+                                    g.rbAjuntar.Checked = ajuntar
+                                    g.rbNoAjuntar.Checked = Not ajuntar
+                                    g.OK_Button.PerformClick()
+                                ElseIf TypeOf d Is ImpVisorXecs Then
+                                    d.Close()
+                                End If
+                            End Sub
+        End Sub
+
+        Private Function Fitxer(ByVal prefix As String) As String
+            Return IO.Directory.GetFiles(Carpeta).Single(Function(n) IO.Path.GetFileName(n).StartsWith(prefix))
+        End Function
+
+        Private Function Suma(ByVal doc As XDocument, ByVal ns As XNamespace, ByVal nom As String) As Decimal
+            Return doc.Descendants(ns + nom).Sum(Function(x) Decimal.Parse(x.Value, Globalization.CultureInfo.InvariantCulture))
+        End Function
+
+        <Test>
+        Public Sub Transferencia_SEPA_EscriuUnPain001AmbElsTotals()
+            Venciment(con, 40000001, "10/03/2026", 0, 120.5)
+            Venciment(con, 40000002, "20/03/2026", 0, 79.25)
+            Dim f = Obre(Of Transferencia)()
+            f.cbxPaisTransfer.SelectedIndex = 1
+            MarcaTot(f)
+            TriaBanc(901501)
+            f.btnSEPA.PerformClick()
+            Espera()
+
+            Dim ns As XNamespace = "urn:iso:std:iso:20022:tech:xsd:pain.001.001.03"
+            Dim nom = Fitxer("TRF_BANCU_")
+            Dim doc = XDocument.Load(nom)
+            Dim hdr = doc.Descendants(ns + "GrpHdr").Single()
+            Assert.AreEqual("2", hdr.Element(ns + "NbOfTxs").Value)
+            Assert.AreEqual(199.75D, Decimal.Parse(hdr.Element(ns + "CtrlSum").Value, Globalization.CultureInfo.InvariantCulture))
+            Dim pmt = doc.Descendants(ns + "PmtInf").Single()
+            Assert.AreEqual("2", pmt.Element(ns + "NbOfTxs").Value)
+            Assert.AreEqual("TRF", pmt.Element(ns + "PmtMtd").Value)
+            Assert.AreEqual("AD1200012030200359100100", pmt.Element(ns + "DbtrAcct").Value)
+            Assert.AreEqual(199.75D, Suma(doc, ns, "InstdAmt"))
+            Assert.AreEqual({"ES1720852066623456789011", "AD1200012030200359100100"}, pmt.Elements(ns + "CdtTrfTxInf").Select(Function(t) t.Element(ns + "CdtrAcct").Value).ToArray())
+            Assert.IsTrue(dialegs.Missatges.Any(Function(m) m.Contains(IO.Path.GetFileName(nom))))
+
+            ' Marked as issued, one operation per payee: debit the supplier, credit the bank.
+            Assert.AreEqual(0L, Quants("Select Count(*) From venciment Where IdEmpresa=9015 And (Xec Is Null Or Xec=0)"))
+            Assert.AreEqual(120.5, CDbl(Escalar(con, "Select Sum(Debit) From major Where IdEmpresa=9015 And Compte='40000001'")))
+            Assert.AreEqual(199.75, CDbl(Escalar(con, "Select Sum(Credit) From major Where IdEmpresa=9015 And Compte='57200001'")))
+            Assert.AreEqual(0.0, CDbl(Escalar(con, "Select Sum(Coalesce(Debit,0)-Coalesce(Credit,0)) From major Where IdEmpresa=9015")))
+        End Sub
+
+        <Test>
+        Public Sub Remesa_SEPA_EscriuUnPain008AmbUnGrupPerData()
+            Venciment(con, 43000001, "15/04/2026", 100, 0)
+            Venciment(con, 43000002, "15/04/2026", 50.5, 0)
+            Venciment(con, 43000001, "30/04/2026", 25, 0)
+            Dim f = Obre(Of Remesa)()
+            MarcaTot(f)
+            TriaBanc(901501, ajuntar:=True)
+            f.btnSepa.PerformClick()
+            Espera()
+
+            Dim ns As XNamespace = "urn:iso:std:iso:20022:tech:xsd:pain.008.001.02"
+            Dim nom = Fitxer("REM_BANCU_")
+            Dim doc = XDocument.Load(nom)
+            Dim hdr = doc.Descendants(ns + "GrpHdr").Single()
+            Assert.AreEqual("3", hdr.Element(ns + "NbOfTxs").Value)
+            Assert.AreEqual("175.50", hdr.Element(ns + "CtrlSum").Value)
+            Dim grups = doc.Descendants(ns + "PmtInf").ToList()
+            Assert.AreEqual({"2026-04-15", "2026-04-30"}, grups.Select(Function(g) g.Element(ns + "ReqdColltnDt").Value).ToArray())
+            Assert.AreEqual({"2", "1"}, grups.Select(Function(g) g.Element(ns + "NbOfTxs").Value).ToArray())
+            Assert.AreEqual({"150.50", "25.00"}, grups.Select(Function(g) g.Element(ns + "CtrlSum").Value).ToArray())
+            Assert.AreEqual(175.5D, Suma(doc, ns, "InstdAmt"))
+            Assert.IsTrue(dialegs.Missatges.Any(Function(m) m.Contains(IO.Path.GetFileName(nom))))
+
+            ' frmGeneraApunts (together): one operation, the customers credited and the bank debited.
+            Assert.AreEqual(1L, Quants("Select Count(Distinct Operacio) From major Where IdEmpresa=9015"))
+            Assert.AreEqual(175.5, CDbl(Escalar(con, "Select Sum(Debit) From major Where IdEmpresa=9015 And Compte='57200001'")))
+            Assert.AreEqual(175.5, CDbl(Escalar(con, "Select Sum(Credit) From major Where IdEmpresa=9015 And Compte Like '430%'")))
+            Assert.AreEqual(0L, Quants("Select Count(*) From venciment Where IdEmpresa=9015 And (Xec Is Null Or Xec=0)"))
+        End Sub
+
+        <Test>
+        Public Sub Remesa_ABA_EscriuElFitxerDeRegistresFixos()
+            Venciment(con, 43000001, "15/04/2026", 100, 0)
+            Venciment(con, 43000002, "16/04/2026", 50.5, 0)
+            Dim f = Obre(Of Remesa)()
+            MarcaTot(f)
+            TriaBanc(901501, ajuntar:=False)
+            f.btnABA.PerformClick()
+            Espera()
+
+            Dim linies = IO.File.ReadAllText(Fitxer("BANCU_")).Split({vbCrLf}, StringSplitOptions.RemoveEmptyEntries)
+            TestContext.Out.WriteLine(String.Join(vbLf, linies))
+            Assert.AreEqual("1", linies.First().Substring(0, 1))
+            Assert.AreEqual("4", linies.Last().Substring(0, 1))
+            ' Separate entries: one operation per customer.
+            Assert.AreEqual(2L, Quants("Select Count(Distinct Operacio) From major Where IdEmpresa=9015"))
+            Assert.AreEqual(0.0, CDbl(Escalar(con, "Select Sum(Coalesce(Debit,0)-Coalesce(Credit,0)) From major Where IdEmpresa=9015")))
+        End Sub
+
+    End Class
+
+End Namespace
