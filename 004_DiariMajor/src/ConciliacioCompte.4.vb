@@ -46,7 +46,7 @@ Partial Public Class ConciliacioCompte
         dt.Fill(DsGeneral, "Divises")
         If Rutines.GetIsMultiMoneda() Then
             Try
-                CbDivisa.SelectedValue = 1
+                CbDivisa.SelectedValue = 1L
             Catch ex As Exception
             End Try
         Else

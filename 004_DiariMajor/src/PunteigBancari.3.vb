@@ -29,7 +29,7 @@ Partial Public Class PunteigBancari
         dt.Fill(DsGral, "Divises")
         If Rutines.GetIsMultiMoneda() Then
             Try
-                CBDivises.SelectedValue = 1
+                CBDivises.SelectedValue = 1L
             Catch ex As Exception
             End Try
         Else

@@ -90,6 +90,9 @@ Namespace ProvesDiariMajor
         <Test>
         Public Sub Diari_FiltreDeDatesICompte_LlistaNomesLesLiniesDelCompte()
             Dim f As Diari = Obre(New Diari(con))
+            ' Without an operation range the date clause stands first.
+            f.TxtOpMin.Text = ""
+            f.TxtOpMax.Text = ""
             f.RdDates.Checked = True
             f.DataMin.Value = New Date(2026, 2, 1)
             f.DataMax.Value = New Date(2026, 3, 31)
@@ -198,7 +201,9 @@ Namespace ProvesDiariMajor
         <Test>
         Public Sub Diari_TotesLesMonedesINomesCompte_NoTrencaLaConsulta()
             Dim f As Diari = Obre(New Diari(con))
-            f.CbDivisa.SelectedValue = 0
+            f.TxtOpMin.Text = ""
+            f.TxtOpMax.Text = ""
+            f.CbDivisa.SelectedIndex = 0
             f.TxtCompte.Text = "572"
             Invoca(f, "llistar", "v")
             Assert.AreEqual(0, dialegs.Missatges.Count, String.Join("; ", dialegs.Missatges))
