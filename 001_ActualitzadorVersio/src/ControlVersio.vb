@@ -29,7 +29,7 @@ Public Class ControlVersio
         's es una versio molt anterior el programa es para.
         Dim C_versio_xml As New XmlDataDocument()
         C_versio_xml.XmlResolver = Nothing
-        Dim f_stream As System.IO.FileStream = New System.IO.FileStream("controlversio.xml", System.IO.FileMode.Open, System.IO.FileAccess.Read)
+        Dim f_stream As System.IO.FileStream = New System.IO.FileStream(My.Settings.RutaDescarrega & "\controlversio.xml", System.IO.FileMode.Open, System.IO.FileAccess.Read)
         C_versio_xml.Load(f_stream)
         Dim lista As XmlNodeList
         lista = C_versio_xml.GetElementsByTagName("Versio")
@@ -37,7 +37,8 @@ Public Class ControlVersio
         Dim v_nova As String = lista(0).ChildNodes.Item(0).InnerText.Trim
         Dim verCurta As String = v_nova.Trim(".")
 
-        If Char.GetNumericValue(verCurta(0)) < 4 Then
+        ' The major version is the number before the first dot ("10.2" is 10).
+        If Val(verCurta.Split("."c)(0)) < 4 Then
             MsgBox("Per actualitzar el programa a la versió 4.0, es necessària la intervenció del servei tècnic." & vbNewLine & _
                    "Podeu enviar un mail a suport@empresa.example per concretar una cita.", vbExclamation, "Avís informatiu")
             System.Environment.Exit(1)
@@ -66,7 +67,7 @@ Public Class ControlVersio
 
         'Treiem el flag de read only a les subcarpetes de temporals
         Try
-            For Each fitxer As String In My.Computer.FileSystem.GetFiles("C:\Temp\HermesG2")
+            For Each fitxer As String In My.Computer.FileSystem.GetFiles(My.Settings.RutaDescarrega)
                 Try
                     SetAttr(fitxer, vbNormal)
                 Catch ex As Exception
@@ -78,7 +79,7 @@ Public Class ControlVersio
 
         End Try
         Try
-            For Each folder As String In My.Computer.FileSystem.GetDirectories("C:\Temp\HermesG2")
+            For Each folder As String In My.Computer.FileSystem.GetDirectories(My.Settings.RutaDescarrega)
                 For Each fitxer As String In My.Computer.FileSystem.GetFiles(folder)
                     Try
                         SetAttr(fitxer, vbNormal)
@@ -106,7 +107,7 @@ Public Class ControlVersio
             BarraP.Minimum = 0
             If RutaExterior <> "" Then
                 Try
-                    BarraP.Maximum = My.Computer.FileSystem.GetFiles("C:\Temp\HermesG2").Count
+                    BarraP.Maximum = My.Computer.FileSystem.GetFiles(My.Settings.RutaDescarrega).Count
 
                 Catch ex As Exception
 
@@ -123,14 +124,14 @@ Public Class ControlVersio
                 End Try
 
                 'Copiamos todos los archivos de la carpeta temporal al directorio de instalacion (Solo archivos)
-                For Each nomFitxer As String In My.Computer.FileSystem.GetFiles("C:\Temp\HermesG2")
+                For Each nomFitxer As String In My.Computer.FileSystem.GetFiles(My.Settings.RutaDescarrega)
                     Try
-                        If nomFitxer.Substring(nomFitxer.LastIndexOf("\") + 1).ToLower = "controlversio.xml" Then
+                        If IO.Path.GetFileName(nomFitxer).ToLower = "controlversio.xml" Then
                             'Si es el fixer de controlversio l'ignorem i continuem copiant la resta de fitxers
-                        ElseIf nomFitxer.Substring(nomFitxer.LastIndexOf("\") + 1).ToLower = "actualitzadorversio.exe" Then
+                        ElseIf IO.Path.GetFileName(nomFitxer).ToLower = "actualitzadorversio.exe" Then
                             'Si es el fixer de ActualitzadorVersio l'ignorem i continuem copiant la resta de fitxers
                         Else
-                            My.Computer.FileSystem.CopyFile(nomFitxer, RutaExterior & "\" & nomFitxer.Substring(nomFitxer.LastIndexOf("\") + 1), True)
+                            My.Computer.FileSystem.CopyFile(nomFitxer, RutaExterior & "\" & IO.Path.GetFileName(nomFitxer), True)
 
                             Try
                                 BarraP.Value = BarraP.Value + 1
@@ -155,16 +156,16 @@ Public Class ControlVersio
 
                 If Not flagError Then
                     Try
-                        BarraP.Maximum = BarraP.Maximum + My.Computer.FileSystem.GetDirectories("C:\Temp\HermesG2\").Count
+                        BarraP.Maximum = BarraP.Maximum + My.Computer.FileSystem.GetDirectories(My.Settings.RutaDescarrega).Count
                         BarraP.Refresh()
                     Catch ex As Exception
 
                     End Try
 
                     'Copiamos todas las subcarpetas y ficheros
-                    For Each nomFitxer As String In My.Computer.FileSystem.GetDirectories("C:\Temp\HermesG2\", FileIO.SearchOption.SearchAllSubDirectories)
+                    For Each nomFitxer As String In My.Computer.FileSystem.GetDirectories(My.Settings.RutaDescarrega, FileIO.SearchOption.SearchAllSubDirectories)
                         Try
-                            My.Computer.FileSystem.CopyDirectory(nomFitxer, RutaExterior & (nomFitxer.Replace("C:\Temp\HermesG2\", "\")), True)
+                            My.Computer.FileSystem.CopyDirectory(nomFitxer, RutaExterior & "\" & nomFitxer.Substring(My.Settings.RutaDescarrega.Length + 1), True)
                             Try
                                 BarraP.Value = BarraP.Value + 1
                                 BarraP.Refresh()
@@ -204,7 +205,7 @@ Public Class ControlVersio
                     End Try
                     '      Grabamos controlversio.XML en c:\Temp\HermesG2\ al HermesG2  (el directorio de instalacion que nos ha dado el usuario)
                     Try
-                        My.Computer.FileSystem.CopyFile("C:\Temp\HermesG2\ControlVersio.XML", RutaExterior & "\ControlVersio.XML", True)
+                        My.Computer.FileSystem.CopyFile(My.Settings.RutaDescarrega & "\ControlVersio.XML", RutaExterior & "\ControlVersio.XML", True)
                     Catch ex As Exception
 
                     End Try
@@ -219,10 +220,10 @@ Public Class ControlVersio
                     End Try
 
                     Try
-                        My.Computer.FileSystem.DeleteDirectory("C:\Temp\HermesG2", FileIO.DeleteDirectoryOption.DeleteAllContents)
+                        My.Computer.FileSystem.DeleteDirectory(My.Settings.RutaDescarrega, FileIO.DeleteDirectoryOption.DeleteAllContents)
 
                     Catch ex As Exception
-                        For Each fitxer As String In My.Computer.FileSystem.GetFiles("C:\Temp\HermesG2")
+                        For Each fitxer As String In My.Computer.FileSystem.GetFiles(My.Settings.RutaDescarrega)
                             Try
                                 Kill(fitxer)
                             Catch ex2 As Exception
@@ -230,7 +231,7 @@ Public Class ControlVersio
                             End Try
 
                         Next
-                        For Each folder As String In My.Computer.FileSystem.GetDirectories("C:\Temp\HermesG2\", FileIO.SearchOption.SearchAllSubDirectories)
+                        For Each folder As String In My.Computer.FileSystem.GetDirectories(My.Settings.RutaDescarrega, FileIO.SearchOption.SearchAllSubDirectories)
                             Try
                                 My.Computer.FileSystem.DeleteDirectory(folder, FileIO.DeleteDirectoryOption.DeleteAllContents)
                             Catch ex2 As Exception
@@ -267,7 +268,7 @@ Public Class ControlVersio
                 navigator.SetTypedValue("Procés d'actualització de la base de dades en curs, desde l'ordinador: " & My.Computer.Name & " amb data i hora de: " & Date.Now() & ", esperi que acabi l'actualització per poder entrar a l'aplicació HermesG2.")
             End If
             reader.Close()
-            document.Save("ControlVersio.xml")
+            document.Save(RutaExterior + "\ControlVersio.XML")
         Catch ex As Exception
 
         End Try
@@ -284,7 +285,7 @@ Public Class ControlVersio
         navigator.MoveToChild("FlagError", "")
         navigator.SetTypedValue("")
         reader.Close()
-        document.Save("ControlVersio.xml")
+        document.Save(RutaExterior + "\ControlVersio.XML")
     End Sub
 
     Private Sub modificarBdExe()

@@ -65,7 +65,7 @@ Public Class ControlBd
             Try
                 ' Must run before the temp folder is deleted below, since the source file lives
                 ' there.
-                My.Computer.FileSystem.CopyFile("C:\Temp\HermesG2\ControlVersio.XML", RutaExterior & "\ControlVersio.XML", True)
+                My.Computer.FileSystem.CopyFile(My.Settings.RutaDescarrega & "\ControlVersio.XML", RutaExterior & "\ControlVersio.XML", True)
             Catch ex As Exception
 
             End Try
@@ -77,10 +77,10 @@ Public Class ControlBd
             Try
                 ' If the whole delete fails, the fallback removes what it can, one file and one
                 ' folder at a time, skipping any that fail.
-                My.Computer.FileSystem.DeleteDirectory("C:\Temp\HermesG2", FileIO.DeleteDirectoryOption.DeleteAllContents)
+                My.Computer.FileSystem.DeleteDirectory(My.Settings.RutaDescarrega, FileIO.DeleteDirectoryOption.DeleteAllContents)
             Catch ex As Exception
                 For Each foundFile As String In My.Computer.FileSystem.GetFiles(
- "C:\Temp\HermesG2")
+ My.Settings.RutaDescarrega)
                     Try
                         Kill(foundFile)
                     Catch ex5 As Exception
@@ -88,7 +88,7 @@ Public Class ControlBd
                 Next
 
                 For Each foundDir As String In My.Computer.FileSystem.GetDirectories(
-                        "C:\Temp\HermesG2\", FileIO.SearchOption.SearchAllSubDirectories)
+                        My.Settings.RutaDescarrega, FileIO.SearchOption.SearchAllSubDirectories)
                     Try
                         My.Computer.FileSystem.DeleteDirectory(foundDir, FileIO.DeleteDirectoryOption.DeleteAllContents)
                     Catch ex3 As Exception
@@ -202,9 +202,7 @@ Public Class ControlBd
             ' Closing the reader first keeps the file from staying locked when the save path is
             ' the same file.
             reader.Close()
-            ' This reads from RutaExterior but saves to the current working directory. They are
-            ' the same file only when the working directory is RutaExterior.
-            Document.Save("ControlVersio.xml")
+            Document.Save(RutaExterior & "\ControlVersio.XML")
         Catch ex As Exception
 
         End Try
@@ -227,6 +225,6 @@ Public Class ControlBd
         Nav.MoveToChild("FlagError", "")
         Nav.SetTypedValue("")
         reader.Close()
-        Document.Save("ControlVersio.xml")
+        Document.Save(RutaExterior & "\ControlVersio.XML")
     End Sub
 End Class

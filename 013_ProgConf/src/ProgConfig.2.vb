@@ -14,7 +14,7 @@ Partial Public Class ProgConfig
     Public Shared SelTaula As String
 
 
-    Private Sub BTCompteIVendes_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub BTCompteIVendes_Click(sender As System.Object, e As System.EventArgs) Handles BTCompteIVendes.Click
         omplirDScomptes("")
         If Not String.IsNullOrEmpty(TXTComptesIVendes.Text.Replace(" ", "")) Then
 
@@ -71,7 +71,7 @@ Partial Public Class ProgConfig
         End If
         AjudesPetites.Valors.natejarVars()
     End Sub
-    Private Sub BTCompteIVendes2_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub BTCompteIVendes2_Click(sender As System.Object, e As System.EventArgs) Handles BTCompteIGIDespesesBanc.Click
         omplirDScomptes("")
         If Not String.IsNullOrEmpty(TXTCompteIGIDespesesBanc.Text.Replace(" ", "")) Then
 
@@ -128,7 +128,7 @@ Partial Public Class ProgConfig
         End If
         AjudesPetites.Valors.natejarVars()
     End Sub
-    Private Sub BTCompteIVendes3_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub BTCompteIVendes3_Click(sender As System.Object, e As System.EventArgs) Handles BTCompteIVendes3.Click
         omplirDScomptes("")
         If Not String.IsNullOrEmpty(TXTComptesIVendes3.Text.Replace(" ", "")) Then
 
@@ -182,10 +182,10 @@ Partial Public Class ProgConfig
         End If
         AjudesPetites.Valors.natejarVars()
     End Sub
-    Private Sub BTEliminarImatge_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BTEliminarImatge_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BTEliminarImatge.Click
         BorrarLogo()
     End Sub
-    Private Sub BTRutaImpExp_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub BTRutaImpExp_Click(sender As System.Object, e As System.EventArgs) Handles BTRutaImpExp.Click
         FDImpressionsEspecials.ShowDialog()
         TXTRutaImpExp.Text = FDImpressionsEspecials.SelectedPath
     End Sub
@@ -242,9 +242,9 @@ Partial Public Class ProgConfig
                 End If
                 'si nombra concatenem
                 If sql_insert = "" Then
-                    sql_insert = "(" & compteMoneda(c, fi("Id")) & "," & "'" & d & " " & fi("NomMoneda") & " " & "'," & c & "," & "1" & "," & "'Actiu',NULL,NULL,NULL," & GlobalVars.GV.GVIdEmpresa & ",NULL," & GlobalVars.GV.GVNomExercici & ",NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL)"
+                    sql_insert = "(" & compteMoneda(c, fi("Id")) & "," & "'" & d & " " & fi("NomMoneda") & "'," & c & "," & "1" & "," & "'Actiu',NULL,NULL,NULL," & GlobalVars.GV.GVIdEmpresa & ",NULL,'" & MySqlHelper.EscapeString(GlobalVars.GV.GVNomExercici) & "',NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL)"
                 Else
-                    sql_insert = sql_insert & ",(" & compteMoneda(c, fi("Id")) & "," & "'" & d & " " & fi("NomMoneda") & "'," & c & "," & "1" & "," & "'Actiu',NULL,NULL,NULL," & GlobalVars.GV.GVIdEmpresa & ",NULL," & GlobalVars.GV.GVNomExercici & ",NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL)"
+                    sql_insert = sql_insert & ",(" & compteMoneda(c, fi("Id")) & "," & "'" & d & " " & fi("NomMoneda") & "'," & c & "," & "1" & "," & "'Actiu',NULL,NULL,NULL," & GlobalVars.GV.GVIdEmpresa & ",NULL,'" & MySqlHelper.EscapeString(GlobalVars.GV.GVNomExercici) & "',NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL)"
                 End If
             Catch ex As Exception
                 MsgBox("Error al verificar el compte de la moneda " & fi("Id"))
@@ -254,7 +254,6 @@ SeguentFila:
         Next
         If sql_insert = "" Then Exit Sub
         Try
-            Clipboard.SetText("Insert into placompte VALUES" & sql_insert)
             con.ExecutaInsert("Insert into placompte VALUES" & sql_insert)
         Catch ex As Exception
             MsgBox("Error al crear els comptes de moneda")
@@ -271,12 +270,12 @@ Sortir:
             Return c + m
         End If
     End Function
-    Private Sub BTVerificarBD_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub BTVerificarBD_Click(sender As System.Object, e As System.EventArgs) Handles BTVerificarBD.Click
         VeriBD = New VerificarBD.VerficadorBD
         VeriBD.passarCon(con)
         VeriBD.verificarTBD()
     End Sub
-    Private Sub BTVerificarMajor_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub BTVerificarMajor_Click(sender As System.Object, e As System.EventArgs) Handles BTVerificarMajor.Click
         Try
             VeriBDM.Show()
         Catch ex As Exception
@@ -285,17 +284,17 @@ Sortir:
         End Try
     End Sub
 
-    Private Sub BtRenOperacions_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub BtRenOperacions_Click(sender As System.Object, e As System.EventArgs) Handles BtRenOperacions.Click
         Dim RO As New VerificarBD.RenumeraOperacions(con)
         RO.ShowDialog()
     End Sub
-    Private Sub btRenApunt_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub btRenApunt_Click(sender As System.Object, e As System.EventArgs) Handles btRenApunt.Click
         Dim RA As New VerificarBD.RenumeraApunts(con)
         RA.ShowDialog()
 
     End Sub
 
-    Private Sub BTEliminarDadesTaula_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub BTEliminarDadesTaula_Click(sender As System.Object, e As System.EventArgs) Handles BTEliminarDadesTaula.Click
         Dim valid As ValidacioBDDalvanix
         Dim ll As LlistaTaules
         Dim taula As String
@@ -315,7 +314,7 @@ Sortir:
         SelTaula = ""
     End Sub
 
-    Private Sub BTAfefirDadesTaula_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub BTAfefirDadesTaula_Click(sender As System.Object, e As System.EventArgs) Handles BTAfefirDadesTaula.Click
         Dim DSTaula As New DataSetGeneral.DatasetGral
         Dim valid As ValidacioBDDalvanix
         Dim ll As LlistaTaules

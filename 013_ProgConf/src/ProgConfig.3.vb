@@ -220,8 +220,8 @@ endrestaula:
                 llistaExercicis = maximExerc.Split("#")
 
                 For Each exerc In llistaExercicis
-                    ' Years are compared as strings, not numbers, so "9" ranks above "10".
-                    If exerc > ultimExerc Then ultimExerc = exerc
+                    ' Years are compared by their number ("10" ranks above "9"), then as text.
+                    If exerc <> "" AndAlso (ultimExerc = "" OrElse Val(exerc) > Val(ultimExerc) OrElse (Val(exerc) = Val(ultimExerc) AndAlso exerc > ultimExerc)) Then ultimExerc = exerc
                 Next
 
             Catch ex As Exception
@@ -509,7 +509,7 @@ endrestaula:
         Return unStr
     End Function
 
-    Private Sub btnGifEsperaCarrega_Click(sender As Object, e As EventArgs)
+    Private Sub btnGifEsperaCarrega_Click(sender As Object, e As EventArgs) Handles btnGifEsperaCarrega.Click
         'Imatge utilitzada en la transició entre el logo i el programa
         Dim sNomImatge As String = ""
 
@@ -534,7 +534,7 @@ endrestaula:
 
     End Sub
 
-    Private Sub btnGifEsperaElimina_Click(sender As Object, e As EventArgs)
+    Private Sub btnGifEsperaElimina_Click(sender As Object, e As EventArgs) Handles btnGifEsperaElimina.Click
         Me.eliminaGifEspera()
     End Sub
 
@@ -566,24 +566,24 @@ endrestaula:
 
 #End Region
 
-    Private Sub btnSubstitCompte_Click(sender As Object, e As EventArgs)
+    Private Sub btnSubstitCompte_Click(sender As Object, e As EventArgs) Handles btnSubstitCompte.Click
         ' The second argument selects the mode. The cost-centre button passes 1 with the same
         ' connection.
         Dim frmSubsCompte = New SubsCompte(Me.con, 0)
         frmSubsCompte.Show()
     End Sub
 
-    Private Sub btnSubstCCost_Click(sender As Object, e As EventArgs)
+    Private Sub btnSubstCCost_Click(sender As Object, e As EventArgs) Handles btnSubstCCost.Click
         Dim frmSubsCompte = New SubsCompte(Me.con, 1)
         frmSubsCompte.Show()
     End Sub
 
-    Private Sub bRevisarNumMajor_Click(sender As Object, e As EventArgs)
+    Private Sub bRevisarNumMajor_Click(sender As Object, e As EventArgs) Handles bRevisarNumMajor.Click
         Dim revisarNumMajor = New NumsLliuresMajor(Me.con)
         revisarNumMajor.Show()
     End Sub
 
-    Private Sub bDeleteOperacions_Click(sender As Object, e As EventArgs)
+    Private Sub bDeleteOperacions_Click(sender As Object, e As EventArgs) Handles bDeleteOperacions.Click
         Dim demVal As New ValidacioUsrTasques.UsrValidacio(Me.con)
         ' Operations are deleted only when the user validation dialog returns OK.
         If demVal.ShowDialog = System.Windows.Forms.DialogResult.OK Then

@@ -52,5 +52,30 @@ Namespace My
                 Return CType(Me("ServeiWebNRT"),String)
             End Get
         End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("/tmp/HermesG2")>  _
+        Public ReadOnly Property RutaDescarrega() As String
+            Get
+                Return CType(Me("RutaDescarrega"),String)
+            End Get
+        End Property
     End Class
+End Namespace
+
+Namespace My
+    
+    <Global.Microsoft.VisualBasic.HideModuleNameAttribute(),  _
+     Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.Runtime.CompilerServices.CompilerGeneratedAttribute()>  _
+    Friend Module MySettingsProperty
+        
+        <Global.System.ComponentModel.Design.HelpKeywordAttribute("My.Settings")>  _
+        Friend ReadOnly Property Settings() As Global.ModificarBd.My.MySettings
+            Get
+                Return Global.ModificarBd.My.MySettings.Default
+            End Get
+        End Property
+    End Module
 End Namespace
