@@ -6,7 +6,7 @@ set -e
 root=$(cd "$(dirname "$0")/.." && pwd)
 prog=${1:-HermesComptable}; shift || true
 out=${HG_OUT:-$root}
-export LANG=es_ES.UTF-8 LC_ALL=es_ES.UTF-8 MONO_IOMAP=all
+export LANG=es_ES.UTF-8 MONO_IOMAP=all
 bash "$root/scripts/db.sh"
 [ -f "$out/bin/$prog.exe" ] || dotnet build "$root/Hermes.slnx" -nologo -v q -clp:ErrorsOnly
 if [ -z "$DISPLAY" ]; then

@@ -154,10 +154,10 @@ Public Class MantenimentBancs
             End With
 
             dt.Fill(DSGralpro, "Bancs")
-            ' Mono's grid, bound while the table was empty, shows the filled rows only once its
-            ' new-row placeholder is made again.
-            DGVisorBancs.AllowUserToAddRows = False
-            DGVisorBancs.AllowUserToAddRows = True
+            ' Mono's grid keeps the columns and rows it bound while the table was empty, so it is
+            ' bound again to the filled table.
+            DGVisorBancs.DataSource = New BindingSource(DSGralpro, "Bancs")
+            DGVisorBancs.DataMember = ""
         Catch ex As Exception
 
         End Try
@@ -602,7 +602,8 @@ Public Class MantenimentBancs
                 If CBool(DGVisorBancs.Rows(e.RowIndex).Cells("PerDefecte").Value) Then
 
                     For Each fila In DGVisorBancs.Rows
-                        If fila.Index <> e.RowIndex Then
+                        ' The new-row placeholder is no bank, and setting its cell fails under Mono.
+                        If fila.Index <> e.RowIndex AndAlso Not fila.IsNewRow Then
                             fila.Cells("PerDefecte").Value = False
                         End If
                     Next

@@ -134,14 +134,14 @@ Partial Class GestioPermisos
         Me.CBSeleEmpresa.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
                     Or System.Windows.Forms.AnchorStyles.Left) _
                     Or System.Windows.Forms.AnchorStyles.Right, System.Windows.Forms.AnchorStyles)
-        Me.CBSeleEmpresa.DataSource = Me.DsGral
-        Me.CBSeleEmpresa.DisplayMember = "Empreses.Nom_Empresa"
+        Me.CBSeleEmpresa.DataSource = Me.DsGral.Empreses
+        Me.CBSeleEmpresa.DisplayMember = "Nom_Empresa"
         Me.CBSeleEmpresa.FormattingEnabled = True
         Me.CBSeleEmpresa.Location = New System.Drawing.Point(235, 35)
         Me.CBSeleEmpresa.Name = "CBSeleEmpresa"
         Me.CBSeleEmpresa.Size = New System.Drawing.Size(605, 21)
         Me.CBSeleEmpresa.TabIndex = 24
-        Me.CBSeleEmpresa.ValueMember = "Empreses.Codi_Empresa"
+        Me.CBSeleEmpresa.ValueMember = "Codi_Empresa"
         '
         'DsGral
         '

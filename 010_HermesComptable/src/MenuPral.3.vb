@@ -424,7 +424,9 @@ Partial Public Class MenuPral
 
                                 End Try
 
-
+                                ' The form's first queries run on this same connection, so the
+                                ' reader is closed before passarCon shows it.
+                                lector.Close()
                                 Try
                                     Cursor.Current = Cursors.WaitCursor
                                     Dim f As Object

@@ -144,8 +144,8 @@ Partial Class MenuPral
         '
         'CBSELExercicis
         '
-        Me.CBSELExercicis.DataSource = Me.DatasetGral
-        Me.CBSELExercicis.DisplayMember = "Exercicis.IdExercici"
+        Me.CBSELExercicis.DataSource = Me.DatasetGral.Exercicis
+        Me.CBSELExercicis.DisplayMember = "IdExercici"
         Me.CBSELExercicis.FlatStyle = System.Windows.Forms.FlatStyle.System
         Me.CBSELExercicis.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.CBSELExercicis.ForeColor = System.Drawing.Color.Maroon
@@ -155,7 +155,7 @@ Partial Class MenuPral
         Me.CBSELExercicis.Size = New System.Drawing.Size(150, 21)
         Me.CBSELExercicis.TabIndex = 50
         Me.CBSELExercicis.TabStop = False
-        Me.CBSELExercicis.ValueMember = "Exercicis.IdExercici"
+        Me.CBSELExercicis.ValueMember = "IdExercici"
         '
         'DatasetGral
         '

@@ -72,8 +72,6 @@ Public Class ExportarEmpresa
         dt.Fill(DSExportar, "CentreCostos")
         dt = New MySql.Data.MySqlClient.MySqlDataAdapter("Select * From balanc Where idEmpresa=" & Xemp, con.myCon)
         dt.Fill(DSExportar, "BalancT")
-        dt = New MySql.Data.MySqlClient.MySqlDataAdapter("Select * From venciment Where idEmpresa=" & Xemp, con.myCon)
-        dt.Fill(DSExportar, "Venciment")
         dt = New MySql.Data.MySqlClient.MySqlDataAdapter("Select * From bancs Where idEmpresa=" & Xemp, con.myCon)
         dt.Fill(DSExportar, "Bancs")
         dt = New MySql.Data.MySqlClient.MySqlDataAdapter("Select * From configuracio Where idempresa=" & Xemp, con.myCon)

@@ -11,13 +11,13 @@ Partial Public Class ImportacioExterior
     Private Sub transformarG2HermesExcel()
         ' If the XML from an earlier run is still there, the spreadsheet is not read again. The
         ' file is only reconverted after that XML has been consumed or removed.
-        If My.Computer.FileSystem.FileExists(getRutaAplExteriors() & "\G2Hermes" & GlobalVars.GV.GVIdEmpresa & ".xml") Then
+        If My.Computer.FileSystem.FileExists(rutines.getRutaAplExteriors() & "\G2Hermes" & GlobalVars.GV.GVIdEmpresa & ".xml") Then
         Else
             ' The .xlsx file is tried before the .xls file. If neither exists, the method returns
             ' with no message. The chosen extension is appended to nomFitxerExcel, and the later
             ' open, archive and error paths rely on that.
-            If Not My.Computer.FileSystem.FileExists(getRutaAplExteriors() & "\" & nomFitxerExcel & ".xlsx") Then
-                If Not My.Computer.FileSystem.FileExists(getRutaAplExteriors() & "\" & nomFitxerExcel & ".xls") Then Exit Sub
+            If Not My.Computer.FileSystem.FileExists(rutines.getRutaAplExteriors() & "\" & nomFitxerExcel & ".xlsx") Then
+                If Not My.Computer.FileSystem.FileExists(rutines.getRutaAplExteriors() & "\" & nomFitxerExcel & ".xls") Then Exit Sub
                 nomFitxerExcel = nomFitxerExcel & ".xls"
             Else
                 nomFitxerExcel = nomFitxerExcel & ".xlsx"
@@ -26,12 +26,12 @@ Partial Public Class ImportacioExterior
             LProces.Refresh()
 
             Dim m_objExcel = CreateObject("Excel.Application")
-            Dim Llibre = m_objExcel.Workbooks.Open(getRutaAplExteriors() & "\" & nomFitxerExcel)
+            Dim Llibre = m_objExcel.Workbooks.Open(rutines.getRutaAplExteriors() & "\" & nomFitxerExcel)
             Dim ws
             Try
                 ws = m_objExcel.Worksheets(1)
             Catch ex As Exception
-                MessageBox.Show("S'ha produït un error al llegir el full 'HermesG2'. Revisi que existeixi el full de l'arxiu '" & getRutaAplExteriors() & "\" & nomFitxerExcel & "'.", "Atenció", MessageBoxButtons.OK)
+                MessageBox.Show("S'ha produït un error al llegir el full 'HermesG2'. Revisi que existeixi el full de l'arxiu '" & rutines.getRutaAplExteriors() & "\" & nomFitxerExcel & "'.", "Atenció", MessageBoxButtons.OK)
                 Llibre.Close(SaveChanges:=False)
                 m_objExcel.Quit()
                 m_objExcel = Nothing
@@ -240,7 +240,7 @@ Partial Public Class ImportacioExterior
                         c += 1
                     Loop
                 End With
-                DsDadesXls.WriteXml(getRutaAplExteriors() & "\G2Hermes" & IdEmpresa & ".xml")
+                DsDadesXls.WriteXml(rutines.getRutaAplExteriors() & "\G2Hermes" & IdEmpresa & ".xml")
                 ' Excel must release the workbook before it can be moved.
                 Llibre.Close(SaveChanges:=False)
                 m_objExcel.Quit()
@@ -248,15 +248,15 @@ Partial Public Class ImportacioExterior
                 Llibre = Nothing
                 ws = Nothing
 
-                If Not My.Computer.FileSystem.DirectoryExists(getRutaAplExteriors() & "\AnteriorsExcel") Then My.Computer.FileSystem.CreateDirectory(getRutaAplExteriors() & "\AnteriorsExcel")
+                If Not My.Computer.FileSystem.DirectoryExists(rutines.getRutaAplExteriors() & "\AnteriorsExcel") Then My.Computer.FileSystem.CreateDirectory(rutines.getRutaAplExteriors() & "\AnteriorsExcel")
                 Try
                     ' An existing archived copy is overwritten. If the move fails, the spreadsheet
                     ' stays in place, but the XML now exists, so the next run will skip it.
-                    My.Computer.FileSystem.MoveFile(getRutaAplExteriors() & "\" & nomFitxerExcel, getRutaAplExteriors() & "\AnteriorsExcel\" & nomFitxerExcel, True)
+                    My.Computer.FileSystem.MoveFile(rutines.getRutaAplExteriors() & "\" & nomFitxerExcel, rutines.getRutaAplExteriors() & "\AnteriorsExcel\" & nomFitxerExcel, True)
                 Catch ex As Exception
                 End Try
             Catch ex As Exception
-                MessageBox.Show("S'ha produït un error al llegir l'excel '" & getRutaAplExteriors() & "\" & nomFitxerExcel & "'." & vbCrLf & ex.Message.ToString, "Error", MessageBoxButtons.OK)
+                MessageBox.Show("S'ha produït un error al llegir l'excel '" & rutines.getRutaAplExteriors() & "\" & nomFitxerExcel & "'." & vbCrLf & ex.Message.ToString, "Error", MessageBoxButtons.OK)
                 Llibre.Close(SaveChanges:=False)
                 m_objExcel.Quit()
                 m_objExcel = Nothing

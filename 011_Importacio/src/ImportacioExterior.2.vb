@@ -179,7 +179,7 @@ Partial Public Class ImportacioExterior
                                 LProces.Text = "Carregant fitxer IncidenciesG2Hermes" & GVIdEmpresa & ".XML"
                                 LProces.Refresh()
 
-                                LlegirExcel(rutines.getRutaAplExteriors & "\IncidenciesG2Hermes" & GVIdEmpresa & ".XML", "")
+                                CarregarFitxersDS(rutines.getRutaAplExteriors & "\IncidenciesG2Hermes" & GVIdEmpresa & ".XML", "")
 
                                 LlistarIncidencies(DsInci, okInci, TotalRegInci)
 
@@ -267,7 +267,7 @@ Partial Public Class ImportacioExterior
                         End If
 
                         If FitxersDatXML("\G2Hermes" & GVIdEmpresa & ".XML") Then
-                            LlegirExcel(fitxerOriginal, rutaBackup)
+                            CarregarFitxersDS(fitxerOriginal, rutaBackup)
                             LlistarIncidencies(DsInci, okInci, TotalRegInci)
 
                             LProces.Text = "Guardant dades del fitxer a la base de dades"

@@ -31,14 +31,14 @@ Partial Class ImpFormatBancs
         '
         'LLBancs
         '
-        Me.LLBancs.DataSource = Me.Ds
-        Me.LLBancs.DisplayMember = "Bancs.NomBanc"
+        Me.LLBancs.DataSource = Me.Ds.Bancs
+        Me.LLBancs.DisplayMember = "NomBanc"
         Me.LLBancs.FormattingEnabled = True
         Me.LLBancs.Location = New System.Drawing.Point(12, 28)
         Me.LLBancs.Name = "LLBancs"
         Me.LLBancs.Size = New System.Drawing.Size(268, 264)
         Me.LLBancs.TabIndex = 0
-        Me.LLBancs.ValueMember = "Bancs.CodiBanc"
+        Me.LLBancs.ValueMember = "CodiBanc"
         '
         'Ds
         '

@@ -251,7 +251,7 @@ Public Class ImpFormatBancs
     End Sub
 
 
-    Private Sub LLBancs_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub LLBancs_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles LLBancs.DoubleClick
         AcceptarB()
     End Sub
 

@@ -777,16 +777,17 @@ Public Class Transferencia
     ''' </summary>
     Public Function importsToString() As String()
         Dim con = 0
-        importsToString = New String(totalSeleccio.Length - 1) {}
+        Dim s(totalSeleccio.Length - 1) As String
         For con = 0 To totalSeleccio.Length - 1
             Try
-                importsToString(con) = XtoLL.dec2Lletres(totalSeleccio(con))
-                importsToString(con) = importsToString(con) & "#" & dsTemp.Major.Rows(con)("Compte")
+                s(con) = XtoLL.dec2Lletres(totalSeleccio(con))
+                s(con) = s(con) & "#" & dsTemp.Major.Rows(con)("Compte")
             Catch ex As Exception
                 Exit For
             End Try
 
         Next
+        Return s
     End Function
 
     ''' <summary>

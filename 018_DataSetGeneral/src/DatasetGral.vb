@@ -188,9 +188,7 @@ Partial Public Class DatasetGral
     Public Class BancsDataTable
         Inherits TaulaGral(Of DataRow)
         Public Sub New()
-            MyBase.New("Bancs", "CodiBanc:Int64,NomBanc:String,IdEmpresa:Int64,Compte:String,ABA:String,ComptePlaCompte:String,Ruta:String," &
-                "Lliurador:String,Id:Int64,Link:String,Logo:String,Activat:Boolean,Swift:String,PerDefecte:Boolean,Despeses:Double,IGI:Boolean," &
-                "ComptePontDebit:String,ComptePontCredit:String")
+            MyBase.New("Bancs", "CodiBanc:Int64,IdEmpresa:Int64,PerDefecte:Boolean,Despeses:Double")
         End Sub
     End Class
 

@@ -52,6 +52,11 @@ Namespace ProvesFitxers
             Invoca(f, "BorrarConcepte_Click", f, EventArgs.Empty)
             Assert.IsTrue(dialegs.Missatges.Any(Function(m) m.Contains("s'utilitza en el llibre major")))
             Assert.AreEqual(1L, CLng(Escalar(con, "Select Count(*) From centrecostos Where IdEmpresa=9009")))
+
+            f.TBTImprimir.PerformClick()
+            Dim visor = Application.OpenForms.OfType(Of VisorCCostos)().Single()
+            forms.Add(visor)
+            StringAssert.Contains("Botiga", TextInforme(visor.ImpCCostos1))
         End Sub
 
         ''' <summary>A bank of the company gets its IBAN through frmIBAN and becomes the default one.</summary>
@@ -113,6 +118,11 @@ Namespace ProvesFitxers
             Assert.AreEqual("DIFERÈNCIES NEGATIVES DE CANVI Dòlar", Escalar(con, "Select Designacio From placompte Where IdEmpresa=9009 And NomExercici='9009' And Compte=66800002"))
             Assert.AreEqual(668000L, CLng(Escalar(con, "Select CompteSuperior From placompte Where IdEmpresa=9009 And Compte=66800002")))
             Assert.AreEqual(1L, CLng(Escalar(con, "Select Count(*) From placompte Where IdEmpresa=9009 And Compte=66800001")))
+
+            f.TBTImprimir.PerformClick()
+            Dim visor = Application.OpenForms.OfType(Of VisorDivises)().Single()
+            forms.Add(visor)
+            StringAssert.Contains("Dòlar", TextInforme(visor.ImpDivises1))
         End Sub
 
         <Test>
@@ -143,11 +153,7 @@ Namespace ProvesFitxers
             Espera()
             Dim visor = Application.OpenForms.OfType(Of ImpInformes)().Single()
             forms.Add(visor)
-            Dim fitxer As String = IO.Path.GetTempFileName()
-            visor.ImpComptes.ExportOptions.DestinationOptions = New CrystalDecisions.Shared.DiskFileDestinationOptions With {.DiskFileName = fitxer}
-            visor.ImpComptes.Export()
-            Dim text As String = IO.File.ReadAllText(fitxer)
-            IO.File.Delete(fitxer)
+            Dim text As String = TextInforme(visor.ImpComptes)
             StringAssert.EndsWith("ImpPlaCompte.rpt", visor.ImpComptes.FileName)
             StringAssert.Contains("43000001", text)
             StringAssert.DoesNotContain("Compte 57", text)

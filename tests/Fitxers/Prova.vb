@@ -57,6 +57,15 @@ Namespace ProvesFitxers
             Return New MySql.Data.MySqlClient.MySqlCommand(sql, con.myCon).ExecuteScalar()
         End Function
 
+        ''' <summary>The text the report stand-in exports: file, parameters and the rows of its tables.</summary>
+        Public Function TextInforme(ByVal informe As CrystalDecisions.CrystalReports.Engine.ReportDocument) As String
+            Dim fitxer As String = IO.Path.GetTempFileName()
+            informe.ExportOptions.DestinationOptions = New CrystalDecisions.Shared.DiskFileDestinationOptions With {.DiskFileName = fitxer}
+            informe.Export()
+            TextInforme = IO.File.ReadAllText(fitxer)
+            IO.File.Delete(fitxer)
+        End Function
+
         ''' <summary>Lets the forms handle their pending messages (Shown, focus) for a moment.</summary>
         Public Sub Espera(Optional ByVal ms As Integer = 300)
             Dim fi As Date = Now.AddMilliseconds(ms)

@@ -28,6 +28,8 @@ Namespace Principal
             For Each f As Form In obertes
                 f.Dispose()
             Next
+            ' Closing the connection also closes a reader a form left open; myCon opens it again.
+            con.TancaCon()
             Esborra(con)
             con.TancaCon()
         End Sub
@@ -56,7 +58,7 @@ Namespace Principal
             con.ExecutaInsert("Insert Into empresausuari (Codi_Empresa, Codi_Usuari) Values (9010, 9011)")
             d.Accio = Sub(f)
                           If TypeOf f Is ValidacioUsrTasques.UsrValidacio Then
-                              CType(Camp(f, "TxtPwd"), TextBox).Text = "clau10"
+                              f.Controls.OfType(Of TextBox)().First().Text = "clau10"
                               Invoca(f, "BTAcceptar_Click", f, EventArgs.Empty)
                           End If
                       End Sub
@@ -90,6 +92,7 @@ Namespace Principal
             Dim adaptador As New MySql.Data.MySqlClient.MySqlDataAdapter("Select * From empreses Where Codi_Empresa In (9010,9011)", con.myCon)
             adaptador.Fill(ds, "Empreses")
             Dim visor As New ImpVisorEmpreses(con, ds)
+            visor.Show()
             Assert.IsTrue(visor.CRVisor.Visible)
             Assert.AreEqual("Empresa prova 9011", ds.Empreses.FindByCodi_Empresa(9011).Nom_Empresa)
             Assert.AreSame(visor.ImpEmpreses1, visor.CRVisor.ReportSource)
@@ -125,6 +128,25 @@ Namespace Principal
             IO.File.WriteAllText(IO.Path.Combine(descarrega, "ControlVersio.xml"), "<Versions><Versio>4.2</Versio><Data>01/06/2024</Data><FlagError></FlagError></Versions>")
             Invoca(m, "StartAC", instal)
             StringAssert.StartsWith("Hi ha una actualització pendent a: " & descarrega, d.Missatges.Single())
+        End Sub
+
+        <Test>
+        Public Sub GestioUsuaris_RefusesDifferentPasswordsAndANormalSessionUser()
+            Dim g As New GestioUsuaris()
+            g.passarCon(con)
+            Application.DoEvents()
+            Invoca(g, "NouUsuari_Click", g, EventArgs.Empty)
+            g.txtCodiUsr.Text = "9011"
+            g.TxtNom.Text = "Nou 9011"
+            g.TxtPwd.Text = "p9011"
+            g.TxtVPwd.Text = "altra"
+            Invoca(g, "TBTGuardar_Click", g, EventArgs.Empty)
+            CollectionAssert.Contains(d.Missatges, "Les contrasenyes no coincideixen.")
+            con.ExecutaInsert("Update usuaris Set Nivell_Usuari='1-Normal' Where Codi_Usuari=9010")
+            g.TxtVPwd.Text = "p9011"
+            Invoca(g, "TBTGuardar_Click", g, EventArgs.Empty)
+            CollectionAssert.Contains(d.Missatges, "L'usuari de l'actualt sessió no és un usuari administrador.")
+            Assert.AreEqual(0L, Escalar(con, "Select count(*) From usuaris Where Codi_Usuari=9011"))
         End Sub
     End Class
 

@@ -30,6 +30,8 @@ Namespace Principal
             For Each f As Form In obertes
                 f.Dispose()
             Next
+            ' Closing the connection also closes a reader a form left open; myCon opens it again.
+            con.TancaCon()
             Esborra(con)
             con.TancaCon()
         End Sub
@@ -89,6 +91,7 @@ Namespace Principal
             Invoca(m, "Procedimiento", m.Controls.Find("8", False)(0), EventArgs.Empty)
             Invoca(m, "obrirOpcions", Submenu(m).First(Function(l) l.Name = "801"), EventArgs.Empty)
             Assert.IsNotNull(Application.OpenForms("GestioUsuaris"))
+            CollectionAssert.IsEmpty(d.Missatges)
 
             Dim config As New Form With {.Name = "ProgConfig"}
             config.Show()
@@ -135,6 +138,21 @@ Namespace Principal
             d.Resposta = DialogResult.Yes
             Invoca(m, "Procedimiento", m.Controls.Find("9", False)(0), EventArgs.Empty)
             Assert.IsTrue(m.IsDisposed)
+        End Sub
+
+        <Test>
+        Public Sub Menu_AStandardInstallationKeepsTheExtendedOptionsDisabled()
+            con.ExecutaInsert("Insert Into menuempresausuari (IdUsrEmp, IdOpc) Values (9010, 201), (9010, 204)")
+            Dim m As MenuPral = CreaMenu(con)
+            m.Show()
+            GV.GVTipusInstal = PremiumVsStandard.TipusStandard
+            Try
+                Invoca(m, "Procedimiento", m.Controls.Find("2", False)(0), EventArgs.Empty)
+            Finally
+                GV.GVTipusInstal = 0
+            End Try
+            Assert.IsTrue(Submenu(m).First(Function(l) l.Name = "201").Enabled)
+            Assert.IsFalse(Submenu(m).First(Function(l) l.Name = "204").Enabled)
         End Sub
     End Class
 

@@ -16,6 +16,7 @@ Namespace Principal
         Public Resposta As DialogResult = DialogResult.Yes
         Public Accio As Action(Of Form)
         Private WithEvents rellotge As New Timer With {.Interval = 100}
+        Private ReadOnly atesos As New HashSet(Of Form)
 
         Public Sub New()
             rellotge.Start()
@@ -28,8 +29,10 @@ Namespace Principal
                 If f.GetType().Name = "MessageBoxForm" Then
                     Missatges.Add(CStr(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)))
                     f.DialogResult = Resposta
-                ElseIf f.Modal AndAlso Accio IsNot Nothing Then
-                    Accio(f)
+                ElseIf f.Modal AndAlso Accio IsNot Nothing AndAlso Not atesos.Contains(f) Then
+                    ' Run outside the tick, so that the message boxes the action opens are answered too.
+                    atesos.Add(f)
+                    f.BeginInvoke(Accio, f)
                 End If
             Next
         End Sub
@@ -80,15 +83,17 @@ Namespace Principal
             con.ExecutaInsert("Insert Into configuracio (Multimoneda, IdEmpresa) Values (0, 9010), (0, 9011)")
         End Sub
 
-        ''' <summary>The login as the user does it: code, password, company list, accept.</summary>
+        ''' <summary>The login dialog as the user goes through it: code, password, company list, accept.</summary>
         Public Function Entra(ByVal con As UtilitatsBD, ByVal codi As String, ByVal pwd As String) As ValidarUsuari
             Dim v As New ValidarUsuari(con)
-            v.Show()
-            v.TxtNumUsr.Text = codi
-            Invoca(v, "TxtNumUsr_LostFocus", v, EventArgs.Empty)
-            v.TxtPwd.Text = pwd
-            Invoca(v, "TxtPwd_LostFocus", v, EventArgs.Empty)
-            If v.BtAceptar.Visible Then Invoca(v, "BtAceptar_Click", v, EventArgs.Empty)
+            AddHandler v.Shown, Sub()
+                                    v.TxtNumUsr.Text = codi
+                                    Invoca(v, "TxtNumUsr_LostFocus", v, EventArgs.Empty)
+                                    v.TxtPwd.Text = pwd
+                                    Invoca(v, "TxtPwd_LostFocus", v, EventArgs.Empty)
+                                    If v.BtAceptar.Visible Then Invoca(v, "BtAceptar_Click", v, EventArgs.Empty) Else v.Close()
+                                End Sub
+            v.ShowDialog()
             Return v
         End Function
 
@@ -108,6 +113,11 @@ Namespace Principal
             m.con = con
             Assigna(m, "Rutina", New RutinesUtilitaris(con))
             Invoca(m, "InitializeComponent")
+            ' What the constructor joins for its own events (Handles Me.Load and the like).
+            For Each nom As String In {"Load", "FormClosing", "KeyDown"}
+                Dim ev As Reflection.EventInfo = GetType(Form).GetEvent(nom)
+                ev.AddEventHandler(m, [Delegate].CreateDelegate(ev.EventHandlerType, m, "MenuPral_" & nom))
+            Next
             Return m
         End Function
 

@@ -98,18 +98,19 @@ Public Class SchemaTests
         Dim propi As Assembly = GetType(HermesComptable.ValidarUsuari).Assembly
         Dim opcions = Files("Select IdOpc, NomForm From opcionsmenu Where NumOpcio<>0")
         Assert.IsNotEmpty(opcions)
+        Dim errors As New List(Of String)
         For Each f As Object() In opcions
             Dim nomForm As String = f(1).ToString
-            Dim tipus As Type = propi.GetType("HermesComptable." & nomForm)
-            If tipus Is Nothing Then
-                Assert.IsTrue(nomForm.IndexOf(".") > 0, nomForm)
-                tipus = Assembly.Load(nomForm.Substring(0, nomForm.IndexOf("."))).GetType(nomForm)
-            End If
-            Assert.IsNotNull(tipus, nomForm)
-            Assert.IsTrue(GetType(Form).IsAssignableFrom(tipus), nomForm)
-            Assert.IsNotNull(tipus.GetConstructor(Type.EmptyTypes), nomForm)
-            Assert.IsNotNull(tipus.GetMethod("passarCon", New Type() {GetType(UtilitatsBD)}), nomForm)
+            Try
+                Dim tipus As Type = propi.GetType("HermesComptable." & nomForm)
+                If tipus Is Nothing Then tipus = Assembly.Load(nomForm.Substring(0, nomForm.IndexOf("."))).GetType(nomForm)
+                If tipus Is Nothing OrElse Not GetType(Form).IsAssignableFrom(tipus) OrElse tipus.GetConstructor(Type.EmptyTypes) Is Nothing _
+                   OrElse tipus.GetMethod("passarCon", New Type() {GetType(UtilitatsBD)}) Is Nothing Then errors.Add(nomForm)
+            Catch ex As Exception
+                errors.Add(nomForm & ": " & ex.Message)
+            End Try
         Next
+        Assert.IsEmpty(errors, String.Join("; ", errors))
     End Sub
 
     ''' <summary>

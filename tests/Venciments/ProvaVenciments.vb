@@ -14,6 +14,7 @@ Namespace ProvesVenciments
         Public ReadOnly Missatges As New List(Of String)
         Public Resposta As DialogResult = DialogResult.Yes
         Public Accio As Action(Of Form)
+        Private ReadOnly atesos As New HashSet(Of Form)
         Private WithEvents rellotge As New Timer With {.Interval = 100}
 
         Public Sub New()
@@ -27,8 +28,11 @@ Namespace ProvesVenciments
                 If f.GetType().Name = "MessageBoxForm" Then
                     Missatges.Add(CStr(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)))
                     f.DialogResult = Resposta
-                ElseIf f.Modal AndAlso Accio IsNot Nothing Then
-                    Accio(f)
+                ElseIf f.Modal AndAlso Accio IsNot Nothing AndAlso Not atesos.Contains(f) Then
+                    ' Handled after this tick returns: a form's answer may open another modal one.
+                    atesos.Add(f)
+                    Dim accioForm = Accio
+                    f.BeginInvoke(New MethodInvoker(Sub() accioForm(f)))
                 End If
             Next
         End Sub

@@ -20,7 +20,6 @@ Namespace ProvesVenciments
         <TearDown>
         Public Sub Netejar()
             dialegs.Dispose()
-            IO.File.AppendAllText("/tmp/venc015t/msgs.txt", TestContext.CurrentContext.Test.Name & vbLf & String.Join(vbLf, dialegs.Missatges) & vbLf)
             For Each f In Application.OpenForms.Cast(Of Form).ToList()
                 If f.GetType().Assembly Is GetType(Remesa).Assembly Then f.Dispose()
             Next
@@ -197,6 +196,103 @@ Namespace ProvesVenciments
             ' Separate entries: one operation per customer.
             Assert.AreEqual(2L, Quants("Select Count(Distinct Operacio) From major Where IdEmpresa=9015"))
             Assert.AreEqual(0.0, CDbl(Escalar(con, "Select Sum(Coalesce(Debit,0)-Coalesce(Credit,0)) From major Where IdEmpresa=9015")))
+        End Sub
+
+        <Test>
+        Public Sub VisuaXecs_ImprimeixAmbElFormatDelBancIMarcaElsXecs()
+            Venciment(con, 40000003, "05/05/2026", 0, 300)
+            Venciment(con, 40000003, "06/05/2026", 0, 45.5)
+            Dim f = Obre(Of VisuaXecs)()
+            MarcaTot(f)
+            Dim informe As String = Nothing
+            Dim files As Integer = 0
+            TriaBanc(901502)
+            Dim triaBancs = dialegs.Accio
+            dialegs.Accio = Sub(d As Form)
+                                If TypeOf d Is ImpVisorXecs Then
+                                    informe = CType(d, ImpVisorXecs).ImpXec1.FileName
+                                    files = CType(Camp(d, "ds"), DsGeneral).Venciments.Count
+                                    d.Close()
+                                ElseIf d.Controls.OfType(Of TextBox)().Any() AndAlso d.AcceptButton IsNot Nothing Then
+                                    d.Controls.OfType(Of TextBox)().First().Text = "777"
+                                    CType(d.AcceptButton, Button).PerformClick()
+                                Else
+                                    triaBancs(d)
+                                End If
+                            End Sub
+            f.BtVisualitzar.PerformClick()
+            Espera()
+
+            Assert.AreEqual("BANCDOS.rpt", IO.Path.GetFileName(informe))
+            Assert.AreEqual(2, files)
+            Assert.AreEqual(2L, Quants("Select Count(*) From venciment Where IdEmpresa=9015 And Xec=1 And NumXec='777'"))
+            Assert.AreEqual(345.5, CDbl(Escalar(con, "Select Sum(Credit) From major Where IdEmpresa=9015 And Compte='57200002'")))
+            Assert.AreEqual(345.5, CDbl(Escalar(con, "Select Sum(Debit) From major Where IdEmpresa=9015 And Compte='40000003'")))
+        End Sub
+
+        ''' <summary>A second run of the same form posts to the bank chosen for it, not to the first one.</summary>
+        <Test>
+        Public Sub Remesa_SegonaGeneracioApuntaAlBancTriat()
+            Venciment(con, 43000001, "15/04/2026", 100, 0)
+            Dim f = Obre(Of Remesa)()
+            MarcaTot(f)
+            TriaBanc(901501)
+            f.btnSepa.PerformClick()
+            Espera()
+            Venciment(con, 43000002, "20/04/2026", 40, 0)
+            MarcaTot(f)
+            TriaBanc(901502)
+            f.btnSepa.PerformClick()
+            Espera()
+
+            Assert.AreEqual(100.0, CDbl(Escalar(con, "Select Sum(Debit) From major Where IdEmpresa=9015 And Compte='57200001'")))
+            Assert.AreEqual(40.0, CDbl(Escalar(con, "Select Sum(Debit) From major Where IdEmpresa=9015 And Compte='57200002'")))
+        End Sub
+
+        ''' <summary>A record that cannot be built deletes the bank file: nothing is announced and nothing is marked.</summary>
+        <Test>
+        Public Sub Remesa_ABA_FitxerIncompletNoEsDonaPerGenerat()
+            con.ExecutaInsert("Update placompte Set Banc=Null Where IdEmpresa=9015 And Compte=43000002")
+            Venciment(con, 43000001, "15/04/2026", 100, 0)
+            Venciment(con, 43000002, "16/04/2026", 50.5, 0)
+            Dim f = Obre(Of Remesa)()
+            MarcaTot(f)
+            TriaBanc(901501)
+            f.btnABA.PerformClick()
+            Espera()
+
+            Assert.IsEmpty(IO.Directory.GetFiles(Carpeta))
+            Assert.IsTrue(dialegs.Missatges.Any(Function(m) m.StartsWith("Falta el codi de l'entitat receptora")))
+            Assert.IsFalse(dialegs.Missatges.Any(Function(m) m.Contains("generat correctament") Or m.StartsWith("Marcar")))
+            Assert.AreEqual(2L, Quants("Select Count(*) From venciment Where IdEmpresa=9015 And (Xec Is Null Or Xec=0)"))
+        End Sub
+
+        ''' <summary>Deleting every due date of the company needs the user's password again.</summary>
+        <Test>
+        Public Sub MantenimentVenciments_EsborrarTotsDemanaLaContrasenya()
+            con.ExecutaInsert("Insert Into usuaris (Codi_Usuari, Nom_Usuari, Pwd, Idioma) Values (9015, 'Prova 9015', 'clau9015', 'CA')")
+            Try
+                Venciment(con, 43000001, "10/02/2026", 100, 0)
+                Venciment(con, 40000001, "12/02/2026", 0, 300)
+                Dim f = Obre(Of MantenimentVenciments)()
+                Dim clau As String = "dolenta"
+                dialegs.Accio = Sub(d As Form)
+                                    Espera(100)
+                                    d.Controls.OfType(Of TextBox)().Single().Text = clau
+                                    CType(d.AcceptButton, Button).PerformClick()
+                                    If d.DialogResult <> DialogResult.OK Then CType(d.CancelButton, Button).PerformClick()
+                                End Sub
+                f.bEsborraTotsVenciments.PerformClick()
+                Espera()
+                Assert.AreEqual(2L, Quants("Select Count(*) From venciment Where IdEmpresa=9015"))
+
+                clau = "clau9015"
+                f.bEsborraTotsVenciments.PerformClick()
+                Espera()
+                Assert.AreEqual(0L, Quants("Select Count(*) From venciment Where IdEmpresa=9015"))
+            Finally
+                con.ExecutaInsert("Delete From usuaris Where Codi_Usuari=9015")
+            End Try
         End Sub
 
     End Class
