@@ -67,3 +67,6 @@ INSERT INTO moneda (id, Simbol, NomMoneda, Valor, DataActuaVal, GeneraDivisa, Id
 INSERT INTO configuracio (Multimoneda, EstatOperacio, CentreCost, IniExercici, FiExercici, IdEmpresa) VALUES
 (0, 'Diari', 0, '2026-01-01', '2026-12-31', 1),
 (0, NULL, NULL, NULL, NULL, 0);
+
+-- The country PlaComptes proposes for a new account (CodiPais 376).
+INSERT INTO paissos (CodiPais, Nom) VALUES (376, 'Andorra');

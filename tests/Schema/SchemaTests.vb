@@ -46,7 +46,7 @@ Public Class SchemaTests
         Return res
     End Function
 
-    <Test>
+    <Test, Timeout(60000)>
     Public Sub PrimeraInstallacio_UsuariEntraIVeuElMenu()
         Dim v As New HermesComptable.ValidarUsuari(con)
         Try
