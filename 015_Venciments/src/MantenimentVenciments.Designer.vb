@@ -611,14 +611,14 @@ Partial Class MantenimentVenciments
         'CbDivises
         '
         Me.CbDivises.BackColor = System.Drawing.Color.White
-        Me.CbDivises.DataSource = Me.DsGral
-        Me.CbDivises.DisplayMember = "Divises.NomMoneda"
+        Me.CbDivises.DataSource = Me.DsGral.Divises
+        Me.CbDivises.DisplayMember = "NomMoneda"
         Me.CbDivises.FormattingEnabled = True
         Me.CbDivises.Location = New System.Drawing.Point(64, 70)
         Me.CbDivises.Name = "CbDivises"
         Me.CbDivises.Size = New System.Drawing.Size(74, 21)
         Me.CbDivises.TabIndex = 7
-        Me.CbDivises.ValueMember = "Divises.id"
+        Me.CbDivises.ValueMember = "id"
         '
         'Label2
         '

@@ -204,14 +204,14 @@ Partial Class VisuaVenciment
         '
         'CbDivises
         '
-        Me.CbDivises.DataSource = Me.DsGral
-        Me.CbDivises.DisplayMember = "Divises.NomMoneda"
+        Me.CbDivises.DataSource = Me.DsGral.Divises
+        Me.CbDivises.DisplayMember = "NomMoneda"
         Me.CbDivises.FormattingEnabled = True
         Me.CbDivises.Location = New System.Drawing.Point(81, 154)
         Me.CbDivises.Name = "CbDivises"
         Me.CbDivises.Size = New System.Drawing.Size(74, 21)
         Me.CbDivises.TabIndex = 10
-        Me.CbDivises.ValueMember = "Divises.id"
+        Me.CbDivises.ValueMember = "id"
         '
         'TxtCompte
         '

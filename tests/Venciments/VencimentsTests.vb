@@ -45,7 +45,7 @@ Namespace ProvesVenciments
         End Function
 
         <Test>
-        Public Sub MantenimentVenciments_DesaIEsborraUnVenciment()
+        Public Sub MantenimentVenciments_DesaModificaIEsborraUnVenciment()
             Dim f = Obre(Of MantenimentVenciments)()
             f.TxtCompte.Text = "43000001"
             f.TxtDescCompte.Text = "Client u"
@@ -57,6 +57,21 @@ Namespace ProvesVenciments
             Assert.AreEqual(1L, Quants("Select Count(*) From venciment Where IdEmpresa=9015 And compte=43000001 And Data Like '15/03/2026%' And Debit=150.25 And Import=150.25 And Credit Is Null"))
 
             Dim fila = f.DGVisor.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells("CompteDGV").Value) = "43000001")
+            f.DGVisor.CurrentCell = fila.Cells("CompteDGV")
+            Invoca(f, "DGVisor_CellMouseDoubleClick", f.DGVisor, New DataGridViewCellMouseEventArgs(0, fila.Index, 0, 0, New MouseEventArgs(MouseButtons.Left, 2, 0, 0, 0)))
+            Assert.AreEqual("Fra 7", f.TxtConcepte.Text)
+            f.TxtDebit.Text = "99,5"
+            f.TBTGuardar.PerformClick()
+            Espera()
+            Assert.AreEqual(1L, Quants("Select Count(*) From venciment Where IdEmpresa=9015 And Debit=99.5 And Import=99.5"))
+            Assert.AreEqual(1L, Quants("Select Count(*) From venciment Where IdEmpresa=9015"))
+
+            ' The deletion, from the list as the form opens.
+            dialegs.Resposta = DialogResult.No
+            f.Close()
+            dialegs.Resposta = DialogResult.Yes
+            f = Obre(Of MantenimentVenciments)()
+            fila = f.DGVisor.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells("CompteDGV").Value) = "43000001")
             f.DGVisor.CurrentCell = fila.Cells("CompteDGV")
             f.TbtBorrarVenciment.PerformClick()
             Espera()
@@ -190,9 +205,12 @@ Namespace ProvesVenciments
             Espera()
 
             Dim linies = IO.File.ReadAllText(Fitxer("BANCU_")).Split({vbCrLf}, StringSplitOptions.RemoveEmptyEntries)
-            TestContext.Out.WriteLine(String.Join(vbLf, linies))
-            Assert.AreEqual("1", linies.First().Substring(0, 1))
-            Assert.AreEqual("4", linies.Last().Substring(0, 1))
+            ' Header, records 2, 2D, 2E and 3 for each bill, and the total record (150,50 in 2 bills).
+            Assert.AreEqual(10, linies.Length)
+            StringAssert.StartsWith("11234", linies.First())
+            StringAssert.Contains("Empresa 9015", linies.First())
+            Assert.AreEqual(2, linies.Count(Function(l) l.StartsWith("3") And l.Contains("Factura")))
+            StringAssert.StartsWith("4123401010626C97800000000015050", linies.Last())
             ' Separate entries: one operation per customer.
             Assert.AreEqual(2L, Quants("Select Count(Distinct Operacio) From major Where IdEmpresa=9015"))
             Assert.AreEqual(0.0, CDbl(Escalar(con, "Select Sum(Coalesce(Debit,0)-Coalesce(Credit,0)) From major Where IdEmpresa=9015")))
