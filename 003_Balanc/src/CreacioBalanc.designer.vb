@@ -319,14 +319,14 @@ Partial Class CreacioBalanc
         '
         'CBBalancEncadenat
         '
-        Me.CBBalancEncadenat.DataSource = Me.DataSetGral
-        Me.CBBalancEncadenat.DisplayMember = "Balanc.Balanc"
+        Me.CBBalancEncadenat.DataSource = Me.DataSetGral.Balanc
+        Me.CBBalancEncadenat.DisplayMember = "Balanc"
         Me.CBBalancEncadenat.FormattingEnabled = True
         Me.CBBalancEncadenat.Location = New System.Drawing.Point(136, 83)
         Me.CBBalancEncadenat.Name = "CBBalancEncadenat"
         Me.CBBalancEncadenat.Size = New System.Drawing.Size(220, 21)
         Me.CBBalancEncadenat.TabIndex = 6
-        Me.CBBalancEncadenat.ValueMember = "Balanc.id"
+        Me.CBBalancEncadenat.ValueMember = "id"
         '
         'DataSetGral
         '
@@ -443,14 +443,14 @@ Partial Class CreacioBalanc
         '
         'CbBalanc
         '
-        Me.CbBalanc.DataSource = Me.DsGral
-        Me.CbBalanc.DisplayMember = "Balanc1.Balanc"
+        Me.CbBalanc.DataSource = Me.DsGral.Balanc1
+        Me.CbBalanc.DisplayMember = "Balanc"
         Me.CbBalanc.FormattingEnabled = True
         Me.CbBalanc.Location = New System.Drawing.Point(367, 27)
         Me.CbBalanc.Name = "CbBalanc"
         Me.CbBalanc.Size = New System.Drawing.Size(142, 173)
         Me.CbBalanc.TabIndex = 16
-        Me.CbBalanc.ValueMember = "Balanc1.id"
+        Me.CbBalanc.ValueMember = "id"
         Me.CbBalanc.Visible = False
         '
         'GroupBox2
@@ -880,8 +880,8 @@ Partial Class CreacioBalanc
         '
         'CbCentreCost
         '
-        Me.CbCentreCost.DataSource = Me.DsGral
-        Me.CbCentreCost.DisplayMember = "CentreCostos.Designacio"
+        Me.CbCentreCost.DataSource = Me.DsGral.CentreCostos
+        Me.CbCentreCost.DisplayMember = "Designacio"
         Me.CbCentreCost.DropDownHeight = 200
         Me.CbCentreCost.FormattingEnabled = True
         Me.CbCentreCost.IntegralHeight = False
@@ -889,7 +889,7 @@ Partial Class CreacioBalanc
         Me.CbCentreCost.Name = "CbCentreCost"
         Me.CbCentreCost.Size = New System.Drawing.Size(139, 21)
         Me.CbCentreCost.TabIndex = 4
-        Me.CbCentreCost.ValueMember = "CentreCostos.Codi"
+        Me.CbCentreCost.ValueMember = "Codi"
         Me.CbCentreCost.Visible = False
         '
         'Label9

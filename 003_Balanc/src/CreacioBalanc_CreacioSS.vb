@@ -20,7 +20,7 @@ Partial Public Class CreacioBalanc
         InitializeComponent()
 
         ' Afegiu el codi d'inicialització després de la crida a InitializeComponent().
-
+        afegirFila()
     End Sub
     ''' <summary>
     ''' The parameterless constructor leaves con and Rutina unset. This must run before the form is

@@ -1171,6 +1171,7 @@ Partial Public Class DsGeneral
             MyBase.Columns.Add(Me.columnCentreCost)
             Me.columnSaltPagina = New Global.System.Data.DataColumn("SaltPagina", GetType(Short), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnSaltPagina)
+            Me.columnSaltPagina.DefaultValue = CType(0,Short)
             Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Constraint1", New Global.System.Data.DataColumn() {Me.columnid}, true))
             Me.columnid.AutoIncrement = true
             Me.columnid.AllowDBNull = false

@@ -40,12 +40,13 @@ Partial Public Class ExecucioBalanc
         AddHandler RB_805a2.CheckedChanged, AddressOf RB_805a2_CheckedChanged
         AddHandler RB_805a4.CheckedChanged, AddressOf RB_805a4_CheckedChanged
         AddHandler CBBalanc.KeyPress, AddressOf CBBalanc_KeyPress
-        AddHandler CBBalanc.SelectedValueChanged, AddressOf CBBalanc_SelectedValueChanged
         AddHandler CBBalanc.SelectedIndexChanged, AddressOf CBBalanc_SelectedIndexChanged
         AddHandler TXTCodiCCost.TextChanged, AddressOf TXTCodiCCost_TextChanged
         AddHandler nudNivell.ValueChanged, AddressOf nudNivell_ValueChanged
         AddHandler TxtCompteMin.LostFocus, AddressOf TxtCompteMin_LostFocus
         AddHandler TxtCompteMax.LostFocus, AddressOf TxtCompteMin_LostFocus
+        ' Els controls lligats a Balanc tenen una fila des del principi.
+        afegirFila()
 
     End Sub
 
@@ -64,6 +65,8 @@ Partial Public Class ExecucioBalanc
         End If
         IdEmpresa = GV.GVIdEmpresa
         netejaTot()
+        ' La tria de la llista carrega el balanç (i hi posa el focus) un cop el formulari és a la vista.
+        AddHandler CBBalanc.SelectedValueChanged, AddressOf CBBalanc_SelectedValueChanged
         ' Per defecte es llista tot l'exercici actual.
         If DatasetGral.Exercicis.Rows.Count > 0 Then
             DataMin.Value = DatasetGral.Exercicis.Rows(0).Item("DataInici")

@@ -401,8 +401,8 @@ Partial Class ExecucioBalanc
         'CBBalanc
         '
         Me.CBBalanc.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
-        Me.CBBalanc.DataSource = Me.DsGral
-        Me.CBBalanc.DisplayMember = "Balanc1.Balanc"
+        Me.CBBalanc.DataSource = Me.DsGral.Balanc1
+        Me.CBBalanc.DisplayMember = "Balanc"
         Me.CBBalanc.DropDownHeight = 186
         Me.CBBalanc.DropDownWidth = 185
         Me.CBBalanc.FormattingEnabled = True
@@ -411,19 +411,19 @@ Partial Class ExecucioBalanc
         Me.CBBalanc.Name = "CBBalanc"
         Me.CBBalanc.Size = New System.Drawing.Size(218, 21)
         Me.CBBalanc.TabIndex = 3
-        Me.CBBalanc.ValueMember = "Balanc1.id"
+        Me.CBBalanc.ValueMember = "id"
         '
         'CBBalancEncadenat
         '
         Me.CBBalancEncadenat.BackColor = System.Drawing.Color.White
-        Me.CBBalancEncadenat.DataSource = Me.DatasetGral
-        Me.CBBalancEncadenat.DisplayMember = "Balanc.Balanc"
+        Me.CBBalancEncadenat.DataSource = Me.DatasetGral.Balanc
+        Me.CBBalancEncadenat.DisplayMember = "Balanc"
         Me.CBBalancEncadenat.FormattingEnabled = True
         Me.CBBalancEncadenat.Location = New System.Drawing.Point(136, 83)
         Me.CBBalancEncadenat.Name = "CBBalancEncadenat"
         Me.CBBalancEncadenat.Size = New System.Drawing.Size(220, 21)
         Me.CBBalancEncadenat.TabIndex = 6
-        Me.CBBalancEncadenat.ValueMember = "Balanc.id"
+        Me.CBBalancEncadenat.ValueMember = "id"
         '
         'DatasetGral
         '
@@ -1067,14 +1067,14 @@ Partial Class ExecucioBalanc
         'CbCentreCost
         '
         Me.CbCentreCost.BackColor = System.Drawing.Color.White
-        Me.CbCentreCost.DataSource = Me.DsGral
-        Me.CbCentreCost.DisplayMember = "CentreCostos.Designacio"
+        Me.CbCentreCost.DataSource = Me.DsGral.CentreCostos
+        Me.CbCentreCost.DisplayMember = "Designacio"
         Me.CbCentreCost.FormattingEnabled = True
         Me.CbCentreCost.Location = New System.Drawing.Point(16, 188)
         Me.CbCentreCost.Name = "CbCentreCost"
         Me.CbCentreCost.Size = New System.Drawing.Size(139, 21)
         Me.CbCentreCost.TabIndex = 4
-        Me.CbCentreCost.ValueMember = "CentreCostos.Codi"
+        Me.CbCentreCost.ValueMember = "Codi"
         Me.CbCentreCost.Visible = False
         '
         'Label8

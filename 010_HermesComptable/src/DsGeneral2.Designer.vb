@@ -177,7 +177,7 @@ Partial Public Class DsGeneral
             Me.columnCodi_Usuari.AllowDBNull = false
             Me.columnCodi_Usuari.Unique = true
             Me.columnNom_Usuari.MaxLength = 50
-            Me.columnPwd.MaxLength = 6
+            Me.columnPwd.MaxLength = 10
             Me.columnNivell_Usuari.MaxLength = 15
             Me.columnAlies.MaxLength = 50
             Me.columnIdioma.AllowDBNull = false

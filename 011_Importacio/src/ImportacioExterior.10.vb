@@ -21,11 +21,11 @@ Partial Public Class ImportacioExterior
         If Not ds.Tables("LlibreMajor").Columns.Contains("Canvi") Then ds.Tables("LlibreMajor").Columns.Add("Canvi")
         For I = 0 To ds.Tables("LlibreMajor").Rows.Count - 1
             If Not ds.Tables("LlibreMajor").Rows(I).Item("Moneda") Is DBNull.Value Then
-                If DsMon.Moneda.Rows.Count > 0 Then
+                If dsDadesGral.Moneda.Rows.Count > 0 Then
                     Try
                         ' The rate is stored as text with a decimal comma turned into a dot, so
                         ' "1,25" becomes "1.25".
-                        ds.Tables("LlibreMajor").Rows(I).Item("Canvi") = DsMon.Moneda.Select("Id=" & ds.Tables("LlibreMajor").Rows(I).Item("Moneda"), "")(0).Item("Valor").ToString.Replace(",", ".")
+                        ds.Tables("LlibreMajor").Rows(I).Item("Canvi") = dsDadesGral.Moneda.Select("Id=" & ds.Tables("LlibreMajor").Rows(I).Item("Moneda"), "")(0).Item("Valor").ToString.Replace(",", ".")
                     Catch ex
                         ' No Moneda row with that Id gives an empty array, and indexing it throws.
                         ' That failure, or any other, gives the line a rate of 1.

@@ -19,6 +19,8 @@ Partial Public Class ImportacioExterior
     End Sub
 
 #Region "Multidivisa"
+    ' The 23 values of each exchange-difference entry; major has more columns.
+    Const CampsApuntMonedaX As String = "(Operacio, Apunt, Dates, Moneda, Canvi, Compte, Clau, Debit, Venciment, EstatOperacio, Usuari, Credit, NomExercici, CentreCost, id, Concepte, Conciliat, DescCompte, Import, IdEmpresa, ContConci, NumAmortitzacio, Document)"
 
     Private Sub AfegirApuntMonedaX(ByVal NumOp As Integer)
         Dim pdc As Integer = 0
@@ -44,18 +46,18 @@ Partial Public Class ImportacioExterior
                 ApuntB = DsImportMajor.LlibreMajor.Compute("Max(Apunt)", "Operacio=" & NumOp) + 1
                 If rowDivA("Debit") Is DBNull.Value = False Then
                     If rowDivA("Debit") <> 0 Then
-                        SqlInsert = "(" & NullsObj(rowDivA("Operacio"), 1) & "," & ApuntB & ",'" & NullsObj(rowDivA("Dates"), 2) & "','" & NullsObj(rowDivA("Moneda"), 2) & "'," & NullsObj(rowDivA("Canvi"), 1) & ",'" & NullsObj(pdc.ToString & "01", 2) & "','TM'," & NullsObj(rowDivA("Debit"), 1) & ",'" & NullsObj(rowDivA("Venciment"), 2) & "','" & NullsObj(rowDivA("EstatOperacio"), 2) & "','" & NullsObj(rowDivA("Usuari"), 2) & "'," & NullsObj(rowDivA("Debit"), 1) & ",'" & NullsObj(rowDivA("NomExercici"), 2) & "','" & NullsObj(rowDivA("CentreCost"), 2) & "',Null,'Tractament automàtic multidivisa','" & NullsObj(rowDivA("Conciliat"), 2) & "','" & NullsObj(rowDivA("DescCompte"), 2) & "'," & NullsObj(rowDivA("Import"), 1) & "," & NullsObj(rowDivA("IdEmpresa"), 1) & "," & NullsObj(rowDivA("ContConci"), 1) & "," & NullsObj(rowDivA("NumAmortitzacio"), 1) & ",'" & NullsObj(campDocument, 2) & "')"
-                        con.ExecutaInsert("Insert into major Values " & SqlInsert)
+                        SqlInsert = "(" & NullsObj(rowDivA("Operacio"), 1) & "," & ApuntB & ",'" & NullsObj(rowDivA("Dates"), 2) & "','" & NullsObj(rowDivA("Moneda"), 2) & "'," & NullsObj(rowDivA("Canvi"), 1) & ",'" & NullsObj(pdc.ToString & "01", 2) & "','TM'," & NullsObj(rowDivA("Credit"), 1) & ",'" & NullsObj(rowDivA("Venciment"), 2) & "','" & NullsObj(rowDivA("EstatOperacio"), 2) & "','" & NullsObj(rowDivA("Usuari"), 2) & "'," & NullsObj(rowDivA("Debit"), 1) & ",'" & NullsObj(rowDivA("NomExercici"), 2) & "','" & NullsObj(rowDivA("CentreCost"), 2) & "',Null,'Tractament automàtic multidivisa','" & NullsObj(rowDivA("Conciliat"), 2) & "','" & NullsObj(rowDivA("DescCompte"), 2) & "'," & NullsObj(rowDivA("Import"), 1) & "," & NullsObj(rowDivA("IdEmpresa"), 1) & "," & NullsObj(rowDivA("ContConci"), 1) & "," & NullsObj(rowDivA("NumAmortitzacio"), 1) & ",'" & NullsObj(campDocument, 2) & "')"
+                        con.ExecutaInsert("Insert into major " & CampsApuntMonedaX & " Values " & SqlInsert)
                         SqlInsert = ""
                     ElseIf rowDivA("Credit") Is DBNull.Value = False Then
                         SqlInsert = "(" & NullsObj(rowDivA("Operacio"), 1) & "," & ApuntB & ",'" & NullsObj(rowDivA("Dates"), 2) & "','" & NullsObj(rowDivA("Moneda"), 2) & "'," & NullsObj(rowDivA("Canvi"), 1) & ",'" & NullsObj(pdc.ToString & "01", 2) & "','TM'," & NullsObj(rowDivA("Credit"), 1) & ",'" & NullsObj(rowDivA("Venciment"), 2) & "','" & NullsObj(rowDivA("EstatOperacio"), 2) & "','" & NullsObj(rowDivA("Usuari"), 2) & "'," & NullsObj(rowDivA("Debit"), 1) & ",'" & NullsObj(rowDivA("NomExercici"), 2) & "','" & NullsObj(rowDivA("CentreCost"), 2) & "',Null,'Tractament automàtic multidivisa','" & NullsObj(rowDivA("Conciliat"), 2) & "','" & NullsObj(rowDivA("DescCompte"), 2) & "'," & NullsObj(rowDivA("Import"), 1) & "," & NullsObj(rowDivA("IdEmpresa"), 1) & "," & NullsObj(rowDivA("ContConci"), 1) & "," & NullsObj(rowDivA("NumAmortitzacio"), 1) & ",'" & NullsObj(campDocument, 2) & "')"
-                        con.ExecutaInsert("Insert into major Values " & SqlInsert)
+                        con.ExecutaInsert("Insert into major " & CampsApuntMonedaX & " Values " & SqlInsert)
                         SqlInsert = ""
                     End If
 
                 ElseIf rowDivA("Credit") Is DBNull.Value = False Then
                     SqlInsert = "(" & NullsObj(rowDivA("Operacio"), 1) & "," & ApuntB & ",'" & NullsObj(rowDivA("Dates"), 2) & "','" & NullsObj(rowDivA("Moneda"), 2) & "'," & NullsObj(rowDivA("Canvi"), 1) & ",'" & NullsObj(pdc.ToString & "01", 2) & "','TM'," & NullsObj(rowDivA("Credit"), 1) & ",'" & NullsObj(rowDivA("Venciment"), 2) & "','" & NullsObj(rowDivA("EstatOperacio"), 2) & "','" & NullsObj(rowDivA("Usuari"), 2) & "'," & NullsObj(rowDivA("Debit"), 1) & ",'" & NullsObj(rowDivA("NomExercici"), 2) & "','" & NullsObj(rowDivA("CentreCost"), 2) & "',Null,'Tractament automàtic multidivisa','" & NullsObj(rowDivA("Conciliat"), 2) & "','" & NullsObj(rowDivA("DescCompte"), 2) & "'," & NullsObj(rowDivA("Import"), 1) & "," & NullsObj(rowDivA("IdEmpresa"), 1) & "," & NullsObj(rowDivA("ContConci"), 1) & "," & NullsObj(rowDivA("NumAmortitzacio"), 1) & ",'" & NullsObj(campDocument, 2) & "')"
-                    con.ExecutaInsert("Insert into major Values " & SqlInsert)
+                    con.ExecutaInsert("Insert into major " & CampsApuntMonedaX & " Values " & SqlInsert)
                     SqlInsert = ""
                 End If
             Next
@@ -66,17 +68,17 @@ Partial Public Class ImportacioExterior
                 If rowDivB("Debit") Is DBNull.Value = False Then
                     If rowDivB("Debit") <> 0 Then
                         SqlInsert = "(" & NullsObj(rowDivB("Operacio"), 1) & "," & ApuntB & ",'" & NullsObj(rowDivB("Dates"), 2) & "','" & NullsObj(rowDivB("Moneda"), 2) & "'," & NullsObj(rowDivB("Canvi"), 1) & ",'" & NullsObj(pdc.ToString & "0" & DivA, 2) & "','CM'," & NullsObj(rowDivB("Credit"), 1) & ",'" & NullsObj(rowDivB("Venciment"), 2) & "','" & NullsObj(rowDivB("EstatOperacio"), 2) & "','" & NullsObj(rowDivB("Usuari"), 2) & "'," & NullsObj(rowDivB("Debit"), 1) & ",'" & NullsObj(rowDivB("NomExercici"), 2) & "','" & NullsObj(rowDivB("CentreCost"), 2) & "',Null,'Canvi automàtic multidivisa " & ValA & " ','" & NullsObj(rowDivB("Conciliat"), 2) & "','" & NullsObj(rowDivB("DescCompte"), 2) & "'," & NullsObj(rowDivB("Debit") * ValA, 1) & "," & NullsObj(rowDivB("IdEmpresa"), 1) & "," & NullsObj(rowDivB("ContConci"), 1) & "," & NullsObj(rowDivB("NumAmortitzacio"), 1) & ",'" & NullsObj(campDocument, 2) & "')"
-                        con.ExecutaInsert("Insert into major Values " & SqlInsert)
+                        con.ExecutaInsert("Insert into major " & CampsApuntMonedaX & " Values " & SqlInsert)
                         SqlInsert = ""
                     ElseIf rowDivB("Credit") Is DBNull.Value = False Then
                         SqlInsert = "(" & NullsObj(rowDivB("Operacio"), 1) & "," & ApuntB & ",'" & NullsObj(rowDivB("Dates"), 2) & "','" & NullsObj(rowDivB("Moneda"), 2) & "'," & NullsObj(rowDivB("Canvi"), 1) & ",'" & NullsObj(pdc.ToString & "0" & DivA, 2) & "','CM'," & NullsObj(rowDivB("Credit"), 1) & ",'" & NullsObj(rowDivB("Venciment"), 2) & "','" & NullsObj(rowDivB("EstatOperacio"), 2) & "','" & NullsObj(rowDivB("Usuari"), 2) & "'," & NullsObj(rowDivB("Debit"), 1) & ",'" & NullsObj(rowDivB("NomExercici"), 2) & "','" & NullsObj(rowDivB("CentreCost"), 2) & "',Null,'Canvi automàtic multidivisa " & ValA & " ','" & NullsObj(rowDivB("Conciliat"), 2) & "','" & NullsObj(rowDivB("DescCompte"), 2) & "'," & NullsObj(rowDivB("Credit") * ValA, 1) & "," & NullsObj(rowDivB("IdEmpresa"), 1) & "," & NullsObj(rowDivB("ContConci"), 1) & "," & NullsObj(rowDivB("NumAmortitzacio"), 1) & ",'" & NullsObj(campDocument, 2) & "')"
-                        con.ExecutaInsert("Insert into major Values " & SqlInsert)
+                        con.ExecutaInsert("Insert into major " & CampsApuntMonedaX & " Values " & SqlInsert)
                         SqlInsert = ""
                     End If
 
                 ElseIf rowDivB("Credit") Is DBNull.Value = False Then
                     SqlInsert = "(" & NullsObj(rowDivB("Operacio"), 1) & "," & ApuntB & ",'" & NullsObj(rowDivB("Dates"), 2) & "','" & NullsObj(rowDivB("Moneda"), 2) & "'," & NullsObj(rowDivB("Canvi"), 1) & ",'" & NullsObj(pdc.ToString & "0" & DivA, 2) & "','CM'," & NullsObj(rowDivB("Credit"), 1) & ",'" & NullsObj(rowDivB("Venciment"), 2) & "','" & NullsObj(rowDivB("EstatOperacio"), 2) & "','" & NullsObj(rowDivB("Usuari"), 2) & "'," & NullsObj(rowDivB("Debit"), 1) & ",'" & NullsObj(rowDivB("NomExercici"), 2) & "','" & NullsObj(rowDivB("CentreCost"), 2) & "',Null,'Canvi automàtic multidivisa " & ValA & " ','" & NullsObj(rowDivB("Conciliat"), 2) & "','" & NullsObj(rowDivB("DescCompte"), 2) & "'," & NullsObj(rowDivB("Credit") * ValA, 1) & "," & NullsObj(rowDivB("IdEmpresa"), 1) & "," & NullsObj(rowDivB("ContConci"), 1) & "," & NullsObj(rowDivB("NumAmortitzacio"), 1) & ",'" & NullsObj(campDocument, 2) & "')"
-                    con.ExecutaInsert("Insert into major Values " & SqlInsert)
+                    con.ExecutaInsert("Insert into major " & CampsApuntMonedaX & " Values " & SqlInsert)
                     SqlInsert = ""
                 End If
             Next

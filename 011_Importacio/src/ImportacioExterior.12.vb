@@ -11,7 +11,7 @@ Partial Public Class ImportacioExterior
     Private Sub transformarG2HermesExcel()
         ' If the XML from an earlier run is still there, the spreadsheet is not read again. The
         ' file is only reconverted after that XML has been consumed or removed.
-        If My.Computer.FileSystem.FileExists(rutines.getRutaAplExteriors() & "\G2Hermes" & GlobalVars.GV.GVIdEmpresa & ".xml") Then
+        If My.Computer.FileSystem.FileExists(rutines.getRutaAplExteriors() & "\G2Hermes" & GlobalVars.GV.GVIdEmpresa & ".XML") Then
         Else
             ' The .xlsx file is tried before the .xls file. If neither exists, the method returns
             ' with no message. The chosen extension is appended to nomFitxerExcel, and the later
@@ -240,7 +240,8 @@ Partial Public Class ImportacioExterior
                         c += 1
                     Loop
                 End With
-                DsDadesXls.WriteXml(rutines.getRutaAplExteriors() & "\G2Hermes" & IdEmpresa & ".xml")
+                DsDadesXls.WriteXml(rutines.getRutaAplExteriors() & "\G2Hermes" & IdEmpresa & ".XML")
+                isExcelImport = True
                 ' Excel must release the workbook before it can be moved.
                 Llibre.Close(SaveChanges:=False)
                 m_objExcel.Quit()

@@ -138,9 +138,6 @@ Partial Public Class ImportacioExterior
 
                     Try
                         transformarG2HermesExcel()
-                        ' Set only when the transform did not throw, and errors from the transform
-                        ' are ignored.
-                        isExcelImport = True
                     Catch ex As Exception
 
                     End Try

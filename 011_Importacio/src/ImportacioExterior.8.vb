@@ -304,7 +304,7 @@ Partial Public Class ImportacioExterior
                     End If
                 End If
             End If
-            dr("Operacio") = NumOp
+            If dr.RowState <> DataRowState.Deleted Then dr("Operacio") = NumOp
             i = i + 1
 
         Next

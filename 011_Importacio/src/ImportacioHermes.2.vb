@@ -79,6 +79,10 @@ Partial Public Class ImportacioHermes
                     Me.BTRecuperacioHermes.Visible = False
                     Me.LProcesActual.Text = "Importació finalitzada"
                     Me.LProcesActual.Refresh()
+                    ' The chosen year is written by CBExercicis_SelectedIndexChanged.
+                    Me.CBExercicis.SelectedIndex = -1
+                    Me.Cursor = Cursors.Default
+                    Exit Sub
 
                 Else
                     resposta = MsgBox("El procces ha finalitzat correctament, l'aplicació es tancarà.")

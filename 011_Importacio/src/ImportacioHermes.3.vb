@@ -19,7 +19,7 @@ Partial Public Class ImportacioHermes
     Private Function omplirDsMonedes() As Boolean
         DsGral3.Moneda.Clear()
         Try
-            DsGral2.EnforceConstraints = False
+            DsGral3.EnforceConstraints = False
             ' Select * ties the generated save commands to the table's current columns, so adding,
             ' renaming or dropping a column changes what a save writes.
             DTD = New MySqlDataAdapter("Select * From moneda Where  IdEmpresa=@IdEmpresa", con.myCon)
@@ -266,7 +266,7 @@ Partial Public Class ImportacioHermes
     End Function
 
     Private Function omplirDsBalancAP7() As Boolean
-        DsBalancAP.BalancAP7.Clear()
+        DsBalancAP7.BalancAP7.Clear()
         Try
             DTBalancAP7 = New MySqlDataAdapter("Select * From balancap7 Where IdEmpresa=@IdEmpresa", con.myCon)
             DTBalancAP7.SelectCommand.Parameters.AddWithValue("@IdEmpresa", GV.GVIdEmpresa)
@@ -281,7 +281,7 @@ Partial Public Class ImportacioHermes
     End Function
 
     Private Function omplirDsBalancAP8() As Boolean
-        DsBalancAP.BalancAP8.Clear()
+        DsBalancAP8.BalancAP8.Clear()
         Try
             DTBalancAP8 = New MySqlDataAdapter("Select * From balancap8 Where IdEmpresa=@IdEmpresa", con.myCon)
             DTBalancAP8.SelectCommand.Parameters.AddWithValue("@IdEmpresa", GV.GVIdEmpresa)
@@ -296,7 +296,7 @@ Partial Public Class ImportacioHermes
     End Function
 
     Private Function omplirDsBalancAP9() As Boolean
-        DsBalancAP.BalancAP9.Clear()
+        DsBalancAP9.BalancAP9.Clear()
         Try
             DTBalancAP9 = New MySqlDataAdapter("Select * From balancap9 Where IdEmpresa=@IdEmpresa", con.myCon)
             DTBalancAP9.SelectCommand.Parameters.AddWithValue("@IdEmpresa", GV.GVIdEmpresa)
@@ -311,7 +311,7 @@ Partial Public Class ImportacioHermes
     End Function
 
     Private Function omplirDsBalancAP10() As Boolean
-        DsBalancAP.BalancAP10.Clear()
+        DsBalancAP10.BalancAP10.Clear()
         Try
             DTBalancAP10 = New MySqlDataAdapter("Select * From balancap10 Where IdEmpresa=@IdEmpresa", con.myCon)
             DTBalancAP10.SelectCommand.Parameters.AddWithValue("@IdEmpresa", GV.GVIdEmpresa)

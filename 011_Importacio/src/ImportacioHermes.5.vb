@@ -281,7 +281,7 @@ Partial Public Class ImportacioHermes
 
         Try
             If Not ds.Tables("Conceptes").Columns.Contains("Imports") Then
-                ds.Tables("Conceptes").Columns.Add("ImportMultiM")
+                ds.Tables("Conceptes").Columns.Add("Imports")
             End If
             If Not ds.Tables("Conceptes").Columns.Contains("IGIValor") Then
                 ds.Tables("Conceptes").Columns.Add("IGIValor")

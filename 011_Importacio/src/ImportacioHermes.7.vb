@@ -534,7 +534,8 @@ Partial Public Class ImportacioHermes
 #Region "Selecte canvi exercici"
     Private Sub CBExercicis_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CBExercicis.SelectedIndexChanged
         Try
-            If CBExercicis.SelectedValue <> 0 Then
+            ' Filling DsGral5 during the import moves the selection too; only the user's choice counts.
+            If CBExercicis.Visible AndAlso CBExercicis.SelectedValue <> 0 Then
                 Dim Resposta As Object = MsgBox("El procces ha finalitzat correctament, l'aplicació es tancarà.")
                 ExerciciSel = CBExercicis.SelectedValue
                 con.ExecutaInsert("Update configuracio Set IniExercici='" & DsGral5.Exercicis.FindByIdExercici(ExerciciSel).DataInici.ToString("yyyy/MM/dd") & "',FiExercici='" & DsGral5.Exercicis.FindByIdExercici(ExerciciSel).DataFinal.ToString("yyyy/MM/dd") & "' Where IdEmpresa=" & GV.GVIdEmpresa)

@@ -177,14 +177,14 @@ Partial Public Class ImportacioHermes
         '
         'CBExercicis
         '
-        Me.CBExercicis.DataSource = Me.DsGral5
-        Me.CBExercicis.DisplayMember = "Exercicis.NomExercici"
+        Me.CBExercicis.DataSource = Me.DsGral5.Exercicis
+        Me.CBExercicis.DisplayMember = "NomExercici"
         Me.CBExercicis.FormattingEnabled = True
         Me.CBExercicis.Location = New System.Drawing.Point(177, 100)
         Me.CBExercicis.Name = "CBExercicis"
         Me.CBExercicis.Size = New System.Drawing.Size(145, 21)
         Me.CBExercicis.TabIndex = 7
-        Me.CBExercicis.ValueMember = "Exercicis.IdExercici"
+        Me.CBExercicis.ValueMember = "IdExercici"
         Me.CBExercicis.Visible = False
         '
         'ImportacioHermes
@@ -332,6 +332,8 @@ Partial Public Class ImportacioHermes
         Dim msgres2 As MsgBoxResult
         Dim exce2 As Exception
 
+        ' Mono raises Shown again at the Me.Show below; the company is already read by then.
+        If idEmpresa <> 9999 Then Exit Sub
         ruta = My.Application.Info.DirectoryPath & "\Logos\espera.gif"
         Try
             ' If the gif is missing or unreadable, the designer's Hglass image stays in place.

@@ -100,6 +100,8 @@ Public Class Tancament
     ''' exist, currencies exist, no draft entries.
     ''' </summary>
     Private Sub Tancament_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
+        ' Mono raises Shown again at the Me.Show of IniciTancar, once the year is chosen.
+        If NomExerciciSeleccionat <> "" Then Exit Sub
         Me.Hide()
 
         Try
@@ -358,7 +360,7 @@ Public Class Tancament
                 If fAutorizacio.ShowDialog = DialogResult.Yes Then
                     Try
                         CompteResult = Rutines.GetCompteResultat
-                        If CompteResult = 0 Or CompteResult = 0 Then 'hauria de ser diferent de compte resultats i diferent de compte de tancament
+                        If CompteResult = 0 Or Rutines.getComptePDC = 0 Then 'hauria de ser diferent de compte resultats i diferent de compte de tancament
                             PRellotge.Visible = False
                             PRellotge.Refresh()
                             Me.Close()
@@ -950,7 +952,7 @@ Public Class Tancament
             DTFi.Value = DsExercici.Exercicis.Select("NomExercici='" & NomExerciciNouT & "' and idempresa=" & GV.GVIdEmpresa)(0).Item("DataFinal")
         End If
 
-        If Rutines.GetCompteResultat() = 0 Or Rutines.GetCompteResultat() = 0 Then 'No es pot tancar sense compte de resultats programat (ni el de tancament).
+        If Rutines.GetCompteResultat() = 0 Or Rutines.getComptePDC() = 0 Then 'No es pot tancar sense compte de resultats programat (ni el de tancament).
             AlgunTrobat = False
             MsgBox("No hi ha cap compte de resultat configurat no es podrà fer al tancament de l'exercici.")
             Return AlgunTrobat

@@ -23,6 +23,7 @@ Namespace ProvesBalanc
             Esborrar()
             con.ExecutaInsert("Insert Into empreses (Codi_Empresa, Nom_Empresa, CIF) Values (9003, 'Empresa prova 9003', 'B9003')")
             con.ExecutaInsert("Insert Into configuracio (Multimoneda, IdEmpresa, CentreCost, IniExercici, FiExercici, PeuLlistats) Values (0, 9003, 0, '2026-01-01', '2026-12-31', 'Peu')")
+            con.ExecutaInsert("Insert Into concepte (Clau, Concepte, Diari, IdEmpresa, NomExercici) Values ('1', 'Varis', 1, 9003, 'B2026')")
             con.ExecutaInsert("Insert Into exercicis (IdEmpresa, DataInici, DataFinal, EstatExercici, Tipus, NomExercici) Values (9003, '2025-01-01', '2025-12-31', 'Tancat', 'Complert', 'B2025'), (9003, '2026-01-01', '2026-12-31', 'Obert', 'Complert', 'B2026')")
             For Each exercici As String In {"B2025", "B2026"}
                 con.ExecutaInsert("Insert Into moneda Values (1, 'EUR', 'Euro', 1, '2026-01-01', '', 9003, '" & exercici & "')")
@@ -41,6 +42,8 @@ Namespace ProvesBalanc
             Apunt("B2026", 3, 2, "15/04/2026", "43000001", Nothing, 40)
             Apunt("B2025", 1, 1, "20/02/2025", "43000001", 30, Nothing)
             Apunt("B2025", 1, 2, "20/02/2025", "70000001", Nothing, 30)
+            Apunt("B2025", 2, 1, "20/06/2025", "43000001", 50, Nothing)
+            Apunt("B2025", 2, 2, "20/06/2025", "70000001", Nothing, 50)
             GV.GVIdEmpresa = Emp
             GV.GVNomExercici = "B2026"
             GV.GVDates = New Date(2026, 6, 1)
@@ -59,7 +62,7 @@ Namespace ProvesBalanc
         End Sub
 
         Private Sub Esborrar()
-            For Each taula As String In {"major", "placompte", "moneda", "exercicis", "configuracio", "balanc", "centrecostos"}
+            For Each taula As String In {"major", "placompte", "moneda", "concepte", "exercicis", "configuracio", "balanc", "centrecostos", "pressupost"}
                 con.ExecutaInsert("Delete From " & taula & " Where IdEmpresa=9003")
             Next
             con.ExecutaInsert("Delete From balanc805b2 Where NomExercici='B2026' And IdEmpresa=9003")
@@ -74,8 +77,8 @@ Namespace ProvesBalanc
         End Sub
 
         ''' <summary>A saved definition: accounts 1 to 7, options as the form stores them.</summary>
-        Private Function Definicio(ByVal nom As String, ByVal tipus4 As Integer, Optional ByVal tipus2 As Integer = 1, Optional ByVal cadena As String = "Null") As Integer
-            con.ExecutaInsert("Insert Into balanc (Balanc, Titol, Cadena, CompteSup, CompteInf, IdEmpresa, Tipus2, Tipus3, Tipus4, Tipus5, SaltPagina) Values ('" & nom & "', 'Títol " & nom & "', " & cadena & ", 7, 1, 9003, " & tipus2 & ", 2, " & tipus4 & ", 1, 0)")
+        Private Function Definicio(ByVal nom As String, ByVal tipus4 As Integer, Optional ByVal tipus2 As Integer = 1, Optional ByVal cadena As String = "Null", Optional ByVal tipus3 As Integer = 2) As Integer
+            con.ExecutaInsert("Insert Into balanc (Balanc, Titol, Cadena, CompteSup, CompteInf, IdEmpresa, Tipus2, Tipus3, Tipus4, Tipus5, SaltPagina) Values ('" & nom & "', 'Títol " & nom & "', " & cadena & ", 7, 1, 9003, " & tipus2 & ", " & tipus3 & ", " & tipus4 & ", 1, 0)")
             Return CInt(Valor("Select id From balanc Where IdEmpresa=9003 And Balanc='" & nom & "'"))
         End Function
 
@@ -123,6 +126,7 @@ Namespace ProvesBalanc
             Dim f As New CreacioBalanc(con)
             Espera()
             Escriu(f.txtNom, "PROVA")
+            Invoca(f, "txtNom_LostFocus", f.txtNom, EventArgs.Empty)
             Escriu(f.TxtTitol, "Balanç de prova")
             Escriu(f.TxtCompteMin, "1")
             Escriu(f.TxtCompteMax, "7")
@@ -142,6 +146,23 @@ Namespace ProvesBalanc
             f.TbtBorrar.PerformClick()
             Espera()
             Assert.AreEqual(0, CInt(Valor("Select Count(*) From balanc Where IdEmpresa=9003")))
+        End Sub
+
+        <Test>
+        Public Sub CreacioBalanc_Visualitzar_LlistaLesDefinicionsDeLEmpresa()
+            Definicio("PRIMER", 2)
+            Definicio("SEGON", 4)
+            Dim balanços As DataTable = Nothing
+            dialegs.Accio = Sub(v As Form)
+                                If TypeOf v Is VisorLlistatBalanc Then
+                                    balanços = DadesInforme(CType(v, VisorLlistatBalanc).ImpLlistatBalanc1).Tables("Balanc")
+                                    v.Close()
+                                End If
+                            End Sub
+            Dim f As New CreacioBalanc(con)
+            Espera()
+            f.BtVisualitzar.PerformClick()
+            Assert.AreEqual({"PRIMER", "SEGON"}, balanços.Rows.Cast(Of DataRow).Select(Function(r) r("Balanc").ToString).OrderBy(Function(n) n).ToArray())
         End Sub
 
         <Test>
@@ -173,6 +194,22 @@ Namespace ProvesBalanc
         End Sub
 
         <Test>
+        Public Sub ExecucioBalanc_PerMoneda_UnVisorPerDivisa()
+            con.ExecutaInsert("Insert Into moneda Values (2, 'USD', 'Dolar', 0.9, '2026-01-01', '', 9003, 'B2026')")
+            con.ExecutaInsert("Update major Set Moneda='2' Where IdEmpresa=9003 And NomExercici='B2026' And Operacio=2")
+            Dim f As ExecucioBalanc = Execucio(Definicio("MONEDA", 2, 1, "Null", 1))
+            Assert.IsTrue(f.RdDiv.Checked)
+            f.BtVisualitzar.PerformClick()
+            Dim oberts As List(Of VisorBalanc) = Visors()
+            Assert.AreEqual(2, oberts.Count)
+            Dim euros As DataTable = oberts(0).DsGral.ImpressioBalanc
+            Dim dolars As DataTable = oberts(1).DsGral.ImpressioBalanc
+            Assert.AreEqual(560 - 60, Import(Fila(euros, "57200001"), "SD"))
+            Assert.AreEqual(60, Import(Fila(dolars, "57200001"), "SD"))
+            Assert.AreEqual(0, dolars.Select("Compte='70000001'").Length)
+        End Sub
+
+        <Test>
         Public Sub ExecucioBalanc_Encadenat_ExecutaElsDosBalanços()
             Dim segon As Integer = Definicio("SEGON", 2)
             Dim f As ExecucioBalanc = Execucio(Definicio("PRIMER", 1, 1, "'" & segon & "'"))
@@ -198,7 +235,8 @@ Namespace ProvesBalanc
             Dim f As ExecucioBalanc = Execucio(Definicio("ECPN", 10))
             Assert.IsTrue(f.RB10.Checked)
             f.BtVisualitzar.PerformClick()
-            Espera(800)
+            ' The stand-in shows the workbook, saving a copy, when the program is idle.
+            Application.RaiseIdle(EventArgs.Empty)
             Dim copia As String = IO.Directory.GetFiles(IO.Path.GetTempPath(), "ECPN_*.xls").Where(Function(p) IO.File.GetLastWriteTime(p) >= abans.AddSeconds(-1)).Single()
             Dim full As Object = CreateObject("Excel.Application").Workbooks.Open(copia).Worksheets("ECPN")
             ' Current year: capital 500 at the opening, and the 100 of group 7 moved during the year.
@@ -225,6 +263,17 @@ Namespace ProvesBalanc
             Assert.AreEqual(-70.0, full.Cells(fila, 3).Value)
             Assert.AreEqual(-30.0, full.Cells(fila, 4).Value)
             Assert.AreEqual(-200.0, full.Cells(fila, 5).Value)
+        End Sub
+        <Test>
+        Public Sub ExecucioBalanc_Pressupost_MesosDelPeriode()
+            con.ExecutaInsert("Insert Into pressupost (Compte, DescCompte, NomExercici, IdEmpresa, Moneda, Canvi, Debit, Credit, `1`, `2`, `3`, `4`) Values (70000001, 'Vendes', 'B2026', 9003, 1, 1, 0, 1000, 100, 200, 300, 400)")
+            Dim f As ExecucioBalanc = Execucio(Definicio("PRESSUPOST", 3))
+            Assert.IsTrue(f.RBPressupost.Checked)
+            f.BtVisualitzar.PerformClick()
+            Dim visor As VisorBalanc = Visors().Single()
+            ' January to March of the budget against the entries of the same months.
+            Assert.AreEqual(600, Import(Fila(visor.DsGral.ImpressioBalanc2, "70000001"), "SC"))
+            Assert.AreEqual(100, Import(Fila(visor.DsGral.ImpressioBalanc, "70000001"), "SC"))
         End Sub
 #End Region
 
@@ -265,6 +314,11 @@ Namespace ProvesBalanc
         End Sub
 #End Region
 
+        ''' <summary>The DataSet a stand-in report was given.</summary>
+        Private Function DadesInforme(ByVal informe As CrystalDecisions.CrystalReports.Engine.ReportDocument) As DataSet
+            Return CType(GetType(CrystalDecisions.CrystalReports.Engine.ReportDocument).GetProperty("Dades", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(informe), DataSet)
+        End Function
+
         Private Function Invoca(ByVal obj As Object, ByVal nom As String, ParamArray args As Object()) As Object
             Return obj.GetType().GetMethod(nom, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).Invoke(obj, args)
         End Function
@@ -287,6 +341,7 @@ Namespace ProvesBalanc
         Implements IDisposable
 
         Public ReadOnly Missatges As New List(Of String)
+        Public Accio As Action(Of Form)
         Private WithEvents rellotge As New Timer With {.Interval = 100}
 
         Public Sub New()
@@ -298,6 +353,8 @@ Namespace ProvesBalanc
                 If f.GetType().Name = "MessageBoxForm" Then
                     Missatges.Add(CStr(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)))
                     f.DialogResult = DialogResult.OK
+                ElseIf f.Modal AndAlso Accio IsNot Nothing Then
+                    Accio(f)
                 End If
             Next
         End Sub

@@ -16,7 +16,7 @@ Namespace Principal
             con = New UtilitatsBD()
             Prepara(con)
             d = New Dialegs()
-            MenuPral.ValidarUsuari = Entra(con, "9010", "clau10")
+            MenuPral.ValidarUsuari = Entra(con, "9010", "clau901010")
             GV.GVIdEmpresa = 9010
         End Sub
 
@@ -58,7 +58,7 @@ Namespace Principal
             con.ExecutaInsert("Insert Into empresausuari (Codi_Empresa, Codi_Usuari) Values (9010, 9011)")
             d.Accio = Sub(f)
                           If TypeOf f Is ValidacioUsrTasques.UsrValidacio Then
-                              f.Controls.OfType(Of TextBox)().First().Text = "clau10"
+                              f.Controls.OfType(Of TextBox)().First().Text = "clau901010"
                               Invoca(f, "BTAcceptar_Click", f, EventArgs.Empty)
                           End If
                       End Sub

@@ -19,7 +19,7 @@ Namespace Principal
             con = New UtilitatsBD()
             Prepara(con)
             d = New Dialegs()
-            MenuPral.ValidarUsuari = Entra(con, "9010", "clau10")
+            MenuPral.ValidarUsuari = Entra(con, "9010", "clau901010")
         End Sub
 
         <TearDown>
@@ -153,6 +153,23 @@ Namespace Principal
             End Try
             Assert.IsTrue(Submenu(m).First(Function(l) l.Name = "201").Enabled)
             Assert.IsFalse(Submenu(m).First(Function(l) l.Name = "204").Enabled)
+        End Sub
+
+        <Test>
+        Public Sub Menu_OpensTheHelpAndTheNotes()
+            Dim m As MenuPral = CreaMenu(con)
+            m.Show()
+            Dim ajuda As Form = Nothing
+            d.Accio = Sub(f)
+                          If TypeOf f Is AjudaRef.ReferenciaAplicacio Then
+                              ajuda = f
+                              f.Close()
+                          End If
+                      End Sub
+            Invoca(m, "BTAjudaGeneral_Click", m, EventArgs.Empty)
+            Assert.IsNotNull(ajuda)
+            Invoca(m, "LNotes_Click", m, EventArgs.Empty)
+            Assert.AreEqual(1, Application.OpenForms.OfType(Of Postick.FPostick)().Count())
         End Sub
     End Class
 

@@ -68,13 +68,13 @@ Namespace Principal
         End Sub
 
         ''' <summary>
-        ''' Administrator 9010 (password clau10) in companies 9010 (options 101 and 103 of Fitxers, and
+        ''' Administrator 9010 (password clau901010, the form's longest) in companies 9010 (options 101 and 103 of Fitxers, and
         ''' every top-level option) and 9011 (option 102); one fiscal year in each company.
         ''' </summary>
         Public Sub Prepara(ByVal con As UtilitatsBD)
             Esborra(con)
             con.ExecutaInsert("Insert Into empreses (Codi_Empresa, Nom_Empresa) Values (9010, 'Empresa prova 9010'), (9011, 'Empresa prova 9011')")
-            con.ExecutaInsert("Insert Into usuaris Values (9010, 'Prova 9010', 'clau10', '2-Administrador', 'P10', 'Catala')")
+            con.ExecutaInsert("Insert Into usuaris Values (9010, 'Prova 9010', 'clau901010', '2-Administrador', 'P10', 'Catala')")
             con.ExecutaInsert("Insert Into empresausuari Values (9010, 9010, 9010), (9011, 9010, 9011)")
             con.ExecutaInsert("Insert Into menuempresausuari (IdUsrEmp, IdOpc) Select 9010, IdOpc From opcionsmenu Where NumOpcio=0 Or IdOpc In (101,103,801,802)")
             con.ExecutaInsert("Insert Into menuempresausuari (IdUsrEmp, IdOpc) Values (9011, 1), (9011, 102)")

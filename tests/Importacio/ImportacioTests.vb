@@ -1,0 +1,179 @@
+Imports NUnit.Framework
+Imports ClassesBd
+Imports Importacio
+
+Namespace ProvesImportacio
+
+    ''' <summary>Company export and restore, and the external imports, on company 9111.</summary>
+    <TestFixture>
+    Public Class ImportacioTests
+        Private con As UtilitatsBD
+        Private dialegs As Dialegs
+        Private carpeta As String
+
+        <SetUp>
+        Public Sub Preparar()
+            carpeta = IO.Path.Combine(IO.Path.GetTempPath(), "hg9111_" & Guid.NewGuid.ToString("N"))
+            IO.Directory.CreateDirectory(carpeta)
+            con = Prova.Prepara(carpeta)
+            dialegs = New Dialegs()
+        End Sub
+
+        <TearDown>
+        Public Sub Netejar()
+            dialegs.Dispose()
+            For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                If f.GetType().Assembly.GetName().Name = "Importacio" Then f.Dispose()
+            Next
+            Prova.Esborra(con)
+            con.TancaCon()
+            IO.Directory.Delete(carpeta, True)
+        End Sub
+
+        Private Sub Dades()
+            Prova.Compte(con, 4, 0, "Creditors i deutors")
+            Prova.Compte(con, 43000001, 4, "Client u")
+            Prova.Compte(con, 70000000, 0, "Vendes")
+            Prova.Apunt(con, 1, 1, "15/03/2026", "43000001", "1234.56", "Null")
+            Prova.Apunt(con, 1, 2, "15/03/2026", "70000000", "Null", "1234.56")
+            con.ExecutaInsert("Insert Into venciment (compte, Data, Operacio, Apunt, Concepte, Debit, Import, IdEmpresa, FormaPagament, NomExercici) Values " &
+                              "(43000001, '15/04/2026', 1, '1', 'Factura 1', 1234.56, 1234.56, 9111, 20, '2026')")
+            con.ExecutaInsert("Insert Into periodes (IdEmpresa, NomExercici, DataInici, DataFinal) Values (9111, '2026', '2026-01-01', '2026-03-31')")
+        End Sub
+
+        ''' <summary>
+        ''' The company is exported, its data changed, and restored from the export through the form:
+        ''' the ledger, chart, due dates, periods and years come back as they were.
+        ''' </summary>
+        <Test>
+        Public Sub ExportarIRecuperar_TornaLesMateixesDades()
+            Dades()
+            Dim consultes As String() = {
+                "Select Operacio, Apunt, Dates, Compte, Debit, Credit, EstatOperacio, NomExercici, Concepte From major Where IdEmpresa=9111 Order By Operacio, Apunt",
+                "Select Compte, Designacio, CompteSuperior, NomExercici From placompte Where IdEmpresa=9111 Order By Compte",
+                "Select compte, Data, Debit, Import From venciment Where IdEmpresa=9111",
+                "Select DataInici, DataFinal From periodes Where IdEmpresa=9111",
+                "Select DataInici, DataFinal, EstatExercici, NomExercici From exercicis Where IdEmpresa=9111",
+                "Select id, NomMoneda, Valor From moneda Where IdEmpresa=9111"}
+            Dim abans As String() = consultes.Select(Function(s) Prova.Files(con, s)).ToArray()
+
+            Dim fitxer As String = IO.Path.Combine(carpeta, "Empresa9111.XML")
+            Assert.IsTrue(New ExportarEmpresa(con).exportarOk(fitxer, Prova.Emp))
+            Dim xml As New DataSet
+            xml.ReadXml(fitxer)
+            Assert.AreEqual(2, xml.Tables("LlibreMajor").Rows.Count)
+            Assert.AreEqual(1, xml.Tables("Venciment").Rows.Count)
+
+            con.ExecutaInsert("Update configuracio Set FiExercici='2025-12-31' Where IdEmpresa=9111")
+            con.ExecutaInsert("Delete From major Where IdEmpresa=9111 And Apunt=2")
+            con.ExecutaInsert("Update placompte Set Designacio='Canviat' Where IdEmpresa=9111")
+            con.ExecutaInsert("Delete From periodes Where IdEmpresa=9111")
+
+            Dim f As New ImportacioHermes()
+            f.passarCon(con)
+            f.Show()
+            Prova.Espera()
+            Assert.IsTrue(f.Visible)
+            dialegs.Accio = Sub(d As Form) Prova.TriaFitxer(f.ObrirFitxerDialog, fitxer)
+            Prova.Invoca(f, "recuperaEmpresa", "")
+            Prova.Espera()
+            Assert.IsTrue(f.CBExercicis.Visible)
+            f.CBExercicis.SelectedIndex = 0
+            Prova.Espera()
+
+            For i As Integer = 0 To consultes.Length - 1
+                Assert.AreEqual(abans(i), Prova.Files(con, consultes(i)), consultes(i))
+            Next
+            Assert.AreEqual(New Date(2026, 12, 31), Prova.Escalar(con, "Select FiExercici From configuracio Where IdEmpresa=9111"))
+        End Sub
+
+        ''' <summary>A SuEnlace.DAT record: 254 spaces with each (position, text) written over them.</summary>
+        Private Shared Function Registre(ParamArray camps As Object()) As String
+            Dim r As Char() = Space(254).ToCharArray()
+            For i As Integer = 0 To camps.Length - 1 Step 2
+                CStr(camps(i + 1)).ToCharArray().CopyTo(r, CInt(camps(i)) - 1)
+            Next
+            Return New String(r)
+        End Function
+
+        Private Sub Importa()
+            Dim f As New ImportacioExterior()
+            f.passarCon(con)
+            Prova.Espera()
+            Prova.Invoca(f, "BTImportar_Click", f, EventArgs.Empty)
+            Prova.Espera()
+        End Sub
+
+        Private Sub PlaBase()
+            For Each c In {4, 43, 7, 70, 47}
+                Prova.Compte(con, c, 0, "Grup " & c)
+            Next
+            Prova.Compte(con, 43000001, 43, "Client u")
+            Prova.Compte(con, 70000000, 70, "Vendes")
+            Prova.Compte(con, 47700000, 47, "IGI repercutit")
+        End Sub
+
+        ''' <summary>
+        ''' An A3 SuEnlace.DAT with a new client account, a sales invoice (total, base and 21% tax)
+        ''' and its due date converts and imports: the account, a balanced operation with the tax on
+        ''' the sales tax account, and the due date.
+        ''' </summary>
+        <Test>
+        Public Sub ImportacioExterior_SuEnlaceDat()
+            PlaBase()
+            IO.File.WriteAllLines(IO.Path.Combine(carpeta, "suenlace.DAT"), {
+                Registre(1, "5", 2, "09111", 7, "20260310", 15, "C", 16, "43000002", 28, "Client dos", 73, "A123456B", 87, "Carrer Major 1", 117, "Andorra la Vella"),
+                Registre(1, "5", 2, "09111", 7, "20260310", 15, "1", 16, "43000002", 28, "Client dos", 58, "1", 59, "F0001", 69, "I", 70, "Factura F0001",
+                         100, "D", 101, "+0000000121.00", 253, "E", 254, "N"),
+                Registre(1, "5", 2, "09111", 7, "20260310", 15, "9", 16, "70000000", 28, "Vendes", 58, "1", 59, "F0001", 69, "U", 70, "Factura F0001",
+                         100, "H", 101, "+0000000100.00", 117, "+0000000100.00", 131, "21.00", 136, "+0000000021.00", 188, "01", 253, "E", 254, "N"),
+                Registre(1, "5", 2, "09111", 7, "20260415", 15, "V", 16, "43000002", 28, "Client dos", 58, "C", 59, "F0001", 70, "Venciment F0001",
+                         100, "+0000000121.00", 114, "20260310", 253, "E", 254, "N")})
+            Importa()
+
+            Assert.AreEqual("Client dos|43", Prova.Files(con, "Select Designacio, CompteSuperior From placompte Where IdEmpresa=9111 And Compte=43000002"))
+            Assert.AreEqual("43000002|121||Diari|10/03/2026" & vbLf & "70000000||100|Diari|10/03/2026" & vbLf & "47700000||21|Diari|10/03/2026",
+                            Prova.Files(con, "Select Compte, Debit, Credit, EstatOperacio, Dates From major Where IdEmpresa=9111 Order By Apunt"))
+            Assert.AreEqual("43000002|15/04/2026|121", Prova.Files(con, "Select compte, Data, Import From venciment Where IdEmpresa=9111"))
+            Assert.IsTrue(IO.Directory.GetFiles(IO.Path.Combine(carpeta, "Anteriors")).Any(Function(n) n.EndsWith("Suenlace.DAT")))
+        End Sub
+
+        ''' <summary>
+        ''' A G2HermesExcel.xlsx with one invoice (client debit with a due date, sales credit) is read
+        ''' through the Excel stand-in and imported: a balanced operation, its due date, and the
+        ''' spreadsheet moved to AnteriorsExcel.
+        ''' </summary>
+        <Test>
+        Public Sub ImportacioExterior_Excel()
+            PlaBase()
+            Dim llibre As New NPOI.XSSF.UserModel.XSSFWorkbook
+            Dim full = llibre.CreateSheet("HermesG2")
+            Dim data = llibre.CreateCellStyle()
+            data.DataFormat = llibre.CreateDataFormat().GetFormat("dd/mm/yyyy")
+            full.CreateRow(0).CreateCell(2).SetCellValue("Compte")
+            Dim fila = full.CreateRow(1)
+            fila.CreateCell(0).SetCellValue(7)
+            fila.CreateCell(1).SetCellValue(New Date(2026, 3, 20))
+            fila.GetCell(1).CellStyle = data
+            fila.CreateCell(2).SetCellValue("43000001")
+            fila.CreateCell(4).SetCellValue("Factura 7")
+            fila.CreateCell(5).SetCellValue(121.5)
+            fila.CreateCell(10).SetCellValue(New Date(2026, 4, 20))
+            fila.GetCell(10).CellStyle = data
+            fila = full.CreateRow(2)
+            fila.CreateCell(2).SetCellValue("70000000")
+            fila.CreateCell(4).SetCellValue("Factura 7")
+            fila.CreateCell(6).SetCellValue(121.5)
+            Using sortida As New IO.FileStream(IO.Path.Combine(carpeta, "G2HermesExcel.xlsx"), IO.FileMode.Create)
+                llibre.Write(sortida)
+            End Using
+            Importa()
+
+            Assert.AreEqual("43000001|121,5||Diari|Client u" & vbLf & "70000000||121,5|Diari|Vendes",
+                            Prova.Files(con, "Select Compte, Debit, Credit, EstatOperacio, DescCompte From major Where IdEmpresa=9111 Order By Apunt"))
+            Assert.AreEqual("43000001|20/04/2026|121,5", Prova.Files(con, "Select compte, Data, Import From venciment Where IdEmpresa=9111"))
+            Assert.IsTrue(IO.File.Exists(IO.Path.Combine(carpeta, "AnteriorsExcel", "G2HermesExcel.xlsx")))
+        End Sub
+    End Class
+
+End Namespace
