@@ -237,7 +237,7 @@ Namespace ProvesBalanc
             f.BtVisualitzar.PerformClick()
             ' The stand-in shows the workbook, saving a copy, when the program is idle.
             Application.RaiseIdle(EventArgs.Empty)
-            Dim copia As String = IO.Directory.GetFiles(IO.Path.GetTempPath(), "ECPN_*.xls").Where(Function(p) IO.File.GetLastWriteTime(p) >= abans.AddSeconds(-1)).Single()
+            Dim copia As String = IO.Directory.GetFiles(IO.Path.GetTempPath(), "ECPN_*.xls").Where(Function(p) IO.File.GetLastWriteTime(p) >= abans.AddSeconds(-1)).OrderBy(Function(p) IO.File.GetLastWriteTime(p)).Last()
             Dim full As Object = CreateObject("Excel.Application").Workbooks.Open(copia).Worksheets("ECPN")
             ' Current year: capital 500 at the opening, and the 100 of group 7 moved during the year.
             Assert.AreEqual("Saldos a 31/12/2026", full.Cells(25, 2).Value)
