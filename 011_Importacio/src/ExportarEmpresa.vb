@@ -81,6 +81,10 @@ Public Class ExportarEmpresa
         dt.Fill(DSExportar, "Amortitzacions")
         dt = New MySql.Data.MySqlClient.MySqlDataAdapter("Select * From marcaamortitzacions Where idempresa=" & Xemp, con.myCon)
         dt.Fill(DSExportar, "MarcaAmortitzacions")
+        For Each taula As String In {"BalancActiuPassiu", "BalancAP7", "BalancAP8", "BalancAP9", "BalancAP10"}
+            dt = New MySql.Data.MySqlClient.MySqlDataAdapter("Select * From " & taula & " Where idempresa=" & Xemp, con.myCon)
+            dt.Fill(DSExportar, taula)
+        Next
         ' The budget and period tables are optional: if their query fails, the table stays empty
         ' and the export carries on without them.
         Try

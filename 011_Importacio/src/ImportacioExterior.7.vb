@@ -13,8 +13,8 @@ Partial Public Class ImportacioExterior
     Private Function getCompteFactCompres(ByVal cont As Integer) As Integer
         Dim clirectifico As Integer = rutines.GetCompteImpostCompres
         Dim valor As Integer = 0
-        If Not IsDBNull(ds.Tables("LlibreMajor").Rows(cont)("Impreso")) Then
-            If ds.Tables("LlibreMajor").Rows(cont)("Impreso") = "06" Then
+        If Not IsDBNull(ds.Tables("LlibreMajor").Rows(cont)("Imporeso")) Then
+            If ds.Tables("LlibreMajor").Rows(cont)("Imporeso") = "06" Then
                 valor = rutines.GetCompteImpostCompresImportacio
                 ' Zero means no import-tax account is set, so the general purchase tax account is
                 ' kept.

@@ -100,7 +100,7 @@ Partial Public Class ImportacioExterior
                 DGVPlaCompte.Columns("TipoFormato").Visible = False
                 DGVPlaCompte.Columns("IdEmpresa").Visible = False
                 DGVPlaCompte.Columns("FechaAlta").Visible = False
-                DGVPlaCompte.Columns("TipoRegistro").Visible = False
+                DGVPlaCompte.Columns("TiporRegistro").Visible = False
                 DGVPlaCompte.Columns("Compte").Visible = True
                 DGVPlaCompte.Columns("Designacio").Visible = True
                 DGVPlaCompte.Columns("ActuSaldoIni").Visible = False
@@ -182,7 +182,7 @@ Partial Public Class ImportacioExterior
                 DGVenciment.Columns("IdEmpresa").Visible = False
                 DGVenciment.Columns("TipoRegistro").Visible = False
                 DGVenciment.Columns("TipoVencimiento").Visible = False
-                DGVenciment.Columns("IndicadorAmpliacion").Visible = False
+                DGVenciment.Columns("IndicadorAmplicacion").Visible = False
                 DGVenciment.Columns("Import").Visible = False
                 DGVenciment.Columns("FechaFactura").Visible = False
                 DGVenciment.Columns("CuentaTesoreria").Visible = False
@@ -224,7 +224,7 @@ Partial Public Class ImportacioExterior
         addColumnIncByName("CuotaRecargo")
         addColumnIncByName("PorcentajeRetencion")
         addColumnIncByName("CuotaRetencion")
-        addColumnIncByName("Impreso")
+        addColumnIncByName("Imporeso")
         addColumnIncByName("OperacionSujetaIVA")
         addColumnIncByName("RegistroAnalitico")
         addColumnIncByName("DataFactura")

@@ -154,6 +154,11 @@ Partial Public Class ImportacioHermes
             HiHaVenci = omplirDsVenci()
             HiHaPressupost = omplirDsPressupost()
             hihaperiodes = omplirDsPeriodes()
+            HiHaBalancAP = omplirDsBalancAP()
+            HiHaBalancAP7 = omplirDsBalancAP7()
+            HiHaBalancAP8 = omplirDsBalancAP8()
+            HiHaBalancAP9 = omplirDsBalancAP9()
+            HiHaBalancAP10 = omplirDsBalancAP10()
 
         Catch ex As Exception
 
@@ -268,6 +273,14 @@ Partial Public Class ImportacioHermes
         Catch ex As Exception
 
         End Try
+        Dim balancos() As DsGeneral = {DsBalancAP, DsBalancAP7, DsBalancAP8, DsBalancAP9, DsBalancAP10}
+        Dim taules() As String = {"BalancActiuPassiu", "BalancAP7", "BalancAP8", "BalancAP9", "BalancAP10"}
+        For i As Integer = 0 To 4
+            Try
+                balancos(i).Tables(taules(i)).Merge(ds.Tables(taules(i)), False, MissingSchemaAction.Ignore)
+            Catch ex As Exception
+            End Try
+        Next
 
     End Function
 
@@ -435,6 +448,13 @@ Partial Public Class ImportacioHermes
         Catch ex As Exception
             deleteDadesEmpresa = False
         End Try
+        For Each taula As String In {"balancactiupassiu", "balancap7", "balancap8", "balancap9", "balancap10"}
+            Try
+                con.ExecutaInsert("Delete From " & taula & " Where Idempresa=" + idEmpresa.ToString)
+            Catch ex As Exception
+                deleteDadesEmpresa = False
+            End Try
+        Next
     End Function
 
     ''' <summary>

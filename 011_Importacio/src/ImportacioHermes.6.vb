@@ -561,6 +561,19 @@ Partial Public Class ImportacioHermes
         Catch ex As Exception
         End Try
         guardarBdPeriodes()
+        ' ____________ Filtrem a les taules dels balanços oficials ____________
+        For Each balanc As DsGeneral In {DsBalancAP, DsBalancAP7, DsBalancAP8, DsBalancAP9, DsBalancAP10}
+            For Each taula As DataTable In balanc.Tables
+                For Each fila As DataRow In taula.Rows
+                    fila("IdEmpresa") = idEmpresa
+                Next
+            Next
+        Next
+        guardarBdBanlancAP()
+        guardarBdBanlancAP7()
+        guardarBdBanlancAP8()
+        guardarBdBanlancAP9()
+        guardarBdBanlancAP10()
 
     End Function
 End Class

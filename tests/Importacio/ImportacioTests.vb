@@ -39,11 +39,16 @@ Namespace ProvesImportacio
             con.ExecutaInsert("Insert Into venciment (compte, Data, Operacio, Apunt, Concepte, Debit, Import, IdEmpresa, FormaPagament, NomExercici) Values " &
                               "(43000001, '15/04/2026', 1, '1', 'Factura 1', 1234.56, 1234.56, 9111, 20, '2026')")
             con.ExecutaInsert("Insert Into periodes (IdEmpresa, NomExercici, DataInici, DataFinal) Values (9111, '2026', '2026-01-01', '2026-03-31')")
+            con.ExecutaInsert("Insert Into concepte (Clau, Concepte, IdEmpresa, NomExercici, IGIValor) Values ('IV', 'Venda amb IGI', 9111, '2026', 4.5)")
+            For Each taula In {"balancactiupassiu", "balancap9"}
+                con.ExecutaInsert("Insert Into " & taula & " (Grup1, Intitulat, ComptesPositius, NomExercici, IdEmpresa) Values ('A', 'Actiu " & taula & "', '2,3', '2026', 9111)")
+            Next
         End Sub
 
         ''' <summary>
         ''' The company is exported, its data changed, and restored from the export through the form:
-        ''' the ledger, chart, due dates, periods and years come back as they were.
+        ''' the ledger, chart, due dates, periods, years, concepts and balance layouts come back as
+        ''' they were.
         ''' </summary>
         <Test>
         Public Sub ExportarIRecuperar_TornaLesMateixesDades()
@@ -54,7 +59,10 @@ Namespace ProvesImportacio
                 "Select compte, Data, Debit, Import From venciment Where IdEmpresa=9111",
                 "Select DataInici, DataFinal From periodes Where IdEmpresa=9111",
                 "Select DataInici, DataFinal, EstatExercici, NomExercici From exercicis Where IdEmpresa=9111",
-                "Select id, NomMoneda, Valor From moneda Where IdEmpresa=9111"}
+                "Select id, NomMoneda, Valor From moneda Where IdEmpresa=9111",
+                "Select Clau, Concepte, Imports, IGIValor From concepte Where IdEmpresa=9111",
+                "Select Grup1, Intitulat, ComptesPositius, NomExercici From balancactiupassiu Where IdEmpresa=9111",
+                "Select Grup1, Intitulat, ComptesPositius, NomExercici From balancap9 Where IdEmpresa=9111"}
             Dim abans As String() = consultes.Select(Function(s) Prova.Files(con, s)).ToArray()
 
             Dim fitxer As String = IO.Path.Combine(carpeta, "Empresa9111.XML")
@@ -68,6 +76,7 @@ Namespace ProvesImportacio
             con.ExecutaInsert("Delete From major Where IdEmpresa=9111 And Apunt=2")
             con.ExecutaInsert("Update placompte Set Designacio='Canviat' Where IdEmpresa=9111")
             con.ExecutaInsert("Delete From periodes Where IdEmpresa=9111")
+            con.ExecutaInsert("Update balancap9 Set Intitulat='Canviat' Where IdEmpresa=9111")
 
             Dim f As New ImportacioHermes()
             f.passarCon(con)
@@ -173,6 +182,106 @@ Namespace ProvesImportacio
                             Prova.Files(con, "Select Compte, Debit, Credit, EstatOperacio, DescCompte From major Where IdEmpresa=9111 Order By Apunt"))
             Assert.AreEqual("43000001|20/04/2026|121,5", Prova.Files(con, "Select compte, Data, Import From venciment Where IdEmpresa=9111"))
             Assert.IsTrue(IO.File.Exists(IO.Path.Combine(carpeta, "AnteriorsExcel", "G2HermesExcel.xlsx")))
+        End Sub
+
+        ''' <summary>
+        ''' A SuEnlace.DAT operation in two currencies takes each line's exchange rate from the
+        ''' company's currencies and gets its exchange-difference entries, each on the side opposite
+        ''' to its line.
+        ''' </summary>
+        <Test>
+        Public Sub ImportacioExterior_SuEnlaceDatEnDivisa()
+            PlaBase()
+            Prova.Compte(con, 57000000, 5, "Caixa")
+            con.ExecutaInsert("Insert Into moneda (id, Simbol, NomMoneda, Valor, IdEmpresa, NomExercici) Values (2, 'USD', 'Dolar', 1.5, 9111, '2026')")
+            IO.File.WriteAllLines(IO.Path.Combine(carpeta, "suenlace.DAT"), {
+                Registre(1, "5", 2, "09111", 7, "20260312", 15, "0", 16, "57000000", 28, "Caixa", 59, "C0001", 69, "I", 70, "Cobrament en dolars",
+                         100, "D", 101, "+0000000100.00", 197, "1", 200, "D", 253, "E", 254, "N"),
+                Registre(1, "5", 2, "09111", 7, "20260312", 15, "0", 16, "43000001", 28, "Client u", 59, "C0001", 69, "U", 70, "Cobrament en dolars",
+                         100, "H", 101, "+0000000100.00", 197, "2", 200, "D", 253, "E", 254, "N")})
+            Importa()
+
+            Assert.AreEqual("57000000|1|1|100|" & vbLf & "43000001|2|1,5||100",
+                            Prova.Files(con, "Select Compte, Moneda, Canvi, Debit, Credit From major Where IdEmpresa=9111 And Clau Not In ('TM', 'CM') Order By Apunt"))
+            Assert.AreEqual("66800001|TM||100" & vbLf & "66800001|CM|100|",
+                            Prova.Files(con, "Select Compte, Clau, Debit, Credit From major Where IdEmpresa=9111 And Clau In ('TM', 'CM') Order By Clau Desc"))
+        End Sub
+
+        ''' <summary>
+        ''' An entry dated outside the company's years is not posted: it goes to the incidents file,
+        ''' which the incidents form shows with the reason.
+        ''' </summary>
+        <Test>
+        Public Sub ImportacioExterior_ApuntForaDExerciciVaAIncidencies()
+            PlaBase()
+            IO.File.WriteAllLines(IO.Path.Combine(carpeta, "suenlace.DAT"), {
+                Registre(1, "5", 2, "09111", 7, "20250312", 15, "0", 16, "43000001", 28, "Client u", 59, "A0001", 69, "I", 70, "Apunt de 2025",
+                         100, "D", 101, "+0000000010.00", 253, "E", 254, "N"),
+                Registre(1, "5", 2, "09111", 7, "20250312", 15, "0", 16, "70000000", 28, "Vendes", 59, "A0001", 69, "U", 70, "Apunt de 2025",
+                         100, "H", 101, "+0000000010.00", 253, "E", 254, "N")})
+            Dim mostrades As New List(Of String)
+            dialegs.Accio = Sub(d As Form)
+                                If TypeOf d Is IncidenciesImportacio Then
+                                    For Each fila As DataRow In CType(Prova.Camp(d, "DsInci"), DsGeneral).LlibreMajor.Rows
+                                        mostrades.Add(fila("Compte").ToString & " " & fila("DescripcioIncidencia").ToString)
+                                    Next
+                                    CType(d, IncidenciesImportacio).BTTancar.PerformClick()
+                                End If
+                            End Sub
+            Importa()
+
+            Assert.AreEqual(0L, Prova.Escalar(con, "Select Count(*) From major Where IdEmpresa=9111"))
+            Assert.AreEqual(2, mostrades.Count)
+            StringAssert.StartsWith("43000001 ", mostrades(0))
+            Dim inci As New DataSet
+            inci.ReadXml(IO.Path.Combine(carpeta, "IncidenciesG2Hermes9111.XML"))
+            Assert.AreEqual(2, inci.Tables("LlibreMajor").Rows.Count)
+        End Sub
+
+        ''' <summary>
+        ''' The tax line of a purchase invoice goes to the purchase tax account, or to the import tax
+        ''' account when its Impreso is 06.
+        ''' </summary>
+        <Test>
+        Public Sub ImportacioExterior_IGIDeCompresIImportacions()
+            For Each c In {4, 40, 47, 6, 60}
+                Prova.Compte(con, c, 0, "Grup " & c)
+            Next
+            Prova.Compte(con, 40000001, 40, "Proveidor u")
+            Prova.Compte(con, 60000000, 60, "Compres")
+            Prova.Compte(con, 47200000, 47, "IGI suportat")
+            Prova.Compte(con, 47200006, 47, "IGI importacions")
+            con.ExecutaInsert("Update configuracio Set CompteICompresImportacio=47200006 Where IdEmpresa=9111")
+            Dim factura = Function(doc As String, impres As String) New String() {
+                Registre(1, "5", 2, "09111", 7, "20260320", 15, "2", 16, "40000001", 28, "Proveidor u", 58, "2", 59, doc, 69, "I", 70, "Factura " & doc,
+                         100, "H", 101, "+0000000121.00", 253, "E", 254, "N"),
+                Registre(1, "5", 2, "09111", 7, "20260320", 15, "9", 16, "60000000", 28, "Compres", 58, "2", 59, doc, 69, "U", 70, "Factura " & doc,
+                         100, "D", 101, "+0000000100.00", 117, "+0000000100.00", 131, "21.00", 136, "+0000000021.00", 188, impres, 253, "E", 254, "N")}
+            IO.File.WriteAllLines(IO.Path.Combine(carpeta, "suenlace.DAT"), factura("P0001", "01").Concat(factura("P0002", "06")))
+            Importa()
+
+            Assert.AreEqual("Factura P0001|47200000" & vbLf & "Factura P0002|47200006",
+                            Prova.Files(con, "Select Concepte, Compte From major Where IdEmpresa=9111 And Compte Like '472%' Order By Operacio"))
+        End Sub
+
+        ''' <summary>The menu's export asks for the file and writes the company's logo beside the XML.</summary>
+        <Test>
+        Public Sub ExportarEmpresa_DesaElLogoAlCostat()
+            Dim logo As New IO.MemoryStream
+            Using imatge As New Bitmap(8, 8)
+                imatge.Save(logo, Imaging.ImageFormat.Jpeg)
+            End Using
+            Dim cmd As New MySql.Data.MySqlClient.MySqlCommand("Update configuracio Set RutaImatge=@logo Where IdEmpresa=9111", con.myCon)
+            cmd.Parameters.AddWithValue("@logo", logo.ToArray())
+            cmd.ExecuteNonQuery()
+            Dim f As New ExportarEmpresa(con)
+            f.Show()
+            Prova.Espera()
+            Dim fitxer As String = IO.Path.Combine(carpeta, "Copia9111.XML")
+            dialegs.Accio = Sub(d As Form) Prova.TriaFitxer(f.SdGuardar, fitxer)
+            f.BTAcceptar.PerformClick()
+            Assert.IsTrue(IO.File.Exists(fitxer))
+            Assert.AreEqual(8, Image.FromFile(IO.Path.Combine(carpeta, "Copia9111.jpg")).Width)
         End Sub
     End Class
 

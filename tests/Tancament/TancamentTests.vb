@@ -51,9 +51,8 @@ Namespace ProvesTancament
         Private Sub IniciaTancament(ByVal d As Form)
             If TypeOf d Is MantenimentExercicis AndAlso d.Tag Is Nothing Then
                 d.Tag = "iniciat"
-                Console.WriteLine("ABANS " & CType(d, MantenimentExercicis).TxtNomExercici.Text & " " & CType(d, MantenimentExercicis).DataInici.Value.ToString & " " & CType(d, MantenimentExercicis).TxtCompteResultat.Text)
+                Prova.Invoca(d, "TxtNomExercici_LostFocus", d, EventArgs.Empty)
                 Prova.Invoca(d, "bIniciar_Click", d, EventArgs.Empty)
-                Console.WriteLine("DESPRES " & d.DialogResult.ToString & " " & String.Join(" / ", dialegs.Missatges) & "|" & CStr(Prova.Camp(d, "Missatge")) & "|" & CStr(Prova.Camp(d, "ExTanca")) & "|" & CStr(Prova.Camp(d, "SiONoDuplicacio")) & "|" & CStr(Prova.Camp(d, "NomNouExercici")) & "|" & Prova.Escalar(con, "select count(*) from exercicis where idempresa=9111").ToString)
             End If
         End Sub
 
@@ -73,7 +72,6 @@ Namespace ProvesTancament
             dialegs.Accio = AddressOf IniciaTancament
             f.Show()
             Prova.Espera(1500)
-            Console.WriteLine("MSG " & String.Join(" / ", dialegs.Missatges))
 
             Dim id2027 As Object = Prova.Escalar(con, "Select IdExercici From exercicis Where IdEmpresa=9111 And NomExercici='2027'")
             Assert.AreEqual(id2027, CLng(seguent))
@@ -83,6 +81,128 @@ Namespace ProvesTancament
                             Prova.Escalar(con, "Select Count(*) From placompte Where IdEmpresa=9111 And NomExercici='2027'"))
             Assert.AreEqual("12900000||700|01/01/2027" & vbLf & "43000001|1000||01/01/2027" & vbLf & "57000000||300|01/01/2027",
                             Prova.Files(con, "Select Compte, Debit, Credit, Dates From major Where IdEmpresa=9111 And NomExercici='2027' Order By Compte"))
+        End Sub
+
+        ''' <summary>Without the exchange gain and loss account the closing is refused and nothing changes.</summary>
+        <Test>
+        Public Sub Tancament_SenseCompteDePerduesIGuanysDeCanviNoTanca()
+            Any2026()
+            con.ExecutaInsert("Update configuracio Set CompteGuany=Null Where IdEmpresa=9111")
+            Dim f As New Tancament.Tancament()
+            f.TancarAplicacio = False
+            f.passarCon(con)
+            dialegs.Accio = AddressOf IniciaTancament
+            f.Show()
+            Prova.Espera(1500)
+            CollectionAssert.Contains(dialegs.Missatges, "S'ha de configurar el compte de pèrdues i guanys de canvi")
+            Assert.AreEqual("Obert", Prova.Escalar(con, "Select EstatExercici From exercicis Where IdEmpresa=9111 And NomExercici='2026'"))
+            Assert.AreEqual(0L, Prova.Escalar(con, "Select Count(*) From major Where IdEmpresa=9111 And NomExercici<>'2026'"))
+        End Sub
+
+        Private Function Exercicis() As MantenimentExercicis
+            Dim f As New MantenimentExercicis()
+            f.TancarAplicacio = False
+            f.passarCon(con)
+            f.Show()
+            Prova.Espera()
+            Return f
+        End Function
+
+        ''' <summary>
+        ''' A new year 2027 is created with the chart, concepts, currencies and balance layout of the
+        ''' current one; deleting it
+        ''' first writes the company backup and then removes the year and its data.
+        ''' </summary>
+        <Test>
+        Public Sub MantenimentExercicis_CreaIEsborraAmbCopia()
+            Any2026()
+            con.ExecutaInsert("Insert Into concepte (Clau, Concepte, IdEmpresa, NomExercici) Values ('CB', 'Cobrament', 9111, '2026')")
+            con.ExecutaInsert("Insert Into balancap9 (Grup1, Intitulat, NomExercici, IdEmpresa) Values ('A', 'Actiu', '2026', 9111)")
+            Dim creat, esborrat As Boolean
+            Dim f = Exercicis()
+            AddHandler f.ExerciciCreat, Sub() creat = True
+            f.TxtNomExercici.Text = "2027"
+            Prova.Invoca(f, "TxtNomExercici_LostFocus", f, EventArgs.Empty)
+            f.DataInici.Value = New Date(2027, 1, 1)
+            f.DataFinal.Value = New Date(2027, 12, 31)
+            Prova.Invoca(f, "BTGuardaNouExercici_Click", f, EventArgs.Empty)
+            Assert.IsTrue(creat)
+            Assert.AreEqual("Obert", Prova.Escalar(con, "Select EstatExercici From exercicis Where IdEmpresa=9111 And NomExercici='2027'"))
+            Assert.AreEqual(Prova.Escalar(con, "Select Count(*) From placompte Where IdEmpresa=9111 And NomExercici='2026'"),
+                            Prova.Escalar(con, "Select Count(*) From placompte Where IdEmpresa=9111 And NomExercici='2027'"))
+            Assert.AreEqual(1L, Prova.Escalar(con, "Select Count(*) From moneda Where IdEmpresa=9111 And NomExercici='2027'"))
+            Assert.AreEqual("Cobrament", Prova.Escalar(con, "Select Concepte From concepte Where IdEmpresa=9111 And NomExercici='2027'"))
+            Assert.AreEqual("Actiu", Prova.Escalar(con, "Select Intitulat From balancap9 Where IdEmpresa=9111 And NomExercici='2027'"))
+            Prova.Apunt(con, 1, 1, "10/02/2027", "43000001", "5", "Null", "2027")
+
+            Dim copies As String = IO.Path.Combine(My.Application.Info.DirectoryPath, "EmpSuprimides")
+            Dim abans As Integer = If(IO.Directory.Exists(copies), IO.Directory.GetFiles(copies).Length, 0)
+            f = Exercicis()
+            AddHandler f.ExerciciEsborrat, Sub() esborrat = True
+            f.TxtNomExercici.Text = "2027"
+            Prova.Invoca(f, "TxtNomExercici_LostFocus", f, EventArgs.Empty)
+            Prova.Invoca(f, "TbTBorrar_Click", f, EventArgs.Empty)
+            Assert.IsTrue(esborrat)
+            Assert.AreEqual(0L, Prova.Escalar(con, "Select Count(*) From exercicis Where IdEmpresa=9111 And NomExercici='2027'"))
+            Assert.AreEqual(0L, Prova.Escalar(con, "Select Count(*) From major Where IdEmpresa=9111 And NomExercici='2027'"))
+            Assert.AreEqual(0L, Prova.Escalar(con, "Select Count(*) From placompte Where IdEmpresa=9111 And NomExercici='2027'"))
+            Assert.AreEqual(4L, Prova.Escalar(con, "Select Count(*) From major Where IdEmpresa=9111 And NomExercici='2026'"))
+            Dim copia As String = IO.Directory.GetFiles(copies).OrderBy(Function(n) IO.File.GetLastWriteTime(n)).Last()
+            Assert.AreEqual(abans + 1, IO.Directory.GetFiles(copies).Length)
+            Dim xml As New DataSet
+            xml.ReadXml(copia)
+            Assert.AreEqual(5, xml.Tables("LlibreMajor").Rows.Count)
+            IO.File.Delete(copia)
+        End Sub
+
+        ''' <summary>The rename dialog gives Yes and the new name only after the password check.</summary>
+        <Test>
+        Public Sub FrmCanviaNomExercici_NomNouDespresDeValidar()
+            Dim f As New frmCanviaNomExercici(con, "2026")
+            f.txtNouNomExerici.Text = "2026b"
+            AddHandler f.Shown, Sub() Prova.Invoca(f, "bAcceptar_Click", f, EventArgs.Empty)
+            Assert.AreEqual(DialogResult.Yes, f.ShowDialog())
+            Assert.AreEqual("2026b", f.nouNomExercici)
+        End Sub
+
+        ''' <summary>
+        ''' Reopening 2026 from 2027 removes the opening entries of 2027, opens 2026 and its entries
+        ''' and drops its locked period.
+        ''' </summary>
+        <Test>
+        Public Sub ObrirExercici_ReobreLAnterior()
+            Any2026()
+            con.ExecutaInsert("Update exercicis Set EstatExercici='Tancat' Where IdEmpresa=9111")
+            con.ExecutaInsert("Update major Set EstatOperacio='Tancat' Where IdEmpresa=9111")
+            con.ExecutaInsert("Insert Into exercicis (IdEmpresa, DataInici, DataFinal, EstatExercici, Tipus, NomExercici) Values (9111, '2027-01-01', '2027-12-31', 'Obert', 'Complert', '2027')")
+            con.ExecutaInsert("Insert Into periodes (IdEmpresa, NomExercici, DataInici, DataFinal) Values (9111, '2026', '2026-01-01', '2026-06-30')")
+            Prova.Apunt(con, 0, 1, "01/01/2027", "43000001", "1000", "Null", "2027")
+            Prova.Apunt(con, 3, 1, "02/01/2027", "43000001", "7", "Null", "2027")
+            GlobalVars.GV.GVNomExercici = "2027"
+            Dim f As New ObrirExercici()
+            f.passarCon(con)
+            f.Show()
+            Prova.Espera(1000)
+            CollectionAssert.Contains(dialegs.Missatges, "Operacio realitzada correctament")
+            Assert.AreEqual("Obert", Prova.Escalar(con, "Select EstatExercici From exercicis Where IdEmpresa=9111 And NomExercici='2026'"))
+            Assert.AreEqual(0L, Prova.Escalar(con, "Select Count(*) From major Where IdEmpresa=9111 And NomExercici='2026' And EstatOperacio<>'Diari'"))
+            Assert.AreEqual("3", Prova.Files(con, "Select Operacio From major Where IdEmpresa=9111 And NomExercici='2027'"))
+            Assert.AreEqual(0L, Prova.Escalar(con, "Select Count(*) From periodes Where IdEmpresa=9111"))
+        End Sub
+
+        ''' <summary>The period of the current year is locked, and refused when it ends outside the year.</summary>
+        <Test>
+        Public Sub Periodes_TancaUnPeriodeDeLExercici()
+            Dim f As New Periodes()
+            f.passarCon(con)
+            Prova.Espera()
+            f.DataInici.Value = New Date(2026, 1, 1)
+            f.DataFinal.Value = New Date(2027, 3, 31)
+            Prova.Invoca(f, "TBBGuardar_Click", f, EventArgs.Empty)
+            CollectionAssert.Contains(dialegs.Missatges, "Les dates del període han de ser iguals a l'exercici o estar dins d'aquest interval de temps.")
+            f.DataFinal.Value = New Date(2026, 3, 31)
+            Prova.Invoca(f, "TBBGuardar_Click", f, EventArgs.Empty)
+            Assert.AreEqual("01/01/2026 0:00:00|31/03/2026 0:00:00", Prova.Files(con, "Select DataInici, DataFinal From periodes Where IdEmpresa=9111 And NomExercici='2026'"))
         End Sub
     End Class
 
