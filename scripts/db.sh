@@ -5,7 +5,7 @@
 set -e
 root=$(cd "$(dirname "$0")/.." && pwd)
 data=${HERMES_DB_DATA:-$root/.build/mariadb}
-sql() { mariadb --protocol=tcp -h127.0.0.1 -P3306 -uroot -phermes "$@"; }
+sql() { mariadb --protocol=tcp -h127.0.0.1 -P3306 -uroot -phermes --default-character-set=utf8mb4 "$@"; }
 if ! sql -e "select 1" >/dev/null 2>&1; then
   if [ ! -d "$data/mysql" ]; then
     mkdir -p "$data"
