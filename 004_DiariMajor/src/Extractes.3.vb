@@ -406,7 +406,7 @@ Partial Public Class Extractes
                 CbDivisa.Visible = True
                 Label12.Visible = True
                 Try
-                    CbDivisa.SelectedValue = 1
+                    CbDivisa.SelectedValue = 1L
                 Catch ex As Exception
 
                 End Try
@@ -424,7 +424,7 @@ Partial Public Class Extractes
                 CbDivisa.Visible = True
                 Label12.Visible = True
                 Try
-                    CbDivisa.SelectedValue = 1
+                    CbDivisa.SelectedValue = 1L
                 Catch ex As Exception
 
                 End Try

@@ -205,7 +205,7 @@ Partial Public Class EntradaDades
             Me.TxtValorB.Enabled = True
         Else
             ' Single-currency mode forces the first combo to value 1 before locking it.
-            Me.CbDivisa.SelectedValue = 1
+            Me.CbDivisa.SelectedValue = 1L
             Me.CbDivisa.Enabled = False
             Me.TxtValor.Enabled = False
             Me.CBDivB.Enabled = False

@@ -292,7 +292,7 @@ Partial Public Class EntradaDades
     ''' </summary>
     Private Sub CanviMonedaCombos()
 
-        Dim monCB(2) As Integer
+        Dim monCB(2) As Long
         Dim ValorCB(2) As Decimal
         Dim n As Integer = 0
 

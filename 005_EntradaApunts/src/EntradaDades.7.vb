@@ -528,7 +528,34 @@ Partial Public Class EntradaDades
             omplirDsOpesInca("")
             BtPendents.Text = "Tancar &Pendents"
             BtPendents.Height = 56
+            ' tancarVisorPendents hides them again.
+            BtVisualitzar.Visible = True
+            BtImprimir.Visible = True
+            BtExportar.Visible = True
         End If
+    End Sub
+
+    ''' <summary>
+    ''' The drafts list in the report of the journal's pending operations (ImpOpMajorPendents).
+    ''' </summary>
+    Private Sub BtVisualitzar_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BtVisualitzar.Click
+        Dim imp As New ImpVisorOpPendents(con, DsInca, 1)
+        imp.Show()
+    End Sub
+
+    Private Sub BtImprimir_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BtImprimir.Click
+        Dim imp As New ImpVisorOpPendents(con, DsInca, 1)
+        If PrintDialog.ShowDialog() = DialogResult.OK Then
+            With PrintDialog.PrinterSettings
+                imp.ImpOpMajorPendents1.PrintOptions.PrinterName = .PrinterName
+                imp.ImpOpMajorPendents1.PrintToPrinter(.Copies, .Collate, .FromPage, .ToPage)
+            End With
+        End If
+    End Sub
+
+    Private Sub BtExportar_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BtExportar.Click
+        Dim imp As New ImpVisorOpPendents(con, DsInca, 1)
+        imp.CRVisor.ExportReport()
     End Sub
 
     Private Sub DGVisor_CellDoubleClick(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs) Handles DGVisor.CellDoubleClick

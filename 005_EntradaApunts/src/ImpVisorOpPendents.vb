@@ -1,8 +1,8 @@
 Imports ClassesBd
 
 ''' <summary>
-''' Preview of the predefined operations selected in SeleccioOperacioPredefinides: the report
-''' ImpOpMajorPendents over the LlibreOpePreDalvanix lines of the data set.
+''' Preview of the predefined operations selected in SeleccioOperacioPredefinides, or of the drafts
+''' list of EntradaDades: the report ImpOpMajorPendents over the data set's lines.
 ''' </summary>
 Public Class ImpVisorOpPendents
 

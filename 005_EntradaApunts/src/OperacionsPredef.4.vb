@@ -205,12 +205,12 @@ Partial Public Class OperacionsPredef
         Try
             ' Currency 1 is the default for both combos. If it cannot be selected, the error is
             ' ignored and the current selection stays.
-            CbDivisa.SelectedValue = 1
+            CbDivisa.SelectedValue = 1L
             Me.CbDivisa.Refresh()
         Catch ex As Exception
         End Try
         Try
-            Me.CBDivB.SelectedValue = 1
+            Me.CBDivB.SelectedValue = 1L
             Me.CBDivB.Refresh()
         Catch ex As Exception
         End Try
@@ -255,7 +255,8 @@ Partial Public Class OperacionsPredef
     End Sub
     Private Sub TBTBorrar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TBTBorrar.Click
         Dim Resp As Integer = 0, Cont As Integer = 0
-        Dim FlagHiHaVenc As Boolean = False
+        ' A line marked to generate its due date (True/1/X, as RecuperacioPredefinida reads it).
+        Dim FlagHiHaVenc As Boolean = DsMajorEdit.OpePredefi.Select("Venciment In ('True','1','X')").Length > 0
         Dim Avis As String = ""
         Dim Operacio As Integer = 0
 

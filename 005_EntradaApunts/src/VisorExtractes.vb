@@ -35,6 +35,7 @@ Public Class VisorExtractes
         DsVisor.LlibreMajor.Clear()
         Try
             dt = New MySqlDataAdapter(txt, con.myCon)
+            dt.SelectCommand.Parameters.AddWithValue("@IdEmpresa", GlobalVars.GV.GVIdEmpresa)
             dt.Fill(DsVisor, "LlibreMajor")
         Catch ex As MySql.Data.MySqlClient.MySqlException
 
@@ -45,14 +46,7 @@ Public Class VisorExtractes
     End Sub
 
     Private Sub VisorExtractes_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        ' Errors while closing are ignored so the window always closes.
-        Try
-            If con IsNot Nothing Then
-                con.TancaCon()
-            End If
-        Catch ex As Exception
-
-        End Try
+        ' The connection is the caller's, so it stays open. Errors while closing are ignored.
         Try
             GC.Collect()
         Catch ex As Exception
@@ -124,10 +118,11 @@ Public Class VisorExtractes
                 sql = " Where Operacio=" & NumSql(TxtOp.Text)
             End If
         End If
+        ' Only the current company's entries.
         If Not String.IsNullOrEmpty(sql) Then
-            omplirVisor("Select * From major" & sql)
+            omplirVisor("Select * From major" & sql & " And IdEmpresa=@IdEmpresa")
         Else
-            omplirVisor("Select * From major")
+            omplirVisor("Select * From major Where IdEmpresa=@IdEmpresa")
         End If
     End Sub
 End Class

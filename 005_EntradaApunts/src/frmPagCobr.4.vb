@@ -127,11 +127,29 @@ Partial Public Class frmPagCobr
     Private Sub BTExtracte_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BTExtracte.Click
         If gVenciments.CurrentRow Is Nothing Then Exit Sub
         Try
-            Dim ext As New DiariMajor.Extractes(con, CInt(sValue(gVenciments.CurrentRow.Cells("compte"))), False, TXTSQLCanvi, TXTSQLCanviSaldo)
+            Dim ext As New DiariMajor.Extractes(con, CInt(sValue(gVenciments.CurrentRow.Cells("compte"))), True, TXTSQLCanvi, TXTSQLCanviSaldo)
             ext.ShowDialog()
         Catch ex As InvalidCastException
             MsgBox("No es pot visualitzar aquest extracte perque el compte no esta definit correctament")
         End Try
+    End Sub
+
+    ''' <summary>
+    ''' The extract hands back the query of its lines (its Modificar button): they open in the viewer.
+    ''' </summary>
+    Private Sub TXTSQLCanvi_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TXTSQLCanvi.TextChanged
+        If TXTSQLCanvi.Text <> "" Then
+            Dim visor As New VisorExtractes(con, TXTSQLCanvi.Text)
+            visor.Show()
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' The toolbar came from the transfers form, and so did its help, "Ajuda transferències".
+    ''' </summary>
+    Private Sub BTREfAjuda_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BTREfAjuda.Click
+        Dim ajuda As New AjudaRef.ReferenciaAplicacio("Transferencies.rtf")
+        ajuda.ShowDialog()
     End Sub
 
     ''' <summary>

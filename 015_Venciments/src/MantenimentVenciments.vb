@@ -138,7 +138,7 @@ Public Class MantenimentVenciments
                     CbDivises.Enabled = True
                     'VISIBLITZEM columna
                     Try
-                        CbDivises.SelectedValue = 1
+                        CbDivises.SelectedValue = 1L
                     Catch ex As Exception
 
                     End Try
@@ -151,7 +151,7 @@ Public Class MantenimentVenciments
         Try
             If CbDivises.Enabled Then
                 Try
-                    CbDivises.SelectedValue = 1
+                    CbDivises.SelectedValue = 1L
                 Catch ex As Exception
 
                 End Try
@@ -277,7 +277,12 @@ Public Class MantenimentVenciments
         Try
             ' FormaPagament and XecEme are refreshed only when rows came back. A failing Fill is
             ' swallowed and leaves the table empty.
-            If dt.Fill(DsGral, "Venciments") > 0 Then
+            Dim files As Integer = dt.Fill(DsGral, "Venciments")
+            ' Mono's grid keeps the rows it bound before the reload, so it is bound again to the
+            ' filled table.
+            DGVisor.DataSource = New BindingSource(DsGral, "Venciments")
+            DGVisor.DataMember = ""
+            If files > 0 Then
                 omplirColFPDsGral()
                 modCampXecEmes()
             End If

@@ -73,7 +73,7 @@ Public Class Remesa
         Try
             If Rutina.GetIsMultiMoneda = True Then
                 CbDivises.Enabled = True
-                Try : CbDivises.SelectedValue = 1 : Catch ex As Exception : End Try
+                Try : CbDivises.SelectedValue = 1L : Catch ex As Exception : End Try
             Else
                 CbDivises.Enabled = False
             End If

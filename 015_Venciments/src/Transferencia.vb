@@ -107,7 +107,7 @@ Public Class Transferencia
                 If Rutina.GetIsMultiMoneda Then
                     CbDivises.Enabled = True
                     Try
-                        CbDivises.SelectedValue = 1
+                        CbDivises.SelectedValue = 1L
                     Catch ex As Exception
 
                     End Try

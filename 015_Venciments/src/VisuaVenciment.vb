@@ -78,7 +78,7 @@ Public Class VisuaVenciment
                 Try
                     ' Selects the currency whose Divises.id is 1. If there is no such row, the
                     ' error is ignored.
-                    CbDivises.SelectedValue = 1
+                    CbDivises.SelectedValue = 1L
                 Catch ex As Exception
 
                 End Try

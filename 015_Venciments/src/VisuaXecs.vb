@@ -96,7 +96,7 @@ Public Class VisuaXecs
                 Try
                     ' In multi-currency mode the default currency is preselected; the same value
                     ' MuntarSql uses when nothing is selected.
-                    CbDivises.SelectedValue = 1
+                    CbDivises.SelectedValue = 1L
                 Catch ex As Exception
 
                 End Try

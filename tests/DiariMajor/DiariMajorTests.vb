@@ -224,6 +224,20 @@ Namespace ProvesDiariMajor
         End Sub
 
         <Test>
+        Public Sub Extractes_Multimoneda_NomesLaMonedaPerDefecte()
+            con.ExecutaInsert("Update configuracio Set Multimoneda=1 Where IdEmpresa=9004")
+            con.ExecutaInsert("Insert Into moneda Values (2, '$', 'Dolar', 0.9, '2026-01-01', '', 9004, '9004')")
+            Apunt(5, 1, "10/04/2026", "57200001", "2", 500, 0)
+            con.ExecutaInsert("Update major Set Moneda='2' Where IdEmpresa=9004 And Operacio=5")
+            Dim f As Extractes = Obre(New Extractes(con, 57200001, False, Nothing))
+            f.cbMovDates.Checked = False
+            f.cbSenseSdoAnt.Checked = True
+            Invoca(f, "executaExtracte", "v"c)
+            Dim major As DataTable = DadesInforme(Visor(Of ImpVisorExtracte)().ImpExtracte1).Tables("Major")
+            Assert.AreEqual(3, major.Rows.Count)
+        End Sub
+
+        <Test>
         Public Sub Extractes_SenseDatesAmbSaldoAnterior_LlistaLExercici()
             Dim f As Extractes = Obre(New Extractes(con, 57200001, False, Nothing))
             f.cbMovDates.Checked = False

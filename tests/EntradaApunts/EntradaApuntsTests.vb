@@ -40,7 +40,7 @@ Namespace ProvesEntradaApunts
         End Sub
 
         Public Sub Esborra()
-            For Each t As String In {"major", "opepredefi", "marcaopepredefi", "venciment", "fitxersoperacions", "centrecostos", "concepte", "placompte", "moneda", "exercicis", "configuracio"}
+            For Each t As String In {"major", "bancs", "opepredefi", "marcaopepredefi", "venciment", "fitxersoperacions", "centrecostos", "concepte", "placompte", "moneda", "exercicis", "configuracio"}
                 con.ExecutaInsert("Delete From " & t & " Where IdEmpresa=9005")
             Next
             con.ExecutaInsert("Delete From usuaris Where Codi_Usuari=9005")
@@ -238,6 +238,62 @@ Namespace ProvesEntradaApunts
             Assert.AreEqual(121.0, CDbl(e.Valor("Select Credit From major Where IdEmpresa=9005 And Compte='4300001'")))
             Assert.AreEqual(0L, CLng(e.Valor("Select count(*) From venciment Where IdEmpresa=9005")))
             e.con.ExecutaInsert("Delete From bancs Where IdEmpresa=9005")
+        End Sub
+
+        <Test>
+        Public Sub Predefinida_BorrarAvisaDelVencimentLligat()
+            Predefinida()
+            e.con.ExecutaInsert("Update opepredefi Set Venciment='X' Where IdEmpresa=9005 And Apunt=1")
+            Dim f As New OperacionsPredef()
+            f.passarCon(e.con)
+            f.Show()
+            Application.DoEvents()
+            f.TBTUltim.PerformClick()
+            f.TBTBorrar.PerformClick()
+            Assert.IsTrue(e.Missatges.Exists(Function(m) m.Contains("venciment lligat")), String.Join("|", e.Missatges))
+            Assert.AreEqual(0L, CLng(e.Valor("Select count(*) From opepredefi Where IdEmpresa=9005")))
+        End Sub
+
+        <Test>
+        Public Sub PagCobr_ExtracteObreLesLiniesAlVisor()
+            e.con.ExecutaInsert("Insert Into major (Operacio, Apunt, Dates, Moneda, Canvi, Compte, Clau, Debit, Credit, EstatOperacio, Usuari, NomExercici, Concepte, DescCompte, IdEmpresa) Values " &
+                                "(5, 1, '10/02/2025', '1', 1, '4300001', 'L', 121, Null, 'Diari', 'P', '9005', 'Factura 5', 'Client prova', 9005)")
+            e.con.ExecutaInsert("Insert Into venciment (compte, Data, Operacio, Apunt, Concepte, Debit, Credit, Clau, DescCompte, Divisa, Import, IdEmpresa, NomExercici) Values " &
+                                "(4300001, '30/06/2025', 5, '1', 'Factura 5', 121, Null, 'V', 'Client prova', 1, 121, 9005, '9005')")
+            e.con.ExecutaInsert("Insert Into bancs (CodiBanc, NomBanc, IdEmpresa, ComptePlaCompte, PerDefecte, Despeses, IGI) Values (1, 'Banc prova', 9005, '5720001', 1, 0, 0)")
+            e.Accio = Sub(d As Form)
+                          If TypeOf d Is DiariMajor.Extractes Then CType(d, DiariMajor.Extractes).BTGraellaApunts.PerformClick()
+                      End Sub
+            Dim f As New frmPagCobr(e.con)
+            f.inicialitza(frmPagCobr.eTipus.cobrament)
+            f.Show()
+            Application.DoEvents()
+            f.BTExtracte.PerformClick()
+            Dim v As VisorExtractes = Application.OpenForms.OfType(Of VisorExtractes)().Single()
+            Assert.AreEqual(1, v.DsVisor.LlibreMajor.Select("Operacio=5").Length)
+            ' Its own search keeps to the company, and closing it leaves the caller's connection open.
+            e.con.ExecutaInsert("Insert Into major (Operacio, Apunt, Dates, Compte, Debit, EstatOperacio, NomExercici, IdEmpresa) Values (5, 1, '10/02/2025', '4300001', 9, 'Diari', '9905', 9905)")
+            v.TxtCompte.Text = "4300001"
+            v.btBuscar.PerformClick()
+            e.con.ExecutaInsert("Delete From major Where IdEmpresa=9905")
+            Assert.AreEqual(1, v.DsVisor.LlibreMajor.Rows.Count)
+            v.Close()
+            Assert.AreEqual(ConnectionState.Open, e.con.myCon.State)
+        End Sub
+
+        <Test>
+        Public Sub Pendents_EsVisualitzenAlLlistat()
+            e.con.ExecutaInsert("Insert Into major (Operacio, Apunt, Dates, Moneda, Canvi, Compte, Clau, Debit, Credit, EstatOperacio, Usuari, NomExercici, Concepte, DescCompte, IdEmpresa) Values " &
+                                "(4, 1, '10/02/2025', '1', 1, '6290001', 'L', 40, Null, 'Esborrany', 'P', '9005', 'Reparacio', 'Despeses', 9005)")
+            Dim f As New EntradaDades()
+            f.passarCon(e.con)
+            f.Show()
+            Application.DoEvents()
+            f.BtPendents.PerformClick()
+            f.BtVisualitzar.PerformClick()
+            Dim v As ImpVisorOpPendents = Application.OpenForms.OfType(Of ImpVisorOpPendents)().Single()
+            StringAssert.Contains("ImpOpMajorPendents.rpt", v.CRVisor.Controls.OfType(Of TextBox)().Single().Text)
+            Assert.AreEqual(1, f.DsInca.Llibre.Rows.Count)
         End Sub
     End Class
 

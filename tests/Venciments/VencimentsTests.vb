@@ -66,16 +66,19 @@ Namespace ProvesVenciments
             Assert.AreEqual(1L, Quants("Select Count(*) From venciment Where IdEmpresa=9015 And Debit=99.5 And Import=99.5"))
             Assert.AreEqual(1L, Quants("Select Count(*) From venciment Where IdEmpresa=9015"))
 
-            ' The deletion, from the list as the form opens.
-            dialegs.Resposta = DialogResult.No
-            f.Close()
-            dialegs.Resposta = DialogResult.Yes
-            f = Obre(Of MantenimentVenciments)()
-            fila = f.DGVisor.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells("CompteDGV").Value) = "43000001")
+            ' In the same session: the list shows the edited row, and a second one is added and deleted.
+            Assert.IsTrue(f.DGVisor.Rows.Cast(Of DataGridViewRow).Any(Function(r) CStr(r.Cells("CompteDGV").Value) = "43000001"))
+            f.TxtCompte.Text = "43000002"
+            f.TxtConcepte.Text = "Fra 8"
+            f.TxtCredit.Text = "20"
+            f.TBTGuardar.PerformClick()
+            Espera()
+            Assert.AreEqual(1L, Quants("Select Count(*) From venciment Where IdEmpresa=9015 And compte=43000002 And Credit=20"))
+            fila = f.DGVisor.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells("CompteDGV").Value) = "43000002")
             f.DGVisor.CurrentCell = fila.Cells("CompteDGV")
             f.TbtBorrarVenciment.PerformClick()
             Espera()
-            Assert.AreEqual(0L, Quants("Select Count(*) From venciment Where IdEmpresa=9015"))
+            Assert.AreEqual(1L, Quants("Select Count(*) From venciment Where IdEmpresa=9015"))
         End Sub
 
         <Test>
