@@ -114,12 +114,12 @@ Public Class Diari
             IniConf()
             If CbDivisa.Visible = True Then
                 Try
-                    CbDivisa.SelectedValue = 0
+                    CbDivisa.SelectedValue = 0L
                 Catch ex As Exception
-                    CbDivisa.SelectedValue = 0
+                    CbDivisa.SelectedValue = 0L
                 End Try
             Else
-                CbDivisa.SelectedValue = 0
+                CbDivisa.SelectedValue = 0L
             End If
             CBDiari.ResetText()
             CBDiari.SelectedValue = 0
@@ -960,7 +960,7 @@ Public Class Diari
 
         Me.OmplirDs()
         Me.IniConf()
-        CbDivisa.SelectedValue = 0
+        CbDivisa.SelectedValue = 0L
         CBDiari.ResetText()
         CBDiari.SelectedValue = 0
         TxtOpMin.Focus()
@@ -1027,7 +1027,7 @@ Public Class Diari
                     CbDivisa.Visible = True
                     Label3.Visible = True
                     Try
-                        CbDivisa.SelectedValue = 0
+                        CbDivisa.SelectedValue = 0L
                     Catch ex As Exception
 
                     End Try

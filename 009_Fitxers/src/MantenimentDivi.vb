@@ -37,6 +37,10 @@ Public Class MantenimentDivi
  " And IdEmpresa=" & GlobalVars.GV.GVIdEmpresa & " And DataActuaVal <> 'null'", con.myCon)
             mydt.SelectCommand.Parameters.AddWithValue("@exercici", GlobalVars.GV.GVNomExercici)
             mydt.Fill(Me.DsMon, "Divises")
+            ' Mono's grid keeps the rows it bound while the table was empty, so it is bound again
+            ' to the filled table.
+            DGVDivisa.DataSource = New BindingSource(DsMon, "Divises")
+            DGVDivisa.DataMember = ""
 
         Catch ex As MySql.Data.MySqlClient.MySqlException
             If Not (lector Is Nothing) Then

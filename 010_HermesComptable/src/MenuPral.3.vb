@@ -452,7 +452,8 @@ Partial Public Class MenuPral
                                     Else
                                         Try
                                             f.passarCon(con)
-                                            f.Show()
+                                            ' A passarCon that shows the form may have closed it already (Mono runs Shown inside Show).
+                                            If Not f.IsDisposed Then f.Show()
 
                                         Catch ex As Exception
                                             MsgBox("Error al accedir al mòdul per connexió. Detall tècnic: " & ex.Message, MsgBoxStyle.Critical)

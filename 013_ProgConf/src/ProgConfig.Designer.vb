@@ -270,14 +270,14 @@ Partial Class ProgConfig
         '
         'CBAplExt
         '
-        Me.CBAplExt.DataSource = Me.DatasetGral
-        Me.CBAplExt.DisplayMember = "LlistatAplExteriors.NomAplicacio"
+        Me.CBAplExt.DataSource = Me.DatasetGral.LlistatAplExteriors
+        Me.CBAplExt.DisplayMember = "NomAplicacio"
         Me.CBAplExt.FormattingEnabled = True
         Me.CBAplExt.Location = New System.Drawing.Point(318, 493)
         Me.CBAplExt.Name = "CBAplExt"
         Me.CBAplExt.Size = New System.Drawing.Size(121, 21)
         Me.CBAplExt.TabIndex = 15
-        Me.CBAplExt.ValueMember = "LlistatAplExteriors.Id"
+        Me.CBAplExt.ValueMember = "Id"
         Me.CBAplExt.Visible = False
         '
         'DatasetGral

@@ -570,6 +570,10 @@ Public Class MantenimentExercicis
             CbExercici = New MySqlCommandBuilder(DtExercici)
 
             Resultat = (DtExercici.Fill(DsGralExercicis, "Exercicis") > 0)
+            ' Mono's grid keeps the rows it bound while the table was empty, so it is bound again
+            ' to the filled table.
+            DGVExercicis.DataSource = New BindingSource(DsGralExercicis, "Exercicis")
+            DGVExercicis.DataMember = ""
         Catch ex As Exception
             Resultat = False
         End Try
