@@ -64,9 +64,14 @@ INSERT INTO moneda (id, Simbol, NomMoneda, Valor, DataActuaVal, GeneraDivisa, Id
 (1, 'EUR', 'Euro', 1, '2026-01-01', 'Masculi', 1, '2026');
 
 -- The company's settings, and the row IdEmpresa=0 that the program reads for NRT and Balancos.
-INSERT INTO configuracio (Multimoneda, EstatOperacio, CentreCost, IniExercici, FiExercici, IdEmpresa) VALUES
-(0, 'Diari', 0, '2026-01-01', '2026-12-31', 1),
-(0, NULL, NULL, NULL, NULL, 0);
+INSERT INTO configuracio (Multimoneda, EstatOperacio, CentreCost, IniExercici, FiExercici, IdEmpresa, ConcepteLliure) VALUES
+(0, 'Diari', 0, '2026-01-01', '2026-12-31', 1, '1'),
+(0, NULL, NULL, NULL, NULL, 0, NULL);
+
+-- The free concept (configuracio.ConcepteLliure) and its journal: nothing in the program creates concepts or
+-- journals (they come with an import), and journal entry needs the free concept.
+INSERT INTO diari (Diari, Designacio, Nom, IdEmpresa) VALUES (1, 'General', 'General', 1);
+INSERT INTO concepte (Clau, Concepte, Diari, IdEmpresa, NomExercici) VALUES ('1', 'Concepte lliure', 1, 1, '2026');
 
 -- The country PlaComptes proposes for a new account (CodiPais 376).
 INSERT INTO paissos (CodiPais, Nom) VALUES (376, 'Andorra');
