@@ -81,15 +81,18 @@ Partial Public Class ExecucioBalanc
     Private Sub omplirDs()
         DsGral.EnforceConstraints = False
         DsGral.Placompte.Clear()
-        dt = New MySqlDataAdapter("Select * From placompte Where NomExercici=@NomExercici And IdEmpresa=" & IdEmpresa, con.myCon)
+        dt = New MySqlDataAdapter("Select * From placompte Where NomExercici=@NomExercici And IdEmpresa=@IdEmpresa", con.myCon)
         dt.SelectCommand.Parameters.AddWithValue("@NomExercici", GV.GVNomExercici)
+        dt.SelectCommand.Parameters.AddWithValue("@IdEmpresa", IdEmpresa)
         dt.Fill(DsGral, "Placompte")
         DsGral.Divises.Clear()
-        dt = New MySqlDataAdapter("Select * From moneda Where NomExercici=@NomExercici And IdEmpresa=" & IdEmpresa, con.myCon)
+        dt = New MySqlDataAdapter("Select * From moneda Where NomExercici=@NomExercici And IdEmpresa=@IdEmpresa", con.myCon)
         dt.SelectCommand.Parameters.AddWithValue("@NomExercici", GV.GVNomExercici)
+        dt.SelectCommand.Parameters.AddWithValue("@IdEmpresa", IdEmpresa)
         dt.Fill(DsGral, "Divises")
         DsGral.Configuracio.Clear()
-        dt = New MySqlDataAdapter("Select * From configuracio Where IdEmpresa=" & IdEmpresa, con.myCon)
+        dt = New MySqlDataAdapter("Select * From configuracio Where IdEmpresa=@IdEmpresa", con.myCon)
+        dt.SelectCommand.Parameters.AddWithValue("@IdEmpresa", IdEmpresa)
         dt.Fill(DsGral, "Configuracio")
         Dim ambCentres As Boolean = False
         If DsGral.Configuracio.Rows.Count > 0 Then
@@ -97,7 +100,8 @@ Partial Public Class ExecucioBalanc
         End If
         DsGral.CentreCostos.Clear()
         If ambCentres Then
-            dt = New MySqlDataAdapter("Select * From centrecostos Where IdEmpresa=" & IdEmpresa & " ORDER BY Codi ASC", con.myCon)
+            dt = New MySqlDataAdapter("Select * From centrecostos Where IdEmpresa=@IdEmpresa ORDER BY Codi ASC", con.myCon)
+            dt.SelectCommand.Parameters.AddWithValue("@IdEmpresa", IdEmpresa)
             If dt.Fill(DsGral, "CentreCostos") > 0 Then
                 Try
                     DsGral.CentreCostos.Rows.Add(Nothing, 99999, "Sense centre de cost", IdEmpresa)
@@ -109,14 +113,17 @@ Partial Public Class ExecucioBalanc
         CbCentreCost.Visible = ambCentres
         RBCentreCost.Visible = ambCentres
         DsGral.Balanc1.Clear()
-        dt = New MySqlDataAdapter("Select * From balanc Where IdEmpresa=" & IdEmpresa & " ORDER BY Balanc", con.myCon)
+        dt = New MySqlDataAdapter("Select * From balanc Where IdEmpresa=@IdEmpresa ORDER BY Balanc", con.myCon)
+        dt.SelectCommand.Parameters.AddWithValue("@IdEmpresa", IdEmpresa)
         dt.Fill(DsGral, "Balanc1")
         DatasetGral.Balanc.Clear()
-        dt = New MySqlDataAdapter("Select * From balanc Where IdEmpresa=" & IdEmpresa & " ORDER BY Balanc", con.myCon)
+        dt = New MySqlDataAdapter("Select * From balanc Where IdEmpresa=@IdEmpresa ORDER BY Balanc", con.myCon)
+        dt.SelectCommand.Parameters.AddWithValue("@IdEmpresa", IdEmpresa)
         dt.Fill(DatasetGral, "Balanc")
         DatasetGral.Exercicis.Clear()
-        dt = New MySqlDataAdapter("Select * From exercicis Where NomExercici=@NomExercici And IdEmpresa=" & IdEmpresa, con.myCon)
+        dt = New MySqlDataAdapter("Select * From exercicis Where NomExercici=@NomExercici And IdEmpresa=@IdEmpresa", con.myCon)
         dt.SelectCommand.Parameters.AddWithValue("@NomExercici", GV.GVNomExercici)
+        dt.SelectCommand.Parameters.AddWithValue("@IdEmpresa", IdEmpresa)
         dt.Fill(DatasetGral, "Exercicis")
     End Sub
 

@@ -41,8 +41,9 @@ Partial Public Class ConciliacioCompte
         Cursor.Current = Cursors.WaitCursor
 
         DsGeneral.Divises.Clear()
-        dt = New MySqlDataAdapter("Select * From moneda Where NomExercici=@NomExercici and idEmpresa=" & GV.GVIdEmpresa, con.myCon)
+        dt = New MySqlDataAdapter("Select * From moneda Where NomExercici=@NomExercici and idEmpresa=@IdEmpresa", con.myCon)
         dt.SelectCommand.Parameters.AddWithValue("@NomExercici", GV.GVNomExercici)
+        dt.SelectCommand.Parameters.AddWithValue("@IdEmpresa", GV.GVIdEmpresa)
         dt.Fill(DsGeneral, "Divises")
         If Rutines.GetIsMultiMoneda() Then
             Try
@@ -124,8 +125,9 @@ Partial Public Class ConciliacioCompte
     ''' </summary>
     Private Function OmplirDsPlaCompte(ByVal filtre As String) As Boolean
         DsGeneral.PlaCompte.Clear()
-        dt = New MySqlDataAdapter("Select * From placompte Where " & filtre & "(NomExercici=@NomExercici and IdEmpresa=" & GV.GVIdEmpresa & ")", con.myCon)
+        dt = New MySqlDataAdapter("Select * From placompte Where " & filtre & "(NomExercici=@NomExercici and IdEmpresa=@IdEmpresa)", con.myCon)
         dt.SelectCommand.Parameters.AddWithValue("@NomExercici", GV.GVNomExercici)
+        dt.SelectCommand.Parameters.AddWithValue("@IdEmpresa", GV.GVIdEmpresa)
         Return dt.Fill(DsGeneral, "PlaCompte") > 0
     End Function
 

@@ -24,8 +24,9 @@ Partial Public Class PunteigBancari
         Cursor.Current = Cursors.WaitCursor
 
         DsGral.Divises.Clear()
-        dt = New MySqlDataAdapter("Select * From moneda Where NomExercici=@NomExercici and idEmpresa=" & GV.GVIdEmpresa, con.myCon)
+        dt = New MySqlDataAdapter("Select * From moneda Where NomExercici=@NomExercici and idEmpresa=@IdEmpresa", con.myCon)
         dt.SelectCommand.Parameters.AddWithValue("@NomExercici", GV.GVNomExercici)
+        dt.SelectCommand.Parameters.AddWithValue("@IdEmpresa", GV.GVIdEmpresa)
         dt.Fill(DsGral, "Divises")
         If Rutines.GetIsMultiMoneda() Then
             Try
@@ -38,12 +39,14 @@ Partial Public Class PunteigBancari
         End If
 
         DsGral.PlaCompte.Clear()
-        dt = New MySqlDataAdapter("Select * From placompte Where NomExercici=@NomExercici and IdEmpresa=" & GV.GVIdEmpresa, con.myCon)
+        dt = New MySqlDataAdapter("Select * From placompte Where NomExercici=@NomExercici and IdEmpresa=@IdEmpresa", con.myCon)
         dt.SelectCommand.Parameters.AddWithValue("@NomExercici", GV.GVNomExercici)
+        dt.SelectCommand.Parameters.AddWithValue("@IdEmpresa", GV.GVIdEmpresa)
         dt.Fill(DsGral, "PlaCompte")
 
         DsGral.Bancs.Clear()
-        dt = New MySqlDataAdapter("Select * From bancs Where IdEmpresa=" & GV.GVIdEmpresa & " Order By NomBanc", con.myCon)
+        dt = New MySqlDataAdapter("Select * From bancs Where IdEmpresa=@IdEmpresa Order By NomBanc", con.myCon)
+        dt.SelectCommand.Parameters.AddWithValue("@IdEmpresa", GV.GVIdEmpresa)
         dt.Fill(DsGral, "Bancs")
 
         netejaTot()

@@ -82,7 +82,8 @@ Public Class ExportarEmpresa
         dt = New MySql.Data.MySqlClient.MySqlDataAdapter("Select * From marcaamortitzacions Where idempresa=" & Xemp, con.myCon)
         dt.Fill(DSExportar, "MarcaAmortitzacions")
         For Each taula As String In {"BalancActiuPassiu", "BalancAP7", "BalancAP8", "BalancAP9", "BalancAP10"}
-            dt = New MySql.Data.MySqlClient.MySqlDataAdapter("Select * From " & taula & " Where idempresa=" & Xemp, con.myCon)
+            dt = New MySql.Data.MySqlClient.MySqlDataAdapter("Select * From " & taula & " Where idempresa=@IdEmpresa", con.myCon)
+            dt.SelectCommand.Parameters.AddWithValue("@IdEmpresa", Xemp)
             dt.Fill(DSExportar, taula)
         Next
         ' The budget and period tables are optional: if their query fails, the table stays empty
