@@ -530,12 +530,14 @@ Partial Public Class ConciliacioCompte
         End If
     End Sub
 
-    Private Sub BSComptes_PositionChanged(sender As Object, e As EventArgs) Handles BSComptes.PositionChanged
-        ' Position is -1 when the account list is empty.
-        If Not BSComptes.Position < 0 Then
+    Private Sub BSComptes_PositionChanged(sender As Object, e As EventArgs) Handles BSComptes.PositionChanged, BDSComptes.PositionChanged
+        ' Position is -1 when the account list is empty. Either account list loads its own
+        ' current account.
+        Dim comptes As BindingSource = sender
+        If Not comptes.Position < 0 Then
 
             'filtrem el desc compte
-            LCompte.Text = DsGeneral.ComptesConcil.Rows(BSComptes.Position)(0)
+            LCompte.Text = comptes.Current("Compte")
 
             LDescCompte.Text = DsGeneral.PlaCompte.FindByCompte(CLng(LCompte.Text)).Designacio
             ' Skipped while the account list is still filling.
@@ -547,7 +549,7 @@ Partial Public Class ConciliacioCompte
         End If
     End Sub
 
-    Private Sub btnConcil2J_Click(sender As Object, e As EventArgs) Handles btnConcil2J.Click, btnConcilAux.Click, BTMarcarOKO.Click, BTMarcarOKO2.Click, TBTMarcaGuarda.Click, MarcarOKO.Click, BtGuardar.Click
+    Private Sub btnConcil2J_Click(sender As Object, e As EventArgs) Handles btnConcil2J.Click, btnConcilAux.Click, BTMarcarOKO.Click, BTMarcarOKO2.Click, TBTMarcaGuarda.Click, MarcarOKO.CheckedChanged, BtGuardar.Click
         If Not LCompte.Text = "" Then
             If RDPuntMan.Checked Then
                 conciliarMan()

@@ -314,7 +314,9 @@ Partial Public Class ConciliacioCompte
     End Sub
 
     ''' <summary>
-    ''' Prints the grid as it is shown, fitted to the page width.
+    ''' Prints the grid as it is shown, fitted to the page width. With no printer installed the
+    ''' page is drawn to an image (A4 at 100 points per inch) in the folder of the appSettings key
+    ''' CarpetaImpressio (the temp folder when unset), where the reports print too.
     ''' </summary>
     Private Sub TBTImprimirGraella_Click(ByVal sender As Object, ByVal e As EventArgs) Handles TBTImprimirGraella.Click
         Dim document As New Drawing.Printing.PrintDocument()
@@ -322,7 +324,19 @@ Partial Public Class ConciliacioCompte
         dialeg.Document = document
         If dialeg.ShowDialog() = DialogResult.OK Then
             AddHandler document.PrintPage, AddressOf imprimirPagina
-            document.Print()
+            If document.PrinterSettings.IsValid Then
+                document.Print()
+            Else
+                Dim carpeta As String = Configuration.ConfigurationManager.AppSettings("CarpetaImpressio")
+                If String.IsNullOrEmpty(carpeta) Then carpeta = IO.Path.GetTempPath()
+                IO.Directory.CreateDirectory(carpeta)
+                Dim pagina As New Bitmap(827, 1169)
+                Using g As Graphics = Graphics.FromImage(pagina)
+                    g.Clear(Color.White)
+                    imprimirPagina(document, New Drawing.Printing.PrintPageEventArgs(g, New Rectangle(100, 100, 627, 969), New Rectangle(0, 0, 827, 1169), Nothing))
+                End Using
+                pagina.Save(IO.Path.Combine(carpeta, "ConciliacioCompte_" & Now.ToString("yyyyMMdd_HHmmss_fff") & ".png"))
+            End If
         End If
     End Sub
 

@@ -448,7 +448,7 @@ Partial Public Class PunteigBancari
         Dim linies As New List(Of DsDades.ResumPunteigBancRow)
         senseComptePont = False
         For Each fila As DsDades.ResumPunteigBancRow In DsGral.ResumPunteigBanc.Rows
-            If fila("Sel") IsNot DBNull.Value AndAlso fila.Sel And fila.Origen = "Banc" Then
+            If fila("Sel") IsNot DBNull.Value AndAlso fila.Sel AndAlso Convert.ToString(fila("Origen")) = "Banc" Then
                 If fila("ComptePont") Is DBNull.Value OrElse fila.ComptePont.Trim = "" Then senseComptePont = True
                 linies.Add(fila)
             End If

@@ -168,6 +168,35 @@ Namespace ProvesDiariMajor
         End Sub
 
         <Test>
+        Public Sub ConciliacioCompte_MarcarOKOGuardaIBDSComptesCarregaElSeuCompte()
+            Dim f As ConciliacioCompte = Obre(New ConciliacioCompte(con, "43000001", "57200001"))
+            f.btnConcilJ.PerformClick()
+            Espera()
+            f.bTots.PerformClick()
+            f.MarcarOKO.Checked = True
+            Espera()
+            Assert.AreEqual(3, CInt(Escalar("Select Count(*) From major Where IdEmpresa=9004 And Compte='43000001' And Conciliat='§'")))
+            Assert.AreEqual("57200001", f.LCompte.Text)
+            ' Operation 4's entries: 57200001, then 70000001.
+            Call New MySql.Data.MySqlClient.MySqlDataAdapter("Select * From major Where IdEmpresa=9004 And Operacio=4 Order By Apunt", con.myCon).Fill(f.DsTaulaTemp.Major)
+            f.BindingNavigatorMoveNextItem.PerformClick()
+            Espera()
+            Assert.AreEqual("70000001", f.LCompte.Text)
+            Assert.AreEqual(2, f.DGVisor.Rows.Count)
+        End Sub
+
+        <Test>
+        Public Sub ConciliacioCompte_ImprimirGraella_SenseImpressoraALaCarpetaDImpressio()
+            Dim carpeta As String = If(Configuration.ConfigurationManager.AppSettings("CarpetaImpressio"), IO.Path.GetTempPath())
+            Dim abans As Integer = IO.Directory.GetFiles(carpeta, "ConciliacioCompte_*.png").Length
+            Dim f As ConciliacioCompte = Obre(New ConciliacioCompte(con, "43000001", "43000001"))
+            f.btnConcilJ.PerformClick()
+            Espera()
+            f.TBTImprimirGraella.PerformClick()
+            Assert.AreEqual(abans + 1, IO.Directory.GetFiles(carpeta, "ConciliacioCompte_*.png").Length)
+        End Sub
+
+        <Test>
         Public Sub PunteigBancari_AparellaLExtracteAmbElMajor()
             Dim f As PunteigBancari = ObrePunteig()
             Dim dif As DataTable = f.DsGral.ResumPunteigBanc
@@ -260,6 +289,10 @@ Namespace ProvesDiariMajor
             Dim banc As DsDades.ResumPunteigBancRow = f.DsGral.ResumPunteigBanc.Select("Origen='Banc'").Single()
             banc.Sel = True
             Assert.AreEqual("62600001", banc.ComptePont)
+            ' The blank row the grid commits is no movement and is skipped.
+            Dim buida As DsDades.ResumPunteigBancRow = f.DsGral.ResumPunteigBanc.NewResumPunteigBancRow()
+            buida.ComptePont = "62600001"
+            f.DsGral.ResumPunteigBanc.AddResumPunteigBancRow(buida)
             f.bIntAuto.PerformClick()
             Espera()
             Assert.AreEqual(12.5, CDbl(Escalar("Select Debit From major Where IdEmpresa=9004 And Operacio=5 And Compte='62600001'")))
@@ -368,6 +401,8 @@ Namespace ProvesDiariMajor
                 If f.GetType().Name = "MessageBoxForm" Then
                     Missatges.Add(CStr(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)))
                     f.DialogResult = DialogResult.OK
+                ElseIf f.GetType().Name = "DialogForm" Then
+                    f.Controls.OfType(Of Button)().First(Function(b) b.Text = "OK").PerformClick()
                 End If
             Next
         End Sub
