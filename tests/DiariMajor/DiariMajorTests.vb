@@ -385,7 +385,7 @@ Namespace ProvesDiariMajor
         End Sub
     End Class
 
-    ''' <summary>Answers the message boxes the forms open during a test and keeps their texts.</summary>
+    ''' <summary>Answers the message boxes (keeping their texts) and the print dialog the forms open during a test.</summary>
     Public Class Dialegs
         Implements IDisposable
 
