@@ -75,3 +75,60 @@ INSERT INTO concepte (Clau, Concepte, Diari, IdEmpresa, NomExercici) VALUES ('1'
 
 -- The country PlaComptes proposes for a new account (CodiPais 376).
 INSERT INTO paissos (CodiPais, Nom) VALUES (376, 'Andorra');
+
+-- Official balance layouts of the balance types that nothing fills (VisorBalanc reads the table of the type,
+-- rows for every company); the other seven come from 013_ProgConf/src/Actualitzacio, loaded by the verifier.
+-- Balance type 6: balance sheet.
+INSERT INTO balancactiupassiu (Grup1, Grup2, Grup3, Intitulat, ComptesPositius, ComptesNegatius, NomFitxer) VALUES
+('ACTIU', 'A', NULL, 'A) Actiu no corrent', '2', '', 'ImpBalancActiuPassiu'),
+('ACTIU', 'A', 'I', 'I. Immobilitzat intangible', '20,280,290', '', 'ImpBalancActiuPassiu'),
+('ACTIU', 'A', 'II', 'II. Immobilitzat material', '21,23,281,291', '', 'ImpBalancActiuPassiu'),
+('ACTIU', 'A', 'III', 'III. Inversions immobiliàries', '22,282,292', '', 'ImpBalancActiuPassiu'),
+('ACTIU', 'A', 'IV', 'IV. Inversions financeres a llarg termini', '24,25,26,293,294,295,296,297,298', '', 'ImpBalancActiuPassiu'),
+('ACTIU', 'B', NULL, 'B) Actiu corrent', '3,43,44,460,470,471,472,473,490,480,53,54,57,59', '', 'ImpBalancActiuPassiu'),
+('ACTIU', 'B', 'I', 'I. Existències', '3', '', 'ImpBalancActiuPassiu'),
+('ACTIU', 'B', 'II', 'II. Deutors comercials i altres comptes a cobrar', '43,44,460,470,471,472,473,490', '', 'ImpBalancActiuPassiu'),
+('ACTIU', 'B', 'III', 'III. Inversions financeres a curt termini', '53,54,59', '', 'ImpBalancActiuPassiu'),
+('ACTIU', 'B', 'IV', 'IV. Periodificacions a curt termini', '480', '', 'ImpBalancActiuPassiu'),
+('ACTIU', 'B', 'V', 'V. Efectiu i altres actius líquids', '57', '', 'ImpBalancActiuPassiu'),
+('ACTIU', 'T', NULL, 'TOTAL ACTIU (A+B)', '2,3,43,44,460,470,471,472,473,490,480,53,54,57,59', '', 'ImpBalancActiuPassiu'),
+('PASSIU', 'A', NULL, 'A) Patrimoni net', '', '10,11,12,13,6,7', 'ImpBalancActiuPassiu'),
+('PASSIU', 'A', 'I', 'I. Capital', '', '10', 'ImpBalancActiuPassiu'),
+('PASSIU', 'A', 'II', 'II. Reserves', '', '11', 'ImpBalancActiuPassiu'),
+('PASSIU', 'A', 'III', 'III. Resultats d''exercicis anteriors', '', '120,121', 'ImpBalancActiuPassiu'),
+('PASSIU', 'A', 'IV', 'IV. Resultat de l''exercici', '', '129,6,7', 'ImpBalancActiuPassiu'),
+('PASSIU', 'A', 'V', 'V. Subvencions, donacions i llegats rebuts', '', '13', 'ImpBalancActiuPassiu'),
+('PASSIU', 'B', NULL, 'B) Passiu no corrent', '', '14,15,16,17,18', 'ImpBalancActiuPassiu'),
+('PASSIU', 'B', 'I', 'I. Provisions a llarg termini', '', '14', 'ImpBalancActiuPassiu'),
+('PASSIU', 'B', 'II', 'II. Deutes a llarg termini', '', '15,16,17,18', 'ImpBalancActiuPassiu'),
+('PASSIU', 'C', NULL, 'C) Passiu corrent', '', '40,41,465,475,476,477,485,50,51,52,55,56', 'ImpBalancActiuPassiu'),
+('PASSIU', 'C', 'I', 'I. Deutes a curt termini', '', '50,51,52,55,56', 'ImpBalancActiuPassiu'),
+('PASSIU', 'C', 'II', 'II. Creditors comercials i altres comptes a pagar', '', '40,41,465,475,476,477', 'ImpBalancActiuPassiu'),
+('PASSIU', 'C', 'III', 'III. Periodificacions a curt termini', '', '485', 'ImpBalancActiuPassiu'),
+('PASSIU', 'T', NULL, 'TOTAL PATRIMONI NET I PASSIU (A+B+C)', '', '10,11,12,13,6,7,14,15,16,17,18,40,41,465,475,476,477,485,50,51,52,55,56', 'ImpBalancActiuPassiu');
+-- Balance type 7: profit and loss account.
+INSERT INTO balancap7 (Grup1, Grup2, Grup3, Intitulat, ComptesPositius, ComptesNegatius, NomFitxer) VALUES
+('PG', '1', NULL, '1. Vendes i prestació de serveis', '', '70', 'ImpBalancAP7'),
+('PG', '2', NULL, '2. Variació d''existències', '', '61,71', 'ImpBalancAP7'),
+('PG', '3', NULL, '3. Aprovisionaments', '', '60', 'ImpBalancAP7'),
+('PG', '4', NULL, '4. Altres ingressos d''explotació', '', '73,74,75', 'ImpBalancAP7'),
+('PG', '5', NULL, '5. Despeses de personal', '', '64', 'ImpBalancAP7'),
+('PG', '6', NULL, '6. Altres despeses d''explotació', '', '62,631,634,636,639,65', 'ImpBalancAP7'),
+('PG', '7', NULL, '7. Amortització de l''immobilitzat', '', '68', 'ImpBalancAP7'),
+('PG', '8', NULL, '8. Deterioraments i resultats per alienacions', '', '67,69,77,79', 'ImpBalancAP7'),
+('PG', 'A', NULL, 'A) RESULTAT D''EXPLOTACIÓ (1 a 8)', '', '60,61,62,631,634,636,639,64,65,68,70,71,73,74,75,67,69,77,79', 'ImpBalancAP7'),
+('PG', '9', NULL, '9. Ingressos financers', '', '76', 'ImpBalancAP7'),
+('PG', '10', NULL, '10. Despeses financeres', '', '66', 'ImpBalancAP7'),
+('PG', 'B', NULL, 'B) RESULTAT FINANCER (9+10)', '', '66,76', 'ImpBalancAP7'),
+('PG', 'C', NULL, 'C) RESULTAT ABANS D''IMPOSTOS (A+B)', '', '60,61,62,631,634,636,639,64,65,66,67,68,69,70,71,73,74,75,76,77,79', 'ImpBalancAP7'),
+('PG', '11', NULL, '11. Impost sobre beneficis', '', '630', 'ImpBalancAP7'),
+('PG', 'D', NULL, 'D) RESULTAT DE L''EXERCICI (C+11)', '', '6,7', 'ImpBalancAP7');
+-- Balance type 8: balance sheet by its main parts.
+INSERT INTO balancap8 (Grup1, Grup2, Grup3, Intitulat, ComptesPositius, ComptesNegatius, NomFitxer) VALUES
+('ACTIU', 'A', NULL, 'A) Actiu no corrent', '2', '', 'ImpBalancAP8'),
+('ACTIU', 'B', NULL, 'B) Actiu corrent', '3,43,44,460,470,471,472,473,490,480,53,54,57,59', '', 'ImpBalancAP8'),
+('ACTIU', 'T', NULL, 'TOTAL ACTIU (A+B)', '2,3,43,44,460,470,471,472,473,490,480,53,54,57,59', '', 'ImpBalancAP8'),
+('PASSIU', 'A', NULL, 'A) Patrimoni net', '', '10,11,12,13,6,7', 'ImpBalancAP8'),
+('PASSIU', 'B', NULL, 'B) Passiu no corrent', '', '14,15,16,17,18', 'ImpBalancAP8'),
+('PASSIU', 'C', NULL, 'C) Passiu corrent', '', '40,41,465,475,476,477,485,50,51,52,55,56', 'ImpBalancAP8'),
+('PASSIU', 'T', NULL, 'TOTAL PATRIMONI NET I PASSIU (A+B+C)', '', '10,11,12,13,6,7,14,15,16,17,18,40,41,465,475,476,477,485,50,51,52,55,56', 'ImpBalancAP8');

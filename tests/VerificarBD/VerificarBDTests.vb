@@ -79,6 +79,25 @@ Namespace Verificacio
         End Sub
 
         <Test>
+        Public Sub OmplirTaulesBalAP_LoadsTheOfficialBalanceLayoutsOfTheProgramFolder()
+            Dim taules As String() = {"balancap9", "balancap10", "balanc805a1", "balanc805a2", "balanc805a4", "balanc805b1", "balanc805b2"}
+            con.ExecutaInsert("Create Database " & Prova)
+            For Each taula As String In taules
+                con.ExecutaInsert("Create Table " & Prova & "." & taula & " Like hermesg2." & taula)
+            Next
+            con.myCon.ChangeDatabase(Prova)
+            Dim v As New VerficadorBD()
+            v.passarCon(con)
+            Invoca(v, "OmplirTaulesBalAP")
+            CollectionAssert.IsEmpty(r.Missatges)
+            For Each taula As String In taules
+                Assert.Less(0, CInt(Escalar(con, "Select count(*) From " & taula & " Where Intitulat<>'' And NomFitxer<>'' And IdEmpresa Is Null")), taula)
+            Next
+            ' Empty lists stay empty text, which the XML generator compares with "".
+            Assert.AreEqual("A) Actiu no corrent|2||B2_01_N|B2_01_N1", Escalar(con, "Select concat_ws('|', Intitulat, ComptesPositius, ComptesNegatius, Xml1, Xml2) From balanc805b2 Order By Id Limit 1"))
+        End Sub
+
+        <Test>
         Public Sub VerificarMajor_ReportsUnbalancedAndOutOfYearOperationsAndIGIMismatches()
             con.ExecutaInsert("Insert Into exercicis (IdEmpresa, DataInici, DataFinal, Tipus, NomExercici) Values (9016, '2026-01-01', '2026-12-31', 'Complert', '9016')")
             Apunt(1, 1, "10/03/2026", "57200001", 100, 0) : Apunt(1, 2, "10/03/2026", "70000001", 0, 100)
