@@ -89,7 +89,7 @@ Partial Public Class ExecucioBalanc
 
                 ' The file name contains spaces, e.g. "AcmeSL 2024 Balanc805B2.xml". Create
                 ' replaces any existing file of that name.
-                Dim xmlWriter As Object = XmlWriter.Create(ruta & "/" & document_name & ".xml", settings)
+                Dim xmlWriter As Object = Xml.XmlWriter.Create(ruta & "/" & document_name & ".xml", settings)
 
                 'Obrim document XML
                 xmlWriter.WriteProcessingInstruction("xml", "version='1.0' encoding='UTF-8'")

@@ -304,6 +304,23 @@ Namespace ProvesBalanc
         End Sub
 
         <Test>
+        Public Sub GenerarXML_Balanc805b2_EscriuElFitxerAmbLesEtiquetes()
+            Dim fitxer As String = IO.Path.Combine(IO.Path.GetTempPath(), "Empresaprova9003 B2026 Balanc805B2.xml")
+            IO.File.Delete(fitxer)
+            con.ExecutaInsert("Update configuracio Set Balancos='" & IO.Path.GetTempPath().Replace("\", "\\") & "' Where IdEmpresa=9003")
+            con.ExecutaInsert("Insert Into balanc805b2 (Grup1, Intitulat, ComptesPositius, ComptesNegatius, NomFitxer, NomExercici, IdEmpresa, Xml1, Xml2) Values ('A', 'Vendes', '7', '', 'Imp805b2', 'B2026', 9003, 'V1', 'V2')")
+            Dim f As ExecucioBalanc = Execucio(Definicio("XML", 13))
+            ' Behind the module check of BtGenerarXML: the job it starts.
+            Dim generar As MethodInfo = GetType(ExecucioBalanc).GetMethod("visualitzaLlistat", BindingFlags.NonPublic Or BindingFlags.Instance)
+            generar.Invoke(f, {[Enum].Parse(generar.GetParameters()(0).ParameterType, "generarXML")})
+            Espera()
+            Assert.That(dialegs.Missatges.Single(), Does.Contain("correctament"))
+            Dim xml As String = IO.File.ReadAllText(fitxer)
+            IO.File.Delete(fitxer)
+            Assert.That(xml, Does.Contain("<V1 form=""85B2"" offset=""0"">-100</V1>"))
+        End Sub
+
+        <Test>
         Public Sub Nivell_NomesComptesDeDosDigitsAmbElTotal()
             Dim f As ExecucioBalanc = Execucio(Definicio("NIVELL", 2))
             f.nudNivell.Value = 2
