@@ -438,6 +438,7 @@ Partial Class MantenimentVenciments
         '
         'DGVisor
         '
+        Me.DGVisor.AllowUserToAddRows = False
         Me.DGVisor.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
             Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)

@@ -81,6 +81,23 @@ Namespace ProvesVenciments
             Assert.AreEqual(1L, Quants("Select Count(*) From venciment Where IdEmpresa=9015"))
         End Sub
 
+        ''' <summary>Borrar deletes the due date selected in the list and saves no row the user did not fill.</summary>
+        <Test>
+        Public Sub MantenimentVenciments_BorrarEsborraNomesElVencimentTriat()
+            Dim a = Venciment(con, 43000001, "10/02/2026", 100, 0)
+            Dim b = Venciment(con, 43000002, "11/02/2026", 200, 0)
+            Dim c = Venciment(con, 40000001, "12/02/2026", 0, 300)
+            Dim f = Obre(Of MantenimentVenciments)()
+            For Each id In {c, a}
+                f.DGVisor.CurrentCell = f.DGVisor.Rows.Cast(Of DataGridViewRow).First(Function(r) id.Equals(r.Cells("Id").Value)).Cells("CompteDGV")
+                f.TbtBorrarVenciment.PerformClick()
+                Espera()
+            Next
+            Assert.AreEqual(CStr(b), CStr(Escalar(con, "Select Group_Concat(id) From venciment Where IdEmpresa=9015")))
+            Assert.AreEqual(0L, Quants("Select Count(*) From venciment Where id>" & c & " And IdEmpresa Is Null"))
+            Assert.AreEqual({b}, f.DsGral.Venciments.Select(Function(r) r.id).ToArray())
+        End Sub
+
         <Test>
         Public Sub VisuaVenciment_DonaAlVisorElsVencimentsDelRangIElCompteMaxim()
             Venciment(con, 43000001, "10/02/2026", 100, 0)
