@@ -265,6 +265,8 @@ Public Class MantenimentVenciments
         ' With SetAllValues False the generated UPDATE writes only the columns whose value changed
         ' in the row.
         cb.SetAllValues = False
+        ' Data is a DateTime in the list; dt_RowUpdating sends it as the dd/MM/yyyy text venciment keeps.
+        AddHandler dt.RowUpdating, AddressOf dt_RowUpdating
         ' omplim la dataset
         Try
             ' Changing DataType throws once the table holds rows, which is why this runs after
@@ -291,6 +293,14 @@ Public Class MantenimentVenciments
         End Try
 
         Me.Cursor = cur
+    End Sub
+    ''' <summary>
+    ''' Writes the date as dd/MM/yyyy, without a time, as the lists that cut it with Substring expect
+    ''' </summary>
+    Private Sub dt_RowUpdating(ByVal sender As Object, ByVal e As MySqlRowUpdatingEventArgs)
+        For Each p As MySqlParameter In e.Command.Parameters
+            If p.SourceColumn = "Data" AndAlso TypeOf p.Value Is Date Then p.Value = CDate(p.Value).ToString("dd/MM/yyyy")
+        Next
     End Sub
     ''' <summary>
     ''' Es carrega el que s'ha de posar en els combos

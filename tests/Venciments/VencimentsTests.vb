@@ -54,16 +54,17 @@ Namespace ProvesVenciments
             f.TxtDebit.Text = "150,25"
             f.TBTGuardar.PerformClick()
             Espera()
-            Assert.AreEqual(1L, Quants("Select Count(*) From venciment Where IdEmpresa=9015 And compte=43000001 And Data Like '15/03/2026%' And Debit=150.25 And Import=150.25 And Credit Is Null"))
+            Assert.AreEqual(1L, Quants("Select Count(*) From venciment Where IdEmpresa=9015 And compte=43000001 And Data='15/03/2026' And Debit=150.25 And Import=150.25 And Credit Is Null"))
 
             Dim fila = f.DGVisor.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells("CompteDGV").Value) = "43000001")
             f.DGVisor.CurrentCell = fila.Cells("CompteDGV")
             Invoca(f, "DGVisor_CellMouseDoubleClick", f.DGVisor, New DataGridViewCellMouseEventArgs(0, fila.Index, 0, 0, New MouseEventArgs(MouseButtons.Left, 2, 0, 0, 0)))
             Assert.AreEqual("Fra 7", f.TxtConcepte.Text)
             f.TxtDebit.Text = "99,5"
+            f.DataVenciment.Value = New Date(2026, 3, 20)
             f.TBTGuardar.PerformClick()
             Espera()
-            Assert.AreEqual(1L, Quants("Select Count(*) From venciment Where IdEmpresa=9015 And Debit=99.5 And Import=99.5"))
+            Assert.AreEqual(1L, Quants("Select Count(*) From venciment Where IdEmpresa=9015 And Debit=99.5 And Import=99.5 And Data='20/03/2026'"))
             Assert.AreEqual(1L, Quants("Select Count(*) From venciment Where IdEmpresa=9015"))
 
             ' In the same session: the list shows the edited row, and a second one is added and deleted.
