@@ -81,7 +81,7 @@ Partial Public Class DsGeneral
                 "AnteriorPositiu:Double,AnteriorNegatiu:Double,NomFitxer:String,NomExercici:String,IdEmpresa:Int64"))
         Tables.Add(New Taula("BalancAP10", "Id:Int64,Grup1:String,Grup2:String,Grup3:String,Grup4:String,Grup5:String,Intitulat:String," &
                 "ComptesPositius:String,ComptesNegatius:String,AnyCursPositiu:Double,AnyCursNegatiu:Double," &
-                "AnteriorPositiu:Double,AnteriorNegatiu:Double,NomFitxer:String,NomExercici:String,IdEmpresa:Int64"))
+                "AnteriorPositiu:Double,AnteriorNegatiu:Double,NomFitxer:String,NomExercici:String,IdEmpresa:Int64,Xml1:String,Xml2:String"))
     End Sub
 
     Public ReadOnly Property PlaCompte As DataTable

@@ -166,10 +166,9 @@ Partial Public Class ImportacioHermes
     End Sub
 
     ''' <summary>
-    ''' Each table is merged in its own Try. When the file lacks a table, ds.Tables returns Nothing,
-    ''' Merge throws, and only that table is skipped. With preserveChanges False and
-    ''' MissingSchemaAction.Ignore, incoming values replace rows with the same key, and columns
-    ''' unknown to the typed table are dropped.
+    ''' Each table is merged in its own Try, so an error skips only that table. ds is read with
+    ''' DsGeneral's tables, so a table the file lacks merges no rows. With preserveChanges False
+    ''' and MissingSchemaAction.Ignore, incoming values replace rows with the same key.
     ''' </summary>
     Private Function dadesXML2DsGeneral() As Object
         dadesXML2DsGeneral = True
@@ -245,7 +244,7 @@ Partial Public Class ImportacioHermes
         Try
             ' Configuration is replaced only when the file has at least one Config row. The delete
             ' and refill run first so the merged row does not clash with a stored one. If the file
-            ' has no Config table, the Rows access throws and is caught, and nothing is merged.
+            ' has no Config rows, nothing is merged.
             If ds.Tables("Config").Rows.Count > 0 Then
                 Try
                     con.ExecutaInsert("Delete From configuracio Where Idempresa=" + idEmpresa.ToString)

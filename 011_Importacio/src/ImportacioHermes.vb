@@ -272,7 +272,7 @@ Partial Public Class ImportacioHermes
     Dim CBConfiguracio As MySqlCommandBuilder
     Dim CBBalancAP, CBBalancAP7, CBBalancAP8, CBBalancAP9, CBBalancAP10 As MySqlCommandBuilder
     Dim CBPeriodes As MySqlCommandBuilder
-    Dim ds As New DataSet
+    Dim ds As New DsGeneral
     Dim RecuperacioOk As Boolean = False
     Dim HiHaMoneda, hihaConceptes, hihaComptes As Boolean
     Dim hihaMajor, HiHaBalanc, HiHaExer, hihaCC, hihaMO As Boolean

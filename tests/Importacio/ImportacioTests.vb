@@ -40,6 +40,7 @@ Namespace ProvesImportacio
                               "(43000001, '15/04/2026', 1, '1', 'Factura 1', 1234.56, 1234.56, 9111, 20, '2026')")
             con.ExecutaInsert("Insert Into periodes (IdEmpresa, NomExercici, DataInici, DataFinal) Values (9111, '2026', '2026-01-01', '2026-03-31')")
             con.ExecutaInsert("Insert Into concepte (Clau, Concepte, IdEmpresa, NomExercici, IGIValor) Values ('IV', 'Venda amb IGI', 9111, '2026', 4.5)")
+            con.ExecutaInsert("Insert Into diari (Diari, Designacio, Nom, IdEmpresa) Values (1, 'General', 'General', 9111)")
             For Each taula In {"balancactiupassiu", "balancap9"}
                 con.ExecutaInsert("Insert Into " & taula & " (Grup1, Intitulat, ComptesPositius, NomExercici, IdEmpresa) Values ('A', 'Actiu " & taula & "', '2,3', '2026', 9111)")
             Next
@@ -47,8 +48,8 @@ Namespace ProvesImportacio
 
         ''' <summary>
         ''' The company is exported, its data changed, and restored from the export through the form:
-        ''' the ledger, chart, due dates, periods, years, concepts and balance layouts come back as
-        ''' they were.
+        ''' the ledger, chart, due dates, periods, years, concepts, journals and balance layouts come
+        ''' back as they were.
         ''' </summary>
         <Test>
         Public Sub ExportarIRecuperar_TornaLesMateixesDades()
@@ -61,6 +62,7 @@ Namespace ProvesImportacio
                 "Select DataInici, DataFinal, EstatExercici, NomExercici From exercicis Where IdEmpresa=9111",
                 "Select id, NomMoneda, Valor From moneda Where IdEmpresa=9111",
                 "Select Clau, Concepte, Imports, IGIValor From concepte Where IdEmpresa=9111",
+                "Select Diari, Designacio, Nom From diari Where IdEmpresa=9111",
                 "Select Grup1, Intitulat, ComptesPositius, NomExercici From balancactiupassiu Where IdEmpresa=9111",
                 "Select Grup1, Intitulat, ComptesPositius, NomExercici From balancap9 Where IdEmpresa=9111"}
             Dim abans As String() = consultes.Select(Function(s) Prova.Files(con, s)).ToArray()
