@@ -13,7 +13,8 @@ Imports System.IO
 '''   amount, 150-154 surcharge %, 155-168 surcharge, 169-173 withholding %, 174-187 withholding,
 '''   188-189 Impreso, 190 OperacionSujetaIVA, 191-196 cost centre, 197-199 currency code, 200
 '''   TipusMoneda, 201 RegistroAnalitico, 202-251 reserve, 252 ReservaB, 253 currency (E),
-'''   254 IndicadorGenerado. A detail with a VAT amount also gives the VAT line (siIVA = 1).
+'''   254 IndicadorGenerado. A detail with a VAT amount also gives the VAT line (siIVA = 1,
+'''   its rate in IGIValor).
 ''' - "C" account: 58 ActuSaldoIni, 59-72 opening balance, 73-86 NIF, 87-116 address, 117-146 town,
 '''   147-158 phone, 159-162 extension, 163-174 fax, 175-204 e-mail, 205-250 Ampliacion, 251
 '''   Reserva, 252 ReservaB, 253 MonedaEnlace, 254 IndicadorGenerado (IndicadorEnlace blank).
@@ -57,6 +58,7 @@ Public Class clsA3SuEnlace2XML
                 Dim empresa As Integer = CInt(Camp(linia, 2, 5))
                 If Not empreses.ContainsKey(empresa) Then
                     empreses(empresa) = New DataSetA3ToXML
+                    empreses(empresa).LlibreMajor.Columns.Add("IGIValor")
                     Dim fitxer As String = Path.Combine(outDir, "G2Hermes" & empresa & ".XML")
                     If afegir AndAlso File.Exists(fitxer) Then empreses(empresa).ReadXml(fitxer)
                 End If
@@ -124,6 +126,7 @@ Public Class clsA3SuEnlace2XML
                             r("RegistroAnalitico") = Camp(linia, 201, 1) : r("Reserva") = Camp(linia, 202, 50)
                             r("ReservaB") = Camp(linia, 252, 1) : r("IndicadorGenerado") = Camp(linia, 254, 1)
                             r("siIVA") = If(l = 1, "1", "0")
+                            If l = 1 Then r("IGIValor") = Camp(linia, 131, 5)
                             ds.LlibreMajor.Rows.Add(r)
                         Next
                 End Select

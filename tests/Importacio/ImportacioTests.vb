@@ -126,8 +126,8 @@ Namespace ProvesImportacio
 
         ''' <summary>
         ''' An A3 SuEnlace.DAT with a new client account, a sales invoice (total, base and 21% tax)
-        ''' and its due date converts and imports: the account, a balanced operation with the tax on
-        ''' the sales tax account, and the due date.
+        ''' and its due date converts and imports: the account, a balanced operation with the tax and
+        ''' its rate on the sales tax account, and the due date.
         ''' </summary>
         <Test>
         Public Sub ImportacioExterior_SuEnlaceDat()
@@ -143,8 +143,8 @@ Namespace ProvesImportacio
             Importa()
 
             Assert.AreEqual("Client dos|43", Prova.Files(con, "Select Designacio, CompteSuperior From placompte Where IdEmpresa=9111 And Compte=43000002"))
-            Assert.AreEqual("43000002|121||Diari|10/03/2026" & vbLf & "70000000||100|Diari|10/03/2026" & vbLf & "47700000||21|Diari|10/03/2026",
-                            Prova.Files(con, "Select Compte, Debit, Credit, EstatOperacio, Dates From major Where IdEmpresa=9111 Order By Apunt"))
+            Assert.AreEqual("43000002|121||Diari|10/03/2026|" & vbLf & "70000000||100|Diari|10/03/2026|" & vbLf & "47700000||21|Diari|10/03/2026|21",
+                            Prova.Files(con, "Select Compte, Debit, Credit, EstatOperacio, Dates, IGIValor From major Where IdEmpresa=9111 Order By Apunt"))
             Assert.AreEqual("43000002|15/04/2026|121", Prova.Files(con, "Select compte, Data, Import From venciment Where IdEmpresa=9111"))
             Assert.IsTrue(IO.Directory.GetFiles(IO.Path.Combine(carpeta, "Anteriors")).Any(Function(n) n.EndsWith("Suenlace.DAT")))
         End Sub
