@@ -40,6 +40,7 @@ Namespace ProvesImportacio
                               "(43000001, '15/04/2026', 1, '1', 'Factura 1', 1234.56, 1234.56, 9111, 20, '2026')")
             con.ExecutaInsert("Insert Into periodes (IdEmpresa, NomExercici, DataInici, DataFinal) Values (9111, '2026', '2026-01-01', '2026-03-31')")
             con.ExecutaInsert("Insert Into concepte (Clau, Concepte, IdEmpresa, NomExercici, IGIValor) Values ('IV', 'Venda amb IGI', 9111, '2026', 4.5)")
+            con.ExecutaInsert("Insert Into diari (Diari, Designacio, Nom, IdEmpresa) Values (1, 'General', 'General', 9111)")
             For Each taula In {"balancactiupassiu", "balancap9"}
                 con.ExecutaInsert("Insert Into " & taula & " (Grup1, Intitulat, ComptesPositius, NomExercici, IdEmpresa) Values ('A', 'Actiu " & taula & "', '2,3', '2026', 9111)")
             Next
@@ -47,8 +48,8 @@ Namespace ProvesImportacio
 
         ''' <summary>
         ''' The company is exported, its data changed, and restored from the export through the form:
-        ''' the ledger, chart, due dates, periods, years, concepts and balance layouts come back as
-        ''' they were.
+        ''' the ledger, chart, due dates, periods, years, concepts, journals and balance layouts come
+        ''' back as they were.
         ''' </summary>
         <Test>
         Public Sub ExportarIRecuperar_TornaLesMateixesDades()
@@ -61,6 +62,7 @@ Namespace ProvesImportacio
                 "Select DataInici, DataFinal, EstatExercici, NomExercici From exercicis Where IdEmpresa=9111",
                 "Select id, NomMoneda, Valor From moneda Where IdEmpresa=9111",
                 "Select Clau, Concepte, Imports, IGIValor From concepte Where IdEmpresa=9111",
+                "Select Diari, Designacio, Nom From diari Where IdEmpresa=9111",
                 "Select Grup1, Intitulat, ComptesPositius, NomExercici From balancactiupassiu Where IdEmpresa=9111",
                 "Select Grup1, Intitulat, ComptesPositius, NomExercici From balancap9 Where IdEmpresa=9111"}
             Dim abans As String() = consultes.Select(Function(s) Prova.Files(con, s)).ToArray()
@@ -124,8 +126,8 @@ Namespace ProvesImportacio
 
         ''' <summary>
         ''' An A3 SuEnlace.DAT with a new client account, a sales invoice (total, base and 21% tax)
-        ''' and its due date converts and imports: the account, a balanced operation with the tax on
-        ''' the sales tax account, and the due date.
+        ''' and its due date converts and imports: the account, a balanced operation with the tax and
+        ''' its rate on the sales tax account, and the due date.
         ''' </summary>
         <Test>
         Public Sub ImportacioExterior_SuEnlaceDat()
@@ -141,8 +143,8 @@ Namespace ProvesImportacio
             Importa()
 
             Assert.AreEqual("Client dos|43", Prova.Files(con, "Select Designacio, CompteSuperior From placompte Where IdEmpresa=9111 And Compte=43000002"))
-            Assert.AreEqual("43000002|121||Diari|10/03/2026" & vbLf & "70000000||100|Diari|10/03/2026" & vbLf & "47700000||21|Diari|10/03/2026",
-                            Prova.Files(con, "Select Compte, Debit, Credit, EstatOperacio, Dates From major Where IdEmpresa=9111 Order By Apunt"))
+            Assert.AreEqual("43000002|121||Diari|10/03/2026|" & vbLf & "70000000||100|Diari|10/03/2026|" & vbLf & "47700000||21|Diari|10/03/2026|21",
+                            Prova.Files(con, "Select Compte, Debit, Credit, EstatOperacio, Dates, IGIValor From major Where IdEmpresa=9111 Order By Apunt"))
             Assert.AreEqual("43000002|15/04/2026|121", Prova.Files(con, "Select compte, Data, Import From venciment Where IdEmpresa=9111"))
             Assert.IsTrue(IO.Directory.GetFiles(IO.Path.Combine(carpeta, "Anteriors")).Any(Function(n) n.EndsWith("Suenlace.DAT")))
         End Sub
