@@ -136,6 +136,9 @@ Partial Public Class EntradaDades
         dtAdapter.Fill(DsMajorEdit, "LlibreMajor")
         ' A line the user adds carries the operation's date (the date picker is bound to it).
         DsMajorEdit.LlibreMajor.Columns("Dates").DefaultValue = DtFecha.Value.ToString("dd/MM/yyyy")
+        ' A line typed with no concept key carries the free concept's key (a line with no key is
+        ' taken for an unsaved one and left out of the save, treureFilesCMTM).
+        DsMajorEdit.LlibreMajor.Columns("Clau").DefaultValue = ConceptFree
     End Sub
 #End Region
 
@@ -428,7 +431,7 @@ Partial Public Class EntradaDades
             Exit Sub
         End If
         If MsgBox("Desitja borrar la operació.", MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2) <> MsgBoxResult.Yes Then Exit Sub
-        For Each fila As DataRow In DsMajorEdit.LlibreMajor.Rows
+        For Each fila As DataRow In DsMajorEdit.LlibreMajor.Select()
             fila.Delete()
         Next
         dtAdapter.Update(DsMajorEdit, "LlibreMajor")

@@ -110,8 +110,12 @@ Partial Public Class frmPagCobr
             Dim sql As String = "Select * From bancs Where IdEmpresa=?IdEmpresa order by Perdefecte desc, NomBanc"
             Dim da As MySqlDataAdapter = New MySqlDataAdapter(sql, con.myCon)
             da.SelectCommand.Parameters.AddWithValue("?IdEmpresa", GV.GVIdEmpresa)
-            ' A MySQL error leaves the bank list empty without a message.
+            ' A MySQL error leaves the bank list empty without a message. The list is handed to the
+            ' bank combo once the reader is closed: the combo's selection reads the bank's account.
+            BancsBindingSource.RaiseListChangedEvents = False
             da.Fill(DsMajor, "Bancs")
+            BancsBindingSource.RaiseListChangedEvents = True
+            BancsBindingSource.ResetBindings(False)
         Catch ex As MySqlException
 
         End Try

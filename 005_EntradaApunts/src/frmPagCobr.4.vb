@@ -175,6 +175,13 @@ Partial Public Class frmPagCobr
         End If
     End Sub
 
+    ''' <summary>
+    ''' The due dates are selected as the screen shows, and again as a date of the filter is left.
+    ''' </summary>
+    Private Sub frmPagCobr_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown, dtInici.LostFocus, dtFi.LostFocus
+        seleccionarVenciments()
+    End Sub
+
     Private Sub TxtCompte_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtCompte.LostFocus
         If TxtCompte.Text.Trim <> "" Then TxtDescCompte.Text = getDescCompte(TxtCompte.Text.Trim)
     End Sub

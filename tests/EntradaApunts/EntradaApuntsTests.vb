@@ -149,6 +149,43 @@ Namespace ProvesEntradaApunts
             Assert.AreEqual(2L, CLng(e.Valor("Select count(*) From major Where IdEmpresa=9005 And Operacio=1 And EstatOperacio='Esborrany'")))
             Assert.IsTrue(e.Missatges.Exists(Function(m) m.Contains("no quadra")))
         End Sub
+
+        <Test>
+        Public Sub OperacioDesada_EsModificaIEsDuplica()
+            Linia(0, "5720001", "Cobrament", "100", "")
+            Linia(1, "4300001", "Cobrament", "", "100")
+            f.TBTGuardar.PerformClick()
+            ' The saved operation, opened again, keeps an edited amount.
+            f.TBTPrimer.PerformClick()
+            Escriu(f.DGVEditable, 0, "Debit", "200")
+            Escriu(f.DGVEditable, 1, "Credit", "200")
+            f.TBTGuardar.PerformClick()
+            Assert.AreEqual(200.0, CDbl(e.Valor("Select Sum(Debit) From major Where IdEmpresa=9005 And Operacio=1")), String.Join("|", e.Missatges))
+            Assert.AreEqual(2L, CLng(e.Valor("Select count(*) From major Where IdEmpresa=9005 And Operacio=1 And Credit=200 Or IdEmpresa=9005 And Operacio=1 And Debit=200")))
+            ' Its copy opens on the screen.
+            Dim duplicat As Boolean = False
+            e.Accio = Sub(d As Form)
+                          Dim dup As DuplicarOpers = TryCast(d, DuplicarOpers)
+                          If dup Is Nothing OrElse duplicat Then Exit Sub
+                          duplicat = True
+                          dup.tbOperacions.Text = "1"
+                          dup.dtpData.Value = #6/20/2025#
+                          dup.btnDuplicar.PerformClick()
+                      End Sub
+            f.TBTDuplicar.PerformClick()
+            Assert.AreEqual("2", f.TxtOp.Text)
+            Assert.AreEqual(2, f.DGVEditable.Rows.Count)
+            Assert.AreEqual(#6/20/2025#, f.DtFecha.Value.Date)
+        End Sub
+
+        <Test>
+        Public Sub OperacioNoDesada_EsBorra()
+            Linia(0, "5720001", "Pagament", "", "80")
+            e.Invoca(f, "TxtOp_Click", f.TxtOp, EventArgs.Empty)
+            f.TBTBorrar.PerformClick()
+            Assert.AreEqual(0L, CLng(e.Valor("Select count(*) From major Where IdEmpresa=9005")))
+            Assert.IsTrue(f.TxtOp.ReadOnly)
+        End Sub
     End Class
 
     <TestFixture>
@@ -231,12 +268,38 @@ Namespace ProvesEntradaApunts
             f.Show()
             Application.DoEvents()
             Assert.AreEqual(1, f.gVenciments.Rows.Count)
+            ' The default bank's account is read with no warning.
+            Assert.AreEqual("5720001", f.txtCompteBanc.Text)
+            Assert.IsEmpty(e.Missatges)
             f.bTots.PerformClick()
             Assert.AreEqual("121,00", f.tImportTotal.Text)
             f.bPagCobr.PerformClick()
             Assert.AreEqual(121.0, CDbl(e.Valor("Select Debit From major Where IdEmpresa=9005 And Compte='5720001'")))
             Assert.AreEqual(121.0, CDbl(e.Valor("Select Credit From major Where IdEmpresa=9005 And Compte='4300001'")))
             Assert.AreEqual(0L, CLng(e.Valor("Select count(*) From venciment Where IdEmpresa=9005")))
+            e.con.ExecutaInsert("Delete From bancs Where IdEmpresa=9005")
+        End Sub
+
+        <Test>
+        Public Sub PagCobr_SeleccionaEnMostrarIFiltraEnDeixarLaData()
+            e.con.ExecutaInsert("Insert Into bancs (CodiBanc, NomBanc, IdEmpresa, ComptePlaCompte, PerDefecte, Despeses, IGI) Values (1, 'Banc prova', 9005, '5720001', 1, 0, 0)")
+            Dim f As New frmPagCobr(e.con)
+            f.inicialitza(frmPagCobr.eTipus.cobrament)
+            ' A due date that arrives before the screen shows is on it.
+            e.con.ExecutaInsert("Insert Into venciment (compte, Data, Operacio, Apunt, Concepte, Debit, Credit, Clau, DescCompte, Divisa, Import, IdEmpresa, NomExercici) Values " &
+                                "(4300001, '30/06/2025', 3, '1', 'Factura 3', 121, Null, 'V', 'Client prova', 1, 121, 9005, '9005'), " &
+                                "(4300001, '30/09/2025', 4, '1', 'Factura 4', 50, Null, 'V', 'Client prova', 1, 50, 9005, '9005')")
+            f.Show()
+            Application.DoEvents()
+            Assert.AreEqual(2, f.gVenciments.Rows.Count)
+            ' Leaving the start date filters the list.
+            f.dtInici.Focus()
+            f.dtInici.Value = #8/1/2025#
+            f.dtInici.Checked = True
+            f.TxtCompte.Focus()
+            Application.DoEvents()
+            Assert.AreEqual(1, f.gVenciments.Rows.Count)
+            Assert.AreEqual("4", f.gVenciments.Rows(0).Cells("Operacio").Value.ToString)
             e.con.ExecutaInsert("Delete From bancs Where IdEmpresa=9005")
         End Sub
 
