@@ -286,7 +286,7 @@ Partial Public Class OperacionsPredef
         Return ret
     End Function
     Private Sub DGVEditable_AfterCellUpdate(sender As System.Object, e As Infragistics.Win.UltraWinGrid.CellEventArgs) Handles DGVEditable.AfterCellUpdate
-
+        If e.Cell.Column.Key = "Compte" Then AfegirDescCompte(e.Cell.Row.Index)
     End Sub
 
 

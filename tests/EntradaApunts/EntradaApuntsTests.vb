@@ -162,7 +162,11 @@ Namespace ProvesEntradaApunts
             f.TBTGuardar.PerformClick()
             Assert.AreEqual(200.0, CDbl(e.Valor("Select Sum(Debit) From major Where IdEmpresa=9005 And Operacio=1")), String.Join("|", e.Missatges))
             Assert.AreEqual(2L, CLng(e.Valor("Select count(*) From major Where IdEmpresa=9005 And Operacio=1 And Credit=200 Or IdEmpresa=9005 And Operacio=1 And Debit=200")))
-            ' Its copy opens on the screen.
+            ' Its copy opens on the screen, asked for while a line of the new operation is being typed.
+            f.DGVEditable.Focus()
+            f.DGVEditable.Rows(0).Cells("Compte").Activated = True
+            f.DGVEditable.BeginEdit(True)
+            f.DGVEditable.EditingControl.Text = "6290001"
             Dim duplicat As Boolean = False
             e.Accio = Sub(d As Form)
                           Dim dup As DuplicarOpers = TryCast(d, DuplicarOpers)
@@ -223,6 +227,9 @@ Namespace ProvesEntradaApunts
             f.TBTGuardar.PerformClick()
             Assert.AreEqual(2L, CLng(e.Valor("Select count(*) From opepredefi Where IdEmpresa=9005 And Operacio=1 And Dates='01/01/2025' And DataMax='31/12/2025'")))
             Assert.AreEqual(500.0, CDbl(e.Valor("Select Sum(Debit) From opepredefi Where IdEmpresa=9005")))
+            ' Each line keeps its account's description, as the journal entry does.
+            Assert.AreEqual("Despeses", e.Valor("Select DescCompte From opepredefi Where IdEmpresa=9005 And Compte='6290001'"))
+            Assert.AreEqual("Banc prova", e.Valor("Select DescCompte From opepredefi Where IdEmpresa=9005 And Compte='5720001'"))
             ' The list of predefined operations shows the saved one.
             f.TBTOpesInca.PerformClick()
             Assert.AreEqual(2, f.DsInca.LlibreOpePreDalvanix.Rows.Count)
@@ -312,9 +319,14 @@ Namespace ProvesEntradaApunts
             f.Show()
             Application.DoEvents()
             f.TBTUltim.PerformClick()
+            f.DataMax.Focus()
             f.TBTBorrar.PerformClick()
             Assert.IsTrue(e.Missatges.Exists(Function(m) m.Contains("venciment lligat")), String.Join("|", e.Missatges))
             Assert.AreEqual(0L, CLng(e.Valor("Select count(*) From opepredefi Where IdEmpresa=9005")))
+            ' With no error, and the screen closes cleanly.
+            Assert.AreEqual(1, e.Missatges.Count, String.Join("|", e.Missatges))
+            f.Close()
+            Assert.IsTrue(f.IsDisposed)
         End Sub
 
         <Test>
