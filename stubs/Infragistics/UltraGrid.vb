@@ -912,6 +912,13 @@ Namespace Infragistics.Win.UltraWinGrid
             If Not Hierarchical Then QueueSummaries()
         End Sub
 
+        ''' <summary>When the table is cleared while a cell is being edited, the grid leaves a cell of no
+        ''' column: passing it on throws, and the grid keeps a current cell of a row gone from the data
+        ''' source (ActiveRow) and a stale position in the list.</summary>
+        Protected Overrides Sub OnCellLeave(e As DataGridViewCellEventArgs)
+            If e.ColumnIndex >= 0 Then MyBase.OnCellLeave(e)
+        End Sub
+
         Protected Overrides Sub OnRowsRemoved(e As DataGridViewRowsRemovedEventArgs)
             MyBase.OnRowsRemoved(e)
             If Not Hierarchical Then QueueSummaries()
