@@ -265,10 +265,11 @@ Partial Public Class OperacionsPredef
         Else
             Avis = "Desitja borrar la operació."
         End If
-        ' With ContinueUpdateOnError, a row that fails to update gets a RowError and the update
-        ' goes on instead of throwing.
-        dtAdapter.ContinueUpdateOnError = True
         Resp = MsgBox(Avis, MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2)
+        ' With ContinueUpdateOnError, a row that fails to update gets a RowError and the update
+        ' goes on instead of throwing. It is set once the question is answered: the focus the
+        ' question takes from the operation's number reloads the operation with a new adapter.
+        dtAdapter.ContinueUpdateOnError = True
         ' 6 is the Yes answer of MsgBox.
         If Resp = 6 Then
             ' This walks from the last row down. AcceptChanges removes each deleted row, so the

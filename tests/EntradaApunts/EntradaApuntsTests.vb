@@ -319,7 +319,8 @@ Namespace ProvesEntradaApunts
             f.Show()
             Application.DoEvents()
             f.TBTUltim.PerformClick()
-            f.DataMax.Focus()
+            ' The operation's number still has the focus as it is deleted.
+            f.TxtOp.Focus()
             f.TBTBorrar.PerformClick()
             Assert.IsTrue(e.Missatges.Exists(Function(m) m.Contains("venciment lligat")), String.Join("|", e.Missatges))
             Assert.AreEqual(0L, CLng(e.Valor("Select count(*) From opepredefi Where IdEmpresa=9005")))
