@@ -315,7 +315,8 @@ Partial Public Class EntradaDades
         Catch ex As Exception
         End Try
         If c Is Nothing Then Exit Sub
-        If DGVEditable.Rows(idx).Cells("Concepte").Value Is DBNull.Value AndAlso Not c("Concepte") Is DBNull.Value Then DGVEditable.Rows(idx).Cells("Concepte").Value = c.Concepte
+        ' The free concept's line is written by the user (OperacionsPredef leaves it blank too).
+        If DGVEditable.Rows(idx).Cells("Concepte").Value Is DBNull.Value AndAlso Not c("Concepte") Is DBNull.Value AndAlso c("Clau").ToString <> ConceptFree Then DGVEditable.Rows(idx).Cells("Concepte").Value = c.Concepte
         If DGVEditable.Rows(idx).Cells("Compte").Value Is DBNull.Value AndAlso Not c("Compte") Is DBNull.Value AndAlso c("Compte").ToString <> "" Then
             DGVEditable.Rows(idx).Cells("Compte").Value = c("Compte")
             AfegirDescCompte(idx)

@@ -307,7 +307,6 @@ Namespace ProvesEntradaApunts
             Application.DoEvents()
             Assert.AreEqual(1, f.gVenciments.Rows.Count)
             Assert.AreEqual("4", f.gVenciments.Rows(0).Cells("Operacio").Value.ToString)
-            e.con.ExecutaInsert("Delete From bancs Where IdEmpresa=9005")
         End Sub
 
         <Test>
