@@ -136,6 +136,9 @@ Partial Public Class EntradaDades
         dtAdapter.Fill(DsMajorEdit, "LlibreMajor")
         ' A line the user adds carries the operation's date (the date picker is bound to it).
         DsMajorEdit.LlibreMajor.Columns("Dates").DefaultValue = DtFecha.Value.ToString("dd/MM/yyyy")
+        ' A line typed with no concept key carries the free concept's key (a line with no key is
+        ' taken for an unsaved one and left out of the save, treureFilesCMTM).
+        DsMajorEdit.LlibreMajor.Columns("Clau").DefaultValue = ConceptFree
     End Sub
 #End Region
 
@@ -312,7 +315,8 @@ Partial Public Class EntradaDades
         Catch ex As Exception
         End Try
         If c Is Nothing Then Exit Sub
-        If DGVEditable.Rows(idx).Cells("Concepte").Value Is DBNull.Value AndAlso Not c("Concepte") Is DBNull.Value Then DGVEditable.Rows(idx).Cells("Concepte").Value = c.Concepte
+        ' The free concept's line is written by the user (OperacionsPredef leaves it blank too).
+        If DGVEditable.Rows(idx).Cells("Concepte").Value Is DBNull.Value AndAlso Not c("Concepte") Is DBNull.Value AndAlso c("Clau").ToString <> ConceptFree Then DGVEditable.Rows(idx).Cells("Concepte").Value = c.Concepte
         If DGVEditable.Rows(idx).Cells("Compte").Value Is DBNull.Value AndAlso Not c("Compte") Is DBNull.Value AndAlso c("Compte").ToString <> "" Then
             DGVEditable.Rows(idx).Cells("Compte").Value = c("Compte")
             AfegirDescCompte(idx)
@@ -428,7 +432,7 @@ Partial Public Class EntradaDades
             Exit Sub
         End If
         If MsgBox("Desitja borrar la operació.", MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2) <> MsgBoxResult.Yes Then Exit Sub
-        For Each fila As DataRow In DsMajorEdit.LlibreMajor.Rows
+        For Each fila As DataRow In DsMajorEdit.LlibreMajor.Select()
             fila.Delete()
         Next
         dtAdapter.Update(DsMajorEdit, "LlibreMajor")
