@@ -118,6 +118,8 @@ Public Class ValidarUsuari
     Private Sub TxtPwd_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtPwd.LostFocus
         TxtPwd.BackColor = Color.FromArgb(255, 255, 255)
         Dim xaux As String
+        ' Mono also raises LostFocus when the accepted, hidden window is destroyed: the pick stays.
+        If Not Visible Then Exit Sub
 
         If lector IsNot Nothing Then lector.Close()
         For compt = 0 To CBEmpreses.Items.Count - 1
@@ -228,7 +230,7 @@ Public Class ValidarUsuari
             empresa = CBEmpreses.SelectedItem.ToString
             GlobalVars.GV.GVDates = DTData.Value
             GlobalVars.GV.GVIdUsuari = TxtNumUsr.Text
-            GlobalVars.GV.GVIdEmpresa = codiEmpUsr
+            GlobalVars.GV.GVIdEmpresa = xUsr(CBEmpreses.SelectedIndex).getIdEmp
             con.crearArxiuConfig(TxtNumUsr.Text, codiEmpUsr, DTData.Value.ToString("yyyy/MM/dd"))
             Me.Hide()
         Else

@@ -53,6 +53,19 @@ Namespace Principal
         End Sub
 
         <Test>
+        Public Sub Login_TheMenuOpensTheCompanyPickedInTheList()
+            ' By name (the default order) 9011 comes first; the user picks 9010.
+            con.ExecutaInsert("Update empreses Set Nom_Empresa='Z prova 9010' Where Codi_Empresa=9010")
+            MenuPral.ValidarUsuari = Entra(con, "9010", "clau901010", "Z prova 9010")
+            Dim m As MenuPral = CreaMenu(con)
+            m.Show()
+            StringAssert.Contains("9010", CStr(m.LlEmpresa.SelectedItem))
+            Assert.AreEqual(9010, GV.GVIdEmpresa)
+            Assert.AreEqual("9010", CStr(MenuPral.ValidarUsuari.codiEmpUsr))
+            Assert.AreEqual("HermesG2 - Z prova 9010 - Prova 9010", m.Text)
+        End Sub
+
+        <Test>
         Public Sub Activacio_WithoutAKeyTheStartAsksForItAndRefusesAWrongOne()
             Dim m As MenuPral = CreaMenu(con)
             Assert.IsTrue(CBool(Invoca(m, "calComprovarAutentificacio")))

@@ -83,14 +83,15 @@ Namespace Principal
             con.ExecutaInsert("Insert Into configuracio (Multimoneda, IdEmpresa) Values (0, 9010), (0, 9011)")
         End Sub
 
-        ''' <summary>The login dialog as the user goes through it: code, password, company list, accept.</summary>
-        Public Function Entra(ByVal con As UtilitatsBD, ByVal codi As String, ByVal pwd As String) As ValidarUsuari
+        ''' <summary>The login dialog as the user goes through it: code, password, company list (the item naming empresa), accept.</summary>
+        Public Function Entra(ByVal con As UtilitatsBD, ByVal codi As String, ByVal pwd As String, Optional ByVal empresa As String = Nothing) As ValidarUsuari
             Dim v As New ValidarUsuari(con)
             AddHandler v.Shown, Sub()
                                     v.TxtNumUsr.Text = codi
                                     Invoca(v, "TxtNumUsr_LostFocus", v, EventArgs.Empty)
                                     v.TxtPwd.Text = pwd
                                     Invoca(v, "TxtPwd_LostFocus", v, EventArgs.Empty)
+                                    If empresa IsNot Nothing Then v.CBEmpreses.SelectedItem = v.CBEmpreses.Items.Cast(Of String).First(Function(t) t.Contains(empresa))
                                     If v.BtAceptar.Visible Then Invoca(v, "BtAceptar_Click", v, EventArgs.Empty) Else v.Close()
                                 End Sub
             v.ShowDialog()
