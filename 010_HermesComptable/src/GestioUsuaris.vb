@@ -589,7 +589,7 @@ Public Class GestioUsuaris
                     If comprovarUsrExisteix(cod) Then
 
                         '16-05-2014
-                        con.ExecutaInsert("Delete from menuempresausuari where IdUsrEmp=(select IdOpcions_Prohibides From empresausuari where Codi_Usuari=" & Me.cod & ")")
+                        con.ExecutaInsert("Delete from menuempresausuari where IdUsrEmp In (select IdOpcions_Prohibides From empresausuari where Codi_Usuari=" & Me.cod & ")")
 
                         con.ExecutaInsert("Delete From empresausuari where codi_Usuari=" & cod)
                         con.ExecutaInsert("Delete From usuaris Where Codi_Usuari=" & cod)

@@ -53,9 +53,11 @@ Namespace Principal
         End Sub
 
         <Test>
-        Public Sub GestioUsuaris_DeletesAUserAfterThePasswordButNeverUser53()
+        Public Sub GestioUsuaris_DeletesAUserOfTwoCompaniesAfterThePasswordButNeverUser53()
             con.ExecutaInsert("Insert Into usuaris Values (9011, 'Esborrar', 'x', '1-Normal', 'E', 'Catala')")
-            con.ExecutaInsert("Insert Into empresausuari (Codi_Empresa, Codi_Usuari) Values (9010, 9011)")
+            con.ExecutaInsert("Insert Into empresausuari (Codi_Empresa, Codi_Usuari) Values (9010, 9011), (9011, 9011)")
+            con.ExecutaInsert("Insert Into menuempresausuari (IdUsrEmp, IdOpc) Select IdOpcions_Prohibides, 1 From empresausuari Where Codi_Usuari=9011")
+            Dim claus As String = CStr(Escalar(con, "Select group_concat(IdOpcions_Prohibides) From empresausuari Where Codi_Usuari=9011"))
             d.Accio = Sub(f)
                           If TypeOf f Is ValidacioUsrTasques.UsrValidacio Then
                               f.Controls.OfType(Of TextBox)().First().Text = "clau901010"
@@ -72,6 +74,7 @@ Namespace Principal
             Invoca(g, "TBTBorrar_Click", g, EventArgs.Empty)
             Assert.AreEqual(0L, Escalar(con, "Select count(*) From usuaris Where Codi_Usuari=9011"))
             Assert.AreEqual(0L, Escalar(con, "Select count(*) From empresausuari Where Codi_Usuari=9011"))
+            Assert.AreEqual(0L, Escalar(con, "Select count(*) From menuempresausuari Where IdUsrEmp In (" & claus & ")"))
         End Sub
 
         <Test>
