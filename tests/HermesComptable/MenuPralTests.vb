@@ -98,6 +98,21 @@ Namespace Principal
         End Sub
 
         <Test>
+        Public Sub Menu_LabelsFollowTheLanguageOfTheUser()
+            con.ExecutaInsert("Update usuaris Set Idioma='Castella' Where Codi_Usuari=9010")
+            MenuPral.ValidarUsuari = Entra(con, "9010", "clau901010")
+            Dim m As MenuPral = CreaMenu(con)
+            m.Show()
+            Assert.AreEqual("Ficheros", m.Controls.Find("1", False)(0).Text)
+            Invoca(m, "Procedimiento", m.Controls.Find("1", False)(0), EventArgs.Empty)
+            Assert.AreEqual("Plan de cuentas", Submenu(m).First(Function(l) l.Name = "101").Text)
+            con.ExecutaInsert("Update usuaris Set Idioma='Frances' Where Codi_Usuari=9010")
+            MenuPral.ValidarUsuari = Entra(con, "9010", "clau901010")
+            m.DibuMenupral()
+            Assert.AreEqual("Quitter", m.Controls.Find("9", False)(0).Text)
+        End Sub
+
+        <Test>
         Public Sub Menu_OpensAFormByItsNomFormAndOnlyOneOfTheExclusiveWindows()
             Dim m As MenuPral = CreaMenu(con)
             m.Show()
