@@ -74,6 +74,7 @@ Partial Public Class MenuPral
     End Sub
     ''' <summary>Dibuixa les opcions principals del menu (NumOpcio=0) a la columna de l'esquerra.
     ''' Cada etiqueta porta al nom el seu IdOpc i al Tag la seva posició; el clic crida Procedimiento.
+    ''' Una opció sense fila a menuempresausuari per a l'usuari i l'empresa queda inhabilitada, menys 9 Sortir.
     ''' </summary>
     Public Sub DibuMenupral()
         Dim top As Integer = 0
@@ -86,13 +87,16 @@ Partial Public Class MenuPral
             lector.Close()
         End If
         Try
-            lector = con.executaSelect("Select IdOpc, " & MenuPral.ValidarUsuari.idioma & " From opcionsmenu Where NumOpcio=0 Order by IdOpc")
+            Dim cmd As New MySqlCommand("Select IdOpc, " & MenuPral.ValidarUsuari.idioma & ", IdOpc In (Select IdOpc From menuempresausuari Where IdUsrEmp=@IdUsrEmp) From opcionsmenu Where NumOpcio=0 Order by IdOpc", con.myCon)
+            cmd.Parameters.AddWithValue("@IdUsrEmp", MenuPral.ValidarUsuari.codiEmpUsr)
+            lector = cmd.ExecuteReader()
             While lector.Read()
                 prov(top) = New Label
                 prov(top).Name = lector.GetInt32(0)
                 If Not lector.IsDBNull(1) Then
                     prov(top).Text = lector.GetString(1)
                 End If
+                prov(top).Enabled = CInt(lector(2)) = 1 OrElse prov(top).Name = "9"
                 prov(top).Tag = top
                 prov(top).Left = 30
                 prov(top).Top = AmuntLeft.Bottom + 30 + top * 30

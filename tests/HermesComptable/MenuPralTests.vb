@@ -129,13 +129,17 @@ Namespace Principal
         End Sub
 
         <Test>
-        Public Sub Menu_CompanySwitchClosesTheOtherFormsAndLoadsItsYear()
+        Public Sub Menu_CompanySwitchClosesTheOtherFormsAndLoadsItsYearAndPermissions()
             Dim m As MenuPral = CreaMenu(con)
             m.Show()
             Dim altra As New Form With {.Name = "Altra"}
             altra.Show()
+            Assert.IsTrue(m.Controls.Find("8", False)(0).Enabled)
             m.LlEmpresa.SelectedIndex = 1
             Assert.AreEqual(9011, GV.GVIdEmpresa)
+            ' Without a row for a top-level option (9011 has 1 alone) it is drawn disabled; 9 Sortir stays usable.
+            Assert.IsFalse(m.Controls.Find("8", False)(0).Enabled)
+            Assert.IsTrue(m.Controls.Find("9", False)(0).Enabled)
             Assert.AreEqual("9011A", GV.GVNomExercici)
             Assert.IsTrue(altra.IsDisposed)
             Assert.AreEqual(New Date(2021, 1, 1), CDate(Escalar(con, "Select IniExercici From configuracio Where IdEmpresa=9011")))
