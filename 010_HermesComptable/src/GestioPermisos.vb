@@ -134,6 +134,7 @@ Public Class GestioPermisos
             ' permissions can be set only in those companies.
             DTS = New MySqlDataAdapter("Select * From empreses emp, empresausuari empUsr Where (emp.Codi_Empresa=empusr.codi_empresa and empusr.Codi_Usuari=" & GlobalVars.GV.GVIdUsuari & ")" & where, con.myCon)
             DTS.Fill(DsGral, "Empreses")
+            If CBSeleEmpresa.Items.Count > 0 Then CBSeleEmpresa.SelectedIndex = 0
         Catch ex As MySqlException
             MsgBox("No s'ha pogut carregar la llista d'empreses per aquest usuari")
         End Try

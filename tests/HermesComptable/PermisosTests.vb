@@ -37,13 +37,16 @@ Namespace Principal
         End Function
 
         <Test>
-        Public Sub GestioPermisos_EnablesASubOptionAndDisablesATopOptionWithItsChildren()
+        Public Sub GestioPermisos_StartsOnTheFirstCompanyEnablesASubOptionAndDisablesATopOptionWithItsChildren()
             Dim g As New GestioPermisos()
             g.passarCon(con)
             Application.DoEvents()
-            g.CBSeleEmpresa.SelectedValue = 9010
+            ' The first company is selected after the fill, so picking the user needs no company pick.
+            Assert.AreEqual(0, g.CBSeleEmpresa.SelectedIndex)
             Dim usuari = g.UGUsr.Rows.SelectMany(Function(n) n.ChildBands(0).Rows).First(Function(r) CInt(r.Cells("Codi_Usuari").Value) = 9010)
             g.UGUsr.ActiveRow = usuari
+            CollectionAssert.IsEmpty(d.Missatges)
+            g.CBSeleEmpresa.SelectedValue = 9010
             Dim fitxers = g.UGMenu.Rows.First(Function(r) CInt(r.Cells("IdOpc").Value) = 1)
 
             g.UGMenu.ActiveRow = fitxers.ChildBands(0).Rows.First(Function(r) CInt(r.Cells("IdOpc").Value) = 102)
