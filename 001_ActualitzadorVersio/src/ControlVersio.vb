@@ -301,7 +301,7 @@ Public Class ControlVersio
         Try
             Dim p1 As New Process
             Try
-                p1.StartInfo.FileName = RutaExterior & "\ModificarBd.exe"
+                p1.StartInfo.FileName = IO.Path.Combine(RutaExterior, "ModificarBd.exe")
                 p1.StartInfo.Arguments = RutaExterior.Replace(" ", "#")
 
                 p1.Start()

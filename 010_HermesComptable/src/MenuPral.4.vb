@@ -441,7 +441,7 @@ Partial Public Class MenuPral
                     End If
                     Dim procesAct As New Process()
                     Try
-                        procesAct.StartInfo.FileName = My.Application.Info.DirectoryPath & "\ActualitzadorVersio.exe"
+                        procesAct.StartInfo.FileName = IO.Path.Combine(My.Application.Info.DirectoryPath, "ActualitzadorVersio.exe")
                         ' Spaces become "#" so the path goes as one argument without quotes.
                         procesAct.StartInfo.Arguments = My.Application.Info.DirectoryPath.Replace(" ", "#")
                         procesAct.Start()

@@ -65,7 +65,7 @@ Public Class ControlBd
             Try
                 ' Must run before the temp folder is deleted below, since the source file lives
                 ' there.
-                My.Computer.FileSystem.CopyFile(My.Settings.RutaDescarrega & "\ControlVersio.XML", RutaExterior & "\ControlVersio.XML", True)
+                IO.File.Copy(IO.Path.Combine(My.Settings.RutaDescarrega, "ControlVersio.XML"), IO.Path.Combine(RutaExterior, "ControlVersio.XML"), True)
             Catch ex As Exception
 
             End Try

@@ -76,8 +76,8 @@ Namespace Verificacio
         End Sub
 
         <Test>
-        Public Sub ModificarBd_VerifiesTheDatabaseCopiesTheControlFileAndClearsTheDownloadFolder()
-            ControlVersio(descarrega, "10.2", "ControlVersio.XML")
+        Public Sub ActualitzadorVersio_StartsModificarBdThatVerifiesTheDatabaseCopiesTheControlFileAndClearsTheDownloadFolder()
+            ControlVersio(descarrega, "10.2", "ControlVersio.xml")
             Dim con As New UtilitatsBD()
             Dim nrt As Object = Escalar(con, "Select NRT From configuracio Where IdEmpresa=0")
             Try
@@ -87,7 +87,12 @@ Namespace Verificacio
                 con.ExecutaInsert("Create Table " & VerificarBDTests.Prova & ".configuracio Like configuracio")
                 con.ExecutaInsert("Insert Into " & VerificarBDTests.Prova & ".configuracio (Multimoneda, IdEmpresa) Values (0, 0)")
                 con.ExecutaInsert("Update configuracio Set NRT='90169016' Where IdEmpresa=0")
-                Dim p = Inicia("ModificarBd.exe", "ModificarBd.My.MySettings", "RutaDescarrega", descarrega, "ClassesBd.My.MySettings", "BaseDades", VerificarBDTests.Prova)
+                ' The installed program: the updater starts the ModificarBd.exe of the install folder.
+                configs("ModificarBd.exe") = Configura("ModificarBd.exe", "ModificarBd.My.MySettings", "RutaDescarrega", descarrega, "ClassesBd.My.MySettings", "BaseDades", VerificarBDTests.Prova)
+                For Each fitxer In IO.Directory.GetFiles(Bin).Where(Function(f) f.EndsWith(".dll") OrElse f.Contains(".exe") OrElse f.EndsWith("OpcionsMenuValid.XML"))
+                    IO.File.Copy(fitxer, IO.Path.Combine(instal, IO.Path.GetFileName(fitxer)))
+                Next
+                Dim p = Inicia("ActualitzadorVersio.exe", "ActualitzadorVersio.My.MySettings", "RutaDescarrega", descarrega)
                 Try
                     Assert.IsTrue(ResponFinestra("Actualitzaci", 90))
                     Assert.IsTrue(p.WaitForExit(20000))
@@ -95,6 +100,8 @@ Namespace Verificacio
                     If Not p.HasExited Then p.Kill()
                 End Try
                 StringAssert.Contains("<Versio>10.2</Versio>", IO.File.ReadAllText(IO.Path.Combine(instal, "ControlVersio.XML")))
+                StringAssert.DoesNotContain("en curs", IO.File.ReadAllText(IO.Path.Combine(instal, "ControlVersio.XML")))
+                Assert.AreEqual("nou", IO.File.ReadAllText(IO.Path.Combine(instal, "nou.dll")))
                 Assert.IsFalse(IO.Directory.Exists(descarrega))
                 Assert.AreEqual(31, CInt(Escalar(con, "Select count(*) From information_schema.tables Where table_schema='" & VerificarBDTests.Prova & "' And table_name In (" & VerificarBDTests.Taules & ")")))
                 ' The menu comes from OpcionsMenuValid.XML of the program folder.
