@@ -1,11 +1,14 @@
 #!/usr/bin/env bash
 # Builds every project and runs the tests under Mono: starts Xvfb when DISPLAY is unset and the project's
-# MariaDB server (scripts/db.sh, database recreated from db/), then nunit3-console on bin/Tests.dll.
+# MariaDB server (scripts/db.sh, database recreated from db/), creates $HOME/Desktop when missing (Mono's file
+# dialogs need it), then nunit3-console on bin/Tests.dll.
 set -e
 root=$(cd "$(dirname "$0")/.." && pwd)
 cd "$root"
 out=${HG_OUT:-$root}
 export LANG=es_ES.UTF-8 MONO_IOMAP=all
+# Mono's open and save dialogs stop with ".../Desktop does not exist" when the home has no Desktop folder.
+mkdir -p "$HOME/Desktop"
 if [ -z "$DISPLAY" ]; then
   Xvfb :99 -screen 0 1280x1024x24 >/dev/null 2>&1 &
   export DISPLAY=:99
