@@ -53,6 +53,19 @@ Namespace Principal
         End Sub
 
         <Test>
+        Public Sub Login_TheMenuOpensTheCompanyPickedInTheList()
+            ' By name (the default order) 9011 comes first; the user picks 9010.
+            con.ExecutaInsert("Update empreses Set Nom_Empresa='Z prova 9010' Where Codi_Empresa=9010")
+            MenuPral.ValidarUsuari = Entra(con, "9010", "clau901010", "Z prova 9010")
+            Dim m As MenuPral = CreaMenu(con)
+            m.Show()
+            StringAssert.Contains("9010", CStr(m.LlEmpresa.SelectedItem))
+            Assert.AreEqual(9010, GV.GVIdEmpresa)
+            Assert.AreEqual("9010", CStr(MenuPral.ValidarUsuari.codiEmpUsr))
+            Assert.AreEqual("HermesG2 - Z prova 9010 - Prova 9010", m.Text)
+        End Sub
+
+        <Test>
         Public Sub Activacio_WithoutAKeyTheStartAsksForItAndRefusesAWrongOne()
             Dim m As MenuPral = CreaMenu(con)
             Assert.IsTrue(CBool(Invoca(m, "calComprovarAutentificacio")))
@@ -85,6 +98,21 @@ Namespace Principal
         End Sub
 
         <Test>
+        Public Sub Menu_LabelsFollowTheLanguageOfTheUser()
+            con.ExecutaInsert("Update usuaris Set Idioma='Castella' Where Codi_Usuari=9010")
+            MenuPral.ValidarUsuari = Entra(con, "9010", "clau901010")
+            Dim m As MenuPral = CreaMenu(con)
+            m.Show()
+            Assert.AreEqual("Ficheros", m.Controls.Find("1", False)(0).Text)
+            Invoca(m, "Procedimiento", m.Controls.Find("1", False)(0), EventArgs.Empty)
+            Assert.AreEqual("Plan de cuentas", Submenu(m).First(Function(l) l.Name = "101").Text)
+            con.ExecutaInsert("Update usuaris Set Idioma='Frances' Where Codi_Usuari=9010")
+            MenuPral.ValidarUsuari = Entra(con, "9010", "clau901010")
+            m.DibuMenupral()
+            Assert.AreEqual("Quitter", m.Controls.Find("9", False)(0).Text)
+        End Sub
+
+        <Test>
         Public Sub Menu_OpensAFormByItsNomFormAndOnlyOneOfTheExclusiveWindows()
             Dim m As MenuPral = CreaMenu(con)
             m.Show()
@@ -101,13 +129,17 @@ Namespace Principal
         End Sub
 
         <Test>
-        Public Sub Menu_CompanySwitchClosesTheOtherFormsAndLoadsItsYear()
+        Public Sub Menu_CompanySwitchClosesTheOtherFormsAndLoadsItsYearAndPermissions()
             Dim m As MenuPral = CreaMenu(con)
             m.Show()
             Dim altra As New Form With {.Name = "Altra"}
             altra.Show()
+            Assert.IsTrue(m.Controls.Find("8", False)(0).Enabled)
             m.LlEmpresa.SelectedIndex = 1
             Assert.AreEqual(9011, GV.GVIdEmpresa)
+            ' Without a row for a top-level option (9011 has 1 alone) it is drawn disabled; 9 Sortir stays usable.
+            Assert.IsFalse(m.Controls.Find("8", False)(0).Enabled)
+            Assert.IsTrue(m.Controls.Find("9", False)(0).Enabled)
             Assert.AreEqual("9011A", GV.GVNomExercici)
             Assert.IsTrue(altra.IsDisposed)
             Assert.AreEqual(New Date(2021, 1, 1), CDate(Escalar(con, "Select IniExercici From configuracio Where IdEmpresa=9011")))
