@@ -254,14 +254,15 @@ Partial Public Class PlaComptes
             End If
             Num = TxtNumCompte.Text
             'validem el número i si ja existeix fem el update, si no, l''inserim
-            If act And CompteExisteix(TxtNumCompte.Text) Then
+            If CompteExisteix(TxtNumCompte.Text) Then
                 ActualitzaDades(Num)
             Else
                 GuardarDades(Num)
+            End If
                 TrComptes.Visible = False
                 omplirGrid(Num)
-                ' The node is added only when a save set ActualitzaTree. The flag is reset on
-                ' exit.
+                ' The node is added only when a save set ActualitzaTree (an edited account's node
+                ' is replaced by InsertNou). The flag is reset on exit.
                 If ActualitzaTree Then
                     Dim nouNode As New TreeGridNode
                     ' Six values, in tree column order: account, designation, state, NRT,
@@ -296,7 +297,6 @@ Partial Public Class PlaComptes
                 TrComptes.Update()
 
                 TrComptes.Visible = True
-            End If
             ' NodoTemporal keeps the saved number as a tag for later tree lookups.
             If CompteExisteix(Num) Then
                 NodoTemporal = New TreeGridNode

@@ -278,7 +278,11 @@ Namespace AdvancedDataGridView
 
         Public Sub Remove(ByVal node As TreeGridNode)
             Dim viu As Boolean = node.Col Is Me AndAlso node.Pare Is propietari
-            llista.Remove(node)
+            ' A node further down is taken out of the collection that holds it.
+            If Not llista.Remove(node) AndAlso node.Col IsNot Nothing Then
+                node.Col.Remove(node)
+                Return
+            End If
             If Not viu Then Return
             If node.Mostrat Then CType(node.DataGridView, TreeGridView).AmagaFiles(node)
             node.Pare = Nothing

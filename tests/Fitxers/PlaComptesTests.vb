@@ -91,6 +91,20 @@ Namespace ProvesFitxers
             Invoca(f, "BorrarDades", "4300")
             Assert.AreEqual(0L, CLng(Escalar(con, "Select Count(*) From placompte Where IdEmpresa=9009 And Compte Like '4300%'")))
             Assert.AreEqual(1L, CLng(Escalar(con, "Select Count(*) From placompte Where IdEmpresa=9009 And Compte=43")))
+            Assert.IsNull(Arbre().Nodes.BuscarTag(4300, Nothing), "the node below the top level leaves the tree")
+        End Sub
+
+        <Test>
+        Public Sub EditarCompte_LArbreMostraLaNovaDesignacio()
+            Prova.Compte(con, 43000001, 4300)
+            Obre()
+            EscriuCompte("43000001")
+            f.TxtDesignacio.Text = "Client nou"
+            Invoca(f, "guardar")
+            Assert.AreEqual("Client nou", Escalar(con, "Select Designacio From placompte Where IdEmpresa=9009 And Compte=43000001"))
+            Dim node = Arbre().Nodes.BuscarTag(43000001, Nothing)
+            Assert.AreEqual("Client nou", node.Cells(1).Value)
+            Assert.AreEqual(4300L, CLng(node.Parent.Tag))
         End Sub
 
         ''' <summary>A number longer than 8 digits keeps its first 8.</summary>
@@ -101,6 +115,11 @@ Namespace ProvesFitxers
             f.TxtDesignacio.Text = "Massa llarg"
             Invoca(f, "guardar")
             Assert.AreEqual("Massa llarg", Escalar(con, "Select Designacio From placompte Where IdEmpresa=9009 And Compte=43000001"))
+            ' Typed again, the number cut to 8 digits is found and no second row is made.
+            EscriuCompte("430000019")
+            f.TxtDesignacio.Text = "Altre cop"
+            Invoca(f, "guardar")
+            Assert.AreEqual("Altre cop", Escalar(con, "Select Group_Concat(Designacio) From placompte Where IdEmpresa=9009 And Compte=43000001"))
         End Sub
     End Class
 
