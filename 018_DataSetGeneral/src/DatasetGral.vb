@@ -189,6 +189,7 @@ Partial Public Class DatasetGral
         Inherits TaulaGral(Of DataRow)
         Public Sub New()
             MyBase.New("Bancs", "CodiBanc:Int64,IdEmpresa:Int64,PerDefecte:Boolean,Despeses:Double")
+            Columns("PerDefecte").DefaultValue = False
         End Sub
     End Class
 

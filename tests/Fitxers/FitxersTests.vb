@@ -79,6 +79,20 @@ Namespace ProvesFitxers
             Assert.AreNotEqual(0L, CLng(Escalar(con, "Select PerDefecte From bancs Where IdEmpresa=9009 And CodiBanc=900901")))
         End Sub
 
+        ''' <summary>A bank typed in the grid's new row is made the default one and saved.</summary>
+        <Test>
+        Public Sub Bancs_NouBancPerDefecteEsDesa()
+            con.ExecutaInsert("Insert Into bancs (CodiBanc, NomBanc, IdEmpresa, PerDefecte) Values (900901, 'Banc prova', 9009, 1)")
+            Dim f = Obre(Of MantenimentBancs)()
+            ' The row the grid adds to the table for a bank typed in its new row.
+            Dim fila = f.DSGralpro.Bancs.NewRow()
+            fila("NomBanc") = "Banc nou"
+            f.DSGralpro.Bancs.Rows.Add(fila)
+            Invoca(f, "DGVisorBancs_CellContentClick", f.DGVisorBancs, New DataGridViewCellEventArgs(f.DGVisorBancs.Columns("PerDefecte").Index, 1))
+            f.BtGuardar.PerformClick()
+            Assert.AreEqual("Banc nou", Escalar(con, "Select Group_Concat(NomBanc) From bancs Where IdEmpresa=9009 And PerDefecte<>0"))
+        End Sub
+
         <Test>
         Public Sub Bancs_SenseBancPerDefecteNoEsDesa()
             con.ExecutaInsert("Insert Into bancs (CodiBanc, NomBanc, IdEmpresa, PerDefecte) Values (900901, 'Banc prova', 9009, 0)")
