@@ -126,6 +126,7 @@ Partial Class MantenimentExercicis
         '
         'DGVExercicis
         '
+        Me.DGVExercicis.AllowUserToAddRows = False
         Me.DGVExercicis.AutoGenerateColumns = False
         Me.DGVExercicis.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.Fill
         DataGridViewCellStyle17.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft

@@ -360,7 +360,7 @@ Public Class Tancament
                 If fAutorizacio.ShowDialog = DialogResult.Yes Then
                     Try
                         CompteResult = Rutines.GetCompteResultat
-                        If CompteResult = 0 Or Rutines.getComptePDC = 0 Then 'hauria de ser diferent de compte resultats i diferent de compte de tancament
+                        If CompteResult = 0 Or (Rutines.GetIsMultiMoneda AndAlso Rutines.getComptePDC = 0) Then 'hauria de ser diferent de compte resultats i diferent de compte de tancament
                             PRellotge.Visible = False
                             PRellotge.Refresh()
                             Me.Close()
@@ -952,7 +952,7 @@ Public Class Tancament
             DTFi.Value = DsExercici.Exercicis.Select("NomExercici='" & NomExerciciNouT & "' and idempresa=" & GV.GVIdEmpresa)(0).Item("DataFinal")
         End If
 
-        If Rutines.GetCompteResultat() = 0 Or Rutines.getComptePDC() = 0 Then 'No es pot tancar sense compte de resultats programat (ni el de tancament).
+        If Rutines.GetCompteResultat() = 0 Or (Rutines.GetIsMultiMoneda AndAlso Rutines.getComptePDC() = 0) Then 'No es pot tancar sense compte de resultats programat (ni el de tancament).
             AlgunTrobat = False
             MsgBox("No hi ha cap compte de resultat configurat no es podrà fer al tancament de l'exercici.")
             Return AlgunTrobat

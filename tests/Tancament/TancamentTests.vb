@@ -64,6 +64,8 @@ Namespace ProvesTancament
         <Test>
         Public Sub Tancament_EscriuLObertura()
             Any2026()
+            ' A single-currency company needs no exchange gain and loss account.
+            con.ExecutaInsert("Update configuracio Set CompteGuany=Null Where IdEmpresa=9111")
             Dim seguent As Object = Nothing
             Dim f As New Tancament.Tancament()
             f.TancarAplicacio = False
@@ -81,17 +83,27 @@ Namespace ProvesTancament
                             Prova.Escalar(con, "Select Count(*) From placompte Where IdEmpresa=9111 And NomExercici='2027'"))
             Assert.AreEqual("12900000||700|01/01/2027" & vbLf & "43000001|1000||01/01/2027" & vbLf & "57000000||300|01/01/2027",
                             Prova.Files(con, "Select Compte, Debit, Credit, Dates From major Where IdEmpresa=9111 And NomExercici='2027' Order By Compte"))
+            Assert.AreEqual("2027-01-01|2027-12-31", Prova.Files(con, "Select Date_Format(IniExercici, '%Y-%m-%d'), Date_Format(FiExercici, '%Y-%m-%d') From configuracio Where IdEmpresa=9111"))
         End Sub
 
-        ''' <summary>Without the exchange gain and loss account the closing is refused and nothing changes.</summary>
+        ''' <summary>In a multicurrency company without the exchange gain and loss account the closing is refused and nothing changes.</summary>
         <Test>
         Public Sub Tancament_SenseCompteDePerduesIGuanysDeCanviNoTanca()
             Any2026()
-            con.ExecutaInsert("Update configuracio Set CompteGuany=Null Where IdEmpresa=9111")
+            con.ExecutaInsert("Update configuracio Set CompteGuany=Null, Multimoneda=1 Where IdEmpresa=9111")
             Dim f As New Tancament.Tancament()
             f.TancarAplicacio = False
             f.passarCon(con)
-            dialegs.Accio = AddressOf IniciaTancament
+            ' The year dialog refuses (a message outside the timer's tick) and stays open: the user then closes it.
+            dialegs.Accio = Sub(d As Form)
+                                If d.Tag IsNot Nothing Then Return
+                                d.Tag = "iniciat"
+                                d.BeginInvoke(New MethodInvoker(Sub()
+                                                                    Prova.Invoca(d, "TxtNomExercici_LostFocus", d, EventArgs.Empty)
+                                                                    Prova.Invoca(d, "bIniciar_Click", d, EventArgs.Empty)
+                                                                    d.Close()
+                                                                End Sub))
+                            End Sub
             f.Show()
             Prova.Espera(1500)
             CollectionAssert.Contains(dialegs.Missatges, "S'ha de configurar el compte de pèrdues i guanys de canvi")
@@ -119,6 +131,7 @@ Namespace ProvesTancament
             con.ExecutaInsert("Insert Into concepte (Clau, Concepte, IdEmpresa, NomExercici) Values ('CB', 'Cobrament', 9111, '2026')")
             con.ExecutaInsert("Insert Into balancap9 (Grup1, Intitulat, NomExercici, IdEmpresa) Values ('A', 'Actiu', '2026', 9111)")
             Dim creat, esborrat As Boolean
+            Dim buides As Object = Prova.Escalar(con, "Select Count(*) From exercicis Where IdEmpresa Is Null")
             Dim f = Exercicis()
             AddHandler f.ExerciciCreat, Sub() creat = True
             f.TxtNomExercici.Text = "2027"
@@ -147,6 +160,7 @@ Namespace ProvesTancament
             Assert.AreEqual(0L, Prova.Escalar(con, "Select Count(*) From major Where IdEmpresa=9111 And NomExercici='2027'"))
             Assert.AreEqual(0L, Prova.Escalar(con, "Select Count(*) From placompte Where IdEmpresa=9111 And NomExercici='2027'"))
             Assert.AreEqual(4L, Prova.Escalar(con, "Select Count(*) From major Where IdEmpresa=9111 And NomExercici='2026'"))
+            Assert.AreEqual(buides, Prova.Escalar(con, "Select Count(*) From exercicis Where IdEmpresa Is Null"), "no blank row of the grid is saved")
             Dim copia As String = IO.Directory.GetFiles(copies).OrderBy(Function(n) IO.File.GetLastWriteTime(n)).Last()
             Assert.AreEqual(abans + 1, IO.Directory.GetFiles(copies).Length)
             Dim xml As New DataSet
