@@ -279,7 +279,8 @@ Partial Public Class MenuPral
     ''' </summary>
     Private Sub fTancament_canviExerciciDespresTancament(idExerciciSeguent As Integer) Handles fTancament.canviExerciciDespresTancament
         actualitzaExercicisEmpresa(GV.GVIdEmpresa)
-        CBSELExercicis.SelectedValue = idExerciciSeguent
+        ' The list's values are Int64: an Integer would match none of them.
+        CBSELExercicis.SelectedValue = CLng(idExerciciSeguent)
     End Sub
 
     ''' <summary>

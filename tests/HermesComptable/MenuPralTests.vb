@@ -127,6 +127,19 @@ Namespace Principal
             Assert.AreEqual(New Date(2020, 3, 3), GV.GVDates)
         End Sub
 
+        ''' <summary>After a closing the menu works in the year the closing opened.</summary>
+        <Test>
+        Public Sub Menu_AfterTheClosingSelectsTheNewYear()
+            con.ExecutaInsert("Insert Into exercicis (IdEmpresa, DataInici, DataFinal, EstatExercici, Tipus, NomExercici) Values (9010, '2021-01-01', '2021-12-31', 'Obert', 'Complert', '9010B')")
+            Dim m As MenuPral = CreaMenu(con)
+            m.Show()
+            Dim id As Integer = CInt(Escalar(con, "Select IdExercici From exercicis Where IdEmpresa=9010 And NomExercici='9010B'"))
+            Invoca(m, "fTancament_canviExerciciDespresTancament", id)
+            Assert.AreEqual(CLng(id), m.CBSELExercicis.SelectedValue)
+            Assert.AreEqual("9010B", GV.GVNomExercici)
+            Assert.AreEqual(New Date(2021, 1, 1), CDate(Escalar(con, "Select IniExercici From configuracio Where IdEmpresa=9010")))
+        End Sub
+
         <Test>
         Public Sub Menu_ExitAsksFirst()
             Dim m As MenuPral = CreaMenu(con)
