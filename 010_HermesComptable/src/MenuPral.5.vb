@@ -258,19 +258,19 @@ Partial Public Class MenuPral
     ''' </summary>
     Private Sub fMantExercicis_ExerciciActualEsborrat() Handles fMantExercicis.ExerciciActualEsborrat
         actualitzaExercicisEmpresa(GV.GVIdEmpresa)
-        CBSELExercicis.SelectedValue = getIdMaxExercici()
+        CBSELExercicis.SelectedValue = CLng(getIdMaxExercici())
     End Sub
 
     Private Sub fMantExercicis_ExerciciCreat() Handles fMantExercicis.ExerciciCreat
         actualitzaExercicisEmpresa(GV.GVIdEmpresa)
         ' The new year is looked up by the name in GV.GVNomExercici. If no row matches, 0 is
         ' assigned.
-        CBSELExercicis.SelectedValue = getIdExercici(GV.GVNomExercici)
+        CBSELExercicis.SelectedValue = CLng(getIdExercici(GV.GVNomExercici))
     End Sub
 
     Private Sub fMantExercicis_ExerciciEsborrat() Handles fMantExercicis.ExerciciEsborrat
         actualitzaExercicisEmpresa(GV.GVIdEmpresa)
-        CBSELExercicis.SelectedValue = getIdExercici(GV.GVNomExercici)
+        CBSELExercicis.SelectedValue = CLng(getIdExercici(GV.GVNomExercici))
     End Sub
 
     ''' <summary>

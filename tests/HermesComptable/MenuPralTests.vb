@@ -170,6 +170,13 @@ Namespace Principal
             Assert.AreEqual(CLng(id), m.CBSELExercicis.SelectedValue)
             Assert.AreEqual("9010B", GV.GVNomExercici)
             Assert.AreEqual(New Date(2021, 1, 1), CDate(Escalar(con, "Select IniExercici From configuracio Where IdEmpresa=9010")))
+            ' 601's events: the year created, deleted or the current one deleted is selected too.
+            Dim idA As Long = CLng(Escalar(con, "Select IdExercici From exercicis Where IdEmpresa=9010 And NomExercici='9010A'"))
+            GV.GVNomExercici = "9010A"
+            Invoca(m, "fMantExercicis_ExerciciCreat")
+            Assert.AreEqual(idA, m.CBSELExercicis.SelectedValue)
+            Invoca(m, "fMantExercicis_ExerciciActualEsborrat")
+            Assert.AreEqual(CLng(id), m.CBSELExercicis.SelectedValue)
         End Sub
 
         <Test>
