@@ -126,7 +126,7 @@ Public Class clsA3SuEnlace2XML
                             r("RegistroAnalitico") = Camp(linia, 201, 1) : r("Reserva") = Camp(linia, 202, 50)
                             r("ReservaB") = Camp(linia, 252, 1) : r("IndicadorGenerado") = Camp(linia, 254, 1)
                             r("siIVA") = If(l = 1, "1", "0")
-                            If l = 1 Then r("IGIValor") = Camp(linia, 131, 5)
+                            If l = 1 AndAlso Camp(linia, 131, 5) <> "" Then r("IGIValor") = Camp(linia, 131, 5)
                             ds.LlibreMajor.Rows.Add(r)
                         Next
                 End Select
