@@ -116,7 +116,8 @@ Partial Public Class MenuPral
 
     ''' <summary>
     ''' True when the activation must be asked for: configuracio (IdEmpresa 0) holds no activation key
-    ''' that passes activaProducte's check.
+    ''' that passes activaProducte's check. GV.GVModulsContr takes the contracted modules from the
+    ''' client code a valid key yields; without one, "00" contracts none.
     ''' </summary>
     Private Function calComprovarAutentificacio() As Boolean
         Dim clauActivacio As String = ""
@@ -132,7 +133,9 @@ Partial Public Class MenuPral
             If lector IsNot Nothing Then lector.Close()
             Return True
         End Try
-        Return Not Rutina.activaProducte(clauActivacio, codiClient)
+        Dim activat As Boolean = Rutina.activaProducte(clauActivacio, codiClient)
+        GV.GVModulsContr = If(activat, codiClient, "").PadLeft(2, "0"c)
+        Return Not activat
     End Function
 
     ''' <summary>

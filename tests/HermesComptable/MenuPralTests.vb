@@ -82,6 +82,21 @@ Namespace Principal
         End Sub
 
         <Test>
+        Public Sub Activacio_WithoutAKeyThe805XmlButtonAsksForTheExtendedVersion()
+            GV.GVModulsContr = Nothing ' as at a start (the Balanc tests set it themselves)
+            con.ExecutaInsert("Insert Into menuempresausuari (IdUsrEmp, IdOpc) Values (9010, 402)")
+            Dim m As MenuPral = CreaMenu(con)
+            Invoca(m, "calComprovarAutentificacio")
+            m.Show()
+            Invoca(m, "Procedimiento", m.Controls.Find("4", False)(0), EventArgs.Empty)
+            Invoca(m, "obrirOpcions", Submenu(m).First(Function(l) l.Name = "402"), EventArgs.Empty)
+            Dim f As Balanc.ExecucioBalanc = Application.OpenForms.OfType(Of Balanc.ExecucioBalanc)().Single()
+            f.RB_805b2.Checked = True
+            f.BtGenerarXML.PerformClick()
+            CollectionAssert.Contains(d.Missatges, "Per poder generar aquests format cal contractar una versió apliada del HermesG2.")
+        End Sub
+
+        <Test>
         Public Sub Menu_DrawsTheOptionsAndEnablesTheSubmenuByPermission()
             Dim m As MenuPral = CreaMenu(con)
             m.Show()
