@@ -207,8 +207,8 @@ Partial Public Class PlaComptes
         If Me.TxtNumCompte.Text <> "" And Not Me.TxtNumCompte.Text.StartsWith("0") Then
 
 
-            If Me.CompteExisteix(Me.TxtNumCompte.Text) Then
-                Me.omplirDades(Me.TxtNumCompte.Text)
+            If Me.CompteExisteix(Strings.Left(Me.TxtNumCompte.Text, 8)) Then
+                Me.omplirDades(Strings.Left(Me.TxtNumCompte.Text, 8))
                 z = Me.TxtNumCompte.Text
                 act = True
                 Me.Opcions.SelectTab(1)

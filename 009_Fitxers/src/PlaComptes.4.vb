@@ -254,7 +254,7 @@ Partial Public Class PlaComptes
             End If
             Num = TxtNumCompte.Text
             'validem el número i si ja existeix fem el update, si no, l''inserim
-            If CompteExisteix(TxtNumCompte.Text) Then
+            If act And CompteExisteix(TxtNumCompte.Text) Then
                 ActualitzaDades(Num)
             Else
                 GuardarDades(Num)

@@ -115,11 +115,18 @@ Namespace ProvesFitxers
             f.TxtDesignacio.Text = "Massa llarg"
             Invoca(f, "guardar")
             Assert.AreEqual("Massa llarg", Escalar(con, "Select Designacio From placompte Where IdEmpresa=9009 And Compte=43000001"))
-            ' Typed again, the number cut to 8 digits is found and no second row is made.
+        End Sub
+
+        ''' <summary>An existing account typed with a 9th digit is loaded and edited: its other fields stay, no second row.</summary>
+        <Test>
+        Public Sub CompteExistentMassaLlarg_SEditaAmbLesSevesDades()
+            Prova.Compte(con, 43000001, 4300)
+            con.ExecutaInsert("Update placompte Set NRT='B12345678', Telefon='973000000' Where IdEmpresa=9009 And Compte=43000001")
+            Obre()
             EscriuCompte("430000019")
-            f.TxtDesignacio.Text = "Altre cop"
+            f.TxtDesignacio.Text = "Altre nom"
             Invoca(f, "guardar")
-            Assert.AreEqual("Altre cop", Escalar(con, "Select Group_Concat(Designacio) From placompte Where IdEmpresa=9009 And Compte=43000001"))
+            Assert.AreEqual("Altre nom|B12345678|973000000", Escalar(con, "Select Group_Concat(Concat_WS('|', Designacio, NRT, Telefon)) From placompte Where IdEmpresa=9009 And Compte=43000001"))
         End Sub
     End Class
 
