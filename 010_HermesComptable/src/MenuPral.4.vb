@@ -175,7 +175,7 @@ Partial Public Class MenuPral
                 If CBSELExercicis.SelectedValue = exercici Then
                     CBSELExercicis_SelectedValueChanged(CBSELExercicis, New System.EventArgs())
                 Else
-                    CBSELExercicis.SelectedValue = (exercici)
+                    CBSELExercicis.SelectedValue = CLng(exercici)
 
 
                 End If

@@ -170,13 +170,23 @@ Namespace Principal
             Assert.AreEqual(CLng(id), m.CBSELExercicis.SelectedValue)
             Assert.AreEqual("9010B", GV.GVNomExercici)
             Assert.AreEqual(New Date(2021, 1, 1), CDate(Escalar(con, "Select IniExercici From configuracio Where IdEmpresa=9010")))
-            ' 601's events: the year created, deleted or the current one deleted is selected too.
-            Dim idA As Long = CLng(Escalar(con, "Select IdExercici From exercicis Where IdEmpresa=9010 And NomExercici='9010A'"))
-            GV.GVNomExercici = "9010A"
+            ' 601's events: after a year is created the current one stays; the current one deleted selects the last.
             Invoca(m, "fMantExercicis_ExerciciCreat")
-            Assert.AreEqual(idA, m.CBSELExercicis.SelectedValue)
+            Assert.AreEqual(CLng(id), m.CBSELExercicis.SelectedValue)
             Invoca(m, "fMantExercicis_ExerciciActualEsborrat")
             Assert.AreEqual(CLng(id), m.CBSELExercicis.SelectedValue)
+        End Sub
+
+        ''' <summary>A login after a closing opens the year stored in configuracio and keeps it.</summary>
+        <Test>
+        Public Sub Login_OpensTheYearStoredInConfiguracio()
+            con.ExecutaInsert("Insert Into exercicis (IdEmpresa, DataInici, DataFinal, EstatExercici, Tipus, NomExercici) Values (9010, '2021-01-01', '2021-12-31', 'Obert', 'Complert', '9010B')")
+            con.ExecutaInsert("Update configuracio Set IniExercici='2021/01/01',FiExercici='2021/12/31' Where IdEmpresa=9010")
+            Dim m As MenuPral = CreaMenu(con)
+            m.Show()
+            Assert.AreEqual(CLng(Escalar(con, "Select IdExercici From exercicis Where IdEmpresa=9010 And NomExercici='9010B'")), m.CBSELExercicis.SelectedValue)
+            Assert.AreEqual("9010B", GV.GVNomExercici)
+            Assert.AreEqual(New Date(2021, 1, 1), CDate(Escalar(con, "Select IniExercici From configuracio Where IdEmpresa=9010")))
         End Sub
 
         <Test>
