@@ -466,6 +466,8 @@ Public Class MantenimentBancs
         ElseIf numPerDefecte > 1 Then
             MessageBox.Show("Hi ha més d'un banc seleccionat per defecte. Revisi la configuració abans de continuar.", "Atenció", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         Else 'Identificació del banc per defecte sense valors de null (SE).
+            ' Rows Mono's grid added to the table that the user gave no name are no bank.
+            For Each buida As DataRow In DSGralpro.Bancs.Select("IsNull(NomBanc, '') = ''", "", DataViewRowState.Added) : buida.Delete() : Next
             For I As Integer = 0 To DSGralpro.Bancs.Rows.Count - 1
                 ' Reading a deleted row's Item throws. The per-row Try skips such rows so the rest
                 ' still get their defaults.
@@ -602,8 +604,8 @@ Public Class MantenimentBancs
                 If CBool(DGVisorBancs.Rows(e.RowIndex).Cells("PerDefecte").Value) Then
 
                     For Each fila In DGVisorBancs.Rows
-                        ' The new-row placeholder is no bank, and setting its cell fails under Mono.
-                        If fila.Index <> e.RowIndex AndAlso Not fila.IsNewRow Then
+                        ' Neither the new row nor Mono's rows with no bound row is a bank; writing to them fails.
+                        If fila.Index <> e.RowIndex AndAlso fila.DataBoundItem IsNot Nothing Then
                             fila.Cells("PerDefecte").Value = False
                         End If
                     Next

@@ -93,6 +93,23 @@ Namespace ProvesFitxers
             Assert.AreEqual("Banc nou", Escalar(con, "Select Group_Concat(NomBanc) From bancs Where IdEmpresa=9009 And PerDefecte<>0"))
         End Sub
 
+        ''' <summary>Two banks typed in the new row, the second made default: of the rows Mono's grid adds, only the two are saved.</summary>
+        <Test>
+        Public Sub Bancs_DosBancsEntratsALaFilaNovaEsDesen()
+            Dim f = Obre(Of MantenimentBancs)()
+            Dim g = f.DGVisorBancs
+            Dim noms = {"Banc A", "Banc B"}
+            For i = 0 To 1
+                ' Under Mono a click on the new row adds blank table rows and grid rows with none behind them.
+                g.CurrentCell = g.Rows(g.NewRowIndex).Cells("DGVNomBanc")
+                g.CurrentCell = g.Rows(i).Cells("DGVNomBanc")
+                g.CurrentCell.Value = noms(i)
+            Next
+            Invoca(f, "DGVisorBancs_CellContentClick", g, New DataGridViewCellEventArgs(g.Columns("PerDefecte").Index, 1))
+            f.BtGuardar.PerformClick()
+            Assert.AreEqual("Banc A:0,Banc B:1", Escalar(con, "Select Group_Concat(IfNull(NomBanc, '-'), ':', PerDefecte Order By NomBanc) From bancs Where IdEmpresa=9009"))
+        End Sub
+
         <Test>
         Public Sub Bancs_SenseBancPerDefecteNoEsDesa()
             con.ExecutaInsert("Insert Into bancs (CodiBanc, NomBanc, IdEmpresa, PerDefecte) Values (900901, 'Banc prova', 9009, 0)")
