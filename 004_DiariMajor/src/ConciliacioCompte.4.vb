@@ -177,7 +177,12 @@ Partial Public Class ConciliacioCompte
 
     Private Sub DGVisor_CellContentClick(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs) Handles DGVisor.CellContentClick
         If e.RowIndex >= 0 AndAlso DGVisor.Columns(e.ColumnIndex).Name = "MarcarFila" Then
-            DGVisor.CommitEdit(DataGridViewDataErrorContexts.Commit)
+            Dim cela As DataGridViewCell = DGVisor.Rows(e.RowIndex).Cells(e.ColumnIndex)
+            Dim marcada As Boolean = cela.Value = 1
+            DGVisor.EndEdit()
+            ' Mono stores a Boolean (True also on a row marked 1) and stores it again when the cell is left: the edit ends here
+            ' and the row takes the column's own value, as Tots gives it.
+            If TypeOf cela.Value Is Boolean Then cela.Value = If(CBool(cela.Value) AndAlso Not marcada, MarcarFila.TrueValue, MarcarFila.FalseValue)
             recalcularTotals()
         End If
     End Sub

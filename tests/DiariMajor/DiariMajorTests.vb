@@ -168,6 +168,24 @@ Namespace ProvesDiariMajor
         End Sub
 
         <Test>
+        Public Sub ConciliacioCompte_MarcatsAmbElRatoliSumenIEsGuarden()
+            Dim f As ConciliacioCompte = Obre(New ConciliacioCompte(con, "43000001", "43000001"))
+            f.btnConcilJ.PerformClick()
+            Espera()
+            ' Mono scrolls the grid once the current cell is in the tick column; the boxes stay there after.
+            f.DGVisor.CurrentCell = f.DGVisor.Rows(0).Cells("MarcarFila")
+            ' 100 debit, 60 and 40 credit; the second click on the last one takes its tick off.
+            For Each fila As Integer In {0, 1, 2, 2}
+                Clic(f.DGVisor, fila)
+            Next
+            Assert.AreEqual("40,00", f.TXTDiferencia.Text)
+            Clic(f.DGVisor, 2)
+            f.btnConcil2J.PerformClick()
+            Espera()
+            Assert.AreEqual(3, CInt(Escalar("Select Count(*) From major Where IdEmpresa=9004 And Compte='43000001' And Conciliat='§'")))
+        End Sub
+
+        <Test>
         Public Sub ConciliacioCompte_MarcarOKOGuardaIBDSComptesCarregaElSeuCompte()
             Dim f As ConciliacioCompte = Obre(New ConciliacioCompte(con, "43000001", "57200001"))
             f.btnConcilJ.PerformClick()
@@ -365,6 +383,15 @@ Namespace ProvesDiariMajor
             Invoca(f, "comparar")
             Return f
         End Function
+
+        ''' <summary>A mouse click on row fila's tick box, as Mono's grid gets it: down, click, up.</summary>
+        Private Sub Clic(ByVal graella As DataGridView, ByVal fila As Integer)
+            Dim r As Drawing.Rectangle = graella.GetCellDisplayRectangle(graella.Columns("MarcarFila").Index, fila, False)
+            Dim clic As New MouseEventArgs(MouseButtons.Left, 1, r.X + r.Width \ 2, r.Y + r.Height \ 2, 0)
+            For Each pas As String In {"OnMouseDown", "OnMouseClick", "OnMouseUp"}
+                Invoca(graella, pas, clic)
+            Next
+        End Sub
 
         Private Function Escalar(ByVal sql As String) As Object
             Return New MySql.Data.MySqlClient.MySqlCommand(sql, con.myCon).ExecuteScalar()
