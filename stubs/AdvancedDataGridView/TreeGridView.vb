@@ -209,6 +209,16 @@ Namespace AdvancedDataGridView
             Return darrera
         End Function
 
+        ''' <summary>A node under a collapsed parent has no row in the grid: selecting it is kept off (Mono throws there).</summary>
+        Public Overrides Property Selected As Boolean
+            Get
+                Return Index >= 0 AndAlso MyBase.Selected
+            End Get
+            Set(ByVal value As Boolean)
+                If Index >= 0 Then MyBase.Selected = value
+            End Set
+        End Property
+
         Friend ReadOnly Property Mostrat As Boolean
             Get
                 Return DataGridView IsNot Nothing AndAlso DataGridView Is Arbre

@@ -117,16 +117,20 @@ Namespace ProvesFitxers
             Assert.AreEqual("Massa llarg", Escalar(con, "Select Designacio From placompte Where IdEmpresa=9009 And Compte=43000001"))
         End Sub
 
-        ''' <summary>An existing account typed with a 9th digit is loaded and edited: its other fields stay, no second row.</summary>
+        ''' <summary>An existing account typed with a 9th digit is loaded and edited: its other fields stay, no second row;
+        ''' its node, under a branch the tree keeps collapsed, is replaced without an error.</summary>
         <Test>
         Public Sub CompteExistentMassaLlarg_SEditaAmbLesSevesDades()
-            Prova.Compte(con, 43000001, 4300)
-            con.ExecutaInsert("Update placompte Set NRT='B12345678', Telefon='973000000' Where IdEmpresa=9009 And Compte=43000001")
+            Prova.Compte(con, 572, 57)
+            Prova.Compte(con, 5720, 572)
+            Prova.Compte(con, 572000, 5720)
+            Prova.Compte(con, 57200001, 572000)
+            con.ExecutaInsert("Update placompte Set NRT='B12345678', Telefon='973000000' Where IdEmpresa=9009 And Compte=57200001")
             Obre()
-            EscriuCompte("430000019")
+            EscriuCompte("572000019")
             f.TxtDesignacio.Text = "Altre nom"
             Invoca(f, "guardar")
-            Assert.AreEqual("Altre nom|B12345678|973000000", Escalar(con, "Select Group_Concat(Concat_WS('|', Designacio, NRT, Telefon)) From placompte Where IdEmpresa=9009 And Compte=43000001"))
+            Assert.AreEqual("Altre nom|B12345678|973000000", Escalar(con, "Select Group_Concat(Concat_WS('|', Designacio, NRT, Telefon)) From placompte Where IdEmpresa=9009 And Compte=57200001"))
         End Sub
     End Class
 
