@@ -284,6 +284,9 @@ Public Class MantenimentBancs
                         SendKeys.Send("{TAB}")
                     End If
             End Select
+            ' Under Mono a click on the new row moves the current cell to Def. of another row, where keys are lost or tick
+            ' the box: the clicked cell becomes current, or its column in the current row where no table row is behind it.
+            DGVisorBancs.CurrentCell = DGVisorBancs(e.ColumnIndex, If(DGVisorBancs.Rows(e.RowIndex).DataBoundItem Is Nothing, DGVisorBancs.CurrentCell.RowIndex, e.RowIndex))
         Catch ex As Exception
 
         End Try
@@ -595,6 +598,8 @@ Public Class MantenimentBancs
         Dim fila As DataGridViewRow
         Select Case DGVisorBancs.Columns(e.ColumnIndex).Name
             Case "PerDefecte"
+                ' Mono's rows with no bound row are no bank; writing to them fails.
+                If DGVisorBancs.Rows(e.RowIndex).DataBoundItem Is Nothing Then Exit Sub
 
                 ' The column is ReadOnly, so the toggle is done here. Checking one row clears all
                 ' others, so at most one default remains. Unchecking can leave none, and guardar

@@ -93,21 +93,30 @@ Namespace ProvesFitxers
             Assert.AreEqual("Banc nou", Escalar(con, "Select Group_Concat(NomBanc) From bancs Where IdEmpresa=9009 And PerDefecte<>0"))
         End Sub
 
-        ''' <summary>Two banks typed in the new row, the second made default: of the rows Mono's grid adds, only the two are saved.</summary>
+        ''' <summary>Two banks typed into the new row with mouse and keys as under Mono, the second made default: only the two are saved.</summary>
         <Test>
         Public Sub Bancs_DosBancsEntratsALaFilaNovaEsDesen()
             Dim f = Obre(Of MantenimentBancs)()
             Dim g = f.DGVisorBancs
-            Dim noms = {"Banc A", "Banc B"}
-            For i = 0 To 1
-                ' Under Mono a click on the new row adds blank table rows and grid rows with none behind them.
-                g.CurrentCell = g.Rows(g.NewRowIndex).Cells("DGVNomBanc")
-                g.CurrentCell = g.Rows(i).Cells("DGVNomBanc")
-                g.CurrentCell.Value = noms(i)
+            For Each nom In {"Banc A", "Banc B"}
+                Clic(g, "DGVNomBanc", g.NewRowIndex)
+                ' A key opens the edit where the cell takes text.
+                If g.BeginEdit(True) Then g.EditingControl.Text = nom
             Next
-            Invoca(f, "DGVisorBancs_CellContentClick", g, New DataGridViewCellEventArgs(g.Columns("PerDefecte").Index, 1))
+            Clic(g, "PerDefecte", g.CurrentCell.RowIndex)
+            ' The Def. box of a row Mono's grid left with no bound row.
+            Clic(g, "PerDefecte", g.Rows.Cast(Of DataGridViewRow)().Last(Function(r) r.DataBoundItem Is Nothing AndAlso Not r.IsNewRow).Index)
             f.BtGuardar.PerformClick()
             Assert.AreEqual("Banc A:0,Banc B:1", Escalar(con, "Select Group_Concat(IfNull(NomBanc, '-'), ':', PerDefecte Order By NomBanc) From bancs Where IdEmpresa=9009"))
+        End Sub
+
+        ''' <summary>A mouse click on a cell as Mono's grid gets it: down, click, up.</summary>
+        Private Sub Clic(ByVal graella As DataGridView, ByVal columna As String, ByVal fila As Integer)
+            Dim r As Drawing.Rectangle = graella.GetCellDisplayRectangle(graella.Columns(columna).Index, fila, False)
+            Dim clic As New MouseEventArgs(MouseButtons.Left, 1, r.X + r.Width \ 2, r.Y + r.Height \ 2, 0)
+            For Each pas As String In {"OnMouseDown", "OnMouseClick", "OnMouseUp"}
+                Invoca(graella, pas, clic)
+            Next
         End Sub
 
         <Test>
