@@ -212,10 +212,10 @@ Namespace AdvancedDataGridView
         ''' <summary>A node under a collapsed parent has no row in the grid: selecting it is kept off (Mono throws there).</summary>
         Public Overrides Property Selected As Boolean
             Get
-                Return Index >= 0 AndAlso MyBase.Selected
+                Return Mostrat AndAlso MyBase.Selected
             End Get
             Set(ByVal value As Boolean)
-                If Index >= 0 Then MyBase.Selected = value
+                If Mostrat Then MyBase.Selected = value
             End Set
         End Property
 
