@@ -13,6 +13,18 @@ Public Class G2TextBox
     Public Property G2Numeric As Boolean = False
     Public Property G2NumeroDecimals As Integer = -1
 
+    ''' <summary>The native edit box draws its text opaque whatever the alpha; Mono draws it in this
+    ''' colour, so a colour with no alpha is given opaque (same RGB).</summary>
+    Public Overrides Property ForeColor As Color
+        Get
+            If MyBase.ForeColor.A = 0 Then Return Color.FromArgb(255, MyBase.ForeColor)
+            Return MyBase.ForeColor
+        End Get
+        Set(ByVal value As Color)
+            MyBase.ForeColor = value
+        End Set
+    End Property
+
     Protected Overrides Sub OnKeyPress(ByVal e As KeyPressEventArgs)
         MyBase.OnKeyPress(e)
         If e.Handled OrElse Not G2FiltraTecla OrElse Char.IsControl(e.KeyChar) Then Exit Sub

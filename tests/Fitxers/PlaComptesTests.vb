@@ -107,6 +107,29 @@ Namespace ProvesFitxers
             Assert.AreEqual(4300L, CLng(node.Parent.Tag))
         End Sub
 
+        ''' <summary>The NRT box, whose designer gives a colour with alpha 0, draws the loaded NRT visibly (opaque,
+        ''' as the native box does).</summary>
+        <Test>
+        Public Sub CompteCarregat_LaCaixaNRTMostraElText()
+            Prova.Compte(con, 43000001, 4300)
+            con.ExecutaInsert("Update placompte Set NRT='B12345678' Where IdEmpresa=9009 And Compte=43000001")
+            Obre()
+            EscriuCompte("43000001")
+            Dim caixa As G2NETControls.G2TextBox = f.TxtNRT
+            caixa.SelectionLength = 0
+            Using imatge As New Bitmap(caixa.Width, caixa.Height)
+                caixa.DrawToBitmap(imatge, New Rectangle(Point.Empty, caixa.Size))
+                Dim foscos As Integer = 0
+                For x = 0 To imatge.Width - 1
+                    For y = 0 To imatge.Height - 1
+                        If imatge.GetPixel(x, y).GetBrightness() < 0.3 Then foscos += 1
+                    Next
+                Next
+                Assert.AreEqual("B12345678", caixa.Text)
+                Assert.Greater(foscos, 20, "the text is drawn")
+            End Using
+        End Sub
+
         ''' <summary>A number longer than 8 digits keeps its first 8.</summary>
         <Test>
         Public Sub CompteMassaLlarg_GuardaElsPrimers8Digits()
