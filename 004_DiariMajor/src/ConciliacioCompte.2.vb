@@ -322,7 +322,7 @@ Partial Public Class ConciliacioCompte
         Try
             Dim i As Integer
             For i = 0 To DGVisor.Rows.Count - 1
-                DGVisor.Rows(i).Cells("MarcarFila").Value = 0
+                DGVisor.Rows(i).Cells("MarcarFila").Value = CheckState.Unchecked
             Next
             CBSeleccionarTot.Checked = False
         Catch ex As Exception
@@ -334,7 +334,7 @@ Partial Public Class ConciliacioCompte
         Try
             Dim i As Integer
             For i = 0 To DGVisor.Rows.Count - 1
-                DGVisor.Rows(i).Cells("MarcarFila").Value = 1
+                DGVisor.Rows(i).Cells("MarcarFila").Value = CheckState.Checked
             Next
             CBSeleccionarTot.Checked = True
         Catch ex As Exception
@@ -462,7 +462,7 @@ Partial Public Class ConciliacioCompte
         If total = 0 Then
             'marquem en to apunts a 1
             For i = 0 To DGVisor.Rows.Count - 1
-                DGVisor.Rows(i).Cells("MarcarFila").Value = 1
+                DGVisor.Rows(i).Cells("MarcarFila").Value = CheckState.Checked
             Next
         Else
             Dim trobatIgual As Boolean = False
@@ -472,9 +472,9 @@ Partial Public Class ConciliacioCompte
                 If total = parsejaImport(DGVisor.Rows(j).Cells("Debit").Value) -
                     parsejaImport(DGVisor.Rows(j).Cells("Credit").Value) Then
                     For i = 0 To DGVisor.Rows.Count - 1
-                        DGVisor.Rows(i).Cells("MarcarFila").Value = 1
+                        DGVisor.Rows(i).Cells("MarcarFila").Value = CheckState.Checked
                     Next
-                    DGVisor.Rows(j).Cells("MarcarFila").Value = 0
+                    DGVisor.Rows(j).Cells("MarcarFila").Value = CheckState.Unchecked
                     trobatIgual = True
                     Exit For
                 End If
@@ -491,7 +491,7 @@ Partial Public Class ConciliacioCompte
                         parsejaImport(DGVisor.Rows(i).Cells("Credit").Value)
 
                     If imporTrobat = 0 Then
-                        DGVisor.Rows(i).Cells("MarcarFila").Value = 1
+                        DGVisor.Rows(i).Cells("MarcarFila").Value = CheckState.Checked
                     End If
                 Next
 
@@ -515,8 +515,8 @@ Partial Public Class ConciliacioCompte
                                         parsejaImport(DGVisor.Rows(j).Cells("Credit").Value)
 
                                 If importJa + linea = 0 Then
-                                    DGVisor.Rows(i).Cells("MarcarFila").Value = 1
-                                    DGVisor.Rows(j).Cells("MarcarFila").Value = 1
+                                    DGVisor.Rows(i).Cells("MarcarFila").Value = CheckState.Checked
+                                    DGVisor.Rows(j).Cells("MarcarFila").Value = CheckState.Checked
                                     trobatIgual = True
                                 End If
                             End If
@@ -650,13 +650,13 @@ Partial Public Class ConciliacioCompte
 
         For i As Integer = 0 To DGVisor.Rows.Count - 1
             Select Case seleccio
-                Case eSeleccio.tots : DGVisor.Rows(i).Cells("MarcarFila").Value = 1
-                Case eSeleccio.cap : DGVisor.Rows(i).Cells("MarcarFila").Value = 0
+                Case eSeleccio.tots : DGVisor.Rows(i).Cells("MarcarFila").Value = CheckState.Checked
+                Case eSeleccio.cap : DGVisor.Rows(i).Cells("MarcarFila").Value = CheckState.Unchecked
                 Case eSeleccio.invertir
                     If DGVisor.Rows(i).Cells("MarcarFila").Value = 1 Then
-                        DGVisor.Rows(i).Cells("MarcarFila").Value = 0
+                        DGVisor.Rows(i).Cells("MarcarFila").Value = CheckState.Unchecked
                     Else
-                        DGVisor.Rows(i).Cells("MarcarFila").Value = 1
+                        DGVisor.Rows(i).Cells("MarcarFila").Value = CheckState.Checked
                     End If
             End Select
         Next

@@ -180,9 +180,9 @@ Partial Public Class ConciliacioCompte
             Dim cela As DataGridViewCell = DGVisor.Rows(e.RowIndex).Cells(e.ColumnIndex)
             Dim marcada As Boolean = cela.Value = 1
             DGVisor.EndEdit()
-            ' Mono stores a Boolean (True also on a row marked 1) and stores it again when the cell is left: the edit ends here
-            ' and the row takes the column's own value, as Tots gives it.
-            If TypeOf cela.Value Is Boolean Then cela.Value = If(CBool(cela.Value) AndAlso Not marcada, MarcarFila.TrueValue, MarcarFila.FalseValue)
+            ' Mono stores a Boolean (True also on a row marked since its edit began) and stores it again when the cell is
+            ' left: the edit ends here and the row takes the CheckState Tots gives, which Mono draws ticked or not.
+            If TypeOf cela.Value Is Boolean Then cela.Value = If(CBool(cela.Value) AndAlso Not marcada, CheckState.Checked, CheckState.Unchecked)
             recalcularTotals()
         End If
     End Sub

@@ -186,6 +186,17 @@ Namespace ProvesDiariMajor
         End Sub
 
         <Test>
+        Public Sub ConciliacioCompte_TotsIInvertir_EsVeuenMarcatsIDesmarcats()
+            Dim f As ConciliacioCompte = Obre(New ConciliacioCompte(con, "43000001", "43000001"))
+            f.btnConcilJ.PerformClick()
+            Espera()
+            f.bTots.PerformClick()
+            Assert.IsTrue(Marcada(f.DGVisor, 1))
+            f.bInvertir.PerformClick()
+            Assert.IsFalse(Marcada(f.DGVisor, 1))
+        End Sub
+
+        <Test>
         Public Sub ConciliacioCompte_MarcarOKOGuardaIBDSComptesCarregaElSeuCompte()
             Dim f As ConciliacioCompte = Obre(New ConciliacioCompte(con, "43000001", "57200001"))
             f.btnConcilJ.PerformClick()
@@ -392,6 +403,15 @@ Namespace ProvesDiariMajor
                 Invoca(graella, pas, clic)
             Next
         End Sub
+
+        ''' <summary>Whether the grid draws a tick (dark pixels) in row fila's tick box.</summary>
+        Private Function Marcada(ByVal graella As DataGridView, ByVal fila As Integer) As Boolean
+            Dim r As Drawing.Rectangle = graella.GetCellDisplayRectangle(graella.Columns("MarcarFila").Index, fila, False)
+            Using imatge As New Drawing.Bitmap(graella.Width, graella.Height)
+                graella.DrawToBitmap(imatge, New Drawing.Rectangle(0, 0, graella.Width, graella.Height))
+                Return (From x In Enumerable.Range(r.X, r.Width) From y In Enumerable.Range(r.Y, r.Height) Select imatge.GetPixel(x, y)).Any(Function(c) c.GetBrightness() < 0.2)
+            End Using
+        End Function
 
         Private Function Escalar(ByVal sql As String) As Object
             Return New MySql.Data.MySqlClient.MySqlCommand(sql, con.myCon).ExecuteScalar()
