@@ -75,6 +75,9 @@ Partial Public Class ConciliacioCompte
             txtSaldoCompte.Refresh()
             'ordenem
             DGVisor.Sort(DGVisor.Columns(2), System.ComponentModel.ListSortDirection.Ascending)
+            ' Mono scrolls the grid the first time the current cell goes to the tick column: done here, not under the
+            ' user's first click, whose release would miss the box.
+            If DGVisor.Rows.Count > 0 Then DGVisor.CurrentCell = DGVisor.Rows(0).Cells("MarcarFila")
             'repintem la graella
             DGVisor.Refresh()
             If RdPuntAuto.Checked Then
@@ -647,6 +650,8 @@ Partial Public Class ConciliacioCompte
     Private Sub seleccionar(seleccio As eSeleccio)
         Dim MousePointer As Cursor = Cursor
         Cursor = Cursors.WaitCursor
+        ' Mono writes an open edit's value back into its cell when the cell is left, undoing the marks set here.
+        DGVisor.EndEdit()
 
         For i As Integer = 0 To DGVisor.Rows.Count - 1
             Select Case seleccio

@@ -172,10 +172,9 @@ Namespace ProvesDiariMajor
             Dim f As ConciliacioCompte = Obre(New ConciliacioCompte(con, "43000001", "43000001"))
             f.btnConcilJ.PerformClick()
             Espera()
-            ' Mono scrolls the grid once the current cell is in the tick column; the boxes stay there after.
-            f.DGVisor.CurrentCell = f.DGVisor.Rows(0).Cells("MarcarFila")
-            ' 100 debit, 60 and 40 credit; the second click on the last one takes its tick off.
-            For Each fila As Integer In {0, 1, 2, 2}
+            f.bTots.PerformClick()
+            ' 100 debit, 60 and 40 credit: the clicks on the last one take its tick off, put it back and take it off.
+            For Each fila As Integer In {2, 2, 2}
                 Clic(f.DGVisor, fila)
             Next
             Assert.AreEqual("40,00", f.TXTDiferencia.Text)
