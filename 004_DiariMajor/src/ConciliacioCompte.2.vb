@@ -75,6 +75,9 @@ Partial Public Class ConciliacioCompte
             txtSaldoCompte.Refresh()
             'ordenem
             DGVisor.Sort(DGVisor.Columns(2), System.ComponentModel.ListSortDirection.Ascending)
+            ' Mono scrolls the grid the first time the current cell goes to the tick column: done here, not under the
+            ' user's first click, whose release would miss the box.
+            If DGVisor.Rows.Count > 0 Then DGVisor.CurrentCell = DGVisor.Rows(0).Cells("MarcarFila")
             'repintem la graella
             DGVisor.Refresh()
             If RdPuntAuto.Checked Then
@@ -322,7 +325,7 @@ Partial Public Class ConciliacioCompte
         Try
             Dim i As Integer
             For i = 0 To DGVisor.Rows.Count - 1
-                DGVisor.Rows(i).Cells("MarcarFila").Value = 0
+                DGVisor.Rows(i).Cells("MarcarFila").Value = CheckState.Unchecked
             Next
             CBSeleccionarTot.Checked = False
         Catch ex As Exception
@@ -334,7 +337,7 @@ Partial Public Class ConciliacioCompte
         Try
             Dim i As Integer
             For i = 0 To DGVisor.Rows.Count - 1
-                DGVisor.Rows(i).Cells("MarcarFila").Value = 1
+                DGVisor.Rows(i).Cells("MarcarFila").Value = CheckState.Checked
             Next
             CBSeleccionarTot.Checked = True
         Catch ex As Exception
@@ -462,7 +465,7 @@ Partial Public Class ConciliacioCompte
         If total = 0 Then
             'marquem en to apunts a 1
             For i = 0 To DGVisor.Rows.Count - 1
-                DGVisor.Rows(i).Cells("MarcarFila").Value = 1
+                DGVisor.Rows(i).Cells("MarcarFila").Value = CheckState.Checked
             Next
         Else
             Dim trobatIgual As Boolean = False
@@ -472,9 +475,9 @@ Partial Public Class ConciliacioCompte
                 If total = parsejaImport(DGVisor.Rows(j).Cells("Debit").Value) -
                     parsejaImport(DGVisor.Rows(j).Cells("Credit").Value) Then
                     For i = 0 To DGVisor.Rows.Count - 1
-                        DGVisor.Rows(i).Cells("MarcarFila").Value = 1
+                        DGVisor.Rows(i).Cells("MarcarFila").Value = CheckState.Checked
                     Next
-                    DGVisor.Rows(j).Cells("MarcarFila").Value = 0
+                    DGVisor.Rows(j).Cells("MarcarFila").Value = CheckState.Unchecked
                     trobatIgual = True
                     Exit For
                 End If
@@ -491,7 +494,7 @@ Partial Public Class ConciliacioCompte
                         parsejaImport(DGVisor.Rows(i).Cells("Credit").Value)
 
                     If imporTrobat = 0 Then
-                        DGVisor.Rows(i).Cells("MarcarFila").Value = 1
+                        DGVisor.Rows(i).Cells("MarcarFila").Value = CheckState.Checked
                     End If
                 Next
 
@@ -515,8 +518,8 @@ Partial Public Class ConciliacioCompte
                                         parsejaImport(DGVisor.Rows(j).Cells("Credit").Value)
 
                                 If importJa + linea = 0 Then
-                                    DGVisor.Rows(i).Cells("MarcarFila").Value = 1
-                                    DGVisor.Rows(j).Cells("MarcarFila").Value = 1
+                                    DGVisor.Rows(i).Cells("MarcarFila").Value = CheckState.Checked
+                                    DGVisor.Rows(j).Cells("MarcarFila").Value = CheckState.Checked
                                     trobatIgual = True
                                 End If
                             End If
@@ -647,16 +650,18 @@ Partial Public Class ConciliacioCompte
     Private Sub seleccionar(seleccio As eSeleccio)
         Dim MousePointer As Cursor = Cursor
         Cursor = Cursors.WaitCursor
+        ' Mono writes an open edit's value back into its cell when the cell is left, undoing the marks set here.
+        DGVisor.EndEdit()
 
         For i As Integer = 0 To DGVisor.Rows.Count - 1
             Select Case seleccio
-                Case eSeleccio.tots : DGVisor.Rows(i).Cells("MarcarFila").Value = 1
-                Case eSeleccio.cap : DGVisor.Rows(i).Cells("MarcarFila").Value = 0
+                Case eSeleccio.tots : DGVisor.Rows(i).Cells("MarcarFila").Value = CheckState.Checked
+                Case eSeleccio.cap : DGVisor.Rows(i).Cells("MarcarFila").Value = CheckState.Unchecked
                 Case eSeleccio.invertir
                     If DGVisor.Rows(i).Cells("MarcarFila").Value = 1 Then
-                        DGVisor.Rows(i).Cells("MarcarFila").Value = 0
+                        DGVisor.Rows(i).Cells("MarcarFila").Value = CheckState.Unchecked
                     Else
-                        DGVisor.Rows(i).Cells("MarcarFila").Value = 1
+                        DGVisor.Rows(i).Cells("MarcarFila").Value = CheckState.Checked
                     End If
             End Select
         Next

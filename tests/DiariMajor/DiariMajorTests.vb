@@ -172,10 +172,9 @@ Namespace ProvesDiariMajor
             Dim f As ConciliacioCompte = Obre(New ConciliacioCompte(con, "43000001", "43000001"))
             f.btnConcilJ.PerformClick()
             Espera()
-            ' Mono scrolls the grid once the current cell is in the tick column; the boxes stay there after.
-            f.DGVisor.CurrentCell = f.DGVisor.Rows(0).Cells("MarcarFila")
-            ' 100 debit, 60 and 40 credit; the second click on the last one takes its tick off.
-            For Each fila As Integer In {0, 1, 2, 2}
+            f.bTots.PerformClick()
+            ' 100 debit, 60 and 40 credit: the clicks on the last one take its tick off, put it back and take it off.
+            For Each fila As Integer In {2, 2, 2}
                 Clic(f.DGVisor, fila)
             Next
             Assert.AreEqual("40,00", f.TXTDiferencia.Text)
@@ -183,6 +182,17 @@ Namespace ProvesDiariMajor
             f.btnConcil2J.PerformClick()
             Espera()
             Assert.AreEqual(3, CInt(Escalar("Select Count(*) From major Where IdEmpresa=9004 And Compte='43000001' And Conciliat='§'")))
+        End Sub
+
+        <Test>
+        Public Sub ConciliacioCompte_TotsIInvertir_EsVeuenMarcatsIDesmarcats()
+            Dim f As ConciliacioCompte = Obre(New ConciliacioCompte(con, "43000001", "43000001"))
+            f.btnConcilJ.PerformClick()
+            Espera()
+            f.bTots.PerformClick()
+            Assert.IsTrue(Marcada(f.DGVisor, 1))
+            f.bInvertir.PerformClick()
+            Assert.IsFalse(Marcada(f.DGVisor, 1))
         End Sub
 
         <Test>
@@ -392,6 +402,15 @@ Namespace ProvesDiariMajor
                 Invoca(graella, pas, clic)
             Next
         End Sub
+
+        ''' <summary>Whether the grid draws a tick (dark pixels) in row fila's tick box.</summary>
+        Private Function Marcada(ByVal graella As DataGridView, ByVal fila As Integer) As Boolean
+            Dim r As Drawing.Rectangle = graella.GetCellDisplayRectangle(graella.Columns("MarcarFila").Index, fila, False)
+            Using imatge As New Drawing.Bitmap(graella.Width, graella.Height)
+                graella.DrawToBitmap(imatge, New Drawing.Rectangle(0, 0, graella.Width, graella.Height))
+                Return (From x In Enumerable.Range(r.X, r.Width) From y In Enumerable.Range(r.Y, r.Height) Select imatge.GetPixel(x, y)).Any(Function(c) c.GetBrightness() < 0.2)
+            End Using
+        End Function
 
         Private Function Escalar(ByVal sql As String) As Object
             Return New MySql.Data.MySqlClient.MySqlCommand(sql, con.myCon).ExecuteScalar()
