@@ -294,7 +294,11 @@ Public Class Remesa
             Dim nomColumna As String = DgVisor.Columns(e.ColumnIndex).Name
             If nomColumna = "Compte" Then
             ElseIf nomColumna = "ImprimirXec" Then
+                Dim cela As DataGridViewCell = DgVisor.Rows(e.RowIndex).Cells(e.ColumnIndex)
                 DgVisor.EndEdit()
+                ' Mono stores a Boolean and stores it again when the cell is left: the edit ends here and
+                ' the row takes the CheckState that marcarTot gives (drawn ticked, equal to 1 or 0).
+                If TypeOf cela.Value Is Boolean Then cela.Value = If(CBool(cela.Value), CheckState.Checked, CheckState.Unchecked)
                 If CBXSeleccionarTot.Checked Then
                     CBXSeleccionarTot.Checked = False
                 Else
@@ -343,7 +347,7 @@ Public Class Remesa
     Private Sub marcarTot()
         Try
             For i = 0 To DgVisor.Rows.Count - 1
-                DgVisor.Rows(i).Cells("ImprimirXec").Value = 1
+                DgVisor.Rows(i).Cells("ImprimirXec").Value = CheckState.Checked
             Next
             CBXSeleccionarTot.Checked = True
         Catch ex As Exception
@@ -352,7 +356,7 @@ Public Class Remesa
     Private Sub desmarcarTot()
         Try
             For i = 0 To DgVisor.Rows.Count - 1
-                DgVisor.Rows(i).Cells("ImprimirXec").Value = 0
+                DgVisor.Rows(i).Cells("ImprimirXec").Value = CheckState.Unchecked
             Next
             CBXSeleccionarTot.Checked = False
         Catch ex As Exception

@@ -471,7 +471,11 @@ Public Class Transferencia
             If s = "Compte" Then
 
             ElseIf s = "ImprimirXec" Then
+                Dim cela As DataGridViewCell = DgVisor.Rows(e.RowIndex).Cells(e.ColumnIndex)
                 DgVisor.EndEdit()
+                ' Mono stores a Boolean and stores it again when the cell is left: the edit ends here and
+                ' the row takes the CheckState that marcarTot gives (drawn ticked, equal to 1 or 0).
+                If TypeOf cela.Value Is Boolean Then cela.Value = If(CBool(cela.Value), CheckState.Checked, CheckState.Unchecked)
 
 
                 If CBXSeleccionarTot.Checked Then
@@ -559,8 +563,8 @@ Public Class Transferencia
     End Function
 
     ''' <summary>
-    ''' 1 matches the column's TrueValue "1", which is what MirarSiMarcats and the selection code
-    ''' compare against.
+    ''' CheckState.Checked is drawn ticked by Mono and equals the 1 that MirarSiMarcats and the
+    ''' selection code compare against.
     ''' </summary>
     Private Sub marcarTot()
 
@@ -568,7 +572,7 @@ Public Class Transferencia
             Dim control As Integer = 0
 
             While control <= DgVisor.Rows.Count - 1
-                DgVisor.Rows(control).Cells("ImprimirXec").Value = 1
+                DgVisor.Rows(control).Cells("ImprimirXec").Value = CheckState.Checked
                 control = control + 1
             End While
             CBXSeleccionarTot.Checked = True
@@ -582,7 +586,7 @@ Public Class Transferencia
             Dim control As Integer = 0
 
             While control <= DgVisor.Rows.Count - 1
-                DgVisor.Rows(control).Cells("ImprimirXec").Value = 0
+                DgVisor.Rows(control).Cells("ImprimirXec").Value = CheckState.Unchecked
                 control = control + 1
             End While
             CBXSeleccionarTot.Checked = False

@@ -669,7 +669,7 @@ Public Class VisuaXecs
     Sub GuardarXec()
         Dim i As Integer = 0
         For i = 0 To DgVisor.Rows.Count - 1
-            ' ImprimirXec is unbound and uses "1"/"0" as its true and false values.
+            ' ImprimirXec is unbound and holds CheckState.Checked (= 1) or CheckState.Unchecked.
             If DgVisor.Rows(i).Cells("ImprimirXec").Value = 1 Then
                 DgVisor.Rows(i).Cells("Xec").Value = 1
                 DgVisor.Rows(i).Cells("NumXec").Value = Me.numXecUsr
@@ -766,7 +766,11 @@ Public Class VisuaXecs
             NomColumna = DgVisor.Columns(e.ColumnIndex).Name
             If NomColumna = "Compte" Then
             ElseIf NomColumna = "ImprimirXec" Then 'Click a la columna selecció (Imprimir Bo)
+                Dim cela As DataGridViewCell = DgVisor.Rows(e.RowIndex).Cells(e.ColumnIndex)
                 Me.DgVisor.EndEdit()
+                ' Mono stores a Boolean and stores it again when the cell is left: the edit ends here and
+                ' the row takes the CheckState that marcarTot gives (drawn ticked, equal to 1 or 0).
+                If TypeOf cela.Value Is Boolean Then cela.Value = If(CBool(cela.Value), CheckState.Checked, CheckState.Unchecked)
                 If CBXSeleccionarTot.Checked = True Then
                     CBXSeleccionarTot.Checked = False
                 Else
@@ -889,7 +893,7 @@ Public Class VisuaXecs
         Try
             Dim i As Integer = 0
             For i = 0 To DgVisor.Rows.Count - 1
-                DgVisor.Rows(i).Cells("ImprimirXec").Value = 1
+                DgVisor.Rows(i).Cells("ImprimirXec").Value = CheckState.Checked
             Next
             ' Setting Checked from code does not raise Click, so there is no recursion.
             CBXSeleccionarTot.Checked = True
@@ -901,7 +905,7 @@ Public Class VisuaXecs
         Try
             Dim i As Integer = 0
             For i = 0 To DgVisor.Rows.Count - 1
-                DgVisor.Rows(i).Cells("ImprimirXec").Value = 0
+                DgVisor.Rows(i).Cells("ImprimirXec").Value = CheckState.Unchecked
             Next
             CBXSeleccionarTot.Checked = False
         Catch ex As Exception

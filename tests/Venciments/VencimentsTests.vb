@@ -126,6 +126,22 @@ Namespace ProvesVenciments
             Invoca(f, "CBXSeleccionarTot_Click", tot, EventArgs.Empty)
         End Sub
 
+        ''' <summary>Loads a Remesa, Transferencia or VisuaXecs grid and clicks the tick box of the rows given, as Mono's grid gets a mouse click.</summary>
+        Private Sub MarcaAmbElRatoli(ByVal f As Form, ParamArray files As Integer())
+            CType(Camp(f, "_BtCarregar"), Button).PerformClick()
+            Espera()
+            Dim g = CType(Camp(f, "_DgVisor"), DataGridView)
+            ' Mono scrolls the grid once the current cell is in the tick column; the boxes stay there after.
+            g.CurrentCell = g.Rows(0).Cells("ImprimirXec")
+            For Each fila In files
+                Dim r = g.GetCellDisplayRectangle(g.Columns("ImprimirXec").Index, fila, False)
+                Dim clic As New MouseEventArgs(MouseButtons.Left, 1, r.X + r.Width \ 2, r.Y + r.Height \ 2, 0)
+                For Each pas In {"OnMouseDown", "OnMouseClick", "OnMouseUp"}
+                    Invoca(g, pas, clic)
+                Next
+            Next
+        End Sub
+
         ''' <summary>Answers the bank dialog with the bank given, the viewers by closing them and the posting dialog with OK.</summary>
         Private Sub TriaBanc(ByVal codi As Long, Optional ByVal ajuntar As Boolean = True)
             dialegs.Accio = Sub(d As Form)
@@ -267,6 +283,66 @@ Namespace ProvesVenciments
             Assert.AreEqual(2L, Quants("Select Count(*) From venciment Where IdEmpresa=9015 And Xec=1 And NumXec='777'"))
             Assert.AreEqual(345.5, CDbl(Escalar(con, "Select Sum(Credit) From major Where IdEmpresa=9015 And Compte='57200002'")))
             Assert.AreEqual(345.5, CDbl(Escalar(con, "Select Sum(Debit) From major Where IdEmpresa=9015 And Compte='40000003'")))
+        End Sub
+
+        ''' <summary>Cheques ticked with the mouse are totalled, a second click takes a tick off, and only the ticked ones are printed, posted and marked issued.</summary>
+        <Test>
+        Public Sub VisuaXecs_MarcatsAmbElRatoliSumenIEsImprimeixen()
+            Dim a = Venciment(con, 40000003, "05/05/2026", 0, 300)
+            Venciment(con, 40000003, "06/05/2026", 0, 45.5)
+            Dim c = Venciment(con, 40000003, "07/05/2026", 0, 3)
+            Dim f = Obre(Of VisuaXecs)()
+            MarcaAmbElRatoli(f, 0, 1, 2, 1)
+            Assert.AreEqual("303,00", f.TxtTSaldo.Text)
+            TriaBanc(901502)
+            Dim triaBancs = dialegs.Accio
+            dialegs.Accio = Sub(d As Form)
+                                If TypeOf d IsNot ImpVisorXecs AndAlso d.Controls.OfType(Of TextBox)().Any() AndAlso d.AcceptButton IsNot Nothing Then
+                                    d.Controls.OfType(Of TextBox)().First().Text = "777"
+                                    CType(d.AcceptButton, Button).PerformClick()
+                                Else
+                                    triaBancs(d)
+                                End If
+                            End Sub
+            f.BtVisualitzar.PerformClick()
+            Espera()
+
+            Assert.AreEqual(a & "," & c, CStr(Escalar(con, "Select Group_Concat(id Order By id) From venciment Where IdEmpresa=9015 And Xec=1 And NumXec='777'")))
+            Assert.AreEqual(303.0, CDbl(Escalar(con, "Select Sum(Debit) From major Where IdEmpresa=9015 And Compte='40000003'")))
+        End Sub
+
+        ''' <summary>504 and 505: rows ticked with the mouse are totalled and make the selection the files and entries are made of; a second click takes the tick off.</summary>
+        <Test>
+        Public Sub TransferenciaIRemesa_MarcatsAmbElRatoliFanLaSeleccio()
+            Dim t = Venciment(con, 40000001, "10/03/2026", 0, 120.5)
+            Venciment(con, 40000002, "20/03/2026", 0, 79.25)
+            Venciment(con, 43000001, "15/04/2026", 100, 0)
+            Dim r = Venciment(con, 43000002, "16/04/2026", 50.5, 0)
+            Dim tr = Obre(Of Transferencia)()
+            tr.cbxPaisTransfer.SelectedIndex = 1
+            MarcaAmbElRatoli(tr, 0, 1, 1)
+            Dim re = Obre(Of Remesa)()
+            MarcaAmbElRatoli(re, 0, 1, 0)
+
+            Assert.AreEqual("120,50", tr.TxtTSaldo.Text)
+            Assert.AreEqual(" AND id=" & t, tr.consultaCampsSel())
+            Assert.AreEqual("50,50", re.TxtTSaldo.Text)
+            Assert.AreEqual(" AND id=" & r, re.consultaCampsSel())
+        End Sub
+
+        ''' <summary>"Seleccionar tot" in 503, 504 and 505 leaves the boxes drawn ticked: Mono draws a box from a Boolean or a CheckState only.</summary>
+        <Test>
+        Public Sub SeleccionarTot_DibuixaLesCasellesMarcades()
+            Venciment(con, 40000003, "05/05/2026", 0, 300)
+            Venciment(con, 40000001, "10/03/2026", 0, 120.5)
+            Venciment(con, 43000001, "15/04/2026", 100, 0)
+            Dim tr = Obre(Of Transferencia)()
+            tr.cbxPaisTransfer.SelectedIndex = 1
+            For Each f As Form In {Obre(Of VisuaXecs)(), tr, Obre(Of Remesa)()}
+                MarcaTot(f)
+                Dim cela = CType(Camp(f, "_DgVisor"), DataGridView).Rows(0).Cells("ImprimirXec")
+                Assert.AreEqual(CheckState.Checked, cela.FormattedValue, f.Name)
+            Next
         End Sub
 
         ''' <summary>A second run of the same form posts to the bank chosen for it, not to the first one.</summary>
