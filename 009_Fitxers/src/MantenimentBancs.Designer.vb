@@ -91,7 +91,6 @@ Partial Class MantenimentBancs
         Me.TbtNou.Name = "TbtNou"
         Me.TbtNou.Size = New System.Drawing.Size(23, 22)
         Me.TbtNou.ToolTipText = "Nou banc"
-        Me.TbtNou.Visible = False
         '
         'TBTBorrar
         '

@@ -158,6 +158,8 @@ Public Class MantenimentBancs
             ' bound again to the filled table.
             DGVisorBancs.DataSource = New BindingSource(DSGralpro, "Bancs")
             DGVisorBancs.DataMember = ""
+            ' Beside bound rows Mono's new row drops its table row and throws when left: there Nou banc adds the bank.
+            DGVisorBancs.AllowUserToAddRows = DSGralpro.Bancs.Rows.Count = 0
         Catch ex As Exception
 
         End Try
@@ -363,6 +365,17 @@ Public Class MantenimentBancs
         Catch ex As Exception
 
         End Try
+    End Sub
+
+    ''' <summary>
+    ''' Afegeix un banc a la taula i posa la cel·la actual al seu nom; la fila nova de la graella queda treta.
+    ''' </summary>
+    Private Sub TbtNou_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TbtNou.Click
+        DGVisorBancs.AllowUserToAddRows = False
+        DSGralpro.Bancs.Rows.Add(DSGralpro.Bancs.NewRow())
+        ' Mono's grid shows the bound list's row i in its row i, before any rows its new row left with no table row.
+        DGVisorBancs.CurrentCell = DGVisorBancs("DGVNomBanc", CType(DGVisorBancs.DataSource, BindingSource).Count - 1)
+        DGVisorBancs.Focus()
     End Sub
 
     ''' <summary>

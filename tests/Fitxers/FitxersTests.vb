@@ -110,6 +110,20 @@ Namespace ProvesFitxers
             Assert.AreEqual("Banc A:0,Banc B:1", Escalar(con, "Select Group_Concat(IfNull(NomBanc, '-'), ':', PerDefecte Order By NomBanc) From bancs Where IdEmpresa=9009"))
         End Sub
 
+        ''' <summary>Beside a bank of the company the grid offers no new row: Nou banc adds the bank, made default and saved.</summary>
+        <Test>
+        Public Sub Bancs_NouBancAlCostatDUnAltreEsDesa()
+            con.ExecutaInsert("Insert Into bancs (CodiBanc, NomBanc, IdEmpresa, PerDefecte) Values (900901, 'Banc prova', 9009, 1)")
+            Dim f = Obre(Of MantenimentBancs)()
+            Dim g = f.DGVisorBancs
+            Assert.AreEqual(-1, g.NewRowIndex)
+            f.TbtNou.PerformClick()
+            If g.BeginEdit(True) Then g.EditingControl.Text = "Banc nou"
+            Clic(g, "PerDefecte", g.CurrentCell.RowIndex)
+            f.BtGuardar.PerformClick()
+            Assert.AreEqual("Banc nou:1,Banc prova:0", Escalar(con, "Select Group_Concat(NomBanc, ':', PerDefecte Order By NomBanc) From bancs Where IdEmpresa=9009"))
+        End Sub
+
         ''' <summary>A mouse click on a cell as Mono's grid gets it: down, click, up.</summary>
         Private Sub Clic(ByVal graella As DataGridView, ByVal columna As String, ByVal fila As Integer)
             Dim r As Drawing.Rectangle = graella.GetCellDisplayRectangle(graella.Columns(columna).Index, fila, False)
