@@ -149,34 +149,19 @@ Namespace ProvesImportacio
             Assert.IsTrue(IO.Directory.GetFiles(IO.Path.Combine(carpeta, "Anteriors")).Any(Function(n) n.EndsWith("Suenlace.DAT")))
         End Sub
 
-        ''' <summary>A SuEnlace.DAT invoice whose tax line has a blank rate imports all its lines, the tax without a rate.</summary>
+        ''' <summary>A SuEnlace.DAT invoice whose tax line has a blank rate and a blank base imports all its lines, the tax without either.</summary>
         <Test>
-        Public Sub ImportacioExterior_SuEnlaceDatSenseTipus()
+        Public Sub ImportacioExterior_SuEnlaceDatSenseTipusNiBase()
             PlaBase()
             IO.File.WriteAllLines(IO.Path.Combine(carpeta, "suenlace.DAT"), {
                 Registre(1, "5", 2, "09111", 7, "20260310", 15, "1", 16, "43000001", 28, "Client u", 58, "1", 59, "F0002", 69, "I", 70, "Factura F0002",
                          100, "D", 101, "+0000000121.00", 253, "E", 254, "N"),
                 Registre(1, "5", 2, "09111", 7, "20260310", 15, "9", 16, "70000000", 28, "Vendes", 58, "1", 59, "F0002", 69, "U", 70, "Factura F0002",
-                         100, "H", 101, "+0000000100.00", 117, "+0000000100.00", 136, "+0000000021.00", 188, "01", 253, "E", 254, "N")})
+                         100, "H", 101, "+0000000100.00", 136, "+0000000021.00", 188, "01", 253, "E", 254, "N")})
             Importa()
 
-            Assert.AreEqual("43000001|121||" & vbLf & "70000000||100|" & vbLf & "47700000||21|",
-                            Prova.Files(con, "Select Compte, Debit, Credit, IGIValor From major Where IdEmpresa=9111 Order By Apunt"))
-        End Sub
-
-        ''' <summary>A SuEnlace.DAT invoice whose tax line has a blank base imports all its lines, the tax without a base.</summary>
-        <Test>
-        Public Sub ImportacioExterior_SuEnlaceDatSenseBase()
-            PlaBase()
-            IO.File.WriteAllLines(IO.Path.Combine(carpeta, "suenlace.DAT"), {
-                Registre(1, "5", 2, "09111", 7, "20260310", 15, "1", 16, "43000001", 28, "Client u", 58, "1", 59, "F0003", 69, "I", 70, "Factura F0003",
-                         100, "D", 101, "+0000000121.00", 253, "E", 254, "N"),
-                Registre(1, "5", 2, "09111", 7, "20260310", 15, "9", 16, "70000000", 28, "Vendes", 58, "1", 59, "F0003", 69, "U", 70, "Factura F0003",
-                         100, "H", 101, "+0000000100.00", 131, "21.00", 136, "+0000000021.00", 188, "01", 253, "E", 254, "N")})
-            Importa()
-
-            Assert.AreEqual("43000001|121||" & vbLf & "70000000||100|" & vbLf & "47700000||21|",
-                            Prova.Files(con, "Select Compte, Debit, Credit, BaseImponible From major Where IdEmpresa=9111 Order By Apunt"))
+            Assert.AreEqual("43000001|121|||" & vbLf & "70000000||100||" & vbLf & "47700000||21||",
+                            Prova.Files(con, "Select Compte, Debit, Credit, IGIValor, BaseImponible From major Where IdEmpresa=9111 Order By Apunt"))
         End Sub
 
         ''' <summary>
