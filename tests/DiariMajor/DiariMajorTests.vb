@@ -175,10 +175,10 @@ Namespace ProvesDiariMajor
             f.bTots.PerformClick()
             ' 100 debit, 60 and 40 credit: the clicks on the last one take its tick off, put it back and take it off.
             For Each fila As Integer In {2, 2, 2}
-                Clic(f.DGVisor, fila)
+                Clic(f.DGVisor, "MarcarFila", fila)
             Next
             Assert.AreEqual("40,00", f.TXTDiferencia.Text)
-            Clic(f.DGVisor, 2)
+            Clic(f.DGVisor, "MarcarFila", 2)
             f.btnConcil2J.PerformClick()
             Espera()
             Assert.AreEqual(3, CInt(Escalar("Select Count(*) From major Where IdEmpresa=9004 And Compte='43000001' And Conciliat='§'")))
@@ -393,15 +393,6 @@ Namespace ProvesDiariMajor
             Invoca(f, "comparar")
             Return f
         End Function
-
-        ''' <summary>A mouse click on row fila's tick box, as Mono's grid gets it: down, click, up.</summary>
-        Private Sub Clic(ByVal graella As DataGridView, ByVal fila As Integer)
-            Dim r As Drawing.Rectangle = graella.GetCellDisplayRectangle(graella.Columns("MarcarFila").Index, fila, False)
-            Dim clic As New MouseEventArgs(MouseButtons.Left, 1, r.X + r.Width \ 2, r.Y + r.Height \ 2, 0)
-            For Each pas As String In {"OnMouseDown", "OnMouseClick", "OnMouseUp"}
-                Invoca(graella, pas, clic)
-            Next
-        End Sub
 
         ''' <summary>Whether the grid draws a tick (dark pixels) in row fila's tick box.</summary>
         Private Function Marcada(ByVal graella As DataGridView, ByVal fila As Integer) As Boolean

@@ -124,15 +124,6 @@ Namespace ProvesFitxers
             Assert.AreEqual("Banc nou:1,Banc prova:0", Escalar(con, "Select Group_Concat(NomBanc, ':', PerDefecte Order By NomBanc) From bancs Where IdEmpresa=9009"))
         End Sub
 
-        ''' <summary>A mouse click on a cell as Mono's grid gets it: down, click, up.</summary>
-        Private Sub Clic(ByVal graella As DataGridView, ByVal columna As String, ByVal fila As Integer)
-            Dim r As Drawing.Rectangle = graella.GetCellDisplayRectangle(graella.Columns(columna).Index, fila, False)
-            Dim clic As New MouseEventArgs(MouseButtons.Left, 1, r.X + r.Width \ 2, r.Y + r.Height \ 2, 0)
-            For Each pas As String In {"OnMouseDown", "OnMouseClick", "OnMouseUp"}
-                Invoca(graella, pas, clic)
-            Next
-        End Sub
-
         <Test>
         Public Sub Bancs_SenseBancPerDefecteNoEsDesa()
             con.ExecutaInsert("Insert Into bancs (CodiBanc, NomBanc, IdEmpresa, PerDefecte) Values (900901, 'Banc prova', 9009, 0)")

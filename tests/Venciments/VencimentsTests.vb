@@ -134,11 +134,7 @@ Namespace ProvesVenciments
             ' Mono scrolls the grid once the current cell is in the tick column; the boxes stay there after.
             g.CurrentCell = g.Rows(0).Cells("ImprimirXec")
             For Each fila In files
-                Dim r = g.GetCellDisplayRectangle(g.Columns("ImprimirXec").Index, fila, False)
-                Dim clic As New MouseEventArgs(MouseButtons.Left, 1, r.X + r.Width \ 2, r.Y + r.Height \ 2, 0)
-                For Each pas In {"OnMouseDown", "OnMouseClick", "OnMouseUp"}
-                    Invoca(g, pas, clic)
-                Next
+                Clic(g, "ImprimirXec", fila)
             Next
         End Sub
 
