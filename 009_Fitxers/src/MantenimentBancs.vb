@@ -155,7 +155,9 @@ Public Class MantenimentBancs
 
             dt.Fill(DSGralpro, "Bancs")
             ' Mono's grid keeps the columns and rows it bound while the table was empty, so it is
-            ' bound again to the filled table.
+            ' bound again to the filled table. Unbound first: Mono's grid still follows an earlier binding and
+            ' one deleted bank would take two grid rows.
+            DGVisorBancs.DataSource = Nothing
             DGVisorBancs.DataSource = New BindingSource(DSGralpro, "Bancs")
             DGVisorBancs.DataMember = ""
             ' Beside bound rows Mono's new row drops its table row and throws when left: there Nou banc adds the bank.

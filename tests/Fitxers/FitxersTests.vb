@@ -124,6 +124,18 @@ Namespace ProvesFitxers
             Assert.AreEqual("Banc nou:1,Banc prova:0", Escalar(con, "Select Group_Concat(NomBanc, ':', PerDefecte Order By NomBanc) From bancs Where IdEmpresa=9009"))
         End Sub
 
+        ''' <summary>Of four banks, the last one default, Eliminar on the second leaves three in the grid and Guardar saves them.</summary>
+        <Test>
+        Public Sub Bancs_EsborrarUnDeQuatreEsDesa()
+            con.ExecutaInsert("Insert Into bancs (CodiBanc, NomBanc, IdEmpresa, PerDefecte) Values (900901, 'A', 9009, 0), (900902, 'B', 9009, 0), (900903, 'C', 9009, 0), (900904, 'D', 9009, 1)")
+            Dim f = Obre(Of MantenimentBancs)()
+            f.DGVisorBancs.Rows(1).Selected = True
+            f.TBTBorrar.PerformClick()
+            Assert.AreEqual(3, f.DGVisorBancs.Rows.Count)
+            f.BtGuardar.PerformClick()
+            Assert.AreEqual("A,C,D", Escalar(con, "Select Group_Concat(NomBanc Order By NomBanc) From bancs Where IdEmpresa=9009"))
+        End Sub
+
         <Test>
         Public Sub Bancs_SenseBancPerDefecteNoEsDesa()
             con.ExecutaInsert("Insert Into bancs (CodiBanc, NomBanc, IdEmpresa, PerDefecte) Values (900901, 'Banc prova', 9009, 0)")
