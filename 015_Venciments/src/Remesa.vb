@@ -731,6 +731,9 @@ Public Class Remesa
                         Catch ex As Exception : End Try
                     Next
                 Catch ex As Exception : End Try
+                ' Mono scrolls the grid the first time the current cell goes to the tick column: done here, not under the
+                ' user's first click, whose release would miss the box.
+                DgVisor.CurrentCell = DgVisor.Rows(0).Cells("ImprimirXec")
                 Return True
             Else
                 MsgBox("No hi ha cap efecte a mostrar")

@@ -131,8 +131,6 @@ Namespace ProvesVenciments
             CType(Camp(f, "_BtCarregar"), Button).PerformClick()
             Espera()
             Dim g = CType(Camp(f, "_DgVisor"), DataGridView)
-            ' Mono scrolls the grid once the current cell is in the tick column; the boxes stay there after.
-            g.CurrentCell = g.Rows(0).Cells("ImprimirXec")
             For Each fila In files
                 Clic(g, "ImprimirXec", fila)
             Next
@@ -307,7 +305,7 @@ Namespace ProvesVenciments
             Assert.AreEqual(303.0, CDbl(Escalar(con, "Select Sum(Debit) From major Where IdEmpresa=9015 And Compte='40000003'")))
         End Sub
 
-        ''' <summary>504 and 505: rows ticked with the mouse are totalled and make the selection the files and entries are made of; a second click takes the tick off.</summary>
+        ''' <summary>504 and 505: rows ticked with the mouse, from the first click after loading, are totalled and make the selection the files and entries are made of; a second click takes the tick off.</summary>
         <Test>
         Public Sub TransferenciaIRemesa_MarcatsAmbElRatoliFanLaSeleccio()
             Dim t = Venciment(con, 40000001, "10/03/2026", 0, 120.5)
