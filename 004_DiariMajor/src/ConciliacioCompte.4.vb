@@ -177,14 +177,17 @@ Partial Public Class ConciliacioCompte
 
     Private Sub DGVisor_CellContentClick(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs) Handles DGVisor.CellContentClick
         If e.RowIndex >= 0 AndAlso DGVisor.Columns(e.ColumnIndex).Name = "MarcarFila" Then
-            Dim cela As DataGridViewCell = DGVisor.Rows(e.RowIndex).Cells(e.ColumnIndex)
-            Dim marcada As Boolean = cela.Value = 1
+            ' The edit ends here, so the row holds its CheckState (DGVisor_CellEndEdit) before it is totalled.
             DGVisor.EndEdit()
-            ' Mono stores a Boolean (True also on a row marked since its edit began) and stores it again when the cell is
-            ' left: the edit ends here and the row takes the CheckState Tots gives, which Mono draws ticked or not.
-            If TypeOf cela.Value Is Boolean Then cela.Value = If(CBool(cela.Value) AndAlso Not marcada, CheckState.Checked, CheckState.Unchecked)
             recalcularTotals()
         End If
+    End Sub
+
+    Private Sub DGVisor_CellEndEdit(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs) Handles DGVisor.CellEndEdit
+        ' Mono writes a Boolean into a tick cell whose edit ends (a click, Space, or only passing it with the arrow keys):
+        ' the row takes the CheckState Tots gives, which Mono draws the same and the totals and the saving read.
+        Dim cela As DataGridViewCell = DGVisor.Rows(e.RowIndex).Cells(e.ColumnIndex)
+        If e.ColumnIndex = MarcarFila.Index AndAlso TypeOf cela.Value Is Boolean Then cela.Value = If(CBool(cela.Value), CheckState.Checked, CheckState.Unchecked)
     End Sub
 
     Private Sub TxtCompteMin_KeyPress(ByVal sender As Object, ByVal e As KeyPressEventArgs) Handles TxtCompteMin.KeyPress

@@ -185,6 +185,21 @@ Namespace ProvesDiariMajor
         End Sub
 
         <Test>
+        Public Sub ConciliacioCompte_MarcatsAmbLesTeclesSumenIEsGuarden()
+            Dim f As ConciliacioCompte = Obre(New ConciliacioCompte(con, "43000001", "43000001"))
+            f.btnConcilJ.PerformClick()
+            Espera()
+            ' Space on each of the three rows from the first, then Up twice over rows already ticked.
+            For Each premuda As Keys In {Keys.Space, Keys.Down, Keys.Space, Keys.Down, Keys.Space, Keys.Up, Keys.Up}
+                Tecla(f.DGVisor, premuda)
+            Next
+            Assert.IsTrue(Marcada(f.DGVisor, 1))
+            f.btnConcil2J.PerformClick()
+            Espera()
+            Assert.AreEqual(3, CInt(Escalar("Select Count(*) From major Where IdEmpresa=9004 And Compte='43000001' And Conciliat='§'")))
+        End Sub
+
+        <Test>
         Public Sub ConciliacioCompte_TotsIInvertir_EsVeuenMarcatsIDesmarcats()
             Dim f As ConciliacioCompte = Obre(New ConciliacioCompte(con, "43000001", "43000001"))
             f.btnConcilJ.PerformClick()
@@ -393,6 +408,14 @@ Namespace ProvesDiariMajor
             Invoca(f, "comparar")
             Return f
         End Function
+
+        ''' <summary>A key on a control as Mono's message loop hands it on: key down, then key up.</summary>
+        Private Sub Tecla(ByVal control As Control, ByVal tecla As Keys)
+            For Each missatge As Integer In {&H100, &H101}
+                Dim m As Message = Message.Create(control.Handle, missatge, New IntPtr(tecla), IntPtr.Zero)
+                If Not control.PreProcessMessage(m) Then GetType(Control).GetMethod("WndProc", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(control, {m})
+            Next
+        End Sub
 
         ''' <summary>Whether the grid draws a tick (dark pixels) in row fila's tick box.</summary>
         Private Function Marcada(ByVal graella As DataGridView, ByVal fila As Integer) As Boolean
