@@ -23,7 +23,9 @@ Partial Public Class Amortitzacions
         omplirdsplacompte("")
         If Not String.IsNullOrEmpty(TxtCompteIm.Text.Replace(" ", "")) Then
             'Ha tecleat el compte
-            ajudaCta = New AjudesPetites.AjudaCompte(con, "Select * From placompte Where NomExercici='" & GVNomExercici & "' and idEmpresa=" & GVIdEmpresa & " And cast(Compte as char) like'" & TxtCompteIm.Text.Replace(" ", "").Replace("\", "\\").Replace("'", "''") & "%'", CInt(TxtCompteIm.Text.Replace(" ", "")))
+            Dim compteTeclejat As Integer = 0
+            Integer.TryParse(TxtCompteIm.Text.Replace(" ", ""), compteTeclejat)
+            ajudaCta = New AjudesPetites.AjudaCompte(con, "Select * From placompte Where NomExercici='" & GVNomExercici & "' and idEmpresa=" & GVIdEmpresa & " And cast(Compte as char) like'" & TxtCompteIm.Text.Replace(" ", "").Replace("\", "\\").Replace("'", "''") & "%'", compteTeclejat)
             ajudaCta.ShowDialog()
 
             If DSGralDades.PlaCompte.FindByCompte(AjudesPetites.Valors.getCompte) IsNot Nothing Then
@@ -108,7 +110,9 @@ Partial Public Class Amortitzacions
         omplirdsplacompte("")
         If Not String.IsNullOrEmpty(TXTCompte.Text.Replace(" ", "")) Then
             'Ha tecleat el compte
-            ajudaCta = New AjudesPetites.AjudaCompte(con, "Select * From placompte Where NomExercici='" & GVNomExercici & "' and idEmpresa=" & GVIdEmpresa & " And cast(Compte as char) like'" & TXTCompte.Text.Replace(" ", "").Replace("\", "\\").Replace("'", "''") & "%'", CInt(TXTCompte.Text.Replace(" ", "")))
+            Dim compteTeclejat As Integer = 0
+            Integer.TryParse(TXTCompte.Text.Replace(" ", ""), compteTeclejat)
+            ajudaCta = New AjudesPetites.AjudaCompte(con, "Select * From placompte Where NomExercici='" & GVNomExercici & "' and idEmpresa=" & GVIdEmpresa & " And cast(Compte as char) like'" & TXTCompte.Text.Replace(" ", "").Replace("\", "\\").Replace("'", "''") & "%'", compteTeclejat)
             ajudaCta.ShowDialog()
 
             If DSGralDades.PlaCompte.FindByCompte(AjudesPetites.Valors.getCompte) IsNot Nothing Then
@@ -122,8 +126,8 @@ Partial Public Class Amortitzacions
                     End Try
                 Else
                     MsgBox("Ha de ser un compte fill")
-                    TXTDescCompteIm.Text = ""
-                    TxtCompteIm.Focus()
+                    TXTDescCompte.Text = ""
+                    TXTCompte.Focus()
                 End If
             End If
 
@@ -144,8 +148,8 @@ Partial Public Class Amortitzacions
                         End Try
                     Else
                         MsgBox("Ha de ser un compte fill")
-                        TXTDescCompteIm.Text = ""
-                        TxtCompteIm.Focus()
+                        TXTDescCompte.Text = ""
+                        TXTCompte.Focus()
                     End If
                 End If
 
@@ -165,8 +169,8 @@ Partial Public Class Amortitzacions
                         End Try
                     Else
                         MsgBox("Ha de ser un compte fill")
-                        TXTDescCompteIm.Text = ""
-                        TxtCompteIm.Focus()
+                        TXTDescCompte.Text = ""
+                        TXTCompte.Focus()
                     End If
                 End If
 
@@ -204,7 +208,7 @@ Partial Public Class Amortitzacions
         ' only filled when that query succeeds. With an account typed, only that account's credits
         ' are summed.
         If OmplirDsMajor("Select Sum(Coalesce(Credit,0))as Total From major Where (idempresa=" & GVIdEmpresa & ") And (NumAmortitzacio=" & NumeroSql(TXTNumAmortitzacio.Text.Replace(" ", "")) & str & " ) Group by NumAmortitzacio") Then
-            DSGralDades.ResumAmortitzacio.Rows.Add()
+            If DSGralDades.ResumAmortitzacio.Rows.Count = 0 Then DSGralDades.ResumAmortitzacio.Rows.Add()
             ' Dates are stored as dd/MM/yyyy text, not as date values.
             DSGralDades.ResumAmortitzacio.Rows(0).Item("DataIni") = CType(DataInicial.Value, Date).ToString("dd/MM/yyyy")
             DSGralDades.ResumAmortitzacio.Rows(0).Item("DataFi") = CType(DataFinal.Value, Date).ToString("dd/MM/yyyy")
@@ -223,7 +227,6 @@ Partial Public Class Amortitzacions
             DSGralDades.ResumAmortitzacio.Rows(0).Item("MesosAmortitzats") = ObtenirMesosAmortitzats()
 
 
-            DSGralDades.ResumAmortitzacio.Rows.Add()
             If Not String.IsNullOrEmpty(TxtValor.Text.Replace(" ", "")) Then
                 If DSGralDades.Tables("MajorAmortitzacio").Rows(0).Item("Total") IsNot DBNull.Value Then
                     ' Pending amount is the initial value minus the credited total, e.g. 12000 -
@@ -358,6 +361,7 @@ Partial Public Class Amortitzacions
 
             End If
         Catch ex As Exception
+            MessageBox.Show("No s'ha pogut imprimir." & vbCrLf & ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
 
         End Try
 
