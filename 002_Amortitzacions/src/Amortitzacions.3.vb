@@ -97,8 +97,10 @@ Partial Public Class Amortitzacions
         CBLineal.SelectedIndex = 0
         CBTipus.SelectedIndex = 2
         If OmplirDSDadesGrals() = False Then
-            ' Close does not stop this handler; the lines after End If still run.
+            ' Close does not stop this handler, so it is left here explicitly.
             Me.Close()
+            Cursor.Current = Cursors.Default
+            Exit Sub
         Else
             OmplirDsDadesGrals2()
             ' PosarNumOperacio also sets contOperacio, which the two loads below depend on.
