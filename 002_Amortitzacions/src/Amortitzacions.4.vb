@@ -12,6 +12,8 @@ Partial Public Class Amortitzacions
         Dim vals As Integer = 0
         Dim texte As String = ""
         Dim valDebit As Double = 0, valCredit As Double = 0, Total As Double = 0
+        FlagDebit = False
+        FlagCredit = False
 
         For vali = 0 To DSAmortitzacions.Amortitzacions.Rows.Count - 1
             Try
@@ -43,8 +45,8 @@ Partial Public Class Amortitzacions
         Next
 
         ' Both sums being zero passes only if a running debit sum was non-zero during the loop and
-        ' no running credit sum was. The flags are form fields and are cleared only on the
-        ' accepted paths, so a rejected call leaves them set for the next one.
+        ' no running credit sum was. The flags are form fields and are cleared at the start of
+        ' each call.
         If valDebit = 0 And valCredit = 0 Then
             If FlagDebit = True And FlagCredit = False Then
                 operacioSaldoOk(valDebit, valCredit, Total)
@@ -57,13 +59,9 @@ Partial Public Class Amortitzacions
         Else
             'comprovar el resultat!! per treure si es ok.
             Total = Math.Abs(valDebit) - Math.Abs(valCredit)
-            ' The sign comes from the format literal because the value is made absolute first. A
-            ' negative gap under 0.005 therefore formats as "-0", not "0".
-            If Total < 0 Then
-                texte = "-#0.##"
-            ElseIf Total >= 0 Then
-                texte = "#0.##"
-            End If
+            ' The value is made absolute first, so the text carries no sign. A gap under 0.005
+            ' of either sign therefore formats as "0".
+            texte = "#0.##"
             Dim dosDecimals As Double = Math.Abs(Total)
             Dim txt As String = dosDecimals.ToString(texte)
 
