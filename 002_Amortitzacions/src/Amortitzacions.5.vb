@@ -183,6 +183,8 @@ Partial Public Class Amortitzacions
                         consulta = "Select * From placompte Where NomExercici='" + GlobalVars.GV.GVNomExercici + "' And left(cast(Compte as char)," + CStr(Me.UGAmortitzacions.ActiveRow.Cells("Compte").Value.ToString.Length) + ")=" + num.ToString + " And IdEmpresa=" + GlobalVars.GV.GVIdEmpresa.ToString + " Order By Compte"
                     Catch ex As InvalidCastException
                         Exit Sub
+                    Catch ex As OverflowException
+                        Exit Sub
                     End Try
 
                 Else 'Me.UGAmortitzacions.ActiveRow.Cells("Compte").Value <> ""
