@@ -180,6 +180,7 @@ Partial Public Class Amortitzacions
                     ' ajudaCompte.
                     If UGAmortitzacions.Rows(indx).Cells("Compte").EditorControl Is Nothing Then
                         Try
+                            RemoveHandler CB1.Click, AddressOf ajudaCompte
                             AddHandler CB1.Click, AddressOf ajudaCompte
                             UltraMask = New UltraMaskedEdit
                             UltraMask.Name = "EditorCompte"
@@ -258,13 +259,13 @@ Partial Public Class Amortitzacions
         End If
         ' Strips the mask's "_" placeholders so the lookup uses only the typed characters, e.g.
         ' "572__" becomes "572".
-        UGAmortitzacions.Rows(indx).Cells("Compte").Value = UGAmortitzacions.Rows(indx).Cells("Compte").Value.ToString.Replace("_", "")
         If Not UGAmortitzacions.Rows(indx).Cells("Compte").Value Is DBNull.Value Then
+            UGAmortitzacions.Rows(indx).Cells("Compte").Value = UGAmortitzacions.Rows(indx).Cells("Compte").Value.ToString.Replace("_", "")
             Try
                 ' Only accounts starting with the typed value are loaded. Backslashes and single
                 ' quotes are doubled so the value stays inside the SQL string literal. If the
                 ' filtered load throws, the whole chart is loaded instead.
-                omplirdsplacompte(" Compte LIKE '" & Convert.ToString(UGAmortitzacions.ActiveRow.Cells("Compte").Value).Replace("\", "\\").Replace("'", "''") & "%' AND ")
+                omplirdsplacompte(" Compte LIKE '" & Convert.ToString(UGAmortitzacions.Rows(indx).Cells("Compte").Value).Replace("\", "\\").Replace("'", "''") & "%' AND ")
             Catch ex As Exception
                 omplirdsplacompte("")
             End Try
