@@ -358,8 +358,13 @@ Partial Public Class Amortitzacions
             If Not TXTNumAmortitzacio.Text = "" Then
 
 
-                ' The text converts to an Integer; the key filter keeps it to digits.
-                contOperacio = TXTNumAmortitzacio.Text
+                ' The text converts to an Integer; text that does not fit one clears the field.
+                Dim numOp As Integer
+                If Not Integer.TryParse(TXTNumAmortitzacio.Text, numOp) Then
+                    TXTNumAmortitzacio.Text = ""
+                    Exit Sub
+                End If
+                contOperacio = numOp
 
                 ' In edit mode only numbers up to the highest existing plan are looked up. A
                 ' larger number clears the field.
@@ -435,6 +440,15 @@ Partial Public Class Amortitzacions
 
         num = MsgBox(msg, MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2)
         If num = vbYes Then
+            For contador = 0 To DSAmortitzacions.Amortitzacions.Rows.Count - 1
+                If DSAmortitzacions.Amortitzacions.Rows(contador).Item("EstatOperacio") Is DBNull.Value = False AndAlso DSAmortitzacions.Amortitzacions.Rows(contador).Item("EstatOperacio") = "Tancat" Then
+                    MsgBox("No es pot borrar aquesta operació perque el seu estat és: TANCAT")
+                    num = vbNo
+                    Exit For
+                End If
+            Next
+        End If
+        If num = vbYes Then
 
 
             'Esborrar de Manera de Proceso
@@ -442,8 +456,8 @@ Partial Public Class Amortitzacions
                 Try
 
                     If DSAmortitzacions.Amortitzacions.Rows(contador).Item("EstatOperacio") Is DBNull.Value = False Then
-                        ' A closed row stops the loop, but rows with higher indices have already
-                        ' been removed by then.
+                        ' A closed row stops the loop; plans with a closed row are already turned
+                        ' away before the loop starts.
                         If DSAmortitzacions.Amortitzacions.Rows(contador).Item("EstatOperacio") = "Tancat" Then
 
                             MsgBox("No es pot borrar aquesta operació perque el seu estat és: TANCAT")
@@ -459,7 +473,8 @@ Partial Public Class Amortitzacions
                         con.ExecutaInsert("Update major set NumAmortitzacio=Null Where NumAmortitzacio=" & DSAmortitzacions.Amortitzacions.Rows(contador).Item("NumAmortitzacio") & " AND idempresa=" & GlobalVars.GV.GVIdEmpresa)
 
                     Catch ex As Exception
-
+                        MsgBox("Error de l'aplicació: " + ex.Message)
+                        Exit For
                     End Try
 
                     ' Holds the plan number of the last row handled, checked after the reload to
