@@ -406,10 +406,9 @@ Public Class ImpressionsResum
                 Return ""
             Else
                 ' When both bounds are parent accounts (other accounts name them as
-                ' CompteSuperior), the filter matches by code prefix. An empty bound makes this
-                ' filter expression invalid. The SyntaxErrorException then returns "", which also
-                ' drops the date clause added at the end.
-                If dsGralDades.PlaCompte.Select("CompteSuperior=" & TxtCompteMin.Text, "Compte").Length > 0 And dsGralDades.PlaCompte.Select("Comptesuperior=" & TxtCompteMax.Text, "Compte").Length > 0 Then
+                ' CompteSuperior), the filter matches by code prefix. An empty bound skips this
+                ' check, so the range is built by the Between branches below.
+                If TxtCompteMin.Text.Replace(" ", "") <> "" AndAlso TxtCompteMax.Text.Replace(" ", "") <> "" AndAlso dsGralDades.PlaCompte.Select("CompteSuperior=" & TxtCompteMin.Text, "Compte").Length > 0 AndAlso dsGralDades.PlaCompte.Select("Comptesuperior=" & TxtCompteMax.Text, "Compte").Length > 0 Then
                     If TxtCompteMin.Text.Replace(" ", "") <> TxtCompteMax.Text.Replace(" ", "") Then
                         ' Different parent bounds: prefix match on either bound, or anything from
                         ' the minimum up to the highest account under the maximum's prefix.
@@ -458,7 +457,7 @@ Public Class ImpressionsResum
             If String.IsNullOrEmpty(TxtCompteMin.Text.Replace(" ", "")) And String.IsNullOrEmpty(TxtCompteMax.Text.Replace(" ", "")) Then
                 Return ""
             Else
-                If dsGralDades.PlaCompte.Select("CompteSuperior=" & TxtCompteMin.Text, "Compte").Length > 0 And dsGralDades.PlaCompte.Select("Comptesuperior=" & TxtCompteMax.Text, "Compte").Length > 0 Then
+                If TxtCompteMin.Text.Replace(" ", "") <> "" AndAlso TxtCompteMax.Text.Replace(" ", "") <> "" AndAlso dsGralDades.PlaCompte.Select("CompteSuperior=" & TxtCompteMin.Text, "Compte").Length > 0 AndAlso dsGralDades.PlaCompte.Select("Comptesuperior=" & TxtCompteMax.Text, "Compte").Length > 0 Then
                     If TxtCompteMin.Text.Replace(" ", "") <> TxtCompteMax.Text.Replace(" ", "") Then
                         Dinamic = "((Cast(CompteAmortitzacio as char) Like'" & textSql(TxtCompteMin.Text.Replace(" ", "")) & "%' or cast(CompteAmortitzacio as char) Like'" & textSql(TxtCompteMax.Text.Replace(" ", "")) & "%') or  (CompteAmortitzacio Between '" & textSql(TxtCompteMin.Text.Replace(" ", "")) & "' And '" & MAXCompte() & "')) "
                     Else
@@ -582,7 +581,7 @@ Public Class ImpressionsResum
                 Visor.ResumAmortitzacionsProva1.PrintToPrinter(copies, copyaIntercalada, pagInici, pagFinal)
             End If
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
 
     End Sub
@@ -700,7 +699,7 @@ Public Class ImpressionsResum
 
 
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
 
