@@ -155,10 +155,10 @@ Partial Public Class CreacioBalanc
         End If
     End Sub
     Private Sub ajudacompteMin()
-        ' Spaces are removed before the test and the search. CInt on the cleaned text throws if it
-        ' is not numeric.
+        ' Spaces are removed before the test and the search; the cleaned text is also the account
+        ' the list starts at.
         If Not String.IsNullOrEmpty(TxtCompteMin.Text.Replace(" ", "")) Then
-            Dim compte As New AjudesPetites.AjudaCompte(con, "Select * From placompte Where NomExercici='" & GV.GVNomExercici & "' And idEmpresa=" & GV.GVIdEmpresa & " And cast(Compte as char) like'" & MySqlHelper.EscapeString(TxtCompteMin.Text.Replace(" ", "")) & "%'", CInt(TxtCompteMin.Text.Replace(" ", "")))
+            Dim compte As New AjudesPetites.AjudaCompte(con, "Select * From placompte Where NomExercici='" & GV.GVNomExercici & "' And idEmpresa=" & GV.GVIdEmpresa & " And cast(Compte as char) like'" & MySqlHelper.EscapeString(TxtCompteMin.Text.Replace(" ", "")) & "%'", TxtCompteMin.Text.Replace(" ", ""))
             compte.ShowDialog()
             ' The chosen account is looked up in the local Placompte table; if it is not there,
             ' both text boxes keep their contents.
@@ -189,7 +189,7 @@ Partial Public Class CreacioBalanc
     End Sub
     Private Sub ajudacompteMax()
         If Not String.IsNullOrEmpty(TxtCompteMax.Text.Replace(" ", "")) Then
-            Dim compte As New AjudesPetites.AjudaCompte(con, "Select * From placompte Where NomExercici='" & GV.GVNomExercici & "' And idEmpresa=" & GV.GVIdEmpresa & " And cast(Compte as char) like'" & MySqlHelper.EscapeString(TxtCompteMax.Text.Replace(" ", "")) & "%'", CInt(TxtCompteMax.Text.Replace(" ", "")))
+            Dim compte As New AjudesPetites.AjudaCompte(con, "Select * From placompte Where NomExercici='" & GV.GVNomExercici & "' And idEmpresa=" & GV.GVIdEmpresa & " And cast(Compte as char) like'" & MySqlHelper.EscapeString(TxtCompteMax.Text.Replace(" ", "")) & "%'", TxtCompteMax.Text.Replace(" ", ""))
             compte.ShowDialog()
             If DsGral.Placompte.FindByCompte(AjudesPetites.Valors.getCompte) IsNot Nothing Then
                 TxtCompteMax.Text = DsGral.Placompte.FindByCompte(AjudesPetites.Valors.getCompte).Compte
@@ -415,7 +415,7 @@ Partial Public Class CreacioBalanc
     Public Sub GuardaActuaDel()
         Dim contador As Integer = 0
         ' Every row gets the form's Tipus2, Tipus3 and Tipus4 fields, not the values held in the
-        ' row. Tipus5 is set to 1 on every row here. contador and i always hold the same index.
+        ' row. Tipus5 is set on every row from the ordering radios. contador and i always hold the same index.
         For i = 0 To DsGral.Balanc.Rows.Count - 1
             Try
                 DsGral.Balanc.Rows(contador).Item("Tipus2") = Tipus2
@@ -431,7 +431,7 @@ Partial Public Class CreacioBalanc
                 Catch ex As Exception
 
                 End Try
-                DsGral.Balanc.Rows(contador).Item("Tipus5") = 1
+                DsGral.Balanc.Rows(contador).Item("Tipus5") = If(RDAlfabetic.Checked, 0, 1)
             Catch ex As Exception
 
             End Try
@@ -486,11 +486,11 @@ Partial Public Class CreacioBalanc
             ' + 1 of the account text. For example, mask "4??1" requires character 1 to be '4' and
             ' character 4 to be '1', and leaves 2 and 3 free.
             For i = 0 To txtMascara.Text.Replace(" ", "").Length - 1
-                If Not txtMascara.Text.Substring(contador, 1) = "?" Then
+                If Not txtMascara.Text.Replace(" ", "").Substring(contador, 1) = "?" Then
                     If Not sql1 = "" Then
-                        sql1 = sql1 & " and substring(Cast(cl.compte as char)," & contador + 1 & ",1)='" & MySqlHelper.EscapeString(txtMascara.Text.Substring(contador, 1)) & "'"
+                        sql1 = sql1 & " and substring(Cast(cl.compte as char)," & contador + 1 & ",1)='" & MySqlHelper.EscapeString(txtMascara.Text.Replace(" ", "").Substring(contador, 1)) & "'"
                     Else
-                        sql1 = " and substring(Cast(cl.compte as char)," & contador + 1 & ",1)='" & MySqlHelper.EscapeString(txtMascara.Text.Substring(contador, 1)) & "'"
+                        sql1 = " and substring(Cast(cl.compte as char)," & contador + 1 & ",1)='" & MySqlHelper.EscapeString(txtMascara.Text.Replace(" ", "").Substring(contador, 1)) & "'"
                     End If
                 End If
                 contador = contador + 1
@@ -540,6 +540,7 @@ Partial Public Class CreacioBalanc
     Public Sub Visualitzar()
         Dim llista As New VisorLlistatBalanc(con)
         llista.ShowDialog()
+        llista.Dispose()
     End Sub
 
 End Class
