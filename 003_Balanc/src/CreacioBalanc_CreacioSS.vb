@@ -59,6 +59,7 @@ Partial Public Class CreacioBalanc
         ' IdEmpresa must be set before omplirDs, which builds every query from it.
         IdEmpresa = GVIdEmpresa
         omplirDs()
+        If Me.IsDisposed Then Exit Sub
         afegirFila()
         ' Selections are cleared after afegirFila so nothing starts preselected.
         Me.CBBalancEncadenat.SelectedIndex = -1
