@@ -43,7 +43,7 @@ Partial Public Class ExecucioBalanc
         Dim dr As MySql.Data.MySqlClient.MySqlDataReader
         Dim codiMaxCompte As Integer = 0
         Try
-            dr = con.executaSelect("Select Max(Cast(Compte as char)) From placompte Where (idempresa=" & GV.GVIdEmpresa & " And NomExercici='" & GV.GVNomExercici & "') and Substring(Cast(Compte as char),1," & TxtCompteMax.Text.Replace(" ", "").Length & ")='" & escapaSql(TxtCompteMax.Text) & "'")
+            dr = con.executaSelect("Select Max(Cast(Compte as char)) From placompte Where (idempresa=" & GV.GVIdEmpresa & " And NomExercici='" & GV.GVNomExercici & "') and Substring(Cast(Compte as char),1," & TxtCompteMax.Text.Replace(" ", "").Length & ")='" & escapaSql(TxtCompteMax.Text.Replace(" ", "")) & "'")
             If dr.HasRows Then
                 While dr.Read
                     codiMaxCompte = dr.GetValue(0)
