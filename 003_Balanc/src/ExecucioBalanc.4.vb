@@ -21,10 +21,11 @@ Partial Public Class ExecucioBalanc
                 mDataAdapter.SelectCommand.Parameters.AddWithValue("@NomExercici", nomExercici)
             End If
             mDataAdapter.Fill(dsAux, "Aux1")
-            ' If the query fails or returns no row, the exception is caught and the value
-            ' stays 0, so a failed lookup shows as 0 rather than an error.
+            ' If the query returns no row, the exception is caught and the value stays 0.
+            ' A database error is reported to the user before the value is used.
             donamImportCalculat = CDbl(dsAux.Aux1.Rows(0).Item("Valor"))
         Catch ex As MySqlException
+            MsgBox("Error al calcular un saldo; el valor es mostrarà com a 0. Detall tècnic: " & ex.Message, MsgBoxStyle.Exclamation)
         Catch ex As Exception
         End Try
         ' The ledger query returns debit minus credit, and equity accounts normally carry a
@@ -251,6 +252,7 @@ Partial Public Class ExecucioBalanc
                         End If
 
                     Catch ex As Exception
+                        errorsMsg = ex.Message
                     End Try
                 End If
 
