@@ -122,7 +122,7 @@ Partial Public Class ExecucioBalanc
 
                             If tmpCC <> sortir Then
                                 .Cells(columna, fila) = fil("Import" & punter)
-                                .Cells(columna, fila).NumberFormat = "0,00"
+                                .Cells(columna, fila).NumberFormat = "0.00"
                                 fila = fila + 1
                                 punter = punter + 1
                                 sortir = tmpCC
@@ -131,7 +131,7 @@ Partial Public Class ExecucioBalanc
                             tmpCC = fil_cc("Codi")
                             If tmpCC <> sortir Then
                                 .Cells(columna, fila) = fil("Import" & punter)
-                                .Cells(columna, fila).NumberFormat = "0,00"
+                                .Cells(columna, fila).NumberFormat = "0.00"
                                 fila = fila + 1
                                 punter = punter + 1
                                 sortir = tmpCC
@@ -141,7 +141,7 @@ Partial Public Class ExecucioBalanc
                 Next
 
                 .Cells(columna, fila) = fil("Import")
-                .Cells(columna, fila).NumberFormat = "0,00"
+                .Cells(columna, fila).NumberFormat = "0.00"
             Next
 
             ' fila ends at the Total column, so every filled column gets autofitted.
