@@ -413,9 +413,12 @@ Partial Public Class ExecucioBalanc
         If txtNom.Text <> "" Then
             omplirBalanc("Select * From balanc Where IdEmpresa=" & GV.GVIdEmpresa & " And Balanc='" & MySqlHelper.EscapeString(txtNom.Text.ToUpper) & "'")
             ' FindByCompte gives Nothing for an unknown account. The resulting error is swallowed
-            ' and the descriptions are left as they were.
+            ' and that description is left as it was; the other bound is still looked up.
             Try
                 TxtDescComp1.Text = DsGral.Placompte.FindByCompte(TxtCompteMin.Text).Designacio
+            Catch
+            End Try
+            Try
                 TxtDescComp2.Text = DsGral.Placompte.FindByCompte(TxtCompteMax.Text).Designacio
             Catch
             End Try
