@@ -47,7 +47,7 @@ Public Class ImpMenPressupost
     End Sub
     ''' <summary>
     ''' Prints only if the user confirms the dialog; on cancel nothing happens. Any error is
-    ''' swallowed silently.
+    ''' shown in a message box.
     ''' </summary>
     Private Sub ImprimirRPT(ByRef Visor As VisorPressupost)
         Try
@@ -70,6 +70,7 @@ Public Class ImpMenPressupost
                 Visor.ImpPressupost1.PrintToPrinter(Copies, Collate, FromPage, ToPage)
             End If
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
     Private Sub BTVisualitzar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtVisualitzar.Click
@@ -89,6 +90,7 @@ Public Class ImpMenPressupost
             CarregarDades(llistat)
             Visor = New VisorPressupost(con, DsPressupost, llistat)
             ImprimirRPT(Visor)
+            Visor.Dispose()
         Catch ex As Exception
         End Try
     End Sub
@@ -99,6 +101,7 @@ Public Class ImpMenPressupost
             Visor = New VisorPressupost(con, DsPressupost, llistat)
             ExportarDadesCRV.exportaReport(Visor.CRVisor)
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
     ''' <summary>
@@ -118,7 +121,7 @@ Public Class ImpMenPressupost
             dtdades.Fill(DsPressupost, "Configuracio")
 
         Catch ex As Exception
-            MsgBox(ex)
+            MsgBox(ex.Message)
         End Try
         ' Any value other than 1 to 3 leaves Sql empty, so the fill below fails and only the
         ' message box shows.
@@ -141,7 +144,7 @@ Public Class ImpMenPressupost
             dtdades.SelectCommand.Parameters.AddWithValue("@nomexercici", GlobalVars.GV.GVNomExercici)
             dtdades.Fill(DsPressupost, "AuxImpPress")
         Catch ex As Exception
-            MsgBox(ex)
+            MsgBox(ex.Message)
         End Try
     End Sub
 
