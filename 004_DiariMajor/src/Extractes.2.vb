@@ -119,6 +119,7 @@ Partial Public Class Extractes
         Cursor.Current = Cursors.WaitCursor
         If OmplirDs() = False Then
             Me.Close()
+            Exit Sub
         End If
 
         OmplirCCost()
