@@ -28,7 +28,7 @@ Partial Public Class Extractes
         subConsulta = ""
 
         Try
-            If (DsGeneral.PlaCompte.Select("CompteSuperior=" & TxtCompteMin.Text, "Compte").Length > 0 And DsGeneral.PlaCompte.Select("Comptesuperior=" & TxtCompteMax.Text, "Compte").Length > 0) Then
+            If TxtCompteMin.Text.Replace(" ", "") <> "" AndAlso TxtCompteMax.Text.Replace(" ", "") <> "" AndAlso (DsGeneral.PlaCompte.Select("CompteSuperior=" & TxtCompteMin.Text, "Compte").Length > 0 And DsGeneral.PlaCompte.Select("Comptesuperior=" & TxtCompteMax.Text, "Compte").Length > 0) Then
                 If TxtCompteMin.Text.Replace(" ", "") <> TxtCompteMax.Text.Replace(" ", "") Then
                     sql2 = "((Cast(m.Compte as char) Like'" & compteMin & "%' or cast(m.Compte as char) Like'" & compteMax & "%') or  (m.Compte Between '" & compteMin & "' And '" & MAXCompte() & "')) "
                 Else
@@ -198,7 +198,7 @@ Partial Public Class Extractes
             End If
         End If
 
-        If h <> d Then
+        If d <> 0 And h <> 0 And h <> d Then
             MsgBox("Els comptes han de ser del mateix nivell")
         End If
     End Sub
@@ -304,7 +304,7 @@ Partial Public Class Extractes
         End If
 
         If TxtOpMax.Text.Replace(" ", "") <> "" And TxtOpMin.Text.Replace(" ", "") <> "" Then
-            whClauOp = " Operacio>@OpMax And Operacio<@OpMin"
+            whClauOp = " Operacio>@OpMax Or Operacio<@OpMin"
         Else
             whClauOp = ""
         End If
@@ -312,11 +312,11 @@ Partial Public Class Extractes
         whClauData = "(cast(concat(substring(Dates,7,4),'-',substring(Dates,4,2),'-',Substring(Dates,1,2))as date)<cast('" & DataMinOp.Value.ToString("yyyy/MM/dd") & "' as date) or cast(concat(substring(Dates,7,4),'-',substring(Dates,4,2),'-',Substring(Dates,1,2))as date)>cast('" & DataMaxOp.Value.ToString("yyyy/MM/dd") & "' as date)) "
 
         If whClauOp = "" Then
-            sql = "Select Sum(Debit) as TD,Sum(Credit) as TC From major Where " & whClauData & " And NomExercici=@NomExercici and IdEmpresa=@IdEmpresa" & whClauComp & " Group by compte"
+            sql = "Select Sum(Debit) as TD,Sum(Credit) as TC From major Where " & whClauData & " And NomExercici=@NomExercici and IdEmpresa=@IdEmpresa" & whClauComp
         ElseIf whClauData = "" Then
-            sql = "Select Sum(Debit)as TD,Sum(Credit)as TC From major Where (" & whClauOp & ") And  NomExercici=@NomExercici and IdEmpresa=@IdEmpresa" & whClauComp & " Group by compte"
+            sql = "Select Sum(Debit)as TD,Sum(Credit)as TC From major Where (" & whClauOp & ") And  NomExercici=@NomExercici and IdEmpresa=@IdEmpresa" & whClauComp
         Else
-            sql = "Select Sum(Debit)as TD,Sum(Credit)as TC From major Where (" & whClauOp & ") And " & whClauData & " And NomExercici=@NomExercici And IdEmpresa=@IdEmpresa" & whClauComp & " Group by compte"
+            sql = "Select Sum(Debit)as TD,Sum(Credit)as TC From major Where (" & whClauOp & ") And " & whClauData & " And NomExercici=@NomExercici And IdEmpresa=@IdEmpresa" & whClauComp
         End If
 
         DTemp = New MySql.Data.MySqlClient.MySqlDataAdapter(sql, con.myCon)
