@@ -46,8 +46,8 @@ Partial Public Class Extractes
         Visor.parametresExtractes(OpEx2, OpEx1, DtesMin(DataMinOp.Value.ToString("dd/MM/yyyy")), _
         DtesMax(DataMaxOp.Value.ToString("dd/MM/yyyy")), Me.RbSalSi.Checked, Me.TotalDebit, Me.TotalCredit, _
         Me.cbMovDates.Checked, operacions, Me.PresentacioColumnes, tipusVIE, Me.CbDivisa.SelectedValue, Me.CBCentreCost.Text, Me.CBComptApunts.Checked)
-        ' A failure in show, print or export leaves this method here. Temporal is then not cleared
-        ' and the totals are not reset.
+        ' A failure in show, print or export is reported to the user. Temporal is still cleared
+        ' and the totals are reset.
         Try
             Select Case tipusVIE
                 Case "v"
@@ -60,7 +60,7 @@ Partial Public Class Extractes
                     Visor.Show()
             End Select
         Catch ex As Exception
-            Exit Sub
+            MsgBox(ex.Message)
         End Try
         ' The next run starts from an empty Temporal table and zero totals.
         Try
@@ -101,7 +101,7 @@ Partial Public Class Extractes
 
     ''' <summary>
     ''' The printer, page range, collation and copies come from the dialog. Paper size and source
-    ''' are forced to A4 and automatic whatever the dialog says. Any error is swallowed.
+    ''' are forced to A4 and automatic whatever the dialog says. Any error is shown to the user.
     ''' </summary>
     Private Sub ImprimirRPT(ByRef Visor As ImpVisorExtractes)
         Try
@@ -119,7 +119,7 @@ Partial Public Class Extractes
                 End With
             End If
         Catch ex As Exception
-            Exit Sub
+            MsgBox(ex.Message)
         End Try
     End Sub
 
@@ -523,7 +523,7 @@ Partial Public Class Extractes
 
         Log.Log.escriuLiniaLog("ESQL1", sqlTotalDC)
         ' Fill appends to Temporal and only row 0 is read, so the table must be empty beforehand.
-        ' llistar clears it after a successful run.
+        ' llistar clears it after each run.
         DTemp.Fill(DsGeneral, "Temporal")
         Try
             ' A missing row or a NULL sum leaves the total at 0.
