@@ -8,6 +8,7 @@ Public Class ImpVisorDiari
     Private daux As MySqlDataAdapter
 
     Private Peu As String = ""
+    Private tancar As Boolean = False
 
     Public Sub New(ByVal connectar As UtilitatsBD, ByVal consulta As String, ByVal PeuList As String, _
                     ByVal Compte As String, ByVal OpeMin As String, ByVal OpeMax As String, _
@@ -79,11 +80,11 @@ Public Class ImpVisorDiari
                 ' selections can be large.
                 dt.SelectCommand.CommandTimeout = 300
                 dt.Fill(DsGeneral, "Major")
-                ' An empty selection closes the window and returns before the remaining tables
+                ' An empty selection closes the window once it loads and returns before the remaining tables
                 ' and report parameters are loaded.
                 If DsGeneral.Major.Rows.Count = 0 Then
                     MsgBox("Cap apunt correspon a la seva selecció!")
-                    Me.Close()
+                    tancar = True
                     Exit Sub
                 End If
             End If
@@ -201,7 +202,7 @@ Public Class ImpVisorDiari
 
         Catch ex As MySql.Data.MySqlClient.MySqlException
             MsgBox("Error de sql: " & ex.Message)
-            Me.Close()
+            tancar = True
         End Try
 
     End Sub
@@ -227,6 +228,10 @@ Public Class ImpVisorDiari
     End Sub
 
     Private Sub ImpVisorDiari_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+        If tancar Then
+            Me.Close()
+            Exit Sub
+        End If
         ' Carreguem el nom de l'empresa al títol del visor
         Me.Text &= " - " & con.getNomEmpresa()
     End Sub
