@@ -104,7 +104,7 @@ Public Class ImpVisorExtracte
 
     ''' <summary>
     ''' Nothing prints unless the dialog returns OK; paper is forced to A4 with automatic tray, and
-    ''' print errors are ignored.
+    ''' print errors are reported with a message.
     ''' </summary>
     Private Sub ImprimirRPT(ByRef Visor As ImpVisorExtracte)
 
@@ -124,6 +124,7 @@ Public Class ImpVisorExtracte
             End If
 
         Catch ex As Exception
+            MsgBox("No s'ha pogut imprimir el document." + vbCrLf + vbCrLf + "Detall tècnic: " + ex.Message, MsgBoxStyle.Exclamation)
         End Try
 
     End Sub
