@@ -80,7 +80,8 @@ Public Class ImpVisorExtractes
         If DsGral.Major.Rows.Count > 0 Then
           a = DsGral.Major.Rows.Count
           i = DsGral.Major.Rows.Count
-          For aui = 0 To a - 1
+          For aui = a - 1 To 0 Step -1
+            If aui >= DsGral.Major.Rows.Count Then Continue For
             Try
               ' The sums cover every movement of the account, not just the current row.
               totaldeb = CDec(DsGral.Major.Compute("Sum(Debit)", "compte='" & DsGral.Major.Rows(aui)("Compte") & "'"))
@@ -289,6 +290,8 @@ Public Class ImpVisorExtractes
       dt.Fill(DsGral, "MajorTemp1")
 
     Catch ex As Exception
+      MsgBox("Error en consulta sql: " & ex.Message)
+      Exit Sub
     End Try
 
     Try
