@@ -17,6 +17,7 @@ Public Class ImpVisorMajorSal
     Private Rutines As RutinesUtilitaris
     Private dt As MySqlDataAdapter
     Private sql As String = ""
+    Private tancarEnMostrar As Boolean = False
 
     Public Sub New(ByVal connectar As UtilitatsBD, ByVal DsLoad As DataSet, ByVal CompteDesc As String)
 
@@ -98,7 +99,7 @@ Public Class ImpVisorMajorSal
         Catch EX As MySqlException
             ' Only MySqlException is caught here, so other errors reach the constructor's caller.
             MsgBox("Error de sql: " & EX.Message)
-            Me.Close()
+            tancarEnMostrar = True
         End Try
 
         DocSaldos.SetDataSource(DsGral)
@@ -128,5 +129,8 @@ Public Class ImpVisorMajorSal
 
     Private Sub ImpVisorMajorSal_Shown(sender As Object, e As System.EventArgs) Handles Me.Shown
         CRVisor.Visible = True
+        If tancarEnMostrar Then
+            Me.Close()
+        End If
     End Sub
 End Class
