@@ -53,7 +53,6 @@ Public Class ImpVisorPunteigBanc
                     ImpPunteigBanc1.SetParameterValue("NomExercici", GV.GVNomExercici)
                 Catch ex As Exception
                     ImpPunteigBanc1.SetParameterValue("NomExercici", " ")
-                    Exit Sub
                 End Try
 
                 Try
@@ -61,21 +60,18 @@ Public Class ImpVisorPunteigBanc
                     ImpPunteigBanc1.SetParameterValue("CompteSel", compteSel)
                 Catch ex As Exception
                     ImpPunteigBanc1.SetParameterValue("CompteSel", " ")
-                    Exit Sub
                 End Try
 
                 Try
                     ImpPunteigBanc1.SetParameterValue("DataIni", dtini)
                 Catch ex As Exception
                     ImpPunteigBanc1.SetParameterValue("DataIni", " ")
-                    Exit Sub
                 End Try
 
                 Try
                     ImpPunteigBanc1.SetParameterValue("DataFi", dtfi)
                 Catch ex As Exception
                     ImpPunteigBanc1.SetParameterValue("DataFi", " ")
-                    Exit Sub
                 End Try
 
             Catch ex As Exception
