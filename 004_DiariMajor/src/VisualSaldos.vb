@@ -57,7 +57,10 @@ Public Class VisualSaldos
             Exit Sub
         End If
         Cursor.Current = Cursors.WaitCursor
-        If Not OmplirDs() Then Me.Close()
+        If Not OmplirDs() Then
+            Me.Close()
+            Exit Sub
+        End If
 
         config() 'Carreguem la configuració
 
@@ -125,7 +128,7 @@ Public Class VisualSaldos
                 omplirGrid()
 
             Catch ex As Exception
-
+                MsgBox("Error: " & ex.Message)
             End Try
         Else
             MsgBox("Compte inexistent")
@@ -217,7 +220,7 @@ Public Class VisualSaldos
     End Sub
     ''' <summary>
     ''' The dialog's printer, page range, collation and copies are passed on, but paper is always
-    ''' A4. Errors are swallowed without a message.
+    ''' A4. Errors are shown in a message.
     ''' </summary>
     Private Sub ImprimirRPT(ByRef visor As ImpVisorMajorSal)
 
@@ -236,7 +239,7 @@ Public Class VisualSaldos
                 visor.DocSaldos.PrintToPrinter(cps, clt, pfi, pti)
             End If
         Catch ex As Exception
-
+            MsgBox("Error: " & ex.Message)
         End Try
 
     End Sub
@@ -377,7 +380,7 @@ Public Class VisualSaldos
                 ' dd/mm/yyyy ("15/03/..." gives "03"). Rows are grouped by the first digit of
                 ' compte and by month, so every account starting with the typed prefix is summed
                 ' into one row per month. Only moneda '1' rows are read here.
-                dt = New MySqlDataAdapter("SELECT Sum(coalesce(mj.debit,0)) as TDebit,Sum(coalesce(mj.Credit,0)) as TCredit,mj.compte,substring(mj.dates,4,2) as mes,mj.moneda,mj.Canvi as CanviDivisa,mj.DescCompte FROM major mj Where  mj.moneda='1' and  (mj.NomExercici='" & GlobalVars.GV.GVNomExercici & "' and mj.IdEmpresa=" & GlobalVars.GV.GVIdEmpresa & ")  and cast(mj.compte as char)Like'" & MySqlHelper.EscapeString(TxtCompte.Text) & "%' AND (EstatOperacio='Diari' or EstatOperacio='Tancat') Group by Substring(mj.compte,1,1),substring(mj.dates,4,2)", con.myCon)
+                dt = New MySqlDataAdapter("SELECT Sum(coalesce(mj.debit,0)) as TDebit,Sum(coalesce(mj.Credit,0)) as TCredit,mj.compte,substring(mj.dates,4,2) as mes,mj.moneda,mj.Canvi as CanviDivisa,mj.DescCompte FROM major mj Where  mj.moneda='1' and  (mj.NomExercici='" & GlobalVars.GV.GVNomExercici & "' and mj.IdEmpresa=" & GlobalVars.GV.GVIdEmpresa & ")  and cast(mj.compte as char)Like'" & MySqlHelper.EscapeString(TxtCompte.Text) & "%' AND (EstatOperacio='Diari' or EstatOperacio='Tancat') Group by Substring(mj.compte,1,1),substring(mj.dates,4,2) Order by mes", con.myCon)
                 dt.Fill(DsGral, "TotalCompteSaldoMes")
             Catch ex As Exception
                 MsgBox("Error: " & ex.Message)
@@ -500,7 +503,7 @@ Public Class VisualSaldos
         Dim resultat As Decimal = 0
 
         ' Foreign totals come per account and currency for the whole year, not per month. If a row
-        ' with that Moneda already exists, its TDebit/TCredit are overwritten and its Saldo
+        ' with that Moneda already exists, the account's TDebit and TCredit are added to it and its Saldo
         ' adjusted. Otherwise a new row is added, labelled "NomMoneda Simbol" and carrying Valor
         ' as CanviDivisa.
         For Each R As DataRow In DsGral.TotalCompteSaldo.Rows
@@ -532,7 +535,7 @@ Public Class VisualSaldos
             If DsGral.TotalCompteSaldoMes.Select("Moneda=" & R("Moneda").ToString.Replace(" ", ""), "").Length > 0 Then
                 If Not R("TDebit") Is DBNull.Value Then
                     If R("TDebit") <> 0 Then
-                        DsGral.TotalCompteSaldoMes.Select("Moneda=" & R("Moneda").ToString.Replace(" ", ""), "")(0).Item("TDebit") = R("TDebit")
+                        DsGral.TotalCompteSaldoMes.Select("Moneda=" & R("Moneda").ToString.Replace(" ", ""), "")(0).Item("TDebit") += R("TDebit")
                         Try
                             If Not DsGral.TotalCompteSaldoMes.Select("Moneda=" & R("Moneda").ToString.Replace(" ", ""), "")(0).Item("Saldo") Is DBNull.Value Then
                                 DsGral.TotalCompteSaldoMes.Select("Moneda=" & R("Moneda").ToString.Replace(" ", ""), "")(0).Item("Saldo") += R("TDebit")
@@ -545,7 +548,7 @@ Public Class VisualSaldos
                 End If
                 If Not R("TCredit") Is DBNull.Value Then
                     If R("TCredit") <> 0 Then
-                        DsGral.TotalCompteSaldoMes.Select("Moneda=" & R("Moneda").ToString.Replace(" ", ""), "")(0).Item("TCredit") = R("TCredit")
+                        DsGral.TotalCompteSaldoMes.Select("Moneda=" & R("Moneda").ToString.Replace(" ", ""), "")(0).Item("TCredit") += R("TCredit")
                         Try
                             If Not DsGral.TotalCompteSaldoMes.Select("Moneda=" & R("Moneda").ToString.Replace(" ", ""), "")(0).Item("Saldo") Is DBNull.Value Then
                                 DsGral.TotalCompteSaldoMes.Select("Moneda=" & R("Moneda").ToString.Replace(" ", ""), "")(0).Item("Saldo") -= R("TCredit")
@@ -750,11 +753,18 @@ Public Class VisualSaldos
         Me.DsGral.Tables("TotalCompteSaldoMes").Clear()
         If TxtCompte.Text.Replace(" ", "") <> "" Then
             TxtCompte.Text = concatenarZeros(TxtCompte.Text.Replace(" ", ""))
-            omplirGrid()
+            OmplirdsPlaCompteFiltre(" Compte Like'" & MySqlHelper.EscapeString(TxtCompte.Text.Replace(" ", "")) & "%' AND")
+            If DsGeneral.PlaCompte.FindByCompte(TxtCompte.Text) Is Nothing Then
+                MsgBox("Compte inexistent")
+                TxtCompte.Text = ""
+                TxtDescCompte.Text = ""
+            Else
+                omplirGrid()
+            End If
 
             ' A missing account shows up as a NullReferenceException from
             ' FindByCompte(...).Designacio, which is caught below.
-            If Not DsGral.PlaCompte.FindByCompte(TxtCompte.Text.Replace(" ", "")) Is DBNull.Value Then
+            If TxtCompte.Text <> "" AndAlso Not DsGral.PlaCompte.FindByCompte(TxtCompte.Text.Replace(" ", "")) Is DBNull.Value Then
                 Try
                     TxtDescCompte.Text = DsGral.PlaCompte.FindByCompte(TxtCompte.Text.Replace(" ", "")).Designacio
                 Catch ex As NullReferenceException
