@@ -79,9 +79,13 @@ Public Class AjudaCompte
             Else
             End If
         Catch ex As System.Data.ConstraintException
-            OmplirDsPlCompteTemp("Select * From placompte Where NomExercici='" & GV.GVNomExercici & "' And idEmpresa=" & GV.GVIdEmpresa & " Group by Compte Order By cast(compte as char) ASC, compte")
+            Dim txtTots As String = "Select * From placompte Where NomExercici='" & GV.GVNomExercici & "' And idEmpresa=" & GV.GVIdEmpresa & " Group by Compte Order By cast(compte as char) ASC, compte"
+            If txt <> txtTots Then OmplirDsPlCompteTemp(txtTots)
+            Exit Sub
         Catch ex As MySqlException
-            OmplirDsPlCompteTemp("Select * From placompte Where NomExercici='" & GV.GVNomExercici & "' And idEmpresa=" & GV.GVIdEmpresa & " Group by Compte Order By cast(compte as char) ASC, compte")
+            Dim txtTots As String = "Select * From placompte Where NomExercici='" & GV.GVNomExercici & "' And idEmpresa=" & GV.GVIdEmpresa & " Group by Compte Order By cast(compte as char) ASC, compte"
+            If txt <> txtTots Then OmplirDsPlCompteTemp(txtTots)
+            Exit Sub
         End Try
 
         Try
@@ -250,7 +254,7 @@ Public Class AjudaCompte
 
     ''' <summary>
     ''' Removes every row that still has a child, leaving leaf accounts. Deleted rows stay in Rows
-    ''' with state Deleted and are skipped by Select.
+    ''' with state Deleted and are skipped by Select unless Deleted rows are asked for.
     ''' </summary>
     Private Sub UltimNivell()
         Dim i As Integer = 0
@@ -259,7 +263,7 @@ Public Class AjudaCompte
 
             For i = DsPlaCompte.PlaCompteTemp.Rows.Count - 1 To 0 Step -1
                 Try
-                    If DsPlaCompte.PlaCompteTemp.Select("CompteSuperior ='" & DsPlaCompte.PlaCompteTemp.Rows(i)("Compte") & "'", "").Length > 0 Then
+                    If DsPlaCompte.PlaCompteTemp.Select("CompteSuperior ='" & DsPlaCompte.PlaCompteTemp.Rows(i)("Compte") & "'", "", DataViewRowState.CurrentRows Or DataViewRowState.Deleted).Length > 0 Then
                         DsPlaCompte.PlaCompteTemp.Rows(i).Delete()
                         DsPlaCompte.PlaCompteTemp.Rows(i).EndEdit()
 
