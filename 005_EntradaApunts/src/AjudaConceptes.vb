@@ -127,7 +127,7 @@ Public Class AjudaConceptes
                         ImpS = Format(HijosPadre(i).Item("IGIValor"), "0.00")
                     End If
                     If HijosPadre(i).Item("Tipus") Is DBNull.Value Then
-                        NuevosNodosPadre(i) = Me.TrV.Nodes.Add(HijosPadre(i).Item("Clau").ToString, HijosPadre(i).Item("Concepte").ToString, HijosPadre(i).Item("Compte").ToString, HijosPadre(i).Item("Diari").ToString, ImpS, "", ObtenirVencimentText(CInt(HijosPadre(i).Item("Venciment").ToString)))
+                        NuevosNodosPadre(i) = Me.TrV.Nodes.Add(HijosPadre(i).Item("Clau").ToString, HijosPadre(i).Item("Concepte").ToString, HijosPadre(i).Item("Compte").ToString, HijosPadre(i).Item("Diari").ToString, ImpS, "", If(HijosPadre(i).Item("Venciment").ToString = "", "", ObtenirVencimentText(CInt(HijosPadre(i).Item("Venciment").ToString))))
                     Else
                         NuevosNodosPadre(i) = Me.TrV.Nodes.Add(HijosPadre(i).Item("Clau").ToString, HijosPadre(i).Item("Concepte").ToString, HijosPadre(i).Item("Compte").ToString, HijosPadre(i).Item("Diari").ToString, ImpS, ObtenirTipusTExt(CInt(HijosPadre(i).Item("Tipus").ToString)), ObtenirVencimentText(CInt(HijosPadre(i).Item("Venciment").ToString)))
 
