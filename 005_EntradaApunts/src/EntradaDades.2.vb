@@ -71,8 +71,8 @@ Partial Public Class EntradaDades
         'Generem la segona contrapartida tenint en compte que han de ser de l'altre valor
         If Estat Then
             tmg = idx.ToString + retornaTextDosDigits(LdivA.Text)
-            ' valor only appears in the description text. The Import below always uses TxtValor,
-            ' whatever Estat is.
+            ' valor names the rate in the description text and is also the rate the Import below
+            ' uses.
             valor = Me.TxtValor.Text
         Else
             tmg = idx.ToString + "01"
@@ -87,20 +87,20 @@ Partial Public Class EntradaDades
         For cont As Integer = 0 To filesDivB.Length - 1
             filaB = filesDivB(cont)
             If Not filaB("Debit") Is DBNull.Value Then
-                ' Import is the amount times TxtValor.Text, converted at run time, so non-numeric
+                ' Import is the amount times the valor text, converted at run time, so non-numeric
                 ' text throws. Example: a debit of 200 with "1.10" gives 220.
                 If filaB("Debit") <> 0 Then 'Ha de generar la contrapartida en l'euro
                     'Posem l'apunt de multidivisa
                     Me.DsMajorEdit.LlibreMajor.Rows.Add(filaB("Operacio"), filaB("Apunt"), filaB("Dates"), filaB("Moneda"), filaB("Canvi"), tmg, "CM", Nothing, _
                                                         filaB("Venciment"), filaB("EstatOperacio"), filaB("Usuari"), filaB("Debit"), filaB("NomExercici"), filaB("CentreCost"), _
-                                                        Nothing, "Canvi automàtic multidivisa " + valor, filaB("Conciliat"), "DIFERÈNCIES DE CANVI", filaB("Debit") * Me.TxtValor.Text, filaB("IdEmpresa"), filaB("ContConci"))
+                                                        Nothing, "Canvi automàtic multidivisa " + valor, filaB("Conciliat"), "DIFERÈNCIES DE CANVI", filaB("Debit") * valor, filaB("IdEmpresa"), filaB("ContConci"))
 
                 Else   'Deu estar al credit
                     If Not filaB("Credit") Is DBNull.Value Then
                         Me.DsMajorEdit.LlibreMajor.Rows.Add(filaB("Operacio"), filaB("Apunt"), filaB("Dates"), filaB("Moneda"), filaB("Canvi"), tmg, "CM", _
                                                         filaB("Credit"), filaB("Venciment"), filaB("EstatOperacio"), filaB("Usuari"), Nothing, filaB("NomExercici"), _
                                                        filaB("CentreCost"), Nothing, _
-                                                        "Canvi automàtic multidivisa " + valor, filaB("Conciliat"), "DIFERÈNCIES DE CANVI", filaB("Credit") * Me.TxtValor.Text, filaB("IdEmpresa"), filaB("ContConci"))
+                                                        "Canvi automàtic multidivisa " + valor, filaB("Conciliat"), "DIFERÈNCIES DE CANVI", filaB("Credit") * valor, filaB("IdEmpresa"), filaB("ContConci"))
                     End If
                 End If
             Else
@@ -108,7 +108,7 @@ Partial Public Class EntradaDades
                     Me.DsMajorEdit.LlibreMajor.Rows.Add(filaB("Operacio"), filaB("Apunt"), filaB("Dates"), filaB("Moneda"), filaB("Canvi"), tmg, "CM", _
                                                         filaB("Credit"), filaB("Venciment"), filaB("EstatOperacio"), filaB("Usuari"), Nothing, filaB("NomExercici"), _
                                                        filaB("CentreCost"), Nothing, _
-                                                        "Canvi automàtic multidivisa " + valor, filaB("Conciliat"), "DIFERÈNCIES DE CANVI", filaB("Credit") * Me.TxtValor.Text, filaB("IdEmpresa"), filaB("ContConci"))
+                                                        "Canvi automàtic multidivisa " + valor, filaB("Conciliat"), "DIFERÈNCIES DE CANVI", filaB("Credit") * valor, filaB("IdEmpresa"), filaB("ContConci"))
                 End If
             End If
 
@@ -136,18 +136,18 @@ Partial Public Class EntradaDades
     Private Sub treureFilesCMTM()
         'treiem els apunts de contrapartida multimoneda quan es canvia el compte de compte de contrapartida
         Dim i As Integer = 0
-        ' Walks backwards so that removing a row never shifts the indices still to visit. The grid
-        ' index is used on the table, so grid rows and table rows must stay in the same order,
-        ' with no sorting or filtering in the grid.
-        For i = Me.DGVEditable.Rows.Count - 1 To 0 Step -1
+        ' Walks backwards so that removing a row never shifts the indices still to visit. The table
+        ' itself is walked, so rows marked deleted are skipped and the grid order does not matter.
+        For i = Me.DsMajorEdit.LlibreMajor.Rows.Count - 1 To 0 Step -1
+            If Me.DsMajorEdit.LlibreMajor.Rows(i).RowState = DataRowState.Deleted Then Continue For
             'comença per les files no desades
-            If Me.DGVEditable.Rows(i).Cells("Clau").Value Is DBNull.Value Then
+            If Me.DsMajorEdit.LlibreMajor.Rows(i)("Clau") Is DBNull.Value Then
                 ' RemoveAt detaches the row instead of marking it deleted, so saving the table
                 ' will not delete it in the database. That is why the saved CM and TM rows are
                 ' deleted by SQL below.
                 Me.DsMajorEdit.LlibreMajor.Rows.RemoveAt(i)
-            ElseIf Me.DGVEditable.Rows(i).Cells("Clau").Value = "CM" Or _
-           Me.DGVEditable.Rows(i).Cells("Clau").Value = "TM" Then
+            ElseIf Me.DsMajorEdit.LlibreMajor.Rows(i)("Clau") = "CM" Or _
+           Me.DsMajorEdit.LlibreMajor.Rows(i)("Clau") = "TM" Then
                 'eliminem la Fila
                 Me.DsMajorEdit.LlibreMajor.Rows.RemoveAt(i)
             End If
@@ -343,6 +343,7 @@ Partial Public Class EntradaDades
 
     Private Sub ajudaCentreCost()
         ' Opens the picker just below the form, shifted right by half the grid width.
+        If Me.AjudaCC IsNot Nothing Then Me.AjudaCC.Dispose()
         Me.AjudaCC = New AjudaCentreCost(Me.con, Me.Top + Me.Size.Height, Me.Left + Me.DGVEditable.Size.Width / 2)
         Me.AjudaCC.ShowDialog()
         If Not Me.DGVEditable.ActiveRow Is Nothing Then
@@ -385,6 +386,7 @@ Partial Public Class EntradaDades
         End If
         Dim AjudaConcep As New AjudaConceptes(con, "Select * From concepte Where NomExercici='" + GlobalVars.GV.GVNomExercici + "' and idEmpresa=" & GlobalVars.GV.GVIdEmpresa)
         AjudaConcep.ShowDialog()
+        AjudaConcep.Dispose()
         If Not Me.DGVEditable.ActiveRow Is Nothing Then
             ' Clau is the cell treureFilesCMTM tests, so a picked value of CM or TM gets the row
             ' removed with the multicurrency rows.
