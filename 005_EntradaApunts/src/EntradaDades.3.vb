@@ -120,7 +120,7 @@ Partial Public Class EntradaDades
             End If
             If compte <> "" Then
                 saldo = getSaldoCompte(compte)
-                ' If the balance query fails, 0.00 is shown.
+                ' If the balance query fails, the error is reported and the label stays hidden.
                 lSaldo.Text = Format(saldo, "#,###,##0.00")
                 lSaldo.Visible = True
             End If
@@ -151,9 +151,10 @@ Partial Public Class EntradaDades
             adp.SelectCommand.Parameters.AddWithValue("@compte", compte)
             adp.Fill(ds, "Aux1")
             ' SUM over no rows returns NULL, which fails to convert to Double. The catch then
-            ' leaves the result at 0, as it does for any query error.
+            ' leaves the result at 0, while a database error is passed on to the caller.
             Result = ds.Aux1.Rows(0).Item("Valor")
         Catch myEx As MySqlException
+            Throw
 
         Catch ex As Exception
 
