@@ -93,7 +93,8 @@ Partial Public Class EntradaDades
             ' above survives only where it is applied again after these settings.
             Dim resultats As Boolean = Rutines.EstatExerciciTrueFalse()
             If resultats Then
-                ' An empty EstatOperacio opens every column, whatever Conciliat holds.
+                ' An empty EstatOperacio opens every column, then a filled Conciliat locks the
+                ' amounts and the account again.
                 If DGVEditable.ActiveRow.Cells("EstatOperacio").Value Is DBNull.Value Then
 
                     Try
@@ -113,6 +114,12 @@ Partial Public Class EntradaDades
                     Catch ex As Exception
 
                     End Try
+
+                    If DGVEditable.ActiveRow.Cells("Conciliat").Value IsNot DBNull.Value AndAlso Not String.IsNullOrEmpty(DGVEditable.ActiveRow.Cells("Conciliat").Value) Then
+                        DGVEditable.ActiveRow.Cells("Credit").Column.CellActivation = Activation.NoEdit
+                        DGVEditable.ActiveRow.Cells("Debit").Column.CellActivation = Activation.NoEdit
+                        DGVEditable.ActiveRow.Cells("Compte").Column.CellActivation = Activation.NoEdit
+                    End If
 
                 ElseIf DGVEditable.ActiveRow.Cells("EstatOperacio").Value = "Tancat" Then
                     ' A "Tancat" status locks every column, including Conciliat.
