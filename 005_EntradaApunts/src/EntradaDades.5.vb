@@ -185,8 +185,8 @@ Partial Public Class EntradaDades
                 ' Keeps only the part after the last backslash. This is the name the combo shows.
                 nmfitxer = OFDFitxerAdj.FileName.Substring(OFDFitxerAdj.FileName.LastIndexOf("\") + 1)
 
-                ' Copy errors are swallowed here, and the row below is still added with the target
-                ' path.
+                ' Copy errors go to the outer handler, so no row is added for a file that was not
+                ' copied.
                 Try
 
                     If Not My.Computer.FileSystem.DirectoryExists(My.Application.Info.DirectoryPath & "\FitxersAdjunts") Then
@@ -196,7 +196,7 @@ Partial Public Class EntradaDades
                     My.Computer.FileSystem.CopyFile(OFDFitxerAdj.FileName, My.Application.Info.DirectoryPath & "\FitxersAdjunts\" & Ticks & "_" & nmfitxer)
 
                 Catch ex As Exception
-
+                    Throw
                 End Try
 
                 ' Values are matched to the FitxersOperacions columns by position, with the first
