@@ -204,6 +204,8 @@ Partial Public Class EntradaDades
                 Try
                     dtAdapter.Update(DsMajorEdit, "LlibreMajor")
                 Catch ex As Exception
+                    MsgBox("Error actualitzant Base de dades", MsgBoxStyle.OkOnly)
+                    Return False
                 End Try
                 DsMajorEdit.AcceptChanges()
 
@@ -241,6 +243,13 @@ Partial Public Class EntradaDades
                 ' Removes due dates whose line no longer exists in major, for example because the
                 ' line was deleted in the grid.
                 sql = " delete venciment  from venciment  left join major on major.idempresa = venciment.idempresa and major.nomexercici = venciment.nomexercici and major.operacio = venciment.operacio and major.apunt = venciment.apunt  where venciment.idempresa = " & CStr(GV.GVIdEmpresa) & " and venciment.NomExercici = '" & exercici & "' and venciment.operacio = " & operacio & " and major.operacio is null "
+                Try
+                    con.ExecutaInsert(sql)
+                Catch ex As Exception
+                End Try
+
+                ' Gives the due dates the same new line numbers before major is renumbered.
+                sql = " update venciment  left join (    select  m1.apunt As apuntVell, count(m2.apunt) as apuntNou    from major m1    left join major m2 on m1.idempresa = m2.idempresa and m1.nomexercici = m2.nomexercici and m1.operacio = m2.operacio and m1.apunt >= m2.apunt    where m1.idEmpresa = " & CStr(GV.GVIdEmpresa) & " and m1.nomExercici = '" & exercici & "' and m1.operacio = " & operacio & "   group by m1.operacio, m1.apunt  ) mm2 on venciment.apunt = mm2.apuntVell  set venciment.apunt = mm2.apuntNou  where venciment.idempresa = " & CStr(GV.GVIdEmpresa) & " and venciment.nomExercici = '" & exercici & "' and venciment.operacio = " & operacio & " and venciment.apunt <> mm2.apuntNou "
                 Try
                     con.ExecutaInsert(sql)
                 Catch ex As Exception
