@@ -466,9 +466,9 @@ Partial Public Class OperacionsPredef
 
 
                     If Not Me.DGVEditable.Rows.Count <= 0 Then
-                        ' This checks the active row, while the row being written is e.Cell.Row,
-                        ' so both must be past the first row.
-                        If Not Me.DGVEditable.ActiveRow.Index <= 0 Then
+                        ' This checks the row being written, e.Cell.Row, which must be past the
+                        ' first row.
+                        If Not e.Cell.Row.Index <= 0 Then
 
                             If Not Me.DGVEditable.Rows(e.Cell.Row.Index).Cells("Clau").Value Is DBNull.Value Then
 
