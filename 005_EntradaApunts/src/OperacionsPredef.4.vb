@@ -236,16 +236,19 @@ Partial Public Class OperacionsPredef
                         ' reported as a badly defined account.
                         eExtractes = New DiariMajor.Extractes(con, CInt(DGVEditable.ActiveRow.Cells("Compte").Value), False, Nothing)
                         eExtractes.ShowDialog()
+                        eExtractes.Dispose()
                     Catch exception As InvalidCastException
                         MsgBox("No es pot visualitzar aquest extracte perque el compte no esta definit correctament")
                     End Try
                 Else
                     eExtractes = New DiariMajor.Extractes(con)
                     eExtractes.ShowDialog()
+                    eExtractes.Dispose()
                 End If
             Else
                 eExtractes = New DiariMajor.Extractes(con)
                 eExtractes.ShowDialog()
+                eExtractes.Dispose()
             End If
         Catch exception As NullReferenceException
             MsgBox("No s'ha pogut carregar el formulari de extractes per que: " & exception.Message)
@@ -352,8 +355,9 @@ Partial Public Class OperacionsPredef
         If Not Me.TxtValor.Text.Contains(",") Then
             Me.TxtValor.Text = Me.TxtValor.Text.Replace(".", ",")
         End If
-        If Not String.IsNullOrEmpty(Me.TxtValor.Text) Then
-            Me.TxtValor.Text = (CDbl(Me.TxtValor.Text)).ToString("#0.00000")
+        Dim valor As Double
+        If Not String.IsNullOrEmpty(Me.TxtValor.Text) AndAlso Double.TryParse(Me.TxtValor.Text, valor) Then
+            Me.TxtValor.Text = valor.ToString("#0.00000")
         End If
     End Sub
 
@@ -361,8 +365,9 @@ Partial Public Class OperacionsPredef
         If Not Me.TxtValorB.Text.Contains(",") Then
             Me.TxtValorB.Text = Me.TxtValorB.Text.Replace(".", ",")
         End If
-        If Not String.IsNullOrEmpty(Me.TxtValorB.Text) Then
-            Me.TxtValorB.Text = (CDbl(Me.TxtValorB.Text)).ToString("#0.00000")
+        Dim valorB As Double
+        If Not String.IsNullOrEmpty(Me.TxtValorB.Text) AndAlso Double.TryParse(Me.TxtValorB.Text, valorB) Then
+            Me.TxtValorB.Text = valorB.ToString("#0.00000")
         End If
         ' After rate B, the first row's Clau cell is activated. Edit mode is entered only if the
         ' grid already has focus.
