@@ -77,7 +77,7 @@ Partial Public Class OperacionsPredef
             DtPlCompte.SelectCommand.Parameters.AddWithValue("@Operacio", TxtOp.Text.Replace(" ", ""))
             DtPlCompte.Fill(DsPlaCompte, "MarcaOpePredefi")
         Catch ex As MySqlException
-
+            MsgBox("Error sql:" & ex.Message)
         End Try
     End Sub
     Private Sub OmplirDsCentreCost()
@@ -100,7 +100,7 @@ Partial Public Class OperacionsPredef
             cb2.SetAllValues = False
             dt.Fill(DsDivA, "Venciments")
         Catch ex As MySqlException
-
+            MsgBox("Error sql:" & ex.Message)
         Catch sqlex As System.Data.SqlTypes.SqlNullValueException
             Exit Sub
         End Try
