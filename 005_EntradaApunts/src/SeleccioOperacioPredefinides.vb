@@ -53,7 +53,7 @@ Public Class SeleccioOperacioPredefinides
                 Visor.ImpOpMajorPendents1.PrintToPrinter(Copies, Collate, FromPage, ToPage)
             End If
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
     Private Sub omplirDsOpesInca(ByVal sqlTxt As String)
@@ -129,6 +129,7 @@ Public Class SeleccioOperacioPredefinides
             Catch ex As Exception
 
             End Try
+            imp.Dispose()
         Else
             MsgBox("Cap operació correspon a la seva selecció")
         End If
@@ -140,6 +141,7 @@ Public Class SeleccioOperacioPredefinides
         If dsinca.LlibreOpePreDalvanix.Rows.Count > 0 Then
             imp = New ImpVisorOpPendents(con, dsinca, 2)
             imp.CRVisor.ExportReport()
+            imp.Dispose()
             Exit Sub
         Else
             MsgBox("Cap operació correspon a la seva selecció")
