@@ -115,7 +115,7 @@ Public Class Venciment
                     Try
                         guardar()
                         guardat = True
-                    Catch ex As StackOverflowException
+                    Catch ex As Exception
                         Close()
                     End Try
 
@@ -190,11 +190,11 @@ Public Class Venciment
                 ' other than 1 or 2 leaves both untouched.
                 Select Case costatDbCd
                     Case 1
-                        If DsVenciment.Venciments.Rows(i).Item("Debit") <> DsVenciment.Venciments.Rows(i).Item("Import") Then
+                        If DsVenciment.Venciments.Rows(i).Item("Debit") Is DBNull.Value OrElse DsVenciment.Venciments.Rows(i).Item("Debit") <> DsVenciment.Venciments.Rows(i).Item("Import") Then
                             DsVenciment.Venciments.Rows(i).Item("Debit") = DsVenciment.Venciments.Rows(i).Item("Import")
                         End If
                     Case 2
-                        If DsVenciment.Venciments.Rows(i).Item("Credit") <> DsVenciment.Venciments.Rows(i).Item("Import") Then
+                        If DsVenciment.Venciments.Rows(i).Item("Credit") Is DBNull.Value OrElse DsVenciment.Venciments.Rows(i).Item("Credit") <> DsVenciment.Venciments.Rows(i).Item("Import") Then
                             DsVenciment.Venciments.Rows(i).Item("Credit") = DsVenciment.Venciments.Rows(i).Item("Import")
                         End If
 
@@ -210,7 +210,8 @@ Public Class Venciment
                 ' AcceptChanges runs after Update so that HasChanges is false again and the
                 ' closing prompt is not shown.
                 dt.Update(DsVenciment, "Venciments")
-            Catch ex As StackOverflowException
+            Catch ex As Exception
+                MsgBox(ex.Message)
                 Exit Sub
             End Try
             DsVenciment.Venciments.AcceptChanges()
