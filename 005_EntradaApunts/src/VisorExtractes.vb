@@ -38,9 +38,9 @@ Public Class VisorExtractes
             dt.SelectCommand.Parameters.AddWithValue("@IdEmpresa", GlobalVars.GV.GVIdEmpresa)
             dt.Fill(DsVisor, "LlibreMajor")
         Catch ex As MySql.Data.MySqlClient.MySqlException
-
+            System.Windows.Forms.MessageBox.Show(ex.Message, Me.Text, System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Error)
         Catch exNR As NullReferenceException
-
+            System.Windows.Forms.MessageBox.Show(exNR.Message, Me.Text, System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Error)
         End Try
 
     End Sub
