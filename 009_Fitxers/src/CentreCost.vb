@@ -105,7 +105,8 @@ Public Class CentreCost
                         End If
 
                     Catch ex As Exception
-
+                        MsgBox("Error en l'aplicació")
+                        Exit Sub
                     End Try
 
                 End If
@@ -143,7 +144,7 @@ Public Class CentreCost
         End Try
 
         If lector IsNot Nothing Then lector.Close()
-        ' The boxes are cleared after every save attempt, whether it worked or not.
+        ' The boxes are cleared after the save, and after a failed insert; a failed update keeps them.
         netejaTot()
 
     End Sub
@@ -216,6 +217,8 @@ Public Class CentreCost
             If lector IsNot Nothing Then lector.Close()
         Catch ex As MySqlException
             If lector IsNot Nothing Then lector.Close()
+            MsgBox("Error en l'aplicació")
+            netejaTot()
         End Try
         If lector IsNot Nothing Then lector.Close()
     End Sub
