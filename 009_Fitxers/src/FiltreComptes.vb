@@ -56,7 +56,8 @@ Public Class FiltreComptes
             dt.Fill(DsGral, "PlaCompte")
             Cursor.Current = Cursors.Default
         Catch ex As Exception
-
+            Cursor.Current = Cursors.Default
+            MsgBox("No s'han pogut carregar els comptes: " & ex.Message)
         End Try
 
     End Sub
@@ -136,7 +137,7 @@ Public Class FiltreComptes
                 TxtCompteMin.Text = AjudesPetites.Valors.getCompte
                 TxtDescComp1.Text = DsGral.placompte.FindByCompte(CLng(TxtCompteMin.Text.Replace(" ", ""))).Designacio
             Catch ex As Exception
-                Exit Sub
+
             End Try
         End If
 
@@ -228,7 +229,7 @@ Public Class FiltreComptes
                 SqlComplet = (SqlIni & "  Where " & FiltreC & "(p.NomExercici='" & GlobalVars.GV.GVNomExercici & "' and p.IdEmpresa=" & GlobalVars.GV.GVIdEmpresa & ") ")
             End If
             If rbOrdenarCodi.Checked = True Then
-                OrderBy = " order by p.Compte desc"
+                OrderBy = " order by p.Compte"
             Else
                 OrderBy = " order by p.Designacio"
             End If
@@ -376,8 +377,10 @@ Public Class FiltreComptes
                 VisorInforme.Show()
             Case tipusVIE.impressio
                 ImprimirRPT(VisorInforme)
+                VisorInforme.Dispose()
             Case tipusVIE.exportacio
                 VisorInforme.Visor.ExportReport()
+                VisorInforme.Dispose()
             Case Else
                 VisorInforme.Show()
         End Select
@@ -405,7 +408,7 @@ Public Class FiltreComptes
                 End With
             End If
         Catch ex As Exception
-
+            MsgBox("No s'ha pogut imprimir: " & ex.Message)
         End Try
 
     End Sub
