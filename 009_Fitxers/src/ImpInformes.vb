@@ -39,7 +39,10 @@ Public Class ImpInformes
             Catch ex As Exception
                 ' A single space keeps the parameter filled when the fiscal-year name cannot be
                 ' set.
-                ImpComptes.SetParameterValue("NomExercici", " ")
+                Try
+                    ImpComptes.SetParameterValue("NomExercici", " ")
+                Catch ex2 As Exception
+                End Try
             End Try
             Me.Visor.Visible = True
         Catch ex As Exception
