@@ -441,7 +441,7 @@ Partial Class PlaComptes
         '
         'txtSwift
         '
-        Me.txtSwift.CharacterCasing = System.Windows.Forms.CharacterCasing.Lower
+        Me.txtSwift.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
         Me.txtSwift.Enabled = False
         Me.txtSwift.Location = New System.Drawing.Point(374, 203)
         Me.txtSwift.MaxLength = 11
