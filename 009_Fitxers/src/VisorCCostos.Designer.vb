@@ -8,6 +8,9 @@ Partial Class VisorCCostos
         If disposing AndAlso components IsNot Nothing Then
             components.Dispose()
         End If
+        If disposing AndAlso ImpCCostos1 IsNot Nothing Then
+            ImpCCostos1.Dispose()
+        End If
         MyBase.Dispose(disposing)
     End Sub
 
