@@ -133,7 +133,7 @@ Public Class frmIBAN
         chkIBAN = CreateObject("vbscript.regexp")
         chkIBAN.IgnoreCase = True
         chkIBAN.Global = True
-        chkIBAN.Pattern = "[a-zA-Z]{2}[0-9]{2}[a-zA-Z0-9]{11}([a-zA-Z0-9]?){0,16}"
+        chkIBAN.Pattern = "^[a-zA-Z]{2}[0-9]{2}[a-zA-Z0-9]{11}([a-zA-Z0-9]?){0,16}$"
 
         chkOK = chkIBAN.Test(codiIBAN) 'general un error si el format no és correcte
         If chkOK = False Then Return 4
