@@ -245,6 +245,8 @@ Public Class GestioPermisos
             End If
         Else
             MsgBox("L'usuari seleccionat no esta donat d'alta a la empresa seleccionada.")
+            CodiUsrEmp = 0
+            DsEditable.MenuEmpresaUsuari.Clear()
             marcaOKO(True, opciousmEmp)
         End If
 
@@ -360,6 +362,7 @@ Public Class GestioPermisos
         Else
             Try
                 con.ExecutaInsert("INSERT INTO menuempresausuari (idUsrEmp,IdOpc,PrivilegiComptes) VALUES (" & idUsrEmp & ",999,'" & MySqlHelper.EscapeString(tbPrivilegiComptes.Text.Trim) & "')")
+                omplirMenuEmpresaUsuari("Select * From menuempresausuari Where IdUsrEmp=" & idUsrEmp)
                 MsgBox("Dades inserides correctament")
             Catch ex As Exception
                 MsgBox("Error al guardar el privilegi dels comptes, comprovi els comptes")
@@ -504,6 +507,10 @@ Public Class GestioPermisos
     End Sub
 
     Private Sub btnGuardarPrivCompt_Click(sender As Object, e As EventArgs) Handles btnGuardarPrivCompt.Click
+        If rutina.GetNvlUsr() = 1 Then
+            MsgBox("L'usuari de l'actualt sessió no és un usuari administrador.")
+            Exit Sub
+        End If
         ' An empty box is never saved from here.
         If tbPrivilegiComptes.Text <> "" Then
             guardaPrivilegiComptes(CodiUsrEmp)
