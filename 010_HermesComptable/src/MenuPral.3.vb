@@ -40,6 +40,7 @@ Partial Public Class MenuPral
 
         If CDbl(DirectCast(sender, Label).Name) = 9 Then
             Me.Close()
+            Exit Sub
         End If
 
         'Cream variables per entrarlos dins el Lpos
@@ -214,7 +215,6 @@ Partial Public Class MenuPral
             End While
 
             mess = 0
-            resaltar(submen(Me.FocusSubMen()), Nothing)
 
         Catch ex As MySqlException
             MsgBox("Error en l'aplicació" & ex.Message)
@@ -224,6 +224,7 @@ Partial Public Class MenuPral
         y = top
         'funcio que activa les opcions autoritzades per les galetes
         ActSubMenu(top - 1)
+        resaltar(submen(Me.FocusSubMen()), Nothing)
         j = id
     End Sub
     ''' <summary>Si el contador es pasa dona error d'index
@@ -236,7 +237,7 @@ Partial Public Class MenuPral
         ' without focusing anything.
         Dim i As Integer
         Try
-            While Not submen(i).Enabled
+            While Not submen(i).Enabled OrElse submen(i).IsDisposed
                 i = i + 1
             End While
         Catch ex As Exception
