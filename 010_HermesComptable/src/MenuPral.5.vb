@@ -39,7 +39,7 @@ Partial Public Class MenuPral
                 ' A missing logo file doesn't stop the shortcut. The box stays visible and
                 ' clickable with whatever image it already held.
                 If My.Computer.FileSystem.FileExists(links(0).Split("Ñ")(1)) Then
-                    pbLogoBanc0.Image = Image.FromFile(links(0).Split("Ñ")(1))
+                    posaLogo(pbLogoBanc0, links(0).Split("Ñ")(1))
                 End If
             End If
         Catch ex As Exception
@@ -49,7 +49,7 @@ Partial Public Class MenuPral
                 pbLogoBanc1.Visible = True
                 pbLogoBanc1.Tag = links(1).ToString.Split("Ñ")(0)
                 If My.Computer.FileSystem.FileExists(links(1).Split("Ñ")(1)) Then
-                    pbLogoBanc1.Image = Image.FromFile(links(1).Split("Ñ")(1))
+                    posaLogo(pbLogoBanc1, links(1).Split("Ñ")(1))
                 End If
             End If
         Catch ex As Exception
@@ -59,7 +59,7 @@ Partial Public Class MenuPral
                 pbLogoBanc2.Visible = True
                 pbLogoBanc2.Tag = links(2).ToString.Split("Ñ")(0)
                 If My.Computer.FileSystem.FileExists(links(2).Split("Ñ")(1)) Then
-                    pbLogoBanc2.Image = Image.FromFile(links(2).Split("Ñ")(1))
+                    posaLogo(pbLogoBanc2, links(2).Split("Ñ")(1))
                 End If
             End If
         Catch ex As Exception
@@ -69,7 +69,7 @@ Partial Public Class MenuPral
                 pbLogoBanc3.Visible = True
                 pbLogoBanc3.Tag = links(3).ToString.Split("Ñ")(0)
                 If My.Computer.FileSystem.FileExists(links(3).Split("Ñ")(1)) Then
-                    pbLogoBanc3.Image = Image.FromFile(links(3).Split("Ñ")(1))
+                    posaLogo(pbLogoBanc3, links(3).Split("Ñ")(1))
                 End If
             End If
         Catch ex As Exception
@@ -79,7 +79,7 @@ Partial Public Class MenuPral
                 pbLogoBanc4.Visible = True
                 pbLogoBanc4.Tag = links(4).ToString.Split("Ñ")(0)
                 If My.Computer.FileSystem.FileExists(links(4).Split("Ñ")(1)) Then
-                    pbLogoBanc4.Image = Image.FromFile(links(4).Split("Ñ")(1))
+                    posaLogo(pbLogoBanc4, links(4).Split("Ñ")(1))
                 End If
             End If
         Catch ex As Exception
@@ -89,7 +89,7 @@ Partial Public Class MenuPral
                 pbLogoBanc5.Visible = True
                 pbLogoBanc5.Tag = links(5).ToString.Split("Ñ")(0)
                 If My.Computer.FileSystem.FileExists(links(5).Split("Ñ")(1)) Then
-                    pbLogoBanc5.Image = Image.FromFile(links(5).Split("Ñ")(1))
+                    posaLogo(pbLogoBanc5, links(5).Split("Ñ")(1))
                 End If
             End If
         Catch ex As Exception
@@ -99,7 +99,7 @@ Partial Public Class MenuPral
                 pbLogoBanc6.Visible = True
                 pbLogoBanc6.Tag = links(6).ToString.Split("Ñ")(0)
                 If My.Computer.FileSystem.FileExists(links(6).Split("Ñ")(1)) Then
-                    pbLogoBanc6.Image = Image.FromFile(links(6).Split("Ñ")(1))
+                    posaLogo(pbLogoBanc6, links(6).Split("Ñ")(1))
                 End If
             End If
         Catch ex As Exception
@@ -109,7 +109,7 @@ Partial Public Class MenuPral
                 pbLogoBanc7.Visible = True
                 pbLogoBanc7.Tag = links(7).ToString.Split("Ñ")(0)
                 If My.Computer.FileSystem.FileExists(links(7).Split("Ñ")(1)) Then
-                    pbLogoBanc7.Image = Image.FromFile(links(7).Split("Ñ")(1))
+                    posaLogo(pbLogoBanc7, links(7).Split("Ñ")(1))
                 End If
             End If
         Catch ex As Exception
@@ -119,7 +119,7 @@ Partial Public Class MenuPral
                 pbLogoBanc8.Visible = True
                 pbLogoBanc8.Tag = links(8).ToString.Split("Ñ")(0)
                 If My.Computer.FileSystem.FileExists(links(8).Split("Ñ")(1)) Then
-                    pbLogoBanc8.Image = Image.FromFile(links(8).Split("Ñ")(1))
+                    posaLogo(pbLogoBanc8, links(8).Split("Ñ")(1))
                 End If
             End If
         Catch ex As Exception
@@ -129,11 +129,21 @@ Partial Public Class MenuPral
                 pbLogoBanc9.Visible = True
                 pbLogoBanc9.Tag = links(9).ToString.Split("Ñ")(0)
                 If My.Computer.FileSystem.FileExists(links(9).Split("Ñ")(1)) Then
-                    pbLogoBanc9.Image = Image.FromFile(links(9).Split("Ñ")(1))
+                    posaLogo(pbLogoBanc9, links(9).Split("Ñ")(1))
                 End If
             End If
         Catch ex As Exception
         End Try
+    End Sub
+
+    ''' <summary>
+    ''' Loads the logo from memory so the file is not kept open, then frees the image it replaces.
+    ''' </summary>
+    Private Shared Sub posaLogo(pb As PictureBox, ruta As String)
+        Dim ms As New System.IO.MemoryStream(System.IO.File.ReadAllBytes(ruta))
+        Dim imatgeAnterior As Image = pb.Image
+        pb.Image = Image.FromStream(ms)
+        If imatgeAnterior IsNot Nothing Then imatgeAnterior.Dispose()
     End Sub
 
     ''' <summary>
