@@ -29,8 +29,9 @@ Partial Public Class MenuPral
         If value Is Nothing Then
             crInstalat = False
         Else
-            ' The match is exact, so any other version, newer or older, also triggers the install.
-            If Not value.ToString() = version Then
+            ' Any version older than the required one, or one that cannot be read, triggers the install.
+            Dim versioInstalada As System.Version = Nothing
+            If Not System.Version.TryParse(value.ToString(), versioInstalada) OrElse versioInstalada < New System.Version(version) Then
                 crInstalat = False
             End If
         End If
@@ -98,10 +99,11 @@ Partial Public Class MenuPral
 
         Try
             ' The file opens with the shell's default PDF handler; any error is caught here and
-            ' nothing is shown.
+            ' its message is shown.
             System.Diagnostics.Process.Start(Application.StartupPath + "\DocsAjuda\Manual_HG2.pdf")
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
 
         End Try
 
