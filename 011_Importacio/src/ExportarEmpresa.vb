@@ -254,12 +254,13 @@ Public Class ExportarEmpresa
                             If Not RL.IsDBNull(0) Then
                                 Try
                                     Dim Arr() As Byte = RL.GetValue(0)
-                                    Dim ms As New IO.MemoryStream(Arr)
-                                    pic.Image = Bitmap.FromStream(ms)
-                                    ' The logo goes beside the XML with the same base name and a
-                                    ' .jpg name. A failure here only drops the logo and does not
-                                    ' undo the XML.
-                                    pic.Image.Save(ruta.Replace(".XML", ".jpg").Replace(".xml", ".jpg"))
+                                    Using ms As New IO.MemoryStream(Arr), img As Image = Bitmap.FromStream(ms)
+                                        pic.Image = img
+                                        ' The logo goes beside the XML with the same base name and a
+                                        ' .jpg name. A failure here only drops the logo and does not
+                                        ' undo the XML.
+                                        pic.Image.Save(IO.Path.ChangeExtension(ruta, ".jpg"))
+                                    End Using
 
                                 Catch ex As Exception
                                     pic.Image = Nothing
@@ -275,6 +276,8 @@ Public Class ExportarEmpresa
             Catch ex As Exception
 
             End Try
+            pic.Image = Nothing
+            pic.Dispose()
 
             ' Success is reported once the XML exists, whether or not a logo was saved.
             Te = True
