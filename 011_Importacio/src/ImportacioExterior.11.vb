@@ -42,8 +42,8 @@ Partial Public Class ImportacioExterior
         ModifImportMultimoneda(True)
         If DivA <> DivB Then
             Dim rowDivA As DataRow
-            For Each rowDivA In DsImportMajor.LlibreMajor.Select("Operacio=" & NumOp & " AND Moneda=" & DivA, "")
-                ApuntB = DsImportMajor.LlibreMajor.Compute("Max(Apunt)", "Operacio=" & NumOp) + 1
+            For Each rowDivA In DsImportMajor.LlibreMajor.Select("Operacio=" & NumOp & " AND Moneda='" & DivA & "'", "")
+                ApuntB = Math.Max(ApuntB + 1, CInt(DsImportMajor.LlibreMajor.Compute("Max(Apunt)", "Operacio=" & NumOp)) + 1)
                 If rowDivA("Debit") Is DBNull.Value = False Then
                     If rowDivA("Debit") <> 0 Then
                         SqlInsert = "(" & NullsObj(rowDivA("Operacio"), 1) & "," & ApuntB & ",'" & NullsObj(rowDivA("Dates"), 2) & "','" & NullsObj(rowDivA("Moneda"), 2) & "'," & NullsObj(rowDivA("Canvi"), 1) & ",'" & NullsObj(pdc.ToString & "01", 2) & "','TM'," & NullsObj(rowDivA("Credit"), 1) & ",'" & NullsObj(rowDivA("Venciment"), 2) & "','" & NullsObj(rowDivA("EstatOperacio"), 2) & "','" & NullsObj(rowDivA("Usuari"), 2) & "'," & NullsObj(rowDivA("Debit"), 1) & ",'" & NullsObj(rowDivA("NomExercici"), 2) & "','" & NullsObj(rowDivA("CentreCost"), 2) & "',Null,'Tractament automàtic multidivisa','" & NullsObj(rowDivA("Conciliat"), 2) & "','" & NullsObj(rowDivA("DescCompte"), 2) & "'," & NullsObj(rowDivA("Import"), 1) & "," & NullsObj(rowDivA("IdEmpresa"), 1) & "," & NullsObj(rowDivA("ContConci"), 1) & "," & NullsObj(rowDivA("NumAmortitzacio"), 1) & ",'" & NullsObj(campDocument, 2) & "')"
@@ -63,8 +63,8 @@ Partial Public Class ImportacioExterior
             Next
 
             Dim rowDivB As DataRow
-            For Each rowDivB In DsImportMajor.LlibreMajor.Select("Operacio=" & NumOp & " AND Moneda=" & DivB, "")
-                ApuntB = DsImportMajor.LlibreMajor.Compute("Max(Apunt)", "Operacio=" & NumOp) + 1
+            For Each rowDivB In DsImportMajor.LlibreMajor.Select("Operacio=" & NumOp & " AND Moneda='" & DivB & "'", "")
+                ApuntB = Math.Max(ApuntB + 1, CInt(DsImportMajor.LlibreMajor.Compute("Max(Apunt)", "Operacio=" & NumOp)) + 1)
                 If rowDivB("Debit") Is DBNull.Value = False Then
                     If rowDivB("Debit") <> 0 Then
                         SqlInsert = "(" & NullsObj(rowDivB("Operacio"), 1) & "," & ApuntB & ",'" & NullsObj(rowDivB("Dates"), 2) & "','" & NullsObj(rowDivB("Moneda"), 2) & "'," & NullsObj(rowDivB("Canvi"), 1) & ",'" & NullsObj(pdc.ToString & "0" & DivA, 2) & "','CM'," & NullsObj(rowDivB("Credit"), 1) & ",'" & NullsObj(rowDivB("Venciment"), 2) & "','" & NullsObj(rowDivB("EstatOperacio"), 2) & "','" & NullsObj(rowDivB("Usuari"), 2) & "'," & NullsObj(rowDivB("Debit"), 1) & ",'" & NullsObj(rowDivB("NomExercici"), 2) & "','" & NullsObj(rowDivB("CentreCost"), 2) & "',Null,'Canvi automàtic multidivisa " & ValA & " ','" & NullsObj(rowDivB("Conciliat"), 2) & "','" & NullsObj(rowDivB("DescCompte"), 2) & "'," & NullsObj(rowDivB("Debit") * ValA, 1) & "," & NullsObj(rowDivB("IdEmpresa"), 1) & "," & NullsObj(rowDivB("ContConci"), 1) & "," & NullsObj(rowDivB("NumAmortitzacio"), 1) & ",'" & NullsObj(campDocument, 2) & "')"
