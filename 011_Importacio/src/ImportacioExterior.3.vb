@@ -113,6 +113,7 @@ Partial Public Class ImportacioExterior
 
         Try
             'rows - promer llibre major
+            If Not xmlDoc.Tables("LlibreMajor") Is Nothing Then
             For Each rowLM As DataRow In xmlDoc.Tables("LlibreMajor").Rows
                 'columnes
                 Try
@@ -156,6 +157,7 @@ Partial Public Class ImportacioExterior
                 End Try
 
             Next
+            End If
             'rows - venciments
             For Each rowV As DataRow In xmlDoc.Tables("Venciment").Rows
                 'columnes
