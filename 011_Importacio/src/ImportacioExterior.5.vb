@@ -19,7 +19,7 @@ Partial Public Class ImportacioExterior
         Dim maxlongitud As Boolean = False
         Dim longitudsup As Integer
         Dim trobatplacompte As Integer = 0
-        Dim CodiSup As Integer = 0
+        Dim CodiSup As Decimal = 0
         Dim EliminarFila() As Boolean
         Dim ElsFilsInsertats() As Integer
 
@@ -265,7 +265,10 @@ Partial Public Class ImportacioExterior
                             con.ExecutaInsert(SqlInsert)
                         End If
                     Catch ex As Exception
-
+                        OkRetorn = False
+                        If DsImportPlaCompte.PlaCompte.Select("Compte='" & ds.Tables("PlaCompte").Rows(i).Item("Compte").ToString.Replace(" ", "") & "'", "").Length > 0 Then
+                            DsImportPlaCompte.PlaCompte.Select("Compte='" & ds.Tables("PlaCompte").Rows(i).Item("Compte").ToString.Replace(" ", "") & "'", "")(0).Delete()
+                        End If
                     End Try
 
                     OkMerge = False
@@ -298,7 +301,7 @@ Partial Public Class ImportacioExterior
                         CompteBanc = ""
                     End Try
 
-                    With DsImportPlaCompte.PlaCompte.Select("Compte=" & ds.Tables("PlaCompte").Rows(i).Item("Compte"), "")(0)
+                    With DsImportPlaCompte.PlaCompte.Select("Compte='" & ds.Tables("PlaCompte").Rows(i).Item("Compte").ToString.Replace(" ", "") & "'", "")(0)
                         .Item("Compte") = ds.Tables("PlaCompte").Rows(i).Item("Compte").ToString.Replace(" ", "")
                         .Item("Designacio") = ds.Tables("PlaCompte").Rows(i).Item("Designacio")
                         .Item("Adreca") = ds.Tables("PlaCompte").Rows(i).Item("Adreca")
