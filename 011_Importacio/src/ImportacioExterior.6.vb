@@ -103,6 +103,7 @@ Partial Public Class ImportacioExterior
         Dim IndexVen As Integer = 0
 
         Dim OperacioVenAnt As String = ""
+        Dim VenRenumerat() As Boolean = Nothing
 
         ' The first pass gives each run of consecutive rows with the same trimmed Operacio a
         ' sequential number starting at 1. For example, source operations "A","A","B" become
@@ -114,12 +115,14 @@ Partial Public Class ImportacioExterior
                 OperacioNou = OperacioNou + 1
                 Try
                     'Buscarem les sèries corresponents a la nova operació
+                    If VenRenumerat Is Nothing Then ReDim VenRenumerat(ds.Tables("Venciment").Rows.Count)
                     For IndexVen = 0 To ds.Tables("Venciment").Rows.Count - 1
                         OperacioVenAnt = ds.Tables("Venciment").Rows(IndexVen).Item("Operacio").ToString.TrimEnd
-                        If OperacioVenAnt = OperacioV Then
+                        If Not VenRenumerat(IndexVen) AndAlso OperacioVenAnt = OperacioV Then
                             ' Due-date rows are moved to the new number so that they still point
                             ' at their ledger entry.
                             ds.Tables("Venciment").Rows(IndexVen).Item("Operacio") = OperacioNou
+                            VenRenumerat(IndexVen) = True
                         End If
                     Next
                 Catch ex As Exception
@@ -169,10 +172,8 @@ Partial Public Class ImportacioExterior
 
 
 
-                        ' The last operation is only marked here when the whole table holds that
-                        ' single operation. In any other case its state is set by the per-row pass
-                        ' below.
-                        If ds.Tables("LlibreMajor").Select("Operacio<>'" & cDeb & "'", "").Length <= 0 Then
+                        ' The last operation is marked here when its final row is reached.
+                        If Files = ds.Tables("LlibreMajor").Rows.Count - 1 OrElse ds.Tables("LlibreMajor").Select("Operacio<>'" & cDeb & "'", "").Length <= 0 Then
                             If Files = ds.Tables("LlibreMajor").Rows.Count - 1 Then
                                 Try
 
@@ -235,6 +236,12 @@ Partial Public Class ImportacioExterior
                             If Not ds.Tables("LlibreMajor").Rows(Files).Item("Credit") Is DBNull.Value Then
                                 dCred += CDec(ds.Tables("LlibreMajor").Rows(Files).Item("Credit").ToString.Replace(".", ","))
                             End If
+                        End If
+                        If Files = ds.Tables("LlibreMajor").Rows.Count - 1 AndAlso Math.Round(dDeb, 2) <> Math.Round(dCred, 2) Then
+                            For Each fila As DataRow In ds.Tables("LlibreMajor").Select("Operacio='" & cDeb & "'", "")
+                                fila.Item("EstatOperacio") = "Esborrany"
+                                fila.EndEdit()
+                            Next
                         End If
                     End If
                 Catch ex As Exception
