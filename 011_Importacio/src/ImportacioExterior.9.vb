@@ -92,7 +92,7 @@ Partial Public Class ImportacioExterior
                     ac(c) = False
                 End If
             Catch ex As Exception
-
+                ac(c) = True
             End Try
             Try
                 If ds.Tables("Venciment").Rows(c).Item("DescCompte") IsNot DBNull.Value Then
@@ -112,8 +112,9 @@ Partial Public Class ImportacioExterior
             Catch ex As Exception
 
             End Try
-            Select Case ds.Tables("Venciment").Rows(c).Item("TipoRegistro")
+            Select Case ds.Tables("Venciment").Rows(c).Item("TipoRegistro").ToString
                 Case "B"
+                    If ac(c) Then Exit Select
                     'CONSULTEM ON POSAR EL PAGAMENT.
                     'PAGAMENT, BUSQUEM EL RESTA DEL VENCIMENT. SI HI ES L'ELIMINEM DEL QUADERN DE VENCIMENT.
                     'SI NO HI ES LO POSEM UN CAMP PER PODER-HO VEURE EN LA VINCULACIÓ MANUAL.
@@ -158,7 +159,7 @@ Partial Public Class ImportacioExterior
                                         Else
                                             valuesventSinSep = GetValuesVenciment(rowBC, False)
                                             If linia.Contains(valuesventSinSep) Then
-                                                linia = linia.Replace(valuesventSinSep, " ")
+                                                linia = linia.Replace(valuesventSinSep, " ").TrimStart(" "c, ","c)
                                                 valuesventSinSep = ""
                                             Else
                                                 valuesventSinSep = GetValuesVenciment(rowBC, False)
@@ -170,11 +171,12 @@ Partial Public Class ImportacioExterior
                                         End If
                                         Try
                                             'Aquest try el que busca ´es eliminar el SELF que és necesari perquè se seleccioni.
-                                            ds.Tables("Venciment").Rows.Remove(ds.Tables("Venciment").Select("(Compte='" & ds.Tables("Venciment").Rows(c).Item("Compte") & "' AND Data='" & ds.Tables("Venciment").Rows(c).Item("Data") & "') and (Import='" & ds.Tables("Venciment").Rows(c).Item("Import") & "' AND TipoRegistro<>'B')", "")(0))
+                                            rowBC("VRecuperat") = 1
+                                            ac(ds.Tables("Venciment").Rows.IndexOf(rowBC)) = True
                                         Catch ex2 As Exception
 
                                         End Try
-                                        ds.Tables("Venciment").Rows(c).Delete()
+                                        ac(c) = True
                                     Catch ex As Exception
 
                                     End Try
@@ -258,7 +260,11 @@ Partial Public Class ImportacioExterior
         Try
             For c = ac.Length - 1 To 0 Step -1
                 If ac(c) Then
-                    ds.Tables("Venciment").Rows(c).Delete()
+                    Try
+                        ds.Tables("Venciment").Rows(c).Delete()
+                    Catch ex1 As Exception
+
+                    End Try
                 End If
             Next
         Catch ex As Exception
