@@ -337,7 +337,7 @@ Partial Public Class ImportacioExterior
         End Try
 
         Try
-            If Not DsInci.Venciment.Columns.Contains("TipRegistro") Then _
+            If Not DsInci.Venciment.Columns.Contains("TipoRegistro") Then _
            DsInci.Venciment.Columns.Add("TipoRegistro")
         Catch ex As Exception
 
@@ -472,7 +472,7 @@ Partial Public Class ImportacioExterior
                             Else
                                 ' Quotes, the acute accent, the backtick and the slash are escaped
                                 ' with a backslash. For example, O'Neil becomes O\'Neil.
-                                Valor = CStr(obj).Replace("'", "\'").Replace("´", "\´").Replace("`", "\`").Replace("/", "\/")
+                                Valor = CStr(obj).Replace("\", "\\").Replace("'", "\'").Replace("´", "\´").Replace("`", "\`").Replace("/", "\/")
                             End If
 
                         Catch ex As Exception
