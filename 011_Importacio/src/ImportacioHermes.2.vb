@@ -177,67 +177,80 @@ Partial Public Class ImportacioHermes
         Try
             Me.DsGral.PlaCompte.Merge(ds.Tables("PlaCompte"), False, MissingSchemaAction.Ignore)
         Catch ex As Exception
+            If ds.Tables("PlaCompte") IsNot Nothing Then dadesXML2DsGeneral = False
 
         End Try
         Try
             Me.DsGral1.Conceptes.Merge(ds.Tables("Conceptes"), False, MissingSchemaAction.Ignore)
         Catch ex As Exception
+            If ds.Tables("Conceptes") IsNot Nothing Then dadesXML2DsGeneral = False
 
         End Try
         Try
             Me.DsGral2.LlibreMajor.Merge(ds.Tables("LlibreMajor"), False, MissingSchemaAction.Ignore)
         Catch ex As Exception
+            If ds.Tables("LlibreMajor") IsNot Nothing Then dadesXML2DsGeneral = False
 
         End Try
         Try
             Me.DsGral3.Moneda.Merge(ds.Tables("Moneda"), False, MissingSchemaAction.Ignore)
 
         Catch ex As Exception
+            If ds.Tables("Moneda") IsNot Nothing Then dadesXML2DsGeneral = False
 
         End Try
         Try
             Me.DsGral4.BalancT.Merge(ds.Tables("BalancT"), False, MissingSchemaAction.Ignore)
         Catch ex As Exception
+            If ds.Tables("BalancT") IsNot Nothing Then dadesXML2DsGeneral = False
 
         End Try
         Try
             Me.DsGral5.Exercicis.Merge(ds.Tables("Exercicis"), False, MissingSchemaAction.Ignore)
         Catch ex As Exception
+            If ds.Tables("Exercicis") IsNot Nothing Then dadesXML2DsGeneral = False
 
         End Try
         Try
             Me.Dsgral7.CentreCostos.Merge(ds.Tables("CentreCostos"), False, MissingSchemaAction.Ignore)
         Catch ex As Exception
+            If ds.Tables("CentreCostos") IsNot Nothing Then dadesXML2DsGeneral = False
 
         End Try
         Try
             Me.Dsgral6.Bancs.Merge(ds.Tables("Bancs"), False, MissingSchemaAction.Ignore)
         Catch ex As Exception
+            If ds.Tables("Bancs") IsNot Nothing Then dadesXML2DsGeneral = False
 
         End Try
         Try
             Me.Dsgral10.MarcaOpePredefi.Merge(ds.Tables("MarcaOpePredefi"), False, MissingSchemaAction.Ignore)
         Catch ex As Exception
+            If ds.Tables("MarcaOpePredefi") IsNot Nothing Then dadesXML2DsGeneral = False
 
         End Try
         Try
             Me.Dsgral9.Diari.Merge(ds.Tables("Diari"), False, MissingSchemaAction.Ignore)
         Catch ex As Exception
+            If ds.Tables("Diari") IsNot Nothing Then dadesXML2DsGeneral = False
 
         End Try
         Try
             Me.Dsgral8.OpePredefi.Merge(ds.Tables("OpePredefi"), False, MissingSchemaAction.Ignore)
         Catch ex As Exception
+            If ds.Tables("OpePredefi") IsNot Nothing Then dadesXML2DsGeneral = False
 
         End Try
         Try
             Me.Dsgral11.Amortitzacions.Merge(ds.Tables("Amortitzacions"), False, MissingSchemaAction.Ignore)
         Catch ex As Exception
+            If ds.Tables("Amortitzacions") IsNot Nothing Then dadesXML2DsGeneral = False
 
         End Try
         Try
             Me.Dsgral12.MarcaAmortitzacions.Merge(ds.Tables("MarcaAmortitzacions"), False, MissingSchemaAction.Ignore)
         Catch ex As Exception
+            If ds.Tables("MarcaAmortitzacions") IsNot Nothing Then dadesXML2DsGeneral = False
 
         End Try
 
@@ -255,21 +268,25 @@ Partial Public Class ImportacioHermes
                 Me.Dsgral13.Config.Merge(ds.Tables("Config"), False, MissingSchemaAction.Ignore)
             End If
         Catch ex As Exception
+            If ds.Tables("Config") IsNot Nothing Then dadesXML2DsGeneral = False
 
         End Try
         Try
             Me.Dsgral14.Venciment.Merge(ds.Tables("Venciment"), False, MissingSchemaAction.Ignore)
         Catch ex As Exception
+            If ds.Tables("Venciment") IsNot Nothing Then dadesXML2DsGeneral = False
 
         End Try
         Try
             Me.Dsgral15.Pressupost.Merge(ds.Tables("Pressupost"), False, MissingSchemaAction.Ignore)
         Catch ex As Exception
+            If ds.Tables("Pressupost") IsNot Nothing Then dadesXML2DsGeneral = False
 
         End Try
         Try
             Me.DsPeriodes.Periodes.Merge(ds.Tables("Periodes"), False, MissingSchemaAction.Ignore)
         Catch ex As Exception
+            If ds.Tables("Periodes") IsNot Nothing Then dadesXML2DsGeneral = False
 
         End Try
         Dim balancos() As DsGeneral = {DsBalancAP, DsBalancAP7, DsBalancAP8, DsBalancAP9, DsBalancAP10}
@@ -303,11 +320,11 @@ Partial Public Class ImportacioHermes
             If Not ds.Tables("BalancT") Is Nothing Then
                 BEBProgres.Maximum += ds.Tables("BalancT").Rows.Count
             End If
-            If Not ds.Tables("Exercici") Is Nothing Then
-                BEBProgres.Maximum += ds.Tables("Exercici").Rows.Count
+            If Not ds.Tables("Exercicis") Is Nothing Then
+                BEBProgres.Maximum += ds.Tables("Exercicis").Rows.Count
             End If
-            If Not ds.Tables("Banc") Is Nothing Then
-                BEBProgres.Maximum += ds.Tables("Banc").Rows.Count
+            If Not ds.Tables("Bancs") Is Nothing Then
+                BEBProgres.Maximum += ds.Tables("Bancs").Rows.Count
             End If
             If Not ds.Tables("CentreCostos") Is Nothing Then
                 BEBProgres.Maximum += ds.Tables("CentreCostos").Rows.Count
