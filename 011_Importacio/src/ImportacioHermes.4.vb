@@ -110,12 +110,19 @@ Partial Public Class ImportacioHermes
                                         & System.DateTime.Now.ToString.Replace("/", "").Replace(":", "").Replace("\", "") & ".XML", GlobalVars.GV.GVIdEmpresa) Then
                         ' If the export reports failure, the restore stops before any row is
                         ' deleted.
+                        Me.Cursor = Cursors.Default
+                        BTRecuperacioHermes.Enabled = True
+                        PRellotge.Visible = False
                         Exit Sub
                     End If
                 Catch ex As Exception
-                    ' If the export throws instead, only this message is shown and the deletes
-                    ' below still run.
+                    ' If the export throws instead, this message is shown and the restore also
+                    ' stops before any row is deleted.
                     u = MsgBox("No s'ha pogut guardar el fitxer de copia per a l'empresa que es vol sobreescriure.", MsgBoxStyle.Critical)
+                    Me.Cursor = Cursors.Default
+                    BTRecuperacioHermes.Enabled = True
+                    PRellotge.Visible = False
+                    Exit Sub
                 End Try
 
                 Try
@@ -256,6 +263,8 @@ Partial Public Class ImportacioHermes
 
                     Catch ex As Exception
                         MsgBox("La estructura del fitxer escollit no concorda amb l'esquema prefixat.")
+                        Me.Cursor = Cursors.Default
+                        BTRecuperacioHermes.Enabled = True
                         Exit Sub
                     End Try
 
@@ -278,11 +287,11 @@ Partial Public Class ImportacioHermes
                         If Not ds.Tables("BalancT") Is Nothing Then
                             BEBProgres.Maximum = BEBProgres.Maximum + ds.Tables("BalancT").Rows.Count
                         End If
-                        If Not ds.Tables("Exercici") Is Nothing Then
-                            BEBProgres.Maximum = BEBProgres.Maximum + ds.Tables("Exercici").Rows.Count
+                        If Not ds.Tables("Exercicis") Is Nothing Then
+                            BEBProgres.Maximum = BEBProgres.Maximum + ds.Tables("Exercicis").Rows.Count
                         End If
-                        If Not ds.Tables("Banc") Is Nothing Then
-                            BEBProgres.Maximum = BEBProgres.Maximum + ds.Tables("Banc").Rows.Count
+                        If Not ds.Tables("Bancs") Is Nothing Then
+                            BEBProgres.Maximum = BEBProgres.Maximum + ds.Tables("Bancs").Rows.Count
                         End If
                         If Not ds.Tables("CentreCostos") Is Nothing Then
                             BEBProgres.Maximum = BEBProgres.Maximum + ds.Tables("CentreCostos").Rows.Count
