@@ -24,6 +24,7 @@ Partial Public Class ImportacioHermes
                 con.ExecutaInsert(ConsultaInstr)
             Catch ex As Exception
                 LProcesActual.Text = "" : LProcesActual.Refresh()
+                MsgBox(ex.Message)
                 Exit Sub
             End Try
 
@@ -49,6 +50,7 @@ Partial Public Class ImportacioHermes
                 DTM.Update(DsGral2, "LLibreMajor")
                 DsGral2.AcceptChanges()
             Catch ex As Exception
+                MsgBox(ex.Message)
                 Exit Sub
             End Try
             RecuperacioOk = True
@@ -73,6 +75,7 @@ Partial Public Class ImportacioHermes
                 DTC.Update(DsGral1, "Conceptes")
                 DsGral1.AcceptChanges()
             Catch ex As Exception
+                MsgBox(ex.Message)
                 Exit Sub
             End Try
             RecuperacioOk = True
@@ -104,6 +107,7 @@ Partial Public Class ImportacioHermes
                 ConsultaInstr = "Insert into placompte " & StrCamps & " Values" + ConsultaInstr
                 con.ExecutaInsert(ConsultaInstr)
             Catch ex As Exception
+                MsgBox(ex.Message)
                 Exit Sub
             End Try
             RecuperacioOk = True
@@ -114,7 +118,7 @@ Partial Public Class ImportacioHermes
             End Try
         Else
             Try
-                BEBProgres.Maximum -= DsGral2.LlibreMajor.Rows.Count
+                BEBProgres.Maximum -= DsGral.PlaCompte.Rows.Count
             Catch ex As Exception
 
             End Try
@@ -128,6 +132,7 @@ Partial Public Class ImportacioHermes
                 DTP.Update(DsGral, "PlaCompte")
                 DsGral.AcceptChanges()
             Catch ex As Exception
+                MsgBox(ex.Message)
                 Exit Sub
             End Try
             RecuperacioOk = True
@@ -152,6 +157,7 @@ Partial Public Class ImportacioHermes
                 DTD.Update(DsGral3, "Moneda")
                 DsGral3.AcceptChanges()
             Catch ex As Exception
+                MsgBox(ex.Message)
                 Exit Sub
             End Try
             RecuperacioOk = True
@@ -176,6 +182,7 @@ Partial Public Class ImportacioHermes
                 DTB.Update(DsGral4, "BalancT")
                 DsGral4.AcceptChanges()
             Catch ex As Exception
+                MsgBox(ex.Message)
                 Exit Sub
             End Try
             RecuperacioOk = True
@@ -186,7 +193,7 @@ Partial Public Class ImportacioHermes
             End Try
         Else
             Try
-                BEBProgres.Maximum -= DsGral4.Moneda.Rows.Count
+                BEBProgres.Maximum -= DsGral4.Tables("BalancT").Rows.Count
             Catch ex As Exception
 
             End Try
@@ -200,6 +207,7 @@ Partial Public Class ImportacioHermes
                 DTE.Update(DsGral5, "Exercicis")
                 DsGral5.AcceptChanges()
             Catch ex As Exception
+                MsgBox(ex.Message)
                 Exit Sub
             End Try
             RecuperacioOk = True
@@ -210,7 +218,7 @@ Partial Public Class ImportacioHermes
             End Try
         Else
             Try
-                BEBProgres.Maximum -= DsGral5.Moneda.Rows.Count
+                BEBProgres.Maximum -= DsGral5.Exercicis.Rows.Count
             Catch ex As Exception
 
             End Try
@@ -224,6 +232,7 @@ Partial Public Class ImportacioHermes
                 DTBS.Update(Dsgral6, "Bancs")
                 Dsgral6.AcceptChanges()
             Catch ex As Exception
+                MsgBox(ex.Message)
                 Exit Sub
             End Try
             RecuperacioOk = True
@@ -234,7 +243,7 @@ Partial Public Class ImportacioHermes
             End Try
         Else
             Try
-                BEBProgres.Maximum -= DsGral5.Moneda.Rows.Count
+                BEBProgres.Maximum -= Dsgral6.Tables("Bancs").Rows.Count
             Catch ex As Exception
 
             End Try
@@ -248,6 +257,7 @@ Partial Public Class ImportacioHermes
                 DTCC.Update(Dsgral7, "CentreCostos")
                 Dsgral7.AcceptChanges()
             Catch ex As Exception
+                MsgBox(ex.Message)
                 Exit Sub
             End Try
             RecuperacioOk = True
@@ -258,7 +268,7 @@ Partial Public Class ImportacioHermes
             End Try
         Else
             Try
-                BEBProgres.Maximum -= DsGral5.Moneda.Rows.Count
+                BEBProgres.Maximum -= Dsgral7.Tables("CentreCostos").Rows.Count
             Catch ex As Exception
 
             End Try
@@ -272,6 +282,7 @@ Partial Public Class ImportacioHermes
                 DTOpe.Update(Dsgral8, "OpePredefi")
                 Dsgral8.AcceptChanges()
             Catch ex As Exception
+                MsgBox(ex.Message)
                 Exit Sub
             End Try
             RecuperacioOk = True
@@ -282,7 +293,7 @@ Partial Public Class ImportacioHermes
             End Try
         Else
             Try
-                BEBProgres.Maximum -= DsGral5.Moneda.Rows.Count
+                BEBProgres.Maximum -= Dsgral8.Tables("OpePredefi").Rows.Count
             Catch ex As Exception
 
             End Try
@@ -296,6 +307,7 @@ Partial Public Class ImportacioHermes
                 DTJournal.Update(Dsgral9, "Diari")
                 Dsgral9.AcceptChanges()
             Catch ex As Exception
+                MsgBox(ex.Message)
                 Exit Sub
             End Try
             RecuperacioOk = True
@@ -306,7 +318,7 @@ Partial Public Class ImportacioHermes
             End Try
         Else
             Try
-                BEBProgres.Maximum -= DsGral5.Moneda.Rows.Count
+                BEBProgres.Maximum -= Dsgral9.Tables("Diari").Rows.Count
             Catch ex As Exception
 
             End Try
@@ -320,6 +332,7 @@ Partial Public Class ImportacioHermes
                 DTMarcaOped.Update(Dsgral10, "MarcaOpePredefi")
                 Dsgral10.AcceptChanges()
             Catch ex As Exception
+                MsgBox(ex.Message)
                 Exit Sub
             End Try
             RecuperacioOk = True
@@ -330,7 +343,7 @@ Partial Public Class ImportacioHermes
             End Try
         Else
             Try
-                BEBProgres.Maximum -= DsGral5.Moneda.Rows.Count
+                BEBProgres.Maximum -= Dsgral10.Tables("MarcaOpePredefi").Rows.Count
             Catch ex As Exception
 
             End Try
@@ -344,6 +357,7 @@ Partial Public Class ImportacioHermes
                 DTAmortitzacions.Update(Dsgral11, "Amortitzacions")
                 Dsgral11.AcceptChanges()
             Catch ex As Exception
+                MsgBox(ex.Message)
                 Exit Sub
             End Try
             RecuperacioOk = True
@@ -358,6 +372,7 @@ Partial Public Class ImportacioHermes
                 DTMarcaAmortitzacions.Update(Dsgral12, "MarcaAmortitzacions")
                 Dsgral12.AcceptChanges()
             Catch ex As Exception
+                MsgBox(ex.Message)
                 Exit Sub
             End Try
             RecuperacioOk = True
@@ -372,6 +387,7 @@ Partial Public Class ImportacioHermes
                 DTConfig.Update(Dsgral13, "Config")
                 Dsgral13.AcceptChanges()
             Catch ex As Exception
+                MsgBox(ex.Message)
                 Exit Sub
             End Try
             RecuperacioOk = True
@@ -386,6 +402,7 @@ Partial Public Class ImportacioHermes
                 DTVenci.Update(Dsgral14, "Venciment")
                 Dsgral14.AcceptChanges()
             Catch ex As Exception
+                MsgBox(ex.Message)
                 Exit Sub
             End Try
             RecuperacioOk = True
@@ -400,6 +417,7 @@ Partial Public Class ImportacioHermes
                 DTPressupost.Update(Dsgral15, "Pressupost")
                 Dsgral15.AcceptChanges()
             Catch ex As Exception
+                MsgBox(ex.Message)
                 Exit Sub
             End Try
             RecuperacioOk = True
@@ -414,6 +432,7 @@ Partial Public Class ImportacioHermes
                 DTBalancAP.Update(DsBalancAP, "BalancActiuPassiu")
                 DsBalancAP.AcceptChanges()
             Catch ex As Exception
+                MsgBox(ex.Message)
                 Exit Sub
             End Try
             RecuperacioOk = True
@@ -428,6 +447,7 @@ Partial Public Class ImportacioHermes
                 DTBalancAP7.Update(DsBalancAP7, "BalancAP7")
                 DsBalancAP7.AcceptChanges()
             Catch ex As Exception
+                MsgBox(ex.Message)
                 Exit Sub
             End Try
             RecuperacioOk = True
@@ -442,6 +462,7 @@ Partial Public Class ImportacioHermes
                 DTBalancAP8.Update(DsBalancAP8, "BalancAP8")
                 DsBalancAP8.AcceptChanges()
             Catch ex As Exception
+                MsgBox(ex.Message)
                 Exit Sub
             End Try
             RecuperacioOk = True
@@ -456,6 +477,7 @@ Partial Public Class ImportacioHermes
                 DTBalancAP9.Update(DsBalancAP9, "BalancAP9")
                 DsBalancAP9.AcceptChanges()
             Catch ex As Exception
+                MsgBox(ex.Message)
                 Exit Sub
             End Try
             RecuperacioOk = True
@@ -470,6 +492,7 @@ Partial Public Class ImportacioHermes
                 DTBalancAP10.Update(DsBalancAP10, "BalancAP10")
                 DsBalancAP10.AcceptChanges()
             Catch ex As Exception
+                MsgBox(ex.Message)
                 Exit Sub
             End Try
             RecuperacioOk = True
@@ -484,6 +507,7 @@ Partial Public Class ImportacioHermes
                 DTPeriodes.Update(DsPeriodes, "Periodes")
                 DsPeriodes.AcceptChanges()
             Catch ex As Exception
+                MsgBox(ex.Message)
                 Exit Sub
             End Try
             RecuperacioOk = True
@@ -536,14 +560,15 @@ Partial Public Class ImportacioHermes
         Try
             ' Filling DsGral5 during the import moves the selection too; only the user's choice counts.
             If CBExercicis.Visible AndAlso CBExercicis.SelectedValue <> 0 Then
-                Dim Resposta As Object = MsgBox("El procces ha finalitzat correctament, l'aplicació es tancarà.")
                 ExerciciSel = CBExercicis.SelectedValue
                 con.ExecutaInsert("Update configuracio Set IniExercici='" & DsGral5.Exercicis.FindByIdExercici(ExerciciSel).DataInici.ToString("yyyy/MM/dd") & "',FiExercici='" & DsGral5.Exercicis.FindByIdExercici(ExerciciSel).DataFinal.ToString("yyyy/MM/dd") & "' Where IdEmpresa=" & GV.GVIdEmpresa)
                 con.setNomExercici(DsGral5.Exercicis.Select("IdExercici=" & ExerciciSel, "")(0)("NomExercici"))
+                Dim Resposta As Object = MsgBox("El procces ha finalitzat correctament, l'aplicació es tancarà.")
                 Me.Close()
                 Application.OpenForms.Item("MenuPral").Close()
             End If
         Catch ex As Exception
+            MsgBox(ex.Message)
             Exit Sub
         End Try
 
