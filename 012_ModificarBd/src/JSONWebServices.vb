@@ -50,15 +50,19 @@ Class JSONWebServices
                 ' rather than \\".
                 JSON = JSON & """" & valor.ToString.Replace("\", "\\").Replace("/", "\/").Replace(Chr(13), "\r").Replace(Chr(10), "\n").Replace(Chr(9), "\t").Replace("""", "\""") & """"
             Case "DateTime"
-                JSON = JSON & """" & CDate(valor).ToString("yyyy-MM-dd HH:mm:ss") & """"
+                If IsDBNull(valor) Then
+                    JSON = JSON & "null"
+                Else
+                    JSON = JSON & """" & CDate(valor).ToString("yyyy-MM-dd HH:mm:ss") & """"
+                End If
             Case "Boolean"
-                JSON = JSON & IIf(valor, "1", "0")
+                JSON = JSON & IIf(Not IsDBNull(valor) AndAlso CBool(valor), "1", "0")
             Case Else
                     ' Assumeix que és numèric
                     If IsDBNull(valor) Then
                         valor = 0
                     End If
-                JSON = JSON & valor.ToString
+                JSON = JSON & Convert.ToString(valor, System.Globalization.CultureInfo.InvariantCulture)
             End Select
         Next
         JSON = JSON & "}"
@@ -119,7 +123,11 @@ Class JSONWebServices
         Console.WriteLine(JSONresposta)
         Dim JSONSerializer As DataContractJsonSerializer = New DataContractJsonSerializer(tipusResposta)
         ' Deserialize the data from the response stream, into the class instance, and return it.    
-        executarServeiWebP = CType(JSONSerializer.ReadObject(JSONresposta), JSONResponse)
+        Try
+            executarServeiWebP = CType(JSONSerializer.ReadObject(JSONresposta), JSONResponse)
+        Finally
+            resposta.Close()
+        End Try
         ' Only a failure that carries a message throws. A failure with an empty msg is returned to
         ' the caller as an ordinary response.
         If (executarServeiWebP.success = False And Not executarServeiWebP.msg = "") Then
