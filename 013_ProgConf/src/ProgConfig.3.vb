@@ -168,6 +168,7 @@ Partial Public Class ProgConfig
         ValorInsertUpdate = ""
         instructValors = ""
         nomTaulaIns = nomTaula.ToLower
+        If nomTaulaIns = "conceptes" Then nomTaulaIns = "concepte"
 
 
         'nomet he de borrar els valors de l'empresa
@@ -367,6 +368,7 @@ endrestaula:
         ValorInsertUpdate = ""
         instructValors = ""
         nomTaulaIns = nomTaula.ToLower
+        If nomTaulaIns = "conceptes" Then nomTaulaIns = "concepte"
 
         'Simplement esborro els conceptes
         Try
@@ -524,10 +526,12 @@ endrestaula:
 
             Try
                 ' The copy overwrites any existing espera.gif. If the copy fails, the picture box
-                ' still shows the new image even though nothing was saved.
+                ' is cleared and a message is shown.
                 My.Computer.FileSystem.CopyFile(sNomImatge, My.Application.Info.DirectoryPath & "\Logos\espera.gif", True)
             Catch ex As Exception
-
+                pbGifEspera.Image.Dispose()
+                pbGifEspera.Image = Nothing
+                MsgBox("No s'ha pogut desar la imatge d'espera: " & ex.Message)
             End Try
 
         End If
