@@ -451,6 +451,7 @@ Public Class DuplicacioDades
             End If
         Catch ex As Exception
             GuardarConcepte = False
+            Throw
         End Try
     End Function
     Private Function GuardarMoneda() As Boolean
@@ -465,6 +466,7 @@ Public Class DuplicacioDades
             End If
         Catch ex As Exception
             GuardarMoneda = False
+            Throw
         End Try
     End Function
 
