@@ -125,7 +125,7 @@ Public Class ObrirExercici
         Dim auxDs As New DsAux
         Dim txtSql As String = "SELECT SUM(IFNULL(Debit,0))-SUM(IFNULL(Credit,0)) AS Valor FROM major WHERE IdEmpresa=@IdEmpresa" & _
             " AND NomExercici=@NomExercici AND Compte=@Compte AND ContConci=@ContConci" & _
-            " AND (Conciliat IS NOT NULL OR Conciliat='')"
+            " AND (Conciliat IS NOT NULL AND Conciliat<>'')"
         Dim dtAux As MySqlDataAdapter
         Dim valor As Double = 0
         Try
@@ -200,7 +200,7 @@ Public Class ObrirExercici
         Dim r As Object
         Try
             r = cmd.ExecuteScalar
-            If IsDBNull(r) Then
+            If r Is Nothing OrElse IsDBNull(r) Then
                 getExerciciAnterior = ""
                 Exit Function
             End If
@@ -243,13 +243,20 @@ Public Class ObrirExercici
         Dim exerciciAObrir As String = getExerciciAnterior(exerciciActual)
         ' Validation must succeed before anything in the database is changed.
         Dim FormVal As New ValidacioUsrTasques.UsrValidacio(con, "", "Retroces")
-        If FormVal.ShowDialog <> Windows.Forms.DialogResult.OK Then
+        Dim resVal As Windows.Forms.DialogResult = FormVal.ShowDialog
+        FormVal.Dispose()
+        If resVal <> Windows.Forms.DialogResult.OK Then
             MsgBox("Validació incorrecta, no s'ha obert cap exercici")
             Me.Close()
             Exit Sub
         End If
         If exerciciObert(exerciciActual) = False Then
             MsgBox("L'exercici ACTUAL " & exerciciActual & " està TANCAT !!!", vbOKOnly & vbExclamation, "Atenció")
+            Me.Close()
+            Exit Sub
+        End If
+        If exerciciAObrir = "" Then
+            MsgBox("No hi ha cap exercici anterior per obrir", vbOKOnly & vbExclamation, "Atenció")
             Me.Close()
             Exit Sub
         End If
@@ -280,6 +287,7 @@ Public Class ObrirExercici
             ' earlier year stays closed.
             If GuardarOp() = False Then
                 MsgBox("No es pot obrir el penúltim exercici")
+                Me.Close()
                 Exit Sub
             End If
             'i obrir l'exercici anterior
