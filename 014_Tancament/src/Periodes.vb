@@ -24,6 +24,9 @@ Public Class Periodes
             If DsPeriodes.HasChanges = True Then
                 If MsgBox("Vol sortir i guardar?", vbYesNo) = vbYes Then
                     guardarP(1)
+                    If DsPeriodes.HasChanges = True Then
+                        e.Cancel = True
+                    End If
                 End If
             End If
 
@@ -46,6 +49,10 @@ Public Class Periodes
         End If
 
         OmplirDsPeriodes()
+        If dt Is Nothing Then
+            Me.Close()
+            Exit Sub
+        End If
 
         ' A blank row added by OmplirDsPeriodes leaves both pickers on today's date, so equal
         ' dates of today are read as no closed period.
@@ -113,7 +120,8 @@ Public Class Periodes
                 DsPeriodes.Periodes.Rows(0).Item("NomExercici") = GV.GVNomExercici
             End If
         Catch ex As Exception
-
+            dt = Nothing
+            MsgBox(ex.Message)
         End Try
     End Sub
 
@@ -132,9 +140,9 @@ Public Class Periodes
                 If DataFinal.Value <> DataInici.Value Then
                     If OKODataInici() And OKODataFinal() Then
                         If DsPeriodes.HasChanges Then
-                            ' A row that fails to save gets a row error instead of raising an
-                            ' exception.
-                            dt.ContinueUpdateOnError = True
+                            ' A row that fails to save raises an exception, so nothing is
+                            ' accepted.
+                            dt.ContinueUpdateOnError = False
                             dt.Update(DsPeriodes, "Periodes")
                             DsPeriodes.Periodes.AcceptChanges()
                             Select Case opc
@@ -153,7 +161,7 @@ Public Class Periodes
                 MsgBox("La data de final de període ha de ser més gran que la inicial de període.")
             End If
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
 
