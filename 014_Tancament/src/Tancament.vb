@@ -393,6 +393,7 @@ Public Class Tancament
 
                     Try
                         If NomExerciciNouT = NomExerciciSeleccionat Then
+                            Me.Close()
                             MsgBox("L'exercici que es crearà no pot tenir el mateix nom que el seleccionat o creat nou")
                             Exit Sub
                         End If
@@ -606,7 +607,7 @@ Public Class Tancament
                     con.ExecutaInsert(Sql)
                 End If
 
-                If Canvi Then
+                If Canvi And SqlIns > "" Then
                     SqlIns = "Insert into major(`Operacio`,`Apunt`,`Dates`,`Moneda`,`Canvi`,`Compte`,`Clau`,`Debit`,`Venciment`,`EstatOperacio`,`Usuari`,`Credit`,`NomExercici`,`CentreCost`,`Id`,`Concepte`,`Conciliat`,`DescCompte`,`Import`,`IdEmpresa`,`ContConci`,`NumAmortitzacio`,`Document`,`ImportMultiM`,`IGIValor`)Values " & SqlIns
                     con.ExecutaInsert(SqlIns)
                 End If
@@ -626,7 +627,7 @@ Public Class Tancament
     ''' <summary>
     ''' Tipus 1 gives "Null" or the value with commas turned into dots (1234,5 becomes 1234.5).
     ''' Tipus 2 gives "" for DBNull, empty text or values that can't be read as text. Otherwise it
-    ''' gives the text with quote, backtick and acute accent escaped and double quotes replaced by a
+    ''' gives the text with backslash, quote, backtick and acute accent escaped and double quotes replaced by a
     ''' space. Any other Tipus gives "".
     ''' </summary>
     Private Function NullsObj(ByVal obj As Object, ByVal Tipus As Integer) As String
@@ -647,7 +648,7 @@ Public Class Tancament
                             If String.IsNullOrEmpty(obj) Then
                                 NullsObj = ""
                             Else
-                                NullsObj = obj.ToString.Replace("'", "\'").Replace(Chr(34), " ").Replace(Chr(96), "\`").Replace(Chr(180), "\´")
+                                NullsObj = obj.ToString.Replace("\", "\\").Replace("'", "\'").Replace(Chr(34), " ").Replace(Chr(96), "\`").Replace(Chr(180), "\´")
                             End If
                         Catch ex As Exception
                             NullsObj = ""
@@ -1253,6 +1254,7 @@ Public Class Tancament
                     ' Prefix match, so subaccounts of the group are included.
                     SelectDs = DSG.Tables("TaulaSaldos").Select("Compte Like'" & Fila & "%'")
                     For Each ss In SelectDs
+                        If Array.IndexOf(MemoComptesApunts.Split(","c), ss("compte").ToString) >= 0 Then Continue For
                         Try
                             Ds.Clear()
                         Catch Exep As Exception
