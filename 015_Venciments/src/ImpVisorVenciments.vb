@@ -114,10 +114,12 @@ Public Class ImpVisorVenciments
 
     Public Sub OmplirDs(ByVal txt As String)
         DsGral.Venciments.Clear()
+        Dim vencimentsOmplerts As Boolean = False
         'Poso Try per carregar opcional el PlaCompte
         Try
             dt = New MySql.Data.MySqlClient.MySqlDataAdapter(txt, con.myCon)
             dt.Fill(DsGral, "Venciments")
+            vencimentsOmplerts = True
             ' The chart of accounts is filtered by company and fiscal year; banks and settings are
             ' filtered by company only.
             dt = New MySql.Data.MySqlClient.MySqlDataAdapter("Select * From placompte Where IdEmpresa=@IdEmpresa And NomExercici=@NomExercici", con.myCon)
@@ -131,9 +133,11 @@ Public Class ImpVisorVenciments
             dt.SelectCommand.Parameters.AddWithValue("@IdEmpresa", GlobalVars.GV.GVIdEmpresa)
             dt.Fill(DsGral, "Configuracio")
         Catch ex As MySql.Data.MySqlClient.MySqlException
-            dt = New MySql.Data.MySqlClient.MySqlDataAdapter("Select * From venciment Where IdEmpresa=@IdEmpresa", con.myCon)
-            dt.SelectCommand.Parameters.AddWithValue("@IdEmpresa", GlobalVars.GV.GVIdEmpresa)
-            dt.Fill(DsGral, "Venciments")
+            If Not vencimentsOmplerts Then
+                dt = New MySql.Data.MySqlClient.MySqlDataAdapter("Select * From venciment Where IdEmpresa=@IdEmpresa", con.myCon)
+                dt.SelectCommand.Parameters.AddWithValue("@IdEmpresa", GlobalVars.GV.GVIdEmpresa)
+                dt.Fill(DsGral, "Venciments")
+            End If
         End Try
         omplirColFPInfo()
         ImpVenciment1.SetDataSource(DsGral)
