@@ -37,7 +37,11 @@ Public Class MiniSupresVenciment
             If Rapuesta = DialogResult.Yes Then
                 BorrarSeleccio()
                 Guardar()
-                Me.DialogResult = Windows.Forms.DialogResult.OK
+                If DatasetGral.Tables("Venciments").GetChanges() Is Nothing Then
+                    Me.DialogResult = Windows.Forms.DialogResult.OK
+                Else
+                    Me.DialogResult = Windows.Forms.DialogResult.No
+                End If
 
             Else
                 Me.DialogResult = Windows.Forms.DialogResult.No
