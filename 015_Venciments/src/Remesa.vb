@@ -206,6 +206,7 @@ Public Class Remesa
             End If
         Next
         NumDiferentComptes()
+        If str.Contains(" or ") Then str = " AND (" & str.Substring(5) & ")"
         Return str
     End Function
     Public Sub NumDiferentComptes()
@@ -217,11 +218,11 @@ Public Class Remesa
                     Try
                         cuenta = DgVisor.Rows(i).Cells("Compte").Value()
                         If dsTemp.Major.Select("Compte=" & cuenta, "").Length > 0 Then
-                            dsTemp.Major.Select("Compte=" & cuenta, "")(0).Item("Import") += DgVisor.Rows(i).Cells("Debit").Value
+                            dsTemp.Major.Select("Compte=" & cuenta, "")(0).Item("Import") += parsejaImport(DgVisor.Rows(i).Cells(If(RDCredit.Checked, "Credit", "Debit")).Value)
                             dsTemp.Major.Select("Compte=" & cuenta, "")(0).EndEdit()
                         Else
                             dsTemp.Major.Rows.Add(0, Nothing, Nothing, Nothing, Nothing, cuenta, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, _
-                             Nothing, DgVisor.Rows(i).Cells("Debit").Value, Nothing).EndEdit()
+                             Nothing, parsejaImport(DgVisor.Rows(i).Cells(If(RDCredit.Checked, "Credit", "Debit")).Value), Nothing).EndEdit()
                         End If
                     Catch ex As Exception
                         MsgBox("Error comptes")
@@ -421,6 +422,7 @@ Public Class Remesa
         impresora = New ImpFormatBancs(con, cbxPaisTransfer.SelectedIndex, 2, consulta & str & " order by Cast(Concat(Substring(`Data`,7,4),'-',Substring(`Data`,4,2),'-',Substring(`Data`,1,2))as Date)", importsToString(), DataXec.Value, False, CBAgruparGeneracio.Checked, textG, 2, 0, 0)
         impresora.ShowDialog()
         Try
+            impresora.Dispose()
         Catch ex As Exception : End Try
         marcarXec()
     End Sub
@@ -449,6 +451,7 @@ Public Class Remesa
         imprimir = New ImpFormatBancs(con, cbxPaisTransfer.SelectedIndex, 3, consulta & str & " order by Cast(Concat(Substring(`Data`,7,4),'-',Substring(`Data`,4,2),'-',Substring(`Data`,1,2))as Date)", importsToString(), DataXec.Value, False, CBAgruparGeneracio.Checked, textG, 2, 0, 0)
         imprimir.ShowDialog()
         marcarXec()
+        imprimir.Dispose()
     End Sub
     Private Sub ImprimirRPT(ByRef Visor As ImpVisorXecs)
         Try
@@ -497,7 +500,7 @@ Public Class Remesa
         CbDivises.SelectedIndex = -1
         Try : System.Array.Clear(totalSeleccio, 0, totalSeleccio.Length) : Catch ex As Exception : End Try
         VIE = 0
-        sql = "" : consulta = ""
+        sql = "" : consulta = "" : consultaGenAuto = ""
         TXTTextGeneracio.Text = ""
         RDDebit.Checked = True
         TxtTSaldo.Text = ""
@@ -675,6 +678,7 @@ Public Class Remesa
         Next count
         tancaTaula = False : i = 0
         Do
+            tancaTaula = False
             Try
                 DTX.Update(DsTaulesGral, "Venciment")
             Catch
@@ -685,7 +689,11 @@ Public Class Remesa
             End If
             i = i + 1
         Loop Until i > 30
-        DsTaulesGral.AcceptChanges()
+        If tancaTaula Then
+            MsgBox("No s'han pogut guardar els efectes emesos")
+        Else
+            DsTaulesGral.AcceptChanges()
+        End If
     End Sub
 #End Region
 
