@@ -250,9 +250,9 @@ Public Class Transferencia
     End Sub
 
     ''' <summary>
-    ''' Returns " AND id=a or id=b ..." for every ticked row whose Import is not null. If nothing
-    ''' qualifies it returns "". The result is appended directly to the text from retornaConsulta,
-    ''' so call retornaConsulta first.
+    ''' Returns " AND id=a" for one ticked row whose Import is not null, " AND (id=a or id=b ...)"
+    ''' for several. If nothing qualifies it returns "". The result is appended directly to the text
+    ''' from retornaConsulta, so call retornaConsulta first.
     ''' </summary>
     Public Function consultaCampsSel() As String
         Dim sql3 As String = ""
@@ -307,6 +307,9 @@ Public Class Transferencia
         ' evaluated after this call.
         NumDiferentComptes()
 
+        If sql3.Contains(" or ") Then
+            sql3 = " AND (" & sql3.Substring(5) & ")"
+        End If
         consultaCampsSel = sql3
 
     End Function
@@ -410,10 +413,11 @@ Public Class Transferencia
     End Sub
 
     Private Sub TxtDescCompte_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtDescCompte.GotFocus
-        If Not TxtCompte.Text.Replace(" ", "") = "" Then
+        Dim compteNum As Long
+        If Not TxtCompte.Text.Replace(" ", "") = "" AndAlso Long.TryParse(TxtCompte.Text.Replace(" ", ""), compteNum) Then
 
-            If Not DsGral.PlaCompte.FindByCompte(CType(TxtCompte.Text.Replace(" ", ""), Long)) Is Nothing Then
-                TxtDescCompte.Text = DsGral.PlaCompte.FindByCompte(CType(TxtCompte.Text.Replace(" ", ""), Long)).Designacio
+            If Not DsGral.PlaCompte.FindByCompte(compteNum) Is Nothing Then
+                TxtDescCompte.Text = DsGral.PlaCompte.FindByCompte(compteNum).Designacio
             End If
         End If
     End Sub
@@ -700,6 +704,9 @@ Public Class Transferencia
 
             End Try
             marcarXec()
+
+            ImpVisor.Dispose()
+            ImpVisor = Nothing
         End If
     End Sub
 
@@ -742,6 +749,9 @@ Public Class Transferencia
             ImpVisor.ShowDialog()
 
             marcarXec()
+
+            ImpVisor.Dispose()
+            ImpVisor = Nothing
         End If
     End Sub
 
@@ -875,8 +885,7 @@ Public Class Transferencia
                     If Not DSGenAuto.Bancs.Rows(0)("ComptePlaCompte") Is DBNull.Value Then
                         If Not String.IsNullOrEmpty(DSGenAuto.Bancs.Rows(0)("ComptePlaCompte")) Then
                             ' consultaGenAuto is set only by btnSEPA_Click. After Relació,
-                            ' Imprimir or Exportar it holds whatever the last SEPA run left, or
-                            ' stays empty.
+                            ' Imprimir or Exportar it is empty.
                             If Not consultaGenAuto = "" Then
                                 Dim i As Integer
                                 Dim comptePercepcio As String
@@ -1156,6 +1165,7 @@ Public Class Transferencia
         ' At most 31 Update attempts are made, and exceptions never leave this method.
         For intents = 0 To 30
             Try
+                resposta = False
                 DTX.Update(DsTaulesGral, "Venciment")
             Catch ex As Exception
                 resposta = True
@@ -1165,9 +1175,12 @@ Public Class Transferencia
                 Exit For
             End If
         Next
-        ' AcceptChanges runs whether or not Update succeeded, so the pending row state is
-        ' discarded either way.
-        DsTaulesGral.AcceptChanges()
+        ' AcceptChanges runs only when Update succeeded. Otherwise the user is told.
+        If resposta Then
+            MsgBox("No s'ha pogut desar l'estat de les transferències")
+        Else
+            DsTaulesGral.AcceptChanges()
+        End If
 
     End Sub
 
@@ -1389,14 +1402,16 @@ Public Class Transferencia
                 End If
 
             Catch ex As Exception
-
+                MsgBox("Error: " & ex.Message)
+                SelBancs = Nothing
             End Try
 
             ' Issued-marking and posting only happen when the dialog reports that the process
             ' completed.
-            If SelBancs.okProces Then
+            If SelBancs IsNot Nothing AndAlso SelBancs.okProces Then
                 marcarXec()
             End If
+            consultaGenAuto = ""
 
             ' Grouping state is reset so later queries go back to plain columns.
             GrupG = False
