@@ -239,6 +239,9 @@ Public Class VisuaXecs
             End If
             i = i + 1
         End While
+        If consultaCampsSel = "" Then
+            consultaCampsSel = " AND (1=0) "
+        End If
         NumDiferentComptes()
 
     End Function
@@ -376,6 +379,7 @@ Public Class VisuaXecs
         SelBancs.ShowDialog()
         omplirDsBanc(SelBancs.codiBanc)
         marcarXec()
+        SelBancs.Dispose()
     End Sub
 
     Public Sub Exportar()
@@ -386,6 +390,7 @@ Public Class VisuaXecs
         SelBancs.ShowDialog()
         omplirDsBanc(SelBancs.codiBanc)
         marcarXec()
+        SelBancs.Dispose()
     End Sub
 
     ''' <summary>
@@ -687,6 +692,7 @@ Public Class VisuaXecs
                 DsTaulesGral.AcceptChanges()
             End If
         Catch ex As MySqlException
+            MsgBox("No s'ha pogut inserir les dades: " & ex.Message)
             Exit Try
         Catch ex As System.Data.DBConcurrencyException
             MsgBox("No s'ha pogut inserir les dades, error de concurrència")
