@@ -4,6 +4,7 @@ Public Class RenumeraApunts
     Dim Rutina As ClassesBd.RutinesUtilitaris
     Dim con As ClassesBd.UtilitatsBD
     Dim DtGral As MySqlDataAdapter
+    Dim ErrorAgrupat As Boolean
     Public Sub New(ByVal connectar As ClassesBd.UtilitatsBD)
 
         ' Llamada necesaria para el diseñador.
@@ -51,7 +52,11 @@ Public Class RenumeraApunts
 
         renumerarApuntsOperacions()
 
-        Label1.Text = "Procés acabat"
+        If ErrorAgrupat Then
+            Label1.Text = "Procés no completat"
+        Else
+            Label1.Text = "Procés acabat"
+        End If
         Label1.Visible = True
         ImgRellotge.Visible = False
         lEspera.Visible = False
@@ -67,6 +72,7 @@ Public Class RenumeraApunts
 
         End Try
         Try
+            ErrorAgrupat = False
             ' The dates text is read as dd/mm/yyyy and rearranged to yyyy/mm/dd, so operations are
             ' taken in date order, then by number.
             DtGral = New MySqlDataAdapter("Select Sum(coalesce(debit,0))-sum(coalesce(credit,0)) as Total,operacio,estatoperacio,compte from major Where idempresa=@idempresa and nomexercici=@nomexercici GROUP BY operacio ORDER BY cast(concat(substring(dates,7,4),'/',substring(dates,4,2),'/',substring(dates,1,2)) as date) ASC, operacio ASC", con.myCon)
@@ -78,6 +84,8 @@ Public Class RenumeraApunts
                 OmplirDSGrup2 = False
             End If
         Catch ex As Exception
+            ErrorAgrupat = True
+            MsgBox("Error al obtenir les operacions, motiu: " & ex.Message)
             OmplirDSGrup2 = False
         End Try
     End Function
