@@ -7,6 +7,7 @@ Public Class RenumeraOperacions
     Dim dsMIni As DSVerificarBD = New DSVerificarBD
     Dim dtVIni As MySql.Data.MySqlClient.MySqlDataAdapter
     Dim dsVIni As DSVerificarBD = New DSVerificarBD
+    Dim CarregaInicialOk As Boolean = False
 
     Public Sub New(ByVal connectar As ClassesBd.UtilitatsBD)
         InitializeComponent()
@@ -43,6 +44,10 @@ Public Class RenumeraOperacions
         ' This snapshot must be taken after the grouping and before any update, because it maps
         ' old operation numbers to row ids.
         omplirdsMajorInicial()
+        If CarregaInicialOk = False Then
+            MsgBox("No es poden renumerar les operacions")
+            Exit Sub
+        End If
         RenumerarOperacions()
 
         Try
@@ -96,7 +101,9 @@ Public Class RenumeraOperacions
             dtVIni = New MySql.Data.MySqlClient.MySqlDataAdapter("Select * from venciment Where idempresa=" & GlobalVars.GV.GVIdEmpresa & " AND NomExercici=@nomExercici", con.myCon)
             dtVIni.SelectCommand.Parameters.AddWithValue("@nomExercici", GlobalVars.GV.GVNomExercici)
             dtVIni.Fill(dsVIni, "Venciment")
+            CarregaInicialOk = True
         Catch ex As Exception
+            CarregaInicialOk = False
 
         End Try
 
