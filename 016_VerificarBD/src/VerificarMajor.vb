@@ -469,7 +469,7 @@ Public Class VerificarMajor
             Dim MysqlAdapter As MySql.Data.MySqlClient.MySqlDataAdapter
 
 
-            MysqlAdapter = New MySql.Data.MySqlClient.MySqlDataAdapter("Select * from major Where IdEmpresa=" & GVIdEmpresa & " and nomexercici='" & EscapaText(GVNomExercici) & "' and operacio=" & Op, con.myCon)
+            MysqlAdapter = New MySql.Data.MySqlClient.MySqlDataAdapter("Select * from major Where IdEmpresa=" & GVIdEmpresa & " and nomexercici='" & EscapaText(GVNomExercici) & "' and operacio=" & Op & " order by Apunt", con.myCon)
 
             Dim builder As New MySql.Data.MySqlClient.MySqlCommandBuilder(MysqlAdapter)
             ' OverwriteChanges makes the generated UPDATE match rows by key only, so no
@@ -1035,6 +1035,10 @@ Public Class VerificarMajor
             MessageBox.Show("Error generant document impressió. Detall del error:" & ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
 
         End Try
+
+        printFont.Dispose()
+        printFontCap.Dispose()
+        printFontBold.Dispose()
 
     End Sub
 
