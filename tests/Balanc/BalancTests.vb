@@ -321,6 +321,17 @@ Namespace ProvesBalanc
         End Sub
 
         <Test>
+        Public Sub CompteMaxim_AmbUnEspaiDavant_InclouElsSubcomptes()
+            Dim f As ExecucioBalanc = Execucio(Definicio("ESPAI", 2))
+            f.TxtCompteMax.Text = " 4"
+            f.BtVisualitzar.PerformClick()
+            Dim taula As DataTable = Visors().Single().DsGral.ImpressioBalanc
+            ' The upper limit 4 reaches the last account that starts with 4.
+            Assert.AreEqual(100, Import(Fila(taula, "43000001"), "SD"))
+            Assert.AreEqual(0, taula.Select("Compte='70000001'").Length)
+        End Sub
+
+        <Test>
         Public Sub Nivell_NomesComptesDeDosDigitsAmbElTotal()
             Dim f As ExecucioBalanc = Execucio(Definicio("NIVELL", 2))
             f.nudNivell.Value = 2
