@@ -267,10 +267,12 @@ Partial Public Class OperacionsPredef
     Private Sub ajudaConcepte(ByVal x As Object, ByVal y As Object)
         Dim AjudaConcep As New AjudaConceptes(con, "Select * From concepte Where NomExercici='" & MySqlHelper.EscapeString(GV.GVNomExercici) & "' and idEmpresa=" & IdEmpresa)
         AjudaConcep.ShowDialog()
+        AjudaConcep.Dispose()
         If Not ajuda(0) = "" Then DGVEditable.ActiveRow.Cells("Clau").Value = ajuda(0)
     End Sub
 
     Private Sub ajudaCentreCost()
+        If AjudaCC IsNot Nothing Then AjudaCC.Dispose()
         AjudaCC = New AjudaCentreCost(con, Top + Size.Height, Left + DGVEditable.Size.Width / 2)
         AjudaCC.ShowDialog()
         If Not ajuda(0) = "" Then DGVEditable.ActiveRow.Cells("CentreCost").Value = ajuda(0)
