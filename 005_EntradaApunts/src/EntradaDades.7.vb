@@ -579,6 +579,7 @@ Partial Public Class EntradaDades
         If DGVEditable.ActiveRow IsNot Nothing AndAlso IsNumeric(DGVEditable.ActiveRow.Cells("Compte").Value) Then compte = CInt(DGVEditable.ActiveRow.Cells("Compte").Value)
         Dim eExtractes As New DiariMajor.Extractes(con, compte, True, TXTSQLCanvi, TXTSQLCanviSaldo)
         eExtractes.ShowDialog()
+        eExtractes.Dispose()
     End Sub
 
     Private Sub TbtVisualSaldos_Click(ByVal sender As Object, ByVal e As EventArgs) Handles TbtVisualSaldos.Click, BtSaldo.Click
