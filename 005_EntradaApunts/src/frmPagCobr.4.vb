@@ -129,6 +129,7 @@ Partial Public Class frmPagCobr
         Try
             Dim ext As New DiariMajor.Extractes(con, CInt(sValue(gVenciments.CurrentRow.Cells("compte"))), True, TXTSQLCanvi, TXTSQLCanviSaldo)
             ext.ShowDialog()
+            ext.Dispose()
         Catch ex As InvalidCastException
             MsgBox("No es pot visualitzar aquest extracte perque el compte no esta definit correctament")
         End Try
