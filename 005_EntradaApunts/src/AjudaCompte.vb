@@ -137,7 +137,7 @@ Public Class AjudaCompte
             ' With no matching entries SUM is NULL, the cast to Double throws, and 0 is returned.
             valor = dsaux.Aux1.Rows(0)("Valor")
         Catch ex As MySqlException
-
+            Throw
         Catch ex As Exception
 
         End Try
