@@ -110,6 +110,23 @@ Namespace ProvesEntradaApunts
         End Sub
 
         <Test>
+        Public Sub Multimoneda_LaSegonaMonedaAlSeuCanvi()
+            ' The first currency is not the euro: the euro lines are converted at the second rate.
+            f.LdivA.Text = "2"
+            f.LDivB.Text = "1"
+            f.TxtValor.Text = "0,5"
+            f.TxtValorB.Text = "1"
+            f.DsMajorEdit.LlibreMajor.Clear()
+            f.DsMajorEdit.LlibreMajor.Rows.Add(1, 1, "15/06/2025", "2", 0.5, "4300001", "L", Nothing, Nothing, Nothing, Nothing, 200)
+            f.DsMajorEdit.LlibreMajor.Rows.Add(1, 2, "15/06/2025", "1", 1, "5720001", "L", 100)
+            Assert.IsTrue(CBool(e.Invoca(f, "AfegirApuntsMultimoneda", False)))
+            Dim cm() As DataRow = f.DsMajorEdit.LlibreMajor.Select("Clau='CM'")
+            Assert.AreEqual(1, cm.Length)
+            Assert.AreEqual(100.0, CDbl(cm(0)("Credit")))
+            Assert.AreEqual(100.0, CDbl(cm(0)("Import")))
+        End Sub
+
+        <Test>
         Public Sub Dates_PeriodeTancatIForaDExercici()
             e.con.ExecutaInsert("Insert Into periodes (IdEmpresa, NomExercici, DataInici, DataFinal) Values (9005, '9005', '2025-01-01', '2025-03-31')")
             Dim c As New System.ComponentModel.CancelEventArgs()
@@ -147,6 +164,37 @@ Namespace ProvesEntradaApunts
             Assert.AreEqual(1, v.DsVenciment.Venciments.Rows.Count)
             v.guardar()
             Assert.AreEqual(121.0, CDbl(e.Valor("Select Debit From venciment Where IdEmpresa=9005 And Operacio=3 And Apunt='1' And compte=4300001")))
+        End Sub
+
+        <Test>
+        Public Sub LiniaEsborrada_ElVencimentSegueixLaSevaLinia()
+            e.con.ExecutaInsert("Insert Into major (Operacio, Apunt, Dates, Moneda, Canvi, Compte, Clau, Debit, Credit, Venciment, EstatOperacio, Usuari, NomExercici, Concepte, DescCompte, IdEmpresa) Values " &
+                                "(1, 1, '10/02/2025', '1', 1, '6290001', 'L', 100, Null, Null, 'Diari', 'P', '9005', 'Factura 1', 'Despeses', 9005), " &
+                                "(1, 2, '10/02/2025', '1', 1, '5720001', 'L', 21, Null, Null, 'Diari', 'P', '9005', 'Factura 1', 'Banc prova', 9005), " &
+                                "(1, 3, '10/02/2025', '1', 1, '4300001', 'L', Null, 121, 'X', 'Diari', 'P', '9005', 'Factura 1', 'Client prova', 9005)")
+            e.con.ExecutaInsert("Insert Into venciment (compte, Data, Operacio, Apunt, Concepte, Debit, Credit, Clau, DescCompte, Divisa, Import, IdEmpresa, NomExercici) Values " &
+                                "(4300001, '30/06/2025', 1, '3', 'Factura 1', Null, 121, 'L', 'Client prova', 1, 121, 9005, '9005')")
+            f.TxtOp.ReadOnly = False
+            f.TxtOp.Text = "1"
+            e.Invoca(f, "carregaOperacio", 1)
+            f.DGVEditable.Rows(1).Delete()
+            Escriu(f.DGVEditable, 0, "Debit", "121")
+            f.TBTGuardar.PerformClick()
+            Assert.AreEqual(2, CInt(e.Valor("Select Apunt From major Where IdEmpresa=9005 And Operacio=1 And Compte='4300001'")))
+            ' The due date stays on its line, now numbered 2.
+            Assert.AreEqual("2", e.Valor("Select Apunt From venciment Where IdEmpresa=9005 And Operacio=1"))
+        End Sub
+
+        <Test>
+        Public Sub AjudaCompte_NomesElsComptesDeDarrerNivell()
+            e.con.ExecutaInsert("Insert Into placompte (Compte, Designacio, CompteSuperior, Multi, IdEmpresa, NomExercici) Values (572, 'Bancs', 57, 0, 9005, '9005'), (5720002, 'Banc dos', 572, 0, 9005, '9005')")
+            e.con.ExecutaInsert("Update placompte Set CompteSuperior=572 Where IdEmpresa=9005 And Compte=5720001")
+            Dim c As New AjudaCompte(e.con, "Select * From placompte Where IdEmpresa=9005 And cast(Compte as char) like '57%'", 57)
+            Dim comptes As New List(Of String)
+            For Each n As AdvancedDataGridView.TreeGridNode In c.TrVComptes.Nodes
+                comptes.Add(CStr(n.Tag))
+            Next
+            CollectionAssert.AreEquivalent({"5720001", "5720002"}, comptes)
         End Sub
 
         <Test>
