@@ -236,6 +236,20 @@ Namespace ProvesEntradaApunts
         End Sub
 
         <Test>
+        Public Sub OperacioPredefinida_UnCanviMalEscritNoAturaLaPantalla()
+            Dim f As New OperacionsPredef()
+            f.passarCon(e.con)
+            f.Show()
+            Application.DoEvents()
+            f.TxtValor.Text = "1.5x"
+            e.Invoca(f, "TxtValor_LostFocus", f.TxtValor, EventArgs.Empty)
+            Assert.AreEqual("1,5x", f.TxtValor.Text)
+            f.TxtValor.Text = "1.5"
+            e.Invoca(f, "TxtValor_LostFocus", f.TxtValor, EventArgs.Empty)
+            Assert.AreEqual("1,50000", f.TxtValor.Text)
+        End Sub
+
+        <Test>
         Public Sub Recuperacio_PassaLesPredefinidesDelMesAlDiari()
             Predefinida()
             Dim f As New RecuperacioPredefinida()
