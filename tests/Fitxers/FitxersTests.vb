@@ -159,6 +159,14 @@ Namespace ProvesFitxers
             Assert.AreEqual("Llargada IBAN no vàlida per codi país 'ES'", f.checkIBAN("ES98 2100 0418 4502 0005 133"))
         End Sub
 
+        ''' <summary>An IBAN pasted with a full stop after it is refused as a bad format.</summary>
+        <Test>
+        Public Sub FrmIBAN_RefusaElCodiAmbUnPuntAlFinal()
+            Dim f As New frmIBAN
+            forms.Add(f)
+            Assert.AreEqual("Format codi IBAN no vàlid.", f.checkIBAN("ES91 2100 0418 4502 0005 1332."))
+        End Sub
+
         <Test>
         Public Sub Divisa_NovaCreaElComptedeDiferenciesDeCanvi()
             con.ExecutaInsert("Insert Into moneda Values (1, 'EUR', 'Euro', 1, '2026-01-01', 'Masculi', 9009, '9009')")
@@ -215,6 +223,26 @@ Namespace ProvesFitxers
             StringAssert.Contains("43000001", text)
             StringAssert.DoesNotContain("Compte 57", text)
             StringAssert.Contains("Peu 9009", text)
+        End Sub
+
+        ''' <summary>With the optional data, the listing ordered by code lists the accounts from the lowest up.</summary>
+        <Test>
+        Public Sub LlistatPlaComptesAmbDadesOpcionals_OrdenatPerCodiVaDeMenorAMajor()
+            Prova.Compte(con, 43, 0)
+            Prova.Compte(con, 43000001, 43)
+            Prova.Compte(con, 43000002, 43)
+            Dim ds As New DSMySql
+            Dim f As New FiltreComptes(ds, con)
+            forms.Add(f)
+            f.Show()
+            Espera()
+            f.TxtCompteMin.Text = "43"
+            f.TxtCompteMax.Text = "43"
+            f.cbDadesOpcions.Checked = True
+            f.btnVisualitzar.PerformClick()
+            Espera()
+            forms.Add(Application.OpenForms.OfType(Of ImpInformes)().Single())
+            CollectionAssert.AreEqual({43L, 43000001L, 43000002L}, ds.placompteEx.Select(Function(r) CLng(r("Compte"))).ToArray())
         End Sub
     End Class
 
