@@ -34,7 +34,7 @@ Namespace Verificacio
         End Sub
 
         Private Sub Esborra()
-            For Each taula As String In {"configuracio", "placompte", "major", "venciment", "fitxersoperacions"}
+            For Each taula As String In {"configuracio", "placompte", "major", "venciment", "fitxersoperacions", "concepte"}
                 con.ExecutaInsert("Delete From " & taula & " Where IdEmpresa=9016")
             Next
         End Sub
@@ -96,6 +96,19 @@ Namespace Verificacio
             f.passarCon(con)
             Assert.IsTrue(CBool(guarda.Invoke(f, New Object() {ds, "fitxersoperacions"})))
             Assert.AreEqual("9016 b.pdf,9016 c.pdf", Escalar(con, "Select group_concat(concat(NomExercici, ' ', NomFitxer) order by NomFitxer) From fitxersoperacions Where IdEmpresa=9016"))
+        End Sub
+
+        <Test>
+        Public Sub GuardarDadesTaula_ConceptesReplacesTheConceptsOfTheYear()
+            con.ExecutaInsert("Insert Into concepte (Clau, Concepte, IdEmpresa, NomExercici) Values ('VELL', 'Concepte vell', 9016, '9016')")
+            Dim ds As New DataSetGeneral.DatasetGral()
+            ds.Conceptes.Rows.Add("NOU", "Concepte nou", 0, "57200001", "", 0, 1, 0, 0, "", 1, 1, "1", 0)
+            Dim guarda = GetType(ProgConfig).GetMethod("GuardarDadesTaula", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing,
+                                                        {GetType(DataSetGeneral.DatasetGral).MakeByRefType, GetType(String).MakeByRefType}, Nothing)
+            Dim f As New ProgConfig()
+            f.passarCon(con)
+            Assert.IsTrue(CBool(guarda.Invoke(f, New Object() {ds, "conceptes"})))
+            Assert.AreEqual("NOU Concepte nou", Escalar(con, "Select group_concat(concat(Clau, ' ', Concepte)) From concepte Where IdEmpresa=9016 And NomExercici='9016'"))
         End Sub
     End Class
 
