@@ -587,6 +587,7 @@ Public Class MantenimentBancs
 
             ok = False
         End Try
+        AjudesPetites.Valors.natejarVars()
 
         'Es retorna el resultat de la funció.
 
