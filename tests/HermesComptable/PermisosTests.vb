@@ -81,6 +81,25 @@ Namespace Principal
             Assert.AreEqual(1L, Permisos("999"))
             Assert.AreEqual("6", Escalar(con, "Select PrivilegiComptes From menuempresausuari Where IdUsrEmp=9010 And IdOpc=999"))
         End Sub
+
+        <Test>
+        Public Sub GestioPermisos_AUserNotInTheCompanyLeavesThePreviousUsersOptionsAlone()
+            Dim g As New GestioPermisos()
+            g.passarCon(con)
+            Application.DoEvents()
+            g.CBSeleEmpresa.SelectedValue = 9010
+            Dim usuaris = g.UGUsr.Rows.SelectMany(Function(n) n.ChildBands(0).Rows).ToList
+            g.UGUsr.ActiveRow = usuaris.First(Function(r) CInt(r.Cells("Codi_Usuari").Value) = 9010)
+            ' User 1 has no link to company 9010.
+            g.UGUsr.ActiveRow = usuaris.First(Function(r) CInt(r.Cells("Codi_Usuari").Value) = 1)
+            CollectionAssert.Contains(d.Missatges, "L'usuari seleccionat no esta donat d'alta a la empresa seleccionada.")
+            Dim fitxers = g.UGMenu.Rows.First(Function(r) CInt(r.Cells("IdOpc").Value) = 1)
+            g.UGMenu.ActiveRow = fitxers.ChildBands(0).Rows.First(Function(r) CInt(r.Cells("IdOpc").Value) = 102)
+            Assigna(g, "CodiOpc", 102)
+            Assigna(g, "CodiOpcPare", 1)
+            Invoca(g, "Habilitar_Click", g, EventArgs.Empty)
+            Assert.AreEqual(0L, Permisos("102"))
+        End Sub
     End Class
 
 End Namespace
