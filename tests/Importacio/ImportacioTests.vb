@@ -149,6 +149,24 @@ Namespace ProvesImportacio
             Assert.IsTrue(IO.Directory.GetFiles(IO.Path.Combine(carpeta, "Anteriors")).Any(Function(n) n.EndsWith("Suenlace.DAT")))
         End Sub
 
+        ''' <summary>
+        ''' A SuEnlace.DAT of due dates alone, the first one paid in the same file: the paid one
+        ''' is not saved and the next one is.
+        ''' </summary>
+        <Test>
+        Public Sub ImportacioExterior_VencimentPagatAlMateixFitxer()
+            PlaBase()
+            Dim venciment = Function(tipus As String, data As String, doc As String, import As String) Registre(1, "5", 2, "09111", 7, data, 15, tipus, 16, "43000001", 28, "Client u",
+                                                                                                          58, "C", 59, doc, 70, "Venciment " & doc, 100, import, 114, "20260310", 253, "E", 254, "N")
+            IO.File.WriteAllLines(IO.Path.Combine(carpeta, "suenlace.DAT"), {
+                venciment("V", "20260415", "F0001", "+0000000121.00"),
+                venciment("B", "20260415", "F0001", "+0000000121.00"),
+                venciment("V", "20260515", "F0002", "+0000000050.25")})
+            Importa()
+
+            Assert.AreEqual("43000001|15/05/2026|50,25", Prova.Files(con, "Select compte, Data, Import From venciment Where IdEmpresa=9111"))
+        End Sub
+
         ''' <summary>A SuEnlace.DAT invoice whose tax line has a blank rate and a blank base imports all its lines, the tax without either.</summary>
         <Test>
         Public Sub ImportacioExterior_SuEnlaceDatSenseTipusNiBase()
