@@ -458,8 +458,8 @@ Partial Public Class ImportacioHermes
 
                 Try
                     Dim MiPic As New PictureBox
-                    If My.Computer.FileSystem.FileExists(ObrirFitxerDialog.FileName.Replace(".XML", ".jpg").Replace(".xml", ".jpg")) Then
-                        MiPic.Image = Image.FromFile(ObrirFitxerDialog.FileName.Replace(".XML", ".jpg").Replace(".xml", ".jpg"))
+                    If My.Computer.FileSystem.FileExists(IO.Path.ChangeExtension(ObrirFitxerDialog.FileName, ".jpg")) Then
+                        MiPic.Image = Image.FromFile(IO.Path.ChangeExtension(ObrirFitxerDialog.FileName, ".jpg"))
                         Try
                             Dim MS As New MemoryStream
                             Dim imageBytes As Byte() = Nothing
