@@ -299,9 +299,11 @@ Namespace ProvesImportacio
                             Prova.Files(con, "Select Concepte, Compte From major Where IdEmpresa=9111 And Compte Like '472%' Order By Operacio"))
         End Sub
 
-        ''' <summary>The menu's export asks for the file and writes the company's logo beside the XML.</summary>
-        <Test>
-        Public Sub ExportarEmpresa_DesaElLogoAlCostat()
+        ''' <summary>The menu's export asks for the file and writes the company's logo beside the XML, also when the
+        ''' file's extension mixes the case.</summary>
+        <TestCase("Copia9111.XML")>
+        <TestCase("Copia9111.Xml")>
+        Public Sub ExportarEmpresa_DesaElLogoAlCostat(nom As String)
             Dim logo As New IO.MemoryStream
             Using imatge As New Bitmap(8, 8)
                 imatge.Save(logo, Imaging.ImageFormat.Jpeg)
@@ -312,10 +314,12 @@ Namespace ProvesImportacio
             Dim f As New ExportarEmpresa(con)
             f.Show()
             Prova.Espera()
-            Dim fitxer As String = IO.Path.Combine(carpeta, "Copia9111.XML")
+            Dim fitxer As String = IO.Path.Combine(carpeta, nom)
             dialegs.Accio = Sub(d As Form) Prova.TriaFitxer(f.SdGuardar, fitxer)
             f.BTAcceptar.PerformClick()
-            Assert.IsTrue(IO.File.Exists(fitxer))
+            Dim xml As New DataSet
+            xml.ReadXml(fitxer)
+            Assert.AreEqual(1, xml.Tables("Exercicis").Rows.Count)
             Assert.AreEqual(8, Image.FromFile(IO.Path.Combine(carpeta, "Copia9111.jpg")).Width)
         End Sub
     End Class
