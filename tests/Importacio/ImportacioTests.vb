@@ -242,6 +242,21 @@ Namespace ProvesImportacio
                             Prova.Files(con, "Select Compte, Clau, Debit, Credit From major Where IdEmpresa=9111 And Clau In ('TM', 'CM') Order By Clau Desc"))
         End Sub
 
+        ''' <summary>An unbalanced last operation of a SuEnlace.DAT is posted as a draft, the balanced one before it to the journal.</summary>
+        <Test>
+        Public Sub ImportacioExterior_DarreraOperacioDescuadradaEsEsborrany()
+            PlaBase()
+            Dim apunt = Function(doc As String, compte As String, costat As String, import As String) Registre(1, "5", 2, "09111", 7, "20260312", 15, "0", 16, compte, 28, "Compte",
+                                                                                                            59, doc, 69, "I", 70, "Apunt " & doc, 100, costat, 101, import, 253, "E", 254, "N")
+            IO.File.WriteAllLines(IO.Path.Combine(carpeta, "suenlace.DAT"), {
+                apunt("A0001", "43000001", "D", "+0000000010.00"), apunt("A0001", "70000000", "H", "+0000000010.00"),
+                apunt("A0002", "43000001", "D", "+0000000010.00"), apunt("A0002", "70000000", "H", "+0000000005.00")})
+            Importa()
+
+            Assert.AreEqual("Apunt A0001|Diari" & vbLf & "Apunt A0001|Diari" & vbLf & "Apunt A0002|Esborrany" & vbLf & "Apunt A0002|Esborrany",
+                            Prova.Files(con, "Select Concepte, EstatOperacio From major Where IdEmpresa=9111 Order By Operacio, Apunt"))
+        End Sub
+
         ''' <summary>
         ''' An entry dated outside the company's years is not posted: it goes to the incidents file,
         ''' which the incidents form shows with the reason.
