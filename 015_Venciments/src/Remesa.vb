@@ -832,9 +832,11 @@ Public Class Remesa
                 consultaGenAuto = consulta & " ORDER BY Compte"
             End If
         Catch ex As Exception
+            MsgBox("Error: " & ex.Message)
+            SelBancs = Nothing
         End Try
 
-        If SelBancs.okProces Then
+        If SelBancs IsNot Nothing AndAlso SelBancs.okProces Then
             marcarXec()
         End If
 
