@@ -241,6 +241,8 @@ Public Class VisuaXecs
         End While
         If consultaCampsSel = "" Then
             consultaCampsSel = " AND (1=0) "
+        ElseIf consultaCampsSel.Contains(" or ") Then
+            consultaCampsSel = " AND (" & consultaCampsSel.Substring(5) & ")"
         End If
         NumDiferentComptes()
 
