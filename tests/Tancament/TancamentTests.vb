@@ -204,6 +204,25 @@ Namespace ProvesTancament
             Assert.AreEqual(0L, Prova.Escalar(con, "Select Count(*) From periodes Where IdEmpresa=9111"))
         End Sub
 
+        ''' <summary>
+        ''' With no year before the current one (2026, while 2027 is closed) nothing is reopened and the
+        ''' opening entries of 2026 stay.
+        ''' </summary>
+        <Test>
+        Public Sub ObrirExercici_SenseExerciciAnteriorNoEsborraLObertura()
+            Any2026()
+            con.ExecutaInsert("Insert Into exercicis (IdEmpresa, DataInici, DataFinal, EstatExercici, Tipus, NomExercici) Values (9111, '2027-01-01', '2027-12-31', 'Tancat', 'Complert', '2027')")
+            Prova.Apunt(con, 0, 1, "01/01/2026", "43000001", "500", "Null")
+            Dim f As New ObrirExercici()
+            f.passarCon(con)
+            f.Show()
+            Prova.Espera(1000)
+            CollectionAssert.Contains(dialegs.Missatges, "No hi ha cap exercici anterior per obrir")
+            CollectionAssert.DoesNotContain(dialegs.Missatges, "Operacio realitzada correctament")
+            Assert.AreEqual(1L, Prova.Escalar(con, "Select Count(*) From major Where IdEmpresa=9111 And NomExercici='2026' And Operacio=0"))
+            Assert.AreEqual("Tancat", Prova.Escalar(con, "Select EstatExercici From exercicis Where IdEmpresa=9111 And NomExercici='2027'"))
+        End Sub
+
         ''' <summary>The period of the current year is locked, and refused when it ends outside the year.</summary>
         <Test>
         Public Sub Periodes_TancaUnPeriodeDeLExercici()
