@@ -358,6 +358,28 @@ Namespace ProvesVenciments
             Assert.AreEqual(40.0, CDbl(Escalar(con, "Select Sum(Debit) From major Where IdEmpresa=9015 And Compte='57200002'")))
         End Sub
 
+        ''' <summary>A Relació after a SEPA run that was not marked issued posts nothing for the transfers of that run.</summary>
+        <Test>
+        Public Sub Transferencia_RelacioDespresDelSEPANoApuntaLaSeleccioDelSEPA()
+            Venciment(con, 40000001, "10/03/2026", 0, 120.5)
+            Dim b = Venciment(con, 40000002, "20/03/2026", 0, 79.25)
+            Dim f = Obre(Of Transferencia)()
+            f.cbxPaisTransfer.SelectedIndex = 1
+            MarcaAmbElRatoli(f, 0)
+            TriaBanc(901501)
+            dialegs.Resposta = DialogResult.No
+            f.btnSEPA.PerformClick()
+            Espera()
+            f.cbxPaisTransfer.SelectedIndex = 1
+            MarcaAmbElRatoli(f, 1)
+            dialegs.Resposta = DialogResult.Yes
+            f.BtVisualitzar.PerformClick()
+            Espera()
+
+            Assert.AreEqual(0L, Quants("Select Count(*) From major Where IdEmpresa=9015"))
+            Assert.AreEqual(CStr(b), CStr(Escalar(con, "Select Group_Concat(id) From venciment Where IdEmpresa=9015 And Xec=1")))
+        End Sub
+
         ''' <summary>A record that cannot be built deletes the bank file: nothing is announced and nothing is marked.</summary>
         <Test>
         Public Sub Remesa_ABA_FitxerIncompletNoEsDonaPerGenerat()
