@@ -266,9 +266,10 @@ Public Class Remesa
         End If
     End Sub
     Private Sub TxtDescCompte_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtDescCompte.GotFocus
-        If TxtCompte.Text.Replace(" ", "") <> "" Then '-> no està buit
-            If Not DsGral.PlaCompte.FindByCompte(TxtCompte.Text.Replace(" ", "")) Is Nothing Then
-                TxtDescCompte.Text = DsGral.PlaCompte.FindByCompte(TxtCompte.Text.Replace(" ", "")).Designacio
+        Dim compteNum As Long
+        If TxtCompte.Text.Replace(" ", "") <> "" AndAlso Long.TryParse(TxtCompte.Text.Replace(" ", ""), compteNum) Then '-> no està buit
+            If Not DsGral.PlaCompte.FindByCompte(compteNum) Is Nothing Then
+                TxtDescCompte.Text = DsGral.PlaCompte.FindByCompte(compteNum).Designacio
             End If
         End If
     End Sub
