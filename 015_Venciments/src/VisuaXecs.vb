@@ -330,9 +330,10 @@ Public Class VisuaXecs
     Private Sub TxtDescCompte_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtDescCompte.GotFocus
         ' Spaces are the mask's prompt character and are removed before converting to an account
         ' number.
-        If TxtCompte.Text.Replace(" ", "") <> "" Then
-            If DsGral.PlaCompte.FindByCompte(CLng(TxtCompte.Text.Replace(" ", ""))) IsNot Nothing Then
-                TxtDescCompte.Text = DsGral.PlaCompte.FindByCompte(CLng(TxtCompte.Text.Replace(" ", ""))).Designacio
+        Dim compteNum As Long
+        If TxtCompte.Text.Replace(" ", "") <> "" AndAlso Long.TryParse(TxtCompte.Text.Replace(" ", ""), compteNum) Then
+            If DsGral.PlaCompte.FindByCompte(compteNum) IsNot Nothing Then
+                TxtDescCompte.Text = DsGral.PlaCompte.FindByCompte(compteNum).Designacio
             End If
         End If
     End Sub
