@@ -401,18 +401,20 @@ Public Class VisuaVenciment
     End Sub
 
     Private Sub TxtDescCompte_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtDescCompte.GotFocus
-        If Not TxtCompte.Text = "" Then
-            ' PlaCompte is looked up by Compte as a Long, so the box must hold only digits.
-            If Not DsGral.PlaCompte.FindByCompte(CLng(TxtCompte.Text)) Is Nothing Then
-                TxtDescCompte.Text = DsGral.PlaCompte.FindByCompte(CLng(TxtCompte.Text)).Designacio
+        Dim compteNum As Long
+        ' PlaCompte is looked up by Compte as a Long, so a box that holds more than digits is skipped.
+        If Not TxtCompte.Text = "" AndAlso Long.TryParse(TxtCompte.Text, compteNum) Then
+            If Not DsGral.PlaCompte.FindByCompte(compteNum) Is Nothing Then
+                TxtDescCompte.Text = DsGral.PlaCompte.FindByCompte(compteNum).Designacio
             End If
         End If
     End Sub
 
     Private Sub TxtDescCompte2_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtDescCompte2.GotFocus
-        If Not TxtCompte2.Text = "" Then
-            If Not DsGral.PlaCompte.FindByCompte(CLng(TxtCompte2.Text)) Is Nothing Then
-                TxtDescCompte2.Text = DsGral.PlaCompte.FindByCompte(CLng(TxtCompte2.Text)).Designacio
+        Dim compteNum As Long
+        If Not TxtCompte2.Text = "" AndAlso Long.TryParse(TxtCompte2.Text, compteNum) Then
+            If Not DsGral.PlaCompte.FindByCompte(compteNum) Is Nothing Then
+                TxtDescCompte2.Text = DsGral.PlaCompte.FindByCompte(compteNum).Designacio
             End If
         End If
     End Sub
