@@ -805,9 +805,10 @@ Public Class MantenimentVenciments
 
     Private Sub TxtDescCompte_GotFocus(ByVal sender As Object, _
                                        ByVal e As System.EventArgs) Handles TxtDescCompte.GotFocus
-        If TxtCompte.Text <> "" Then
-            If Not DsGral.PlaCompte.FindByCompte(CLng(TxtCompte.Text.ToUpper)) Is Nothing Then
-                TxtDescCompte.Text = DsGral.PlaCompte.FindByCompte(CLng(TxtCompte.Text.ToUpper)).Designacio
+        Dim compteNum As Long
+        If TxtCompte.Text <> "" AndAlso Long.TryParse(TxtCompte.Text, compteNum) Then
+            If Not DsGral.PlaCompte.FindByCompte(compteNum) Is Nothing Then
+                TxtDescCompte.Text = DsGral.PlaCompte.FindByCompte(compteNum).Designacio
             End If
         End If
     End Sub
