@@ -108,6 +108,7 @@ Public Class Diari
             Cursor.Current = Cursors.WaitCursor
             If OmplirDs() = False Then
                 Me.Close()
+                Exit Sub
             End If
 
             OmplirCCost()
@@ -915,7 +916,7 @@ Public Class Diari
 
     ''' <summary>
     ''' Takes printer, copies, collation and page range from the dialog and always prints on A4.
-    ''' Errors are swallowed.
+    ''' Errors are shown in a message.
     ''' </summary>
     Private Sub ImprimirRPT(ByRef Visor As ImpVisorDiari)
         Try
@@ -931,7 +932,7 @@ Public Class Diari
                 Visor.ImpressioDiari2.PrintToPrinter(intCopies, boolCollate, intFromPage, intToPage)
             End If
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
 
