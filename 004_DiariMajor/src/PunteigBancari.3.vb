@@ -532,6 +532,7 @@ Partial Public Class PunteigBancari
                         visor.ImpPunteigBanc1.PrintToPrinter(PrintDialog.PrinterSettings.Copies, PrintDialog.PrinterSettings.Collate, PrintDialog.PrinterSettings.FromPage, PrintDialog.PrinterSettings.ToPage)
                     End If
                 Catch ex As Exception
+                    MsgBox(ex.Message)
                 End Try
             Case "e" : ExportarDadesCRV.exportaReport(visor.CRVisor)
             Case Else : visor.Show()
