@@ -46,10 +46,10 @@ Namespace ProvesDiariMajor
 
         <TearDown>
         Public Sub Netejar()
-            dialegs.Dispose()
             For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
                 If f.GetType().Assembly Is GetType(Diari).Assembly Then f.Close()
             Next
+            dialegs.Dispose()
             Esborrar()
             con.TancaCon()
         End Sub
@@ -59,6 +59,8 @@ Namespace ProvesDiariMajor
                 con.ExecutaInsert("Delete From " & taula & " Where IdEmpresa In (9004, 9904)")
             Next
             con.ExecutaInsert("Delete From empreses Where Codi_Empresa=9004")
+            con.ExecutaInsert("Delete From empresausuari Where Codi_Empresa=9004")
+            con.ExecutaInsert("Delete From menuempresausuari Where IdUsrEmp=9004")
         End Sub
 
         Private Sub Apunt(ByVal operacio As Integer, ByVal apunt As Integer, ByVal data As String, ByVal compte As String, ByVal clau As String, ByVal debit As Double, ByVal credit As Double)
@@ -387,6 +389,39 @@ Namespace ProvesDiariMajor
             Assert.AreEqual(3, CInt(Escalar("Select Count(*) From major Where IdEmpresa=9004 And Compte='43000001' And Conciliat='§'")))
             Assert.AreEqual(DBNull.Value, Escalar("Select Conciliat From major Where IdEmpresa=9004 And Operacio=6"))
         End Sub
+
+        <Test>
+        Public Sub VisualSaldos_DosComptesEnLaMateixaDivisa_SumenElsTotals()
+            con.ExecutaInsert("Update configuracio Set Multimoneda=1 Where IdEmpresa=9004")
+            con.ExecutaInsert("Insert Into moneda Values (2, '$', 'Dolar', 0.9, '2026-01-01', '', 9004, '9004')")
+            con.ExecutaInsert("Insert Into placompte (Compte, Designacio, CompteSuperior, IdEmpresa, NomExercici) Values (572, 'Bancs', 57, 9004, '9004'), (57200002, 'Compte 57200002', 572, 9004, '9004')")
+            Apunt(5, 1, "10/04/2026", "57200001", "1", 90, 0)
+            Apunt(6, 1, "11/04/2026", "57200002", "1", 45, 0)
+            con.ExecutaInsert("Update major Set Moneda='2' Where IdEmpresa=9004 And Operacio In (5, 6)")
+            Dim f As VisualSaldos = Obre(New VisualSaldos(con))
+            f.TxtCompte.Text = "572"
+            f.omplirGrid()
+            Dim dolars As DataRow = f.DsGral.TotalCompteSaldoMes.Select("Moneda=2").Single()
+            Assert.AreEqual(90 + 45, CDbl(dolars("TDebit")))
+            Assert.AreEqual(90 + 45, CDbl(dolars("Saldo")))
+        End Sub
+
+        <Test>
+        Public Sub VisualSaldos_CompteTriatALAjudaForaDelsPrivilegis_NoEsCarrega()
+            ' The user may see accounts starting with 57 only.
+            con.ExecutaInsert("Insert Into empresausuari (Codi_Empresa, Codi_Usuari, IdOpcions_Prohibides) Values (9004, 9004, 9004)")
+            con.ExecutaInsert("Insert Into menuempresausuari (IdUsrEmp, IdOpc, PrivilegiComptes) Values (9004, 999, '57')")
+            Dim f As VisualSaldos = Obre(New VisualSaldos(con))
+            f.TxtCompte.Text = "43000001"
+            dialegs.Accio = Sub(d As Form)
+                                If TypeOf d Is AjudesPetites.AjudaCompte Then d.AcceptButton.PerformClick()
+                            End Sub
+            Invoca(f, "ajudaCompte")
+            Assert.AreEqual("Compte inexistent", dialegs.Missatges.LastOrDefault())
+            Assert.AreEqual("", f.TxtCompte.Text)
+            Assert.AreEqual(0, f.DsGral.TotalCompteSaldoMes.Rows.Count)
+        End Sub
+
 #End Region
 
         Private Function ObrePunteig() As PunteigBancari
@@ -445,11 +480,12 @@ Namespace ProvesDiariMajor
         End Sub
     End Class
 
-    ''' <summary>Answers the message boxes (keeping their texts) and the print dialog the forms open during a test.</summary>
+    ''' <summary>Answers the message boxes (keeping their texts), the print dialog the forms open during a test, and hands any other modal form to Accio.</summary>
     Public Class Dialegs
         Implements IDisposable
 
         Public ReadOnly Missatges As New List(Of String)
+        Public Accio As Action(Of Form)
         Private WithEvents rellotge As New Timer With {.Interval = 100}
 
         Public Sub New()
@@ -463,6 +499,8 @@ Namespace ProvesDiariMajor
                     f.DialogResult = DialogResult.OK
                 ElseIf f.GetType().Name = "DialogForm" Then
                     f.Controls.OfType(Of Button)().First(Function(b) b.Text = "OK").PerformClick()
+                ElseIf f.Modal AndAlso Accio IsNot Nothing Then
+                    Accio(f)
                 End If
             Next
         End Sub
