@@ -239,6 +239,11 @@ Public Class VisuaXecs
             End If
             i = i + 1
         End While
+        If consultaCampsSel = "" Then
+            consultaCampsSel = " AND (1=0) "
+        ElseIf consultaCampsSel.Contains(" or ") Then
+            consultaCampsSel = " AND (" & consultaCampsSel.Substring(5) & ")"
+        End If
         NumDiferentComptes()
 
     End Function
@@ -325,9 +330,10 @@ Public Class VisuaXecs
     Private Sub TxtDescCompte_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtDescCompte.GotFocus
         ' Spaces are the mask's prompt character and are removed before converting to an account
         ' number.
-        If TxtCompte.Text.Replace(" ", "") <> "" Then
-            If DsGral.PlaCompte.FindByCompte(CLng(TxtCompte.Text.Replace(" ", ""))) IsNot Nothing Then
-                TxtDescCompte.Text = DsGral.PlaCompte.FindByCompte(CLng(TxtCompte.Text.Replace(" ", ""))).Designacio
+        Dim compteNum As Long
+        If TxtCompte.Text.Replace(" ", "") <> "" AndAlso Long.TryParse(TxtCompte.Text.Replace(" ", ""), compteNum) Then
+            If DsGral.PlaCompte.FindByCompte(compteNum) IsNot Nothing Then
+                TxtDescCompte.Text = DsGral.PlaCompte.FindByCompte(compteNum).Designacio
             End If
         End If
     End Sub
@@ -376,6 +382,7 @@ Public Class VisuaXecs
         SelBancs.ShowDialog()
         omplirDsBanc(SelBancs.codiBanc)
         marcarXec()
+        SelBancs.Dispose()
     End Sub
 
     Public Sub Exportar()
@@ -386,6 +393,7 @@ Public Class VisuaXecs
         SelBancs.ShowDialog()
         omplirDsBanc(SelBancs.codiBanc)
         marcarXec()
+        SelBancs.Dispose()
     End Sub
 
     ''' <summary>
@@ -687,6 +695,7 @@ Public Class VisuaXecs
                 DsTaulesGral.AcceptChanges()
             End If
         Catch ex As MySqlException
+            MsgBox("No s'ha pogut inserir les dades: " & ex.Message)
             Exit Try
         Catch ex As System.Data.DBConcurrencyException
             MsgBox("No s'ha pogut inserir les dades, error de concurrència")

@@ -149,6 +149,24 @@ Namespace ProvesImportacio
             Assert.IsTrue(IO.Directory.GetFiles(IO.Path.Combine(carpeta, "Anteriors")).Any(Function(n) n.EndsWith("Suenlace.DAT")))
         End Sub
 
+        ''' <summary>
+        ''' A SuEnlace.DAT of due dates alone, the first one paid in the same file: the paid one
+        ''' is not saved and the next one is.
+        ''' </summary>
+        <Test>
+        Public Sub ImportacioExterior_VencimentPagatAlMateixFitxer()
+            PlaBase()
+            Dim venciment = Function(tipus As String, data As String, doc As String, import As String) Registre(1, "5", 2, "09111", 7, data, 15, tipus, 16, "43000001", 28, "Client u",
+                                                                                                          58, "C", 59, doc, 70, "Venciment " & doc, 100, import, 114, "20260310", 253, "E", 254, "N")
+            IO.File.WriteAllLines(IO.Path.Combine(carpeta, "suenlace.DAT"), {
+                venciment("V", "20260415", "F0001", "+0000000121.00"),
+                venciment("B", "20260415", "F0001", "+0000000121.00"),
+                venciment("V", "20260515", "F0002", "+0000000050.25")})
+            Importa()
+
+            Assert.AreEqual("43000001|15/05/2026|50,25", Prova.Files(con, "Select compte, Data, Import From venciment Where IdEmpresa=9111"))
+        End Sub
+
         ''' <summary>A SuEnlace.DAT invoice whose tax line has a blank rate and a blank base imports all its lines, the tax without either.</summary>
         <Test>
         Public Sub ImportacioExterior_SuEnlaceDatSenseTipusNiBase()
@@ -224,6 +242,21 @@ Namespace ProvesImportacio
                             Prova.Files(con, "Select Compte, Clau, Debit, Credit From major Where IdEmpresa=9111 And Clau In ('TM', 'CM') Order By Clau Desc"))
         End Sub
 
+        ''' <summary>An unbalanced last operation of a SuEnlace.DAT is posted as a draft, the balanced one before it to the journal.</summary>
+        <Test>
+        Public Sub ImportacioExterior_DarreraOperacioDescuadradaEsEsborrany()
+            PlaBase()
+            Dim apunt = Function(doc As String, compte As String, costat As String, import As String) Registre(1, "5", 2, "09111", 7, "20260312", 15, "0", 16, compte, 28, "Compte",
+                                                                                                            59, doc, 69, "I", 70, "Apunt " & doc, 100, costat, 101, import, 253, "E", 254, "N")
+            IO.File.WriteAllLines(IO.Path.Combine(carpeta, "suenlace.DAT"), {
+                apunt("A0001", "43000001", "D", "+0000000010.00"), apunt("A0001", "70000000", "H", "+0000000010.00"),
+                apunt("A0002", "43000001", "D", "+0000000010.00"), apunt("A0002", "70000000", "H", "+0000000005.00")})
+            Importa()
+
+            Assert.AreEqual("Apunt A0001|Diari" & vbLf & "Apunt A0001|Diari" & vbLf & "Apunt A0002|Esborrany" & vbLf & "Apunt A0002|Esborrany",
+                            Prova.Files(con, "Select Concepte, EstatOperacio From major Where IdEmpresa=9111 Order By Operacio, Apunt"))
+        End Sub
+
         ''' <summary>
         ''' An entry dated outside the company's years is not posted: it goes to the incidents file,
         ''' which the incidents form shows with the reason.
@@ -281,9 +314,11 @@ Namespace ProvesImportacio
                             Prova.Files(con, "Select Concepte, Compte From major Where IdEmpresa=9111 And Compte Like '472%' Order By Operacio"))
         End Sub
 
-        ''' <summary>The menu's export asks for the file and writes the company's logo beside the XML.</summary>
-        <Test>
-        Public Sub ExportarEmpresa_DesaElLogoAlCostat()
+        ''' <summary>The menu's export asks for the file and writes the company's logo beside the XML, also when the
+        ''' file's extension mixes the case.</summary>
+        <TestCase("Copia9111.XML")>
+        <TestCase("Copia9111.Xml")>
+        Public Sub ExportarEmpresa_DesaElLogoAlCostat(nom As String)
             Dim logo As New IO.MemoryStream
             Using imatge As New Bitmap(8, 8)
                 imatge.Save(logo, Imaging.ImageFormat.Jpeg)
@@ -294,10 +329,12 @@ Namespace ProvesImportacio
             Dim f As New ExportarEmpresa(con)
             f.Show()
             Prova.Espera()
-            Dim fitxer As String = IO.Path.Combine(carpeta, "Copia9111.XML")
+            Dim fitxer As String = IO.Path.Combine(carpeta, nom)
             dialegs.Accio = Sub(d As Form) Prova.TriaFitxer(f.SdGuardar, fitxer)
             f.BTAcceptar.PerformClick()
-            Assert.IsTrue(IO.File.Exists(fitxer))
+            Dim xml As New DataSet
+            xml.ReadXml(fitxer)
+            Assert.AreEqual(1, xml.Tables("Exercicis").Rows.Count)
             Assert.AreEqual(8, Image.FromFile(IO.Path.Combine(carpeta, "Copia9111.jpg")).Width)
         End Sub
     End Class
