@@ -14,10 +14,10 @@ Partial Class Amortitzacions
         Dim Dates As Infragistics.Win.UltraWinGrid.UltraGridColumn = New Infragistics.Win.UltraWinGrid.UltraGridColumn("Dates")
         Dim DataMax As Infragistics.Win.UltraWinGrid.UltraGridColumn = New Infragistics.Win.UltraWinGrid.UltraGridColumn("DataMax")
         Dim MonedaB As Infragistics.Win.UltraWinGrid.UltraGridColumn = New Infragistics.Win.UltraWinGrid.UltraGridColumn("Moneda")
-        Dim canviMolt As Infragistics.Win.UltraWinGrid.UltraGridColumn = New Infragistics.Win.UltraWinGrid.UltraGridColumn("Canvi")
-        Dim EntladaData1 As Infragistics.Win.UltraWinGrid.UltraGridColumn = New Infragistics.Win.UltraWinGrid.UltraGridColumn("Compte")
+        Dim Canvi As Infragistics.Win.UltraWinGrid.UltraGridColumn = New Infragistics.Win.UltraWinGrid.UltraGridColumn("Canvi")
+        Dim Compte As Infragistics.Win.UltraWinGrid.UltraGridColumn = New Infragistics.Win.UltraWinGrid.UltraGridColumn("Compte")
         Dim appearance26 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
-        Dim EntladaData As Infragistics.Win.UltraWinGrid.UltraGridColumn = New Infragistics.Win.UltraWinGrid.UltraGridColumn("Clau")
+        Dim Clau As Infragistics.Win.UltraWinGrid.UltraGridColumn = New Infragistics.Win.UltraWinGrid.UltraGridColumn("Clau")
         Dim appearance27 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
         Dim Debit As Infragistics.Win.UltraWinGrid.UltraGridColumn = New Infragistics.Win.UltraWinGrid.UltraGridColumn("Debit")
         Dim appearance28 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
@@ -288,21 +288,21 @@ Partial Class Amortitzacions
         MonedaB.Header.VisiblePosition = 6
         MonedaB.Hidden = True
         MonedaB.Width = 26
-        canviMolt.Header.VisiblePosition = 15
-        canviMolt.Hidden = True
-        EntladaData1.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.Always
+        Canvi.Header.VisiblePosition = 15
+        Canvi.Hidden = True
+        Compte.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.Always
         appearance26.TextHAlignAsString = "Left"
-        EntladaData1.CellButtonAppearance = appearance26
-        EntladaData1.Header.VisiblePosition = 4
-        EntladaData1.Style = Infragistics.Win.UltraWinGrid.ColumnStyle.EditButton
-        EntladaData1.Width = 167
-        EntladaData.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.Always
+        Compte.CellButtonAppearance = appearance26
+        Compte.Header.VisiblePosition = 4
+        Compte.Style = Infragistics.Win.UltraWinGrid.ColumnStyle.EditButton
+        Compte.Width = 167
+        Clau.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.Always
         appearance27.TextHAlignAsString = "Left"
-        EntladaData.CellButtonAppearance = appearance27
-        EntladaData.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        EntladaData.Header.VisiblePosition = 2
-        EntladaData.Style = Infragistics.Win.UltraWinGrid.ColumnStyle.EditButton
-        EntladaData.Width = 24
+        Clau.CellButtonAppearance = appearance27
+        Clau.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
+        Clau.Header.VisiblePosition = 2
+        Clau.Style = Infragistics.Win.UltraWinGrid.ColumnStyle.EditButton
+        Clau.Width = 24
         Debit.AllowGroupBy = Infragistics.Win.DefaultableBoolean.[False]
         appearance28.TextHAlignAsString = "Right"
         Debit.CellAppearance = appearance28
@@ -383,7 +383,7 @@ Partial Class Amortitzacions
         Comentari1.Header.VisiblePosition = 34
         Comentari1.Hidden = True
         Comentari1.Width = 89
-        UltraGridBand1.Columns.AddRange(New Object() {NumAmortitzacio, Apunt, Dates, DataMax, MonedaB, canviMolt, EntladaData1, EntladaData, Debit, Venciment, Estat, Usuari, Credit, NomExercici, CentreCost1, id, Concepte1, Conciliat, DescCompte, Import1, Empresa, Descriptiu, Quota1, Tipus1, Quantitat1, Quota2, DataCompra, Valor, ImportCompra, CtaAm, DescCtaAm, CtaImm, DescCtaImm, Parada, Comentari1})
+        UltraGridBand1.Columns.AddRange(New Object() {NumAmortitzacio, Apunt, Dates, DataMax, MonedaB, Canvi, Compte, Clau, Debit, Venciment, Estat, Usuari, Credit, NomExercici, CentreCost1, id, Concepte1, Conciliat, DescCompte, Import1, Empresa, Descriptiu, Quota1, Tipus1, Quantitat1, Quota2, DataCompra, Valor, ImportCompra, CtaAm, DescCtaAm, CtaImm, DescCtaImm, Parada, Comentari1})
         Appearance24.BackColor = System.Drawing.Color.White
         Appearance24.FontData.BoldAsString = "True"
         Appearance24.FontData.SizeInPoints = 10.0!
