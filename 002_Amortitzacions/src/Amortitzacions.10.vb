@@ -210,8 +210,8 @@ Partial Public Class Amortitzacions
         If OmplirDsMajor("Select Sum(Coalesce(Credit,0))as Total From major Where (idempresa=" & GVIdEmpresa & ") And (NumAmortitzacio=" & NumeroSql(TXTNumAmortitzacio.Text.Replace(" ", "")) & str & " ) Group by NumAmortitzacio") Then
             If DSGralDades.ResumAmortitzacio.Rows.Count = 0 Then DSGralDades.ResumAmortitzacio.Rows.Add()
             ' Dates are stored as dd/MM/yyyy text, not as date values.
-            DSGralDades.ResumAmortitzacio.Rows(0).Item("DataIni") = CType(DataInicial.Value, Date).ToString("dd/MM/yyyy")
-            DSGralDades.ResumAmortitzacio.Rows(0).Item("DataFi") = CType(DataFinal.Value, Date).ToString("dd/MM/yyyy")
+            DSGralDades.ResumAmortitzacio.Rows(0).Item("DataIni") = DataInicial.Value.ToString("dd/MM/yyyy")
+            DSGralDades.ResumAmortitzacio.Rows(0).Item("DataFi") = DataFinal.Value.ToString("dd/MM/yyyy")
 
             If Not String.IsNullOrEmpty(TXTNumeroMesos.Text.Replace(" ", "")) Then
                 DSGralDades.ResumAmortitzacio.Rows(0).Item("NumMesos") = TXTNumeroMesos.Text
