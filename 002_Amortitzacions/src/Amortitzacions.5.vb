@@ -190,7 +190,7 @@ Partial Public Class Amortitzacions
                 Else 'Me.UGAmortitzacions.ActiveRow.Cells("Compte").Value <> ""
                     Try
                         If Not CType(Me.UGAmortitzacions.ActiveRow.Cells("Compte").EditorControl, Infragistics.Win.UltraWinMaskedEdit.UltraMaskedEdit).Text = "" Then
-                            txt = CStr(CType(Me.UGAmortitzacions.ActiveRow.Cells("Compte").EditorControl, Infragistics.Win.UltraWinMaskedEdit.UltraMaskedEdit).Text).Replace("_", "").Replace(" ", "")
+                            txt = CType(Me.UGAmortitzacions.ActiveRow.Cells("Compte").EditorControl, Infragistics.Win.UltraWinMaskedEdit.UltraMaskedEdit).Text.Replace("_", "").Replace(" ", "")
                             txt = txt.Replace(" ", "")
                             If Not String.IsNullOrEmpty(txt) Then
                                 num = CInt(txt)
@@ -208,7 +208,7 @@ Partial Public Class Amortitzacions
             Else
                 Try
                     If Not CType(Me.UGAmortitzacions.ActiveRow.Cells("Compte").EditorControl, Infragistics.Win.UltraWinMaskedEdit.UltraMaskedEdit).Text = "" Then
-                        txt = CStr(CType(Me.UGAmortitzacions.ActiveRow.Cells("Compte").EditorControl, Infragistics.Win.UltraWinMaskedEdit.UltraMaskedEdit).Text).Replace("_", "").Replace(" ", "")
+                        txt = CType(Me.UGAmortitzacions.ActiveRow.Cells("Compte").EditorControl, Infragistics.Win.UltraWinMaskedEdit.UltraMaskedEdit).Text.Replace("_", "").Replace(" ", "")
                         txt = txt.Replace(" ", "")
                         If Not String.IsNullOrEmpty(txt) Then
                             num = CInt(txt)

@@ -415,11 +415,11 @@ Partial Public Class Amortitzacions
             MaskEb = Me.TXTDescCompteIm
         End If
 
-        compte = Trim(CStr(Mask.Text))
+        compte = Trim(Mask.Text)
 
         ' A dot in the code is replaced by whatever establirZeros2 returns for that code.
-        If CStr(compte).Contains(".") Then
-            compte = (CStr(compte).Replace(".", Me.establirZeros2(compte)))
+        If compte.Contains(".") Then
+            compte = (compte.Replace(".", Me.establirZeros2(compte)))
         End If
 
         Mask.Text = compte
