@@ -381,9 +381,9 @@ Partial Public Class EntradaDades
     End Sub
     Private Sub DGVEditable_BeforePerformAction(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.BeforeUltraGridPerformActionEventArgs) Handles DGVEditable.BeforePerformAction
         Try
-            If e.UltraGridAction = CType(43, Infragistics.Win.UltraWinGrid.UltraGridAction) Then
-                ' Fcus is True only when the action about to run is action 43. Every other action
-                ' clears it.
+            If e.UltraGridAction = Infragistics.Win.UltraWinGrid.UltraGridAction.ExitEditMode Then
+                ' Fcus is True only when the action about to run is ExitEditMode. Every other
+                ' action clears it.
                 Fcus = True
             Else
                 Fcus = False

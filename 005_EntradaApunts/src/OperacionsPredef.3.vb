@@ -231,7 +231,7 @@ Partial Public Class OperacionsPredef
 
 
         ' Fcus is true only for this one action and is reset by any other action.
-        If e.UltraGridAction = 43 Then
+        If e.UltraGridAction = UltraGridAction.ExitEditMode Then
             Fcus = True
         Else
             Fcus = False
