@@ -74,8 +74,7 @@ Public Class DuplicarOpers
         End If
         If Not GVNomExercici = ExerciciFinal Then
             resposta = MsgBox("Està a punt de duplicar operació/ns de l'exercici " & GVNomExercici & " a l'exercici " & ExerciciFinal & ", vol continuar?", MsgBoxStyle.YesNo)
-            ' 7 is the No answer of a YesNo box.
-            If resposta = 7 Then Exit Sub
+            If resposta = MsgBoxResult.No Then Exit Sub
         End If
 
         Dim llistaOper As New List(Of String)

@@ -273,8 +273,7 @@ Partial Public Class OperacionsPredef
         ' goes on instead of throwing. It is set once the question is answered: the focus the
         ' question takes from the operation's number reloads the operation with a new adapter.
         dtAdapter.ContinueUpdateOnError = True
-        ' 6 is the Yes answer of MsgBox.
-        If Resp = 6 Then
+        If Resp = MsgBoxResult.Yes Then
             ' This walks from the last row down. AcceptChanges removes each deleted row, so the
             ' indexes still to visit do not shift.
             Cont = Me.DsMajorEdit.OpePredefi.Rows.Count - 1

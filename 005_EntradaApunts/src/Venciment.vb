@@ -244,9 +244,8 @@ Public Class Venciment
             If DsVenciment.HasChanges Then
                 Dim Msg As Integer
                 Msg = MsgBox("Guardar venciment abans de sortir?", MsgBoxStyle.YesNo)
-                ' 7 is the No answer. Both answers only set DialogResult for the caller; nothing
-                ' is written here.
-                If Msg = 7 Then
+                ' Both answers only set DialogResult for the caller; nothing is written here.
+                If Msg = MsgBoxResult.No Then
                     'No
                     DialogResult = DialogResult.No
                     Exit Sub
