@@ -195,7 +195,7 @@ Public Class AjudaConceptes
     ''' On close, writes the current node's key to ajuda(0) and its description to ajuda(1) in both
     ''' EntradaDades and OperacionsPredef. Any later step that blanks them wins.
     ''' </summary>
-    Private Sub AjudaCompte_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+    Private Sub AjudaConceptes_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
         Try
             If String.IsNullOrEmpty(Me.TrV.CurrentNode.Tag) Then
                 EntradaDades.ajuda(0) = ""
