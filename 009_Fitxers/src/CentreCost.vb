@@ -293,10 +293,9 @@ Public Class CentreCost
     End Sub
 
     Private Sub TxtCodi_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles TxtCodi.KeyDown
-        ' The code box accepts only digits. Key codes 48 to 57 are the top-row digits and 96 to
-        ' 105 the keypad digits, so pressing 7 gives 55 and is allowed. Backspace and F16 are
+        ' The code box accepts only digits, from the top row or the keypad. Backspace and F16 are
         ' allowed too. Any other key sets the flag, and KeyPress then drops the character.
-        If (e.KeyCode >= 48 And e.KeyCode <= 57) Or (e.KeyCode = Keys.Back) Or (e.KeyCode = Keys.F16) Or (e.KeyCode >= 96 And e.KeyCode <= 105) Then
+        If (e.KeyCode >= Keys.D0 And e.KeyCode <= Keys.D9) Or (e.KeyCode = Keys.Back) Or (e.KeyCode = Keys.F16) Or (e.KeyCode >= Keys.NumPad0 And e.KeyCode <= Keys.NumPad9) Then
             caracterErroni = False
         Else
             caracterErroni = True
