@@ -404,7 +404,7 @@ Public Class FiltreComptes
                     .PrintOptions.PaperSize = CrystalDecisions.Shared.PaperSize.PaperA4
                     .PrintOptions.PaperSource = CrystalDecisions.Shared.PaperSource.Auto
 
-                    .PrintToPrinter(CInt(nCopies), CBool(collated), CInt(fromPage), CInt(toPage))
+                    .PrintToPrinter(nCopies, collated, fromPage, toPage)
                 End With
             End If
         Catch ex As Exception
