@@ -519,7 +519,7 @@ endrestaula:
             ' The current image must be disposed first, because Image.FromFile keeps its file
             ' locked until then. The return value is ignored, so the copy is attempted even when
             ' the delete failed.
-            Dim res As Object = eliminaGifEspera()
+            eliminaGifEspera()
 
             sNomImatge = ofdGifEspera.FileName
             pbGifEspera.Image = Image.FromFile(sNomImatge)
