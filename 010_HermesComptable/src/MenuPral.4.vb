@@ -308,8 +308,8 @@ Partial Public Class MenuPral
         Dim valor As Boolean = False
         Try
             Dim versio As String = ""
-            Dim noed As XmlNode
-            Dim ene As XmlNodeList
+            Dim node As XmlNode
+            Dim nodes As XmlNodeList
             Dim documento As XmlDocument
             documento = New XmlDocument()
             ' No resolver, so DTDs and external entities in the file are not fetched.
@@ -319,18 +319,18 @@ Partial Public Class MenuPral
             Catch ex As Exception
                 Return False
             End Try
-            ene = documento.SelectNodes("/Versions")
+            nodes = documento.SelectNodes("/Versions")
 
-            For Each noed In ene
+            For Each node In nodes
                 If TipusDOC = 1 Then
                     ' Child nodes are read by position: 0 is the version, 1 the date, 2 an
                     ' optional error text.
-                    Dim VActual As Object = noed.ChildNodes.Item(0).InnerText
+                    Dim VActual As Object = node.ChildNodes.Item(0).InnerText
                     versioActual = VActual
-                    Dim dataN As Object = noed.ChildNodes.Item(1).InnerText
+                    Dim dataN As Object = node.ChildNodes.Item(1).InnerText
                     DataActual = CDate(dataN).ToString("yyyy/MM/dd")
                     Try
-                        Dim err As Object = noed.ChildNodes.Item(2).InnerText
+                        Dim err As Object = node.ChildNodes.Item(2).InnerText
                         If err <> "" Then
                             ErrorAct = True
                             msgErr = err
@@ -345,11 +345,11 @@ Partial Public Class MenuPral
                     valor = True
 
                 Else
-                    NovaVersio = noed.ChildNodes.Item(0).InnerText
-                    NovaData = CDate(noed.ChildNodes.Item(1).InnerText).ToString("yyyy/MM/dd")
+                    NovaVersio = node.ChildNodes.Item(0).InnerText
+                    NovaData = CDate(node.ChildNodes.Item(1).InnerText).ToString("yyyy/MM/dd")
                     valor = True
                 End If
-            Next noed
+            Next node
         Catch ex As XmlException
 
             Return False
