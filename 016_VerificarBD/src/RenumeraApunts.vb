@@ -38,7 +38,6 @@ Public Class RenumeraApunts
     ''' leaves only a button that closes the form.
     ''' </summary>
     Private Sub renumApunts()
-        Dim retorn As Boolean
         Label1.Visible = False
         ImgRellotge.Visible = True
         lEspera.Visible = True
@@ -48,7 +47,7 @@ Public Class RenumeraApunts
         Refresh()
         ImgRellotge.Refresh()
         'Primer hem d'omplir el dataset amb la select desitjada
-        retorn = OmplirDSGrup2()
+        OmplirDSGrup2()
 
         renumerarApuntsOperacions()
 
