@@ -16,10 +16,10 @@ Public Class RenumeraOperacions
     End Sub
 
     Private Sub bAccept_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bAccept.Click
-        Dim ImatgeAGuardar2 = My.Application.Info.DirectoryPath & "\Logos\espera.gif"
+        Dim FitxerIcona = My.Application.Info.DirectoryPath & "\Logos\espera.gif"
         ' If the file is missing, the designer's hourglass image stays.
         Try
-            Me.ImgRellotge.Image = Image.FromFile(CStr(ImatgeAGuardar2))
+            Me.ImgRellotge.Image = Image.FromFile(FitxerIcona)
         Catch ex As Exception
             'No exisiteix la imatge
         End Try
@@ -124,17 +124,17 @@ Public Class RenumeraOperacions
                 ' current Operacio, so an operation moved onto a number another operation still
                 ' holds is not merged with it.
                 con.ExecutaInsert("Update major set Operacio=" & i & " Where (idempresa=" & GlobalVars.GV.GVIdEmpresa & " And nomExercici='" & NomExerciciSql() & "') And " & RetornarId(CInt(DsVerificaMajor.Tables("MajorAgrupat2").Rows(i)("Operacio"))))
-                Dim vwven As Object = RetornarIdVenc(CInt(DsVerificaMajor.Tables("MajorAgrupat2").Rows(i)("Operacio")))
+                Dim filtreVenc As String = RetornarIdVenc(CInt(DsVerificaMajor.Tables("MajorAgrupat2").Rows(i)("Operacio")))
                 ' " () " means the operation has no due-date rows, so there is nothing to update.
-                If vwven <> " () " Then
-                    con.ExecutaInsert("Update venciment set Operacio=" & i & " Where (idempresa=" & GlobalVars.GV.GVIdEmpresa & " And nomExercici='" & NomExerciciSql() & "') And " & vwven)
+                If filtreVenc <> " () " Then
+                    con.ExecutaInsert("Update venciment set Operacio=" & i & " Where (idempresa=" & GlobalVars.GV.GVIdEmpresa & " And nomExercici='" & NomExerciciSql() & "') And " & filtreVenc)
                 End If
             Next
         Else
             For i As Integer = 0 To DsVerificaMajor.Tables("MajorAgrupat2").Rows.Count - 1
-                Dim vwven As Object = RetornarIdVenc(CInt(DsVerificaMajor.Tables("MajorAgrupat2").Rows(i)("Operacio")))
-                If vwven <> " () " Then
-                    con.ExecutaInsert("Update venciment set Operacio=" & i + 1 & " Where (idempresa=" & GlobalVars.GV.GVIdEmpresa & " And nomExercici='" & NomExerciciSql() & "') And " & vwven)
+                Dim filtreVenc As String = RetornarIdVenc(CInt(DsVerificaMajor.Tables("MajorAgrupat2").Rows(i)("Operacio")))
+                If filtreVenc <> " () " Then
+                    con.ExecutaInsert("Update venciment set Operacio=" & i + 1 & " Where (idempresa=" & GlobalVars.GV.GVIdEmpresa & " And nomExercici='" & NomExerciciSql() & "') And " & filtreVenc)
                 End If
                 con.ExecutaInsert("Update major set Operacio=" & i + 1 & " Where (idempresa=" & GlobalVars.GV.GVIdEmpresa & " And nomExercici='" & NomExerciciSql() & "') And " & RetornarId(CInt(DsVerificaMajor.Tables("MajorAgrupat2").Rows(i)("Operacio"))))
             Next
