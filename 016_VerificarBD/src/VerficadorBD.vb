@@ -49,7 +49,7 @@ Public Class VerficadorBD
         ' If the gif is missing, the designer's hourglass image stays.
         Dim ArxImatge = My.Application.Info.DirectoryPath + "\Logos\espera.gif"
         Try
-            ImgRellotge.Image = CType(Image.FromFile(ArxImatge), Image)
+            ImgRellotge.Image = Image.FromFile(ArxImatge)
         Catch ex As Exception
         End Try
         BTVerificar.Visible = False
@@ -178,7 +178,7 @@ Public Class VerficadorBD
                             CampBd = New CampsBD(lector.GetValue(0), lector.GetValue(1), lector.GetValue(2), lector.GetValue(3), lector.GetValue(4), lector.GetValue(5))
                             ' Keyed by column name, so Contains below matches by name. Collection
                             ' keys are case-insensitive.
-                            Valors.Add(CampBd, CType(lector.GetString(0), String))
+                            Valors.Add(CampBd, lector.GetString(0))
                         Catch ex As Exception
                         End Try
                         k += 1
