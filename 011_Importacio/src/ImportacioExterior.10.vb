@@ -51,8 +51,8 @@ Partial Public Class ImportacioExterior
         Dim Rw As DataRow
         Dim Deute As Decimal = 0
         Dim Haver As Decimal = 0
-        Dim Costums As String = ""
-        Dim CostumsN1 As Integer = 0
+        Dim ExerciciAnterior As String = ""
+        Dim NumGrup As Integer = 0
         ' A VB upper bound of Columns.Count, taken before BorrarSiIva is added, gives exactly one
         ' slot per column once that column exists.
         Dim Array(ds.Tables("LlibreMajor").Columns.Count) As Object
@@ -77,7 +77,7 @@ Partial Public Class ImportacioExterior
                         ' the Select order becomes two groups. A null Operacio or NomExercici
                         ' makes this comparison throw, which ends the whole pass through the outer
                         ' Try.
-                        If Fila = Rw1.Item("Operacio") And Costums = Rw1.Item("NomExercici") Then
+                        If Fila = Rw1.Item("Operacio") And ExerciciAnterior = Rw1.Item("NomExercici") Then
                             Try
                                 ' A null Debit or Credit fails the addition and counts as zero.
                                 Deute = Deute + Rw1.Item("Debit")
@@ -93,22 +93,22 @@ Partial Public Class ImportacioExterior
 
                         Else
                             If Fila = 0 Then
-                                CostumsN1 = 0
+                                NumGrup = 0
                             Else
-                                CostumsN1 += 1
+                                NumGrup += 1
                             End If
                             If Not Fila = 0 Then
                                 Try
-                                    ds.Tables("LlibreMajor").Select("(Operacio=" & Fila & " and BorrarSiIva=(15 +" & CostumsN1 & ")) and NomExercici='" & Rw1.Item("NomExercici") & "'", "")(0).Item("Debit") = Deute
+                                    ds.Tables("LlibreMajor").Select("(Operacio=" & Fila & " and BorrarSiIva=(15 +" & NumGrup & ")) and NomExercici='" & Rw1.Item("NomExercici") & "'", "")(0).Item("Debit") = Deute
                                 Catch ex As Exception
                                 End Try
                                 Try
-                                    ds.Tables("LlibreMajor").Select("(Operacio=" & Fila & " and BorrarSiIva=(15 +" & CostumsN1 & ")) and NomExercici='" & Rw1.Item("NomExercici") & "'", "")(0).Item("Credit") = Haver
+                                    ds.Tables("LlibreMajor").Select("(Operacio=" & Fila & " and BorrarSiIva=(15 +" & NumGrup & ")) and NomExercici='" & Rw1.Item("NomExercici") & "'", "")(0).Item("Credit") = Haver
                                 Catch ex As Exception
                                 End Try
                             End If
 
-                            CostumsN1 += 1
+                            NumGrup += 1
                             Deute = 0
                             Haver = 0
                             Try
@@ -125,16 +125,16 @@ Partial Public Class ImportacioExterior
 
                             ' A marker of 15 or more flags a group's head line. It is kept apart
                             ' from 10 for merged lines and 5 for copied lines.
-                            Rw1.Item("BorrarSiIva") = 15 + CostumsN1
+                            Rw1.Item("BorrarSiIva") = 15 + NumGrup
                             Rw1.EndEdit()
                             Fila = Rw1.Item("Operacio")
-                            Costums = Rw1.Item("NomExercici")
+                            ExerciciAnterior = Rw1.Item("NomExercici")
                         End If
 
                         ' The column is fresh, so only the head line just marked has a value here.
                         ' Later lines of the same group are still null.
                         If Not Rw1.Item("BorrarSiIva") Is DBNull.Value Then
-                            If Rw1.Item("BorrarSiIva") = 15 + CostumsN1 Then
+                            If Rw1.Item("BorrarSiIva") = 15 + NumGrup Then
                                 Rw1.Item("Debit") = Deute
                                 Rw1.Item("credit") = Haver
                                 Rw1.EndEdit()
@@ -144,14 +144,14 @@ Partial Public Class ImportacioExterior
                                 ' far.
                                 If Not Fila = 0 Then
                                     Try
-                                        ds.Tables("LlibreMajor").Select("(Operacio=" & Fila & " and BorrarSiIva=(15 +" & CostumsN1 & ")) and NomExercici='" & Rw1.Item("NomExercici") & "'", "")(0).Item("Debit") = Deute
-                                        ds.Tables("LlibreMajor").Select("(Operacio=" & Fila & " and BorrarSiIva=(15 +" & CostumsN1 & ")) and NomExercici='" & Rw1.Item("NomExercici") & "'", "")(0).EndEdit()
+                                        ds.Tables("LlibreMajor").Select("(Operacio=" & Fila & " and BorrarSiIva=(15 +" & NumGrup & ")) and NomExercici='" & Rw1.Item("NomExercici") & "'", "")(0).Item("Debit") = Deute
+                                        ds.Tables("LlibreMajor").Select("(Operacio=" & Fila & " and BorrarSiIva=(15 +" & NumGrup & ")) and NomExercici='" & Rw1.Item("NomExercici") & "'", "")(0).EndEdit()
                                     Catch ex As Exception
                                     End Try
 
                                     Try
-                                        ds.Tables("LlibreMajor").Select("(Operacio=" & Fila & " and BorrarSiIva=(15 +" & CostumsN1 & ")) and NomExercici='" & Rw1.Item("NomExercici") & "'", "")(0).Item("Credit") = Haver
-                                        ds.Tables("LlibreMajor").Select("(Operacio=" & Fila & " and BorrarSiIva=(15 +" & CostumsN1 & ")) and NomExercici='" & Rw1.Item("NomExercici") & "'", "")(0).EndEdit()
+                                        ds.Tables("LlibreMajor").Select("(Operacio=" & Fila & " and BorrarSiIva=(15 +" & NumGrup & ")) and NomExercici='" & Rw1.Item("NomExercici") & "'", "")(0).Item("Credit") = Haver
+                                        ds.Tables("LlibreMajor").Select("(Operacio=" & Fila & " and BorrarSiIva=(15 +" & NumGrup & ")) and NomExercici='" & Rw1.Item("NomExercici") & "'", "")(0).EndEdit()
                                     Catch ex As Exception
                                     End Try
                                 End If
@@ -162,13 +162,13 @@ Partial Public Class ImportacioExterior
                         Else
                             If Not Fila = 0 Then
                                 Try
-                                    ds.Tables("LlibreMajor").Select("(Operacio=" & Fila & " and BorrarSiIva=(15 +" & CostumsN1 & ")) and NomExercici='" & Rw1.Item("NomExercici") & "'", "")(0).Item("Debit") = Deute
-                                    ds.Tables("LlibreMajor").Select("(Operacio=" & Fila & " and BorrarSiIva=(15 +" & CostumsN1 & ")) and NomExercici='" & Rw1.Item("NomExercici") & "'", "")(0).EndEdit()
+                                    ds.Tables("LlibreMajor").Select("(Operacio=" & Fila & " and BorrarSiIva=(15 +" & NumGrup & ")) and NomExercici='" & Rw1.Item("NomExercici") & "'", "")(0).Item("Debit") = Deute
+                                    ds.Tables("LlibreMajor").Select("(Operacio=" & Fila & " and BorrarSiIva=(15 +" & NumGrup & ")) and NomExercici='" & Rw1.Item("NomExercici") & "'", "")(0).EndEdit()
                                 Catch ex As Exception
                                 End Try
                                 Try
-                                    ds.Tables("LlibreMajor").Select("(Operacio=" & Fila & " and BorrarSiIva=(15 +" & CostumsN1 & ")) and NomExercici='" & Rw1.Item("NomExercici") & "'", "")(0).Item("Credit") = Haver
-                                    ds.Tables("LlibreMajor").Select("(Operacio=" & Fila & " and BorrarSiIva=(15 +" & CostumsN1 & ")) and NomExercici='" & Rw1.Item("NomExercici") & "'", "")(0).EndEdit()
+                                    ds.Tables("LlibreMajor").Select("(Operacio=" & Fila & " and BorrarSiIva=(15 +" & NumGrup & ")) and NomExercici='" & Rw1.Item("NomExercici") & "'", "")(0).Item("Credit") = Haver
+                                    ds.Tables("LlibreMajor").Select("(Operacio=" & Fila & " and BorrarSiIva=(15 +" & NumGrup & ")) and NomExercici='" & Rw1.Item("NomExercici") & "'", "")(0).EndEdit()
                                 Catch ex As Exception
                                 End Try
                             End If
@@ -211,13 +211,13 @@ Partial Public Class ImportacioExterior
 
         End Try
 
-        ' The state is reset for the sales pass. Costums keeps the last fiscal year seen.
+        ' The state is reset for the sales pass. ExerciciAnterior keeps the last fiscal year seen.
         Compte = 0
         Array.Clear(Array, 0, Array.Length)
         Deute = 0
         Haver = 0
         Fila = 0
-        CostumsN1 = 0
+        NumGrup = 0
         Try
             Compte = rutines.GetCompteImpostVendes()
 
@@ -225,7 +225,7 @@ Partial Public Class ImportacioExterior
             If Compte <> 0 Then
                 If ds.Tables("LlibreMajor").Select("Compte=" & Compte, "").Length > 1 Then
                     For Each Rw1 In ds.Tables("LlibreMajor").Select("Compte=" & Compte, "")
-                        If Fila = Rw1.Item("Operacio") And Costums = Rw1.Item("NomExercici") Then
+                        If Fila = Rw1.Item("Operacio") And ExerciciAnterior = Rw1.Item("NomExercici") Then
                             Try
                                 Deute = Deute + Rw1.Item("Debit")
                             Catch ex As Exception
@@ -239,22 +239,22 @@ Partial Public Class ImportacioExterior
                             End Try
                         Else
                             If Fila = 0 Then
-                                CostumsN1 = 0
+                                NumGrup = 0
                             Else
-                                CostumsN1 += 1
+                                NumGrup += 1
                             End If
                             If Not Fila = 0 Then
                                 Try
-                                    ds.Tables("LlibreMajor").Select("(Operacio=" & Fila & " and BorrarSiIva=(15 +" & CostumsN1 & ")) and NomExercici='" & Rw1.Item("NomExercici") & "'", "")(0).Item("Debit") = Deute
+                                    ds.Tables("LlibreMajor").Select("(Operacio=" & Fila & " and BorrarSiIva=(15 +" & NumGrup & ")) and NomExercici='" & Rw1.Item("NomExercici") & "'", "")(0).Item("Debit") = Deute
                                 Catch ex As Exception
                                 End Try
 
                                 Try
-                                    ds.Tables("LlibreMajor").Select("(Operacio=" & Fila & " and BorrarSiIva=(15 +" & CostumsN1 & ")) and NomExercici='" & Rw1.Item("NomExercici") & "'", "")(0).Item("Credit") = Haver
+                                    ds.Tables("LlibreMajor").Select("(Operacio=" & Fila & " and BorrarSiIva=(15 +" & NumGrup & ")) and NomExercici='" & Rw1.Item("NomExercici") & "'", "")(0).Item("Credit") = Haver
                                 Catch ex As Exception
                                 End Try
                             End If
-                            CostumsN1 += 1
+                            NumGrup += 1
                             Deute = 0
                             Haver = 0
                             Try
@@ -269,27 +269,27 @@ Partial Public Class ImportacioExterior
 
                             End Try
 
-                            Rw1.Item("BorrarSiIva") = 15 + CostumsN1
+                            Rw1.Item("BorrarSiIva") = 15 + NumGrup
                             Rw1.EndEdit()
                             Fila = Rw1.Item("Operacio")
-                            Costums = Rw1.Item("NomExercici")
+                            ExerciciAnterior = Rw1.Item("NomExercici")
                         End If
 
                         If Not Rw1.Item("BorrarSiIva") Is DBNull.Value Then
-                            If Rw1.Item("BorrarSiIva") = 15 + CostumsN1 Then
+                            If Rw1.Item("BorrarSiIva") = 15 + NumGrup Then
                                 Rw1.Item("Debit") = Deute
                                 Rw1.Item("credit") = Haver
                                 Rw1.EndEdit()
                             Else
                                 If Not Fila = 0 Then
                                     Try
-                                        ds.Tables("LlibreMajor").Select("(Operacio=" & Fila & " and BorrarSiIva=(15 +" & CostumsN1 & ")) and NomExercici='" & Rw1.Item("NomExercici") & "'", "")(0).Item("Debit") = Deute
-                                        ds.Tables("LlibreMajor").Select("(Operacio=" & Fila & " and BorrarSiIva=(15 +" & CostumsN1 & ")) and NomExercici='" & Rw1.Item("NomExercici") & "'", "")(0).EndEdit()
+                                        ds.Tables("LlibreMajor").Select("(Operacio=" & Fila & " and BorrarSiIva=(15 +" & NumGrup & ")) and NomExercici='" & Rw1.Item("NomExercici") & "'", "")(0).Item("Debit") = Deute
+                                        ds.Tables("LlibreMajor").Select("(Operacio=" & Fila & " and BorrarSiIva=(15 +" & NumGrup & ")) and NomExercici='" & Rw1.Item("NomExercici") & "'", "")(0).EndEdit()
                                     Catch ex As Exception
                                     End Try
                                     Try
-                                        ds.Tables("LlibreMajor").Select("(Operacio=" & Fila & " and BorrarSiIva=(15 +" & CostumsN1 & ")) and NomExercici='" & Rw1.Item("NomExercici") & "'", "")(0).Item("Credit") = Haver
-                                        ds.Tables("LlibreMajor").Select("(Operacio=" & Fila & " and BorrarSiIva=(15 +" & CostumsN1 & ")) and NomExercici='" & Rw1.Item("NomExercici") & "'", "")(0).EndEdit()
+                                        ds.Tables("LlibreMajor").Select("(Operacio=" & Fila & " and BorrarSiIva=(15 +" & NumGrup & ")) and NomExercici='" & Rw1.Item("NomExercici") & "'", "")(0).Item("Credit") = Haver
+                                        ds.Tables("LlibreMajor").Select("(Operacio=" & Fila & " and BorrarSiIva=(15 +" & NumGrup & ")) and NomExercici='" & Rw1.Item("NomExercici") & "'", "")(0).EndEdit()
                                     Catch ex As Exception
                                     End Try
                                 End If
@@ -298,14 +298,14 @@ Partial Public Class ImportacioExterior
                         Else
                             If Not Fila = 0 Then
                                 Try
-                                    ds.Tables("LlibreMajor").Select("(Operacio=" & Fila & " and BorrarSiIva=(15 +" & CostumsN1 & ")) and NomExercici='" & Rw1.Item("NomExercici") & "'", "")(0).Item("Debit") = Deute
-                                    ds.Tables("LlibreMajor").Select("(Operacio=" & Fila & " and BorrarSiIva=(15 +" & CostumsN1 & ")) and NomExercici='" & Rw1.Item("NomExercici") & "'", "")(0).EndEdit()
+                                    ds.Tables("LlibreMajor").Select("(Operacio=" & Fila & " and BorrarSiIva=(15 +" & NumGrup & ")) and NomExercici='" & Rw1.Item("NomExercici") & "'", "")(0).Item("Debit") = Deute
+                                    ds.Tables("LlibreMajor").Select("(Operacio=" & Fila & " and BorrarSiIva=(15 +" & NumGrup & ")) and NomExercici='" & Rw1.Item("NomExercici") & "'", "")(0).EndEdit()
                                 Catch ex As Exception
                                 End Try
 
                                 Try
-                                    ds.Tables("LlibreMajor").Select("(Operacio=" & Fila & " and BorrarSiIva=(15 +" & CostumsN1 & ")) and NomExercici='" & Rw1.Item("NomExercici") & "'", "")(0).Item("Credit") = Haver
-                                    ds.Tables("LlibreMajor").Select("(Operacio=" & Fila & " and BorrarSiIva=(15 +" & CostumsN1 & ")) and NomExercici='" & Rw1.Item("NomExercici") & "'", "")(0).EndEdit()
+                                    ds.Tables("LlibreMajor").Select("(Operacio=" & Fila & " and BorrarSiIva=(15 +" & NumGrup & ")) and NomExercici='" & Rw1.Item("NomExercici") & "'", "")(0).Item("Credit") = Haver
+                                    ds.Tables("LlibreMajor").Select("(Operacio=" & Fila & " and BorrarSiIva=(15 +" & NumGrup & ")) and NomExercici='" & Rw1.Item("NomExercici") & "'", "")(0).EndEdit()
                                 Catch ex As Exception
                                 End Try
                             End If
