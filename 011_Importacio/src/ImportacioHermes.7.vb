@@ -12,7 +12,6 @@ Partial Public Class ImportacioHermes
 #Region "Guardar"
     Private Sub GuardarBDMajor(ByRef ConsultaInstr As String)
         'Insert a la bd major
-        Dim Qre As Integer = 0
         If ConsultaInstr = "" Then Exit Sub
         LProcesActual.Refresh()
         If DsGral2.HasChanges And hihaMajor = False Then
@@ -94,7 +93,6 @@ Partial Public Class ImportacioHermes
     End Sub
     Private Sub guardarBdPlaCompte(ByRef ConsultaInstr As String)
         Dim StrCamps As String
-        Dim Qre As Integer = 0
         StrCamps = "(Compte, Designacio, CompteSuperior, Multi, Actiu, Adreca, Poblacio, Banc, IdEmpresa, CompteBanc, NomExercici, Id, FormaPagament, Telefon, Mobil, Fax, Mail, Comentari, NRT, NomFiscal) "
         If ConsultaInstr = "" Then Exit Sub
         LProcesActual.Refresh()
