@@ -1190,12 +1190,12 @@ Public Class ImpFormatBancs
             Try
                 If Ds.PlaCompte.Select("Compte='" & Ds.Venciments.Rows(iii)("Compte") & "'", "").Length > 0 Then
                     deutors.Add(New Dictionary(Of String, String))
-                    Dim ntsoW As String = Ds.Venciments.Rows(iii)("Compte")
+                    Dim compteDeutor As String = Ds.Venciments.Rows(iii)("Compte")
 
                     ' deutors is a VB Collection and so is 1-based, which makes deutors(iii + 1)
                     ' the dictionary just added for row iii. This holds only because every row
                     ' either adds one entry or returns, so no row is skipped.
-                    deutors(iii + 1).Add("compte", ntsoW)     ' el numero de compte no el tractem com a numeric
+                    deutors(iii + 1).Add("compte", compteDeutor)     ' el numero de compte no el tractem com a numeric
                     ' Math.Round uses banker's rounding here, so 10.125 becomes 10.12 and 10.135
                     ' becomes 10.14. The rounded amount feeds both the debtor entry and
                     ' totalOpers, which becomes CtrlSum.
@@ -1207,28 +1207,28 @@ Public Class ImpFormatBancs
 
                     deutors(iii + 1).Add("dataVenc", dataVenc0)
 
-                    Dim idMyq As String = Ds.Venciments.Rows(iii)("id")
-                    deutors(iii + 1).Add("idVen", idMyq)
+                    Dim idVenciment As String = Ds.Venciments.Rows(iii)("id")
+                    deutors(iii + 1).Add("idVen", idVenciment)
 
-                    Dim idx As String = Ds.PlaCompte.Select("Compte=" & ntsoW, "")(0)("Id")
+                    Dim idx As String = Ds.PlaCompte.Select("Compte=" & compteDeutor, "")(0)("Id")
                     deutors(iii + 1).Add("id", idx)
 
-                    Dim pobl As String = Ds.PlaCompte.Select("Compte=" & ntsoW, "")(0)("Poblacio").ToString
+                    Dim pobl As String = Ds.PlaCompte.Select("Compte=" & compteDeutor, "")(0)("Poblacio").ToString
                     deutors(iii + 1).Add("poblacio", pobl)
 
-                    Dim adres = Ds.PlaCompte.Select("Compte=" & ntsoW, "")(0)("Adreca").ToString
+                    Dim adres = Ds.PlaCompte.Select("Compte=" & compteDeutor, "")(0)("Adreca").ToString
                     deutors(iii + 1).Add("adres", adres)
 
-                    Dim desig As String = Ds.PlaCompte.Select("Compte=" & ntsoW, "")(0)("Designacio").ToString
+                    Dim desig As String = Ds.PlaCompte.Select("Compte=" & compteDeutor, "")(0)("Designacio").ToString
                     deutors(iii + 1).Add("nom", desig)
 
-                    Dim nrti As String = Ds.PlaCompte.Select("Compte=" & ntsoW, "")(0)("NRT").ToString
+                    Dim nrti As String = Ds.PlaCompte.Select("Compte=" & compteDeutor, "")(0)("NRT").ToString
                     deutors(iii + 1).Add("nrt", nrti)
 
-                    Dim FPag As String = Ds.PlaCompte.Select("Compte=" & ntsoW, "")(0)("FormaPagament").ToString
+                    Dim FPag As String = Ds.PlaCompte.Select("Compte=" & compteDeutor, "")(0)("FormaPagament").ToString
                     deutors(iii + 1).Add("fpag", FPag)
 
-                    Dim bic_rem As String = Ds.PlaCompte.Select("Compte=" & ntsoW, "")(0)("Swift").ToString
+                    Dim bic_rem As String = Ds.PlaCompte.Select("Compte=" & compteDeutor, "")(0)("Swift").ToString
 
                     ' A debtor with no Swift of its own takes the BIC of its bank row in Bancs.
                     If bic_rem = "" Then
