@@ -1272,7 +1272,7 @@ Public Class ImpFormatBancs
 
     '  Tractament de generació de format SEPA per a transferències
     Public Function generaSEPAtransfe(ByRef errormsg As String, ByVal tipus As TIPUS_SEPA, ByVal ruta As String, ByVal nomFitxer As String) As Boolean
-        Dim errora As Boolean = False   '  per a fer el llambuix a l'interface Usuari.
+        Dim correcte As Boolean = False   '  per a fer el llambuix a l'interface Usuari.
 
         Try
             Dim mySepa As New Document         ' Document 
@@ -1290,11 +1290,11 @@ Public Class ImpFormatBancs
 
             mySepa.CstmrCdtTrfInitn = New CustomerCreditTransferInitiationV03  '  definim peça principal d'inicitacio de transferencia
             With mySepa.CstmrCdtTrfInitn
-                errora = ompleCapsalera(mySepa, idTransfe, tipus)
-                If errora = True Then   ' capçalera ok
+                correcte = ompleCapsalera(mySepa, idTransfe, tipus)
+                If correcte = True Then   ' capçalera ok
                     ReDim .PmtInf(0)
-                    errora = ompleInfoPagament(mySepa, Ds.Venciments.Rows.Count, tipus, idTransfe)
-                    If errora = True Then   ' Informació pagament ok
+                    correcte = ompleInfoPagament(mySepa, Ds.Venciments.Rows.Count, tipus, idTransfe)
+                    If correcte = True Then   ' Informació pagament ok
                         ' ReDim takes an upper bound, not a length, so the array gets Count + 1
                         ' slots.
                         ReDim .PmtInf(0).CdtTrfTxInf(Ds.Venciments.Rows.Count)
@@ -1312,13 +1312,13 @@ Public Class ImpFormatBancs
                 End If
             End With
 
-            If errora = True Then errora = TRFgeneraXML(mySepa, idTransfe, ruta, nomFitxer, errormsg)
+            If correcte = True Then correcte = TRFgeneraXML(mySepa, idTransfe, ruta, nomFitxer, errormsg)
 
         Catch ex As Exception
             errormsg = "Error inesperat en generar SEPA xml: " & ex.Message
-            errora = False
+            correcte = False
         End Try
-        Return errora
+        Return correcte
     End Function
 
     '  Tractament de generació de format SEPA capçalera de document
