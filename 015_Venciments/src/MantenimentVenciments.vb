@@ -205,8 +205,7 @@ Public Class MantenimentVenciments
 
         If DsGral.HasChanges Then
             resposta = MsgBox("Guardar abans de sortir?", MsgBoxStyle.YesNo)
-            ' 6 is the value MsgBox returns for Yes.
-            If resposta = 6 Then
+            If resposta = MsgBoxResult.Yes Then
                 Guardar()
             End If
         End If
@@ -765,7 +764,7 @@ Public Class MantenimentVenciments
             MsgBox("No es pot suprimir per que no hi ha cap venciment seleccionat")
         Else
             resposta = MsgBox("S'esborrarà la fila seleccionada, vol continuar?", MsgBoxStyle.YesNo)
-            If resposta = 6 Then
+            If resposta = MsgBoxResult.Yes Then
                 eliminat = False
                 cnt = 0
                 Do While cnt < DsGral.Venciments.Rows.Count And eliminat = False

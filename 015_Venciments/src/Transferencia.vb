@@ -864,7 +864,7 @@ Public Class Transferencia
 
     ''' <summary>
     ''' Asks whether to mark the ticked transfers as issued, and optionally posts ledger entries
-    ''' first. MsgBox returns 6 for Yes. Whatever the answers, the method ends with netejaTot, so
+    ''' first. Whatever the answers, the method ends with netejaTot, so
     ''' the grid and selection are always cleared.
     ''' </summary>
     Public Sub marcarXec()
@@ -876,11 +876,11 @@ Public Class Transferencia
 
         resp = MsgBox("Marcar transferències com a emeses?", MsgBoxStyle.YesNo)
 
-        If resp = 6 Then
+        If resp = MsgBoxResult.Yes Then
             errorGeneraAuto = False
             resp2 = 0
             resp2 = MsgBox("Generar apunts comptables automàticament?", MsgBoxStyle.YesNo)
-            If resp2 = 6 Then
+            If resp2 = MsgBoxResult.Yes Then
                 If Not DSGenAuto.Bancs.Rows.Count <= 0 Then
                     If Not DSGenAuto.Bancs.Rows(0)("ComptePlaCompte") Is DBNull.Value Then
                         If Not String.IsNullOrEmpty(DSGenAuto.Bancs.Rows(0)("ComptePlaCompte")) Then
@@ -1020,7 +1020,7 @@ Public Class Transferencia
 
             If errorGeneraAuto Then
                 resp = MsgBox("No s'ha pogut generar les operacions automàticament, marcar xecs com a emesos igualment?", MsgBoxStyle.YesNo)
-                If resp = 6 Then
+                If resp = MsgBoxResult.Yes Then
                     For con = 0 To DgVisor.Rows.Count - 1
                         Dim hi As Boolean = DgVisor.Rows(con).Cells("ImprimirXec").Value = 1
                         If hi Then

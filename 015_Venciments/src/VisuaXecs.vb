@@ -473,12 +473,11 @@ Public Class VisuaXecs
         Dim des As Boolean = False
         Dim genAuto As Integer = 0
         Dim marcarDesmarcar As Integer = 0
-        ' MsgBox returns 6 for Yes.
         marcarDesmarcar = MsgBox("Marcar xecs com a emesos?", MsgBoxStyle.YesNo)
-        If marcarDesmarcar = 6 Then
+        If marcarDesmarcar = MsgBoxResult.Yes Then
             numXecUsr = InputBox("Introdueix el número del xec:", "Número de xec")
             genAuto = MsgBox("Generar apunts comptables automàticament?", MsgBoxStyle.YesNo)
-            If genAuto = 6 Then
+            If genAuto = MsgBoxResult.Yes Then
                 If DSGenAuto.Bancs.Rows.Count > 0 Then
                     ' Entries can be generated only if the bank chosen in the dialog has a plan
                     ' account set.
@@ -566,7 +565,7 @@ Public Class VisuaXecs
             End If
             If des = True Then
                 marcarDesmarcar = MsgBox("No s'ha pogut generar les operacions automàticament, marcar xecs com a emesos igualment?", MsgBoxStyle.YesNo)
-                If marcarDesmarcar = 6 Then
+                If marcarDesmarcar = MsgBoxResult.Yes Then
                     GuardarXec()
                 End If
             Else
