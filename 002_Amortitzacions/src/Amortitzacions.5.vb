@@ -287,8 +287,8 @@ Partial Public Class Amortitzacions
 
         AjudesPetites.Valors.natejarVars()
 
-        Me.UGAmortitzacions.PerformAction(CType(3, Infragistics.Win.UltraWinGrid.UltraGridAction), True, True)
-        Me.UGAmortitzacions.PerformAction(CType(24, Infragistics.Win.UltraWinGrid.UltraGridAction), True, True)
+        Me.UGAmortitzacions.PerformAction(Infragistics.Win.UltraWinGrid.UltraGridAction.NextCell, True, True)
+        Me.UGAmortitzacions.PerformAction(Infragistics.Win.UltraWinGrid.UltraGridAction.EnterEditMode, True, True)
     End Sub
     Private Sub treureFilesCMTM()
 

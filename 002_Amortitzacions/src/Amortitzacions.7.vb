@@ -60,7 +60,7 @@ Partial Public Class Amortitzacions
                 If UGAmortitzacions.ActiveRow.Cells.Item("Compte").Value Is DBNull.Value Then
                     If Not Fcus Then
                         e.Cancel = True
-                        UGAmortitzacions.PerformAction(24, True, True)
+                        UGAmortitzacions.PerformAction(Infragistics.Win.UltraWinGrid.UltraGridAction.EnterEditMode, True, True)
                     End If
                 Else
                     Try
@@ -71,7 +71,7 @@ Partial Public Class Amortitzacions
                         Or UGAmortitzacions.ActiveRow.Cells.Item("Compte").Value = "" Then
                             If Not Fcus Then
                                 e.Cancel = True
-                                UGAmortitzacions.PerformAction(24, True, True)
+                                UGAmortitzacions.PerformAction(Infragistics.Win.UltraWinGrid.UltraGridAction.EnterEditMode, True, True)
                             End If
                         Else
                         End If
@@ -79,7 +79,7 @@ Partial Public Class Amortitzacions
                     Catch ex As System.InvalidCastException
                         If Not Fcus Then
                             e.Cancel = True
-                            UGAmortitzacions.PerformAction(24, True, True)
+                            UGAmortitzacions.PerformAction(Infragistics.Win.UltraWinGrid.UltraGridAction.EnterEditMode, True, True)
                         End If
                     End Try
 
@@ -88,7 +88,7 @@ Partial Public Class Amortitzacions
                 If UGAmortitzacions.ActiveRow.Cells.Item("Compte").Value Is DBNull.Value Then
                     If Not Fcus Then
                         e.Cancel = True
-                        UGAmortitzacions.PerformAction(24, True, True)
+                        UGAmortitzacions.PerformAction(Infragistics.Win.UltraWinGrid.UltraGridAction.EnterEditMode, True, True)
                     End If
                 Else
                     Try
@@ -96,7 +96,7 @@ Partial Public Class Amortitzacions
                         Or UGAmortitzacions.ActiveRow.Cells.Item("Compte").Value = "" Then
                             If Not Fcus Then
                                 e.Cancel = True
-                                UGAmortitzacions.PerformAction(24, True, True)
+                                UGAmortitzacions.PerformAction(Infragistics.Win.UltraWinGrid.UltraGridAction.EnterEditMode, True, True)
                             End If
                         Else
                             ' An account that has children in PlaCompte is not a posting account,
@@ -105,7 +105,7 @@ Partial Public Class Amortitzacions
                             "").Length > 0 Then
                                 If Not Fcus Then
                                     e.Cancel = True
-                                    UGAmortitzacions.PerformAction(24, True, True)
+                                    UGAmortitzacions.PerformAction(Infragistics.Win.UltraWinGrid.UltraGridAction.EnterEditMode, True, True)
                                 End If
                             End If
                         End If
@@ -113,7 +113,7 @@ Partial Public Class Amortitzacions
                     Catch ex As System.InvalidCastException
                         If Not Fcus Then
                             e.Cancel = True
-                            UGAmortitzacions.PerformAction(24, True, True)
+                            UGAmortitzacions.PerformAction(Infragistics.Win.UltraWinGrid.UltraGridAction.EnterEditMode, True, True)
                         End If
                     End Try
                 End If
@@ -122,7 +122,7 @@ Partial Public Class Amortitzacions
             If UGAmortitzacions.ActiveRow.Cells.Item("Compte").Value Is DBNull.Value Then
                 If Not Fcus Then
                     e.Cancel = True
-                    UGAmortitzacions.PerformAction(24, True, True)
+                    UGAmortitzacions.PerformAction(Infragistics.Win.UltraWinGrid.UltraGridAction.EnterEditMode, True, True)
                 End If
             Else
                 Try
@@ -130,14 +130,14 @@ Partial Public Class Amortitzacions
                     Or UGAmortitzacions.ActiveRow.Cells.Item("Compte").Value = "" Then
                         If Not Fcus Then
                             e.Cancel = True
-                            UGAmortitzacions.PerformAction(24, True, True)
+                            UGAmortitzacions.PerformAction(Infragistics.Win.UltraWinGrid.UltraGridAction.EnterEditMode, True, True)
                         End If
                     End If
 
                 Catch ex As System.InvalidCastException
                     If Not Fcus Then
                         e.Cancel = True
-                        UGAmortitzacions.PerformAction(24, True, True)
+                        UGAmortitzacions.PerformAction(Infragistics.Win.UltraWinGrid.UltraGridAction.EnterEditMode, True, True)
                     End If
                 End Try
             End If

@@ -39,8 +39,8 @@ Namespace Infragistics.Win.UltraWinGrid
         Extended
     End Enum
 
-    ''' <summary>Grid actions. The forms also pass raw numbers: 3 (after a help dialog, go on to
-    ''' the next cell), 24 (edit the cell again) and 43 (tested in BeforePerformAction).</summary>
+    ''' <summary>Grid actions: NextCell (after a help dialog, go on to the next cell), EnterEditMode
+    ''' (edit the cell again) and ExitEditMode (tested in BeforePerformAction).</summary>
     Public Enum UltraGridAction
         NextCell = 3
         BelowCell = 5
