@@ -23,9 +23,7 @@ Partial Public Class Amortitzacions
         omplirdsplacompte("")
         If Not String.IsNullOrEmpty(TxtCompteIm.Text.Replace(" ", "")) Then
             'Ha tecleat el compte
-            Dim compteTeclejat As Integer = 0
-            Integer.TryParse(TxtCompteIm.Text.Replace(" ", ""), compteTeclejat)
-            ajudaCta = New AjudesPetites.AjudaCompte(con, "Select * From placompte Where NomExercici='" & GVNomExercici & "' and idEmpresa=" & GVIdEmpresa & " And cast(Compte as char) like'" & TxtCompteIm.Text.Replace(" ", "").Replace("\", "\\").Replace("'", "''") & "%'", compteTeclejat)
+            ajudaCta = New AjudesPetites.AjudaCompte(con, "Select * From placompte Where NomExercici='" & GVNomExercici & "' and idEmpresa=" & GVIdEmpresa & " And cast(Compte as char) like'" & TxtCompteIm.Text.Replace(" ", "").Replace("\", "\\").Replace("'", "''") & "%'", TxtCompteIm.Text.Replace(" ", ""))
             ajudaCta.ShowDialog()
 
             If DSGralDades.PlaCompte.FindByCompte(AjudesPetites.Valors.getCompte) IsNot Nothing Then
@@ -110,9 +108,7 @@ Partial Public Class Amortitzacions
         omplirdsplacompte("")
         If Not String.IsNullOrEmpty(TXTCompte.Text.Replace(" ", "")) Then
             'Ha tecleat el compte
-            Dim compteTeclejat As Integer = 0
-            Integer.TryParse(TXTCompte.Text.Replace(" ", ""), compteTeclejat)
-            ajudaCta = New AjudesPetites.AjudaCompte(con, "Select * From placompte Where NomExercici='" & GVNomExercici & "' and idEmpresa=" & GVIdEmpresa & " And cast(Compte as char) like'" & TXTCompte.Text.Replace(" ", "").Replace("\", "\\").Replace("'", "''") & "%'", compteTeclejat)
+            ajudaCta = New AjudesPetites.AjudaCompte(con, "Select * From placompte Where NomExercici='" & GVNomExercici & "' and idEmpresa=" & GVIdEmpresa & " And cast(Compte as char) like'" & TXTCompte.Text.Replace(" ", "").Replace("\", "\\").Replace("'", "''") & "%'", TXTCompte.Text.Replace(" ", ""))
             ajudaCta.ShowDialog()
 
             If DSGralDades.PlaCompte.FindByCompte(AjudesPetites.Valors.getCompte) IsNot Nothing Then

@@ -266,9 +266,8 @@ Partial Public Class ImportacioExterior
                         End If
                     Catch ex As Exception
                         OkRetorn = False
-                        If DsImportPlaCompte.PlaCompte.Select("Compte='" & ds.Tables("PlaCompte").Rows(i).Item("Compte").ToString.Replace(" ", "") & "'", "").Length > 0 Then
-                            DsImportPlaCompte.PlaCompte.Select("Compte='" & ds.Tables("PlaCompte").Rows(i).Item("Compte").ToString.Replace(" ", "") & "'", "")(0).Delete()
-                        End If
+                        Dim compteImportat() As DataRow = DsImportPlaCompte.PlaCompte.Select("Compte='" & ds.Tables("PlaCompte").Rows(i).Item("Compte").ToString.Replace(" ", "") & "'", "")
+                        If compteImportat.Length > 0 Then compteImportat(0).Delete()
                     End Try
 
                     OkMerge = False
