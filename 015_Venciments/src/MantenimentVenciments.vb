@@ -1237,7 +1237,7 @@ Public Class MantenimentVenciments
         If id > 0 Then
             Dim filtre As String = "Id=" & id
             ' Id selects at most one row. Fields that are null in it keep whatever the editor
-            ' already held.
+            ' already held, except the amounts, which are cleared first.
             Dim filtres() As DataRow = DsGral.Venciments.Select(filtre, "Compte")
             For cnt As Integer = 0 To filtres.Length - 1
                 With filtres(cnt)
@@ -1261,6 +1261,8 @@ Public Class MantenimentVenciments
                     If Not .Item("Data") Is DBNull.Value Then
                         DataVenciment.Value = .Item("Data")
                     End If
+                    TxtDebit.Text = ""
+                    TxtCredit.Text = ""
                     If Not .Item("Debit") Is DBNull.Value Then
                         If (.Item("Debit") <> 0) And Not String.IsNullOrEmpty(.Item("Debit").ToString) Then
                             ' Zero amounts are not shown, so the empty side stays blank and the
