@@ -294,9 +294,11 @@ Public Class MantenimentVenciments
         Me.Cursor = cur
     End Sub
     ''' <summary>
-    ''' Writes the date as dd/MM/yyyy, without a time, as the lists that cut it with Substring expect
+    ''' Writes the date as dd/MM/yyyy, without a time, as the lists that cut it with Substring expect.
+    ''' A modified row with no changed value gets no command from the builder and is skipped.
     ''' </summary>
     Private Sub dt_RowUpdating(ByVal sender As Object, ByVal e As MySqlRowUpdatingEventArgs)
+        If e.Command Is Nothing Then Exit Sub
         For Each p As MySqlParameter In e.Command.Parameters
             If p.SourceColumn = "Data" AndAlso TypeOf p.Value Is Date Then p.Value = CDate(p.Value).ToString("dd/MM/yyyy")
         Next
