@@ -99,6 +99,26 @@ Namespace ProvesVenciments
             Assert.AreEqual({b}, f.DsGral.Venciments.Select(Function(r) r.id).ToArray())
         End Sub
 
+        ''' <summary>A credit row double-clicked after a debit row, as the mouse does it (the cell starts editing), is saved with its own amounts.</summary>
+        <Test>
+        Public Sub MantenimentVenciments_ModificaUnCreditDespresDUnDebit()
+            Dim a = Venciment(con, 43000001, "10/02/2026", 100, 0)
+            Dim c = Venciment(con, 40000001, "12/02/2026", 0, 300)
+            Dim f = Obre(Of MantenimentVenciments)()
+            For Each id In {a, c}
+                Dim fila = f.DGVisor.Rows.Cast(Of DataGridViewRow).First(Function(r) id.Equals(r.Cells("Id").Value))
+                f.DGVisor.CurrentCell = fila.Cells("ConcepteDataGridViewTextBoxColumn")
+                f.DGVisor.BeginEdit(True)
+                Invoca(f, "DGVisor_CellMouseDoubleClick", f.DGVisor, New DataGridViewCellMouseEventArgs(0, fila.Index, 0, 0, New MouseEventArgs(MouseButtons.Left, 2, 0, 0, 0)))
+            Next
+            Assert.AreEqual("", f.TxtDebit.Text)
+            f.TxtConcepte.Text = "Fra 9"
+            f.TBTGuardar.PerformClick()
+            Espera()
+            Assert.AreEqual(1L, Quants("Select Count(*) From venciment Where id=" & c & " And Debit Is Null And Credit=300 And Import=300 And Concepte='Fra 9'"))
+            Assert.AreEqual(1L, Quants("Select Count(*) From venciment Where id=" & a & " And Debit=100 And Import=100"))
+        End Sub
+
         <Test>
         Public Sub VisuaVenciment_DonaAlVisorElsVencimentsDelRangIElCompteMaxim()
             Venciment(con, 43000001, "10/02/2026", 100, 0)
