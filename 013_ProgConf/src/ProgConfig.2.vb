@@ -227,6 +227,7 @@ Partial Public Class ProgConfig
         Dim datset_Monedes As New DataSetGeneral.DatasetGral
         Dim ADmonedes As MySqlDataAdapter
         Dim sql_insert As String = ""
+        Dim valors As New List(Of String)
         Try
             ADmonedes = New MySqlDataAdapter("Select * from moneda where idempresa=" & GlobalVars.GV.GVIdEmpresa & " and nomExercici='" & GlobalVars.GV.GVNomExercici & "'", con.myCon)
             If ADmonedes.Fill(datset_Monedes, "Moneda") < 0 Then GoTo Sortir 'obrim les monedes de la empresa i exercici
@@ -242,10 +243,11 @@ Partial Public Class ProgConfig
                 End If
                 'si nombra concatenem
                 If sql_insert = "" Then
-                    sql_insert = "(" & compteMoneda(c, fi("Id")) & "," & "'" & d & " " & fi("NomMoneda") & "'," & c & "," & "1" & "," & "'Actiu',NULL,NULL,NULL," & GlobalVars.GV.GVIdEmpresa & ",NULL,'" & MySqlHelper.EscapeString(GlobalVars.GV.GVNomExercici) & "',NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL)"
+                    sql_insert = "(" & compteMoneda(c, fi("Id")) & "," & "@p" & valors.Count & "," & c & "," & "1" & "," & "'Actiu',NULL,NULL,NULL," & GlobalVars.GV.GVIdEmpresa & ",NULL,'" & MySqlHelper.EscapeString(GlobalVars.GV.GVNomExercici) & "',NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL)"
                 Else
-                    sql_insert = sql_insert & ",(" & compteMoneda(c, fi("Id")) & "," & "'" & d & " " & fi("NomMoneda") & "'," & c & "," & "1" & "," & "'Actiu',NULL,NULL,NULL," & GlobalVars.GV.GVIdEmpresa & ",NULL,'" & MySqlHelper.EscapeString(GlobalVars.GV.GVNomExercici) & "',NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL)"
+                    sql_insert = sql_insert & ",(" & compteMoneda(c, fi("Id")) & "," & "@p" & valors.Count & "," & c & "," & "1" & "," & "'Actiu',NULL,NULL,NULL," & GlobalVars.GV.GVIdEmpresa & ",NULL,'" & MySqlHelper.EscapeString(GlobalVars.GV.GVNomExercici) & "',NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL)"
                 End If
+                valors.Add(d & " " & fi("NomMoneda"))
             Catch ex As Exception
                 MsgBox("Error al verificar el compte de la moneda " & fi("Id"))
                 GoTo Sortir
@@ -254,7 +256,12 @@ SeguentFila:
         Next
         If sql_insert = "" Then Exit Sub
         Try
-            con.ExecutaInsert("Insert into placompte VALUES" & sql_insert)
+            Using cmd As New MySqlCommand("Insert into placompte VALUES" & sql_insert, con.myCon)
+                For i As Integer = 0 To valors.Count - 1
+                    cmd.Parameters.AddWithValue("@p" & i, valors(i))
+                Next
+                cmd.ExecuteNonQuery()
+            End Using
         Catch ex As Exception
             MsgBox("Error al crear els comptes de moneda")
             GoTo Sortir
