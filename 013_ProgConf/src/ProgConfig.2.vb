@@ -243,9 +243,9 @@ Partial Public Class ProgConfig
                 End If
                 'si nombra concatenem
                 If sql_insert = "" Then
-                    sql_insert = "(" & compteMoneda(c, fi("Id")) & "," & "@p" & valors.Count & "," & c & "," & "1" & "," & "'Actiu',NULL,NULL,NULL," & GlobalVars.GV.GVIdEmpresa & ",NULL,'" & MySqlHelper.EscapeString(GlobalVars.GV.GVNomExercici) & "',NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL)"
+                    sql_insert = "(" & compteMoneda(c, fi("Id")) & "," & "@p" & valors.Count & "," & c & "," & "1" & "," & "'Actiu',NULL,NULL,NULL,NULL," & GlobalVars.GV.GVIdEmpresa & ",NULL,NULL,'" & MySqlHelper.EscapeString(GlobalVars.GV.GVNomExercici) & "',NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL)"
                 Else
-                    sql_insert = sql_insert & ",(" & compteMoneda(c, fi("Id")) & "," & "@p" & valors.Count & "," & c & "," & "1" & "," & "'Actiu',NULL,NULL,NULL," & GlobalVars.GV.GVIdEmpresa & ",NULL,'" & MySqlHelper.EscapeString(GlobalVars.GV.GVNomExercici) & "',NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL)"
+                    sql_insert = sql_insert & ",(" & compteMoneda(c, fi("Id")) & "," & "@p" & valors.Count & "," & c & "," & "1" & "," & "'Actiu',NULL,NULL,NULL,NULL," & GlobalVars.GV.GVIdEmpresa & ",NULL,NULL,'" & MySqlHelper.EscapeString(GlobalVars.GV.GVNomExercici) & "',NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL)"
                 End If
                 valors.Add(d & " " & fi("NomMoneda"))
             Catch ex As Exception
