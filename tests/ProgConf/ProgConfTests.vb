@@ -34,7 +34,7 @@ Namespace Verificacio
         End Sub
 
         Private Sub Esborra()
-            For Each taula As String In {"configuracio", "placompte", "major", "venciment", "fitxersoperacions", "concepte"}
+            For Each taula As String In {"configuracio", "placompte", "major", "venciment", "fitxersoperacions", "concepte", "moneda"}
                 con.ExecutaInsert("Delete From " & taula & " Where IdEmpresa=9016")
             Next
         End Sub
@@ -109,6 +109,16 @@ Namespace Verificacio
             f.passarCon(con)
             Assert.IsTrue(CBool(guarda.Invoke(f, New Object() {ds, "conceptes"})))
             Assert.AreEqual("NOU Concepte nou", Escalar(con, "Select group_concat(concat(Clau, ' ', Concepte)) From concepte Where IdEmpresa=9016 And NomExercici='9016'"))
+        End Sub
+
+        <Test>
+        Public Sub CrearCompteMonedes_CreatesAnAccountPerCurrencyOfTheCompanyKeepingApostrophes()
+            con.ExecutaInsert("Insert Into moneda (id, Simbol, NomMoneda, IdEmpresa, NomExercici) Values (1, 'EUR', 'Euro', 9016, '9016'), (12, 'GBP', 'Lliura d''Anglaterra', 9016, '9016')")
+            Dim f As New ProgConfig()
+            f.passarCon(con)
+            Invoca(f, "CrearCompteMonedes", "768", "Diferències d'arrodoniment")
+            CollectionAssert.IsEmpty(r.Missatges)
+            Assert.AreEqual("76801 Diferències d'arrodoniment Euro,76812 Diferències d'arrodoniment Lliura d'Anglaterra", Escalar(con, "Select group_concat(concat(Compte, ' ', Designacio) order by Compte) From placompte Where IdEmpresa=9016 And NomExercici='9016' And CompteSuperior=768"))
         End Sub
     End Class
 
