@@ -79,6 +79,25 @@ Namespace Verificacio
         End Sub
 
         <Test>
+        Public Sub VerificarTBD_CreatesAndAddsAByteColumnAsAnUnsignedTinyint()
+            Dim verifica = Sub()
+                               con.myCon.ChangeDatabase(Prova)
+                               Dim v As New VerficadorBD()
+                               v.passarCon(con)
+                               CType(GetType(VerficadorBD).GetProperty("DsVT", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(v), DataSet).Tables("moneda").Columns.Add("Decimals", GetType(Byte))
+                               v.verificarTBD()
+                           End Sub
+            Dim tipus = "Select column_type From information_schema.columns Where table_schema='" & Prova & "' And table_name='moneda' And column_name='Decimals'"
+            con.ExecutaInsert("Create Database " & Prova)
+            verifica()
+            CollectionAssert.IsEmpty(r.Missatges)
+            Assert.That(Escalar(con, tipus), Does.StartWith("tinyint").And.EndWith("unsigned"))
+            con.ExecutaInsert("Alter Table " & Prova & ".moneda Drop Column Decimals")
+            verifica()
+            Assert.That(Escalar(con, tipus), Does.StartWith("tinyint").And.EndWith("unsigned"))
+        End Sub
+
+        <Test>
         Public Sub OmplirTaulesBalAP_LoadsTheOfficialBalanceLayoutsOfTheProgramFolder()
             Dim taules As String() = {"balancap9", "balancap10", "balanc805a1", "balanc805a2", "balanc805a4", "balanc805b1", "balanc805b2"}
             con.ExecutaInsert("Create Database " & Prova)
