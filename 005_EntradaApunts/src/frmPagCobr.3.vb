@@ -429,7 +429,12 @@ Partial Public Class frmPagCobr
 
                     'Marquem el venciment com a cobrat
                     '---------------------------------------------
-                    deleteVenciment(CInt(Row.Cells("id").Value))
+                    If Not deleteVenciment(CInt(Row.Cells("id").Value)) Then
+                        'Hi ha hagut un error al generar l'apunt
+                        'Sortim del programa amb MsgBox informatiu
+                        hihaError = True
+                        Exit For
+                    End If
                     '---------------------------------------------
 
                 End If
