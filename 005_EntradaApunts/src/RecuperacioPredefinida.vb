@@ -315,6 +315,7 @@ Public Class RecuperacioPredefinida
                             Catch ex As Exception
 
                             End Try
+                            LinietxtTemp.RejectChanges() ' Back to its own number, which a later predefined operation may be given.
                         Else
                             noderecuperrtota = True
                         End If
