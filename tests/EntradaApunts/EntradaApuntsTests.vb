@@ -267,6 +267,21 @@ Namespace ProvesEntradaApunts
         End Sub
 
         <Test>
+        Public Sub Recuperacio_CadaPredefinidaEsUnaOperacioAmbLesSevesLinies()
+            Predefinida()
+            e.con.ExecutaInsert("Insert Into opepredefi (Operacio, Apunt, Dates, DataMax, Moneda, Canvi, Compte, Clau, Debit, Credit, EstatOperacio, Usuari, NomExercici, Concepte, DescCompte, IdEmpresa) Values " &
+                                "(2, 1, '01/01/2025', '31/12/2025', '1', 1, '6290001', 'L', 70, Null, 'Diari', 'P', '9005', 'Lloguer', 'Despeses', 9005), " &
+                                "(2, 2, '01/01/2025', '31/12/2025', '1', 1, '5720001', 'L', Null, 70, 'Diari', 'P', '9005', 'Lloguer', 'Banc prova', 9005)")
+            Dim f As New RecuperacioPredefinida()
+            f.passarCon(e.con)
+            Application.DoEvents()
+            f.BTOk.PerformClick()
+            Assert.AreEqual(2L, CLng(e.Valor("Select count(*) From major Where IdEmpresa=9005 And Operacio=1")))
+            Assert.AreEqual(2L, CLng(e.Valor("Select count(*) From major Where IdEmpresa=9005 And Operacio=2")))
+            Assert.AreEqual(4L, CLng(e.Valor("Select count(*) From major Where IdEmpresa=9005")))
+        End Sub
+
+        <Test>
         Public Sub Duplicar_CopiaLOperacioAUnaDataNova()
             e.con.ExecutaInsert("Insert Into major (Operacio, Apunt, Dates, Moneda, Canvi, Compte, Clau, Debit, Credit, EstatOperacio, Usuari, NomExercici, Concepte, DescCompte, IdEmpresa) Values " &
                                 "(7, 1, '10/02/2025', '1', 1, '6290001', 'L', 40, Null, 'Tancat', 'P', '9005', 'Reparacio', 'Despeses', 9005), " &
@@ -299,6 +314,27 @@ Namespace ProvesEntradaApunts
             Assert.AreEqual(121.0, CDbl(e.Valor("Select Credit From major Where IdEmpresa=9005 And Compte='4300001'")))
             Assert.AreEqual(0L, CLng(e.Valor("Select count(*) From venciment Where IdEmpresa=9005")))
             e.con.ExecutaInsert("Delete From bancs Where IdEmpresa=9005")
+        End Sub
+
+        <Test>
+        Public Sub Cobrament_JuntUnVencimentJaCobratNoEsTornaACobrar()
+            e.con.ExecutaInsert("Insert Into bancs (CodiBanc, NomBanc, IdEmpresa, ComptePlaCompte, PerDefecte, Despeses, IGI) Values (1, 'Banc prova', 9005, '5720001', 1, 0, 0)")
+            e.con.ExecutaInsert("Insert Into venciment (compte, Data, Operacio, Apunt, Concepte, Debit, Credit, Clau, DescCompte, Divisa, Import, IdEmpresa, NomExercici) Values " &
+                                "(4300001, '30/06/2025', 3, '1', 'Factura 3', 121, Null, 'V', 'Client prova', 1, 121, 9005, '9005')")
+            ' Two collection screens show the same due date; both collect it as one operation.
+            Dim pantalles As New List(Of frmPagCobr)
+            For Each f As frmPagCobr In {New frmPagCobr(e.con), New frmPagCobr(e.con)}
+                f.inicialitza(frmPagCobr.eTipus.cobrament)
+                f.Show()
+                Application.DoEvents()
+                Assert.IsTrue(f.chAjuntar.Checked)
+                f.bTots.PerformClick()
+                pantalles.Add(f)
+            Next
+            pantalles(0).bPagCobr.PerformClick()
+            pantalles(1).bPagCobr.PerformClick()
+            Assert.AreEqual(2L, CLng(e.Valor("Select count(*) From major Where IdEmpresa=9005")))
+            Assert.IsTrue(e.Missatges.Exists(Function(m) m.Contains("error al cobrar")), String.Join("|", e.Missatges))
         End Sub
 
         <Test>
