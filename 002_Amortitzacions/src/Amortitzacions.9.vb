@@ -282,13 +282,15 @@ Partial Public Class Amortitzacions
 
     End Sub
     ''' <summary>
-    ''' Stamps every row's Dates with the start date. EndEdit commits each row's pending edit.
+    ''' Stamps every row's Dates with the start date, skipping rows deleted but not yet saved.
+    ''' EndEdit commits each row's pending edit.
     ''' </summary>
     Private Sub posarDates()
 
         Dim cont As Int32 = 0
 
         For cont = 0 To DSAmortitzacions.Amortitzacions.Rows.Count - 1
+            If DSAmortitzacions.Amortitzacions.Rows(cont).RowState = DataRowState.Deleted Then Continue For
 
             DSAmortitzacions.Amortitzacions.Rows(cont)("Dates") = DataInicial.Value
 
