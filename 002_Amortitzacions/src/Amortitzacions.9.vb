@@ -302,14 +302,16 @@ Partial Public Class Amortitzacions
 
     ''' <summary>
     ''' Only raises DataMax, never lowers it. A row ending 2020-01-31 with an end date of 2020-03-31
-    ''' becomes 2020-03-31, and rows already ending later are untouched.
+    ''' becomes 2020-03-31, a row with no DataMax takes the end date, and rows already ending later
+    ''' or deleted but not yet saved are untouched.
     ''' </summary>
     Private Sub posarDatesM()
 
         Dim cont As Int32 = 0
 
         For cont = 0 To DSAmortitzacions.Amortitzacions.Rows.Count - 1
-            If DSAmortitzacions.Amortitzacions.Rows(cont)("DataMax") < DataFinal.Value Then
+            If DSAmortitzacions.Amortitzacions.Rows(cont).RowState = DataRowState.Deleted Then Continue For
+            If DSAmortitzacions.Amortitzacions.Rows(cont)("DataMax") Is DBNull.Value OrElse DSAmortitzacions.Amortitzacions.Rows(cont)("DataMax") < DataFinal.Value Then
                 DSAmortitzacions.Amortitzacions.Rows(cont)("DataMax") = DataFinal.Value
 
                 DSAmortitzacions.Amortitzacions.Rows(cont).EndEdit()
