@@ -95,10 +95,11 @@ Public Class MantenimentBancs
         Dim resp As Integer = 0
         If DSGralpro.HasChanges Then
             resp = MsgBox("Guardar abans de sortir?", MsgBoxStyle.YesNo)
-            ' If guardar rejects the data here, closing still goes ahead and the unsaved edits are
-            ' dropped.
+            ' If guardar rejects the data or the save fails, the changes stay pending and the form
+            ' stays open with the edits.
             If resp = vbYes Then
                 guardar()
+                e.Cancel = DSGralpro.HasChanges
             End If
         End If
     End Sub
@@ -404,7 +405,7 @@ Public Class MantenimentBancs
     Private Sub BtGuardar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtGuardar.Click, TBTGuardar.Click
         BtGuardar.Focus()
         guardar()
-        ' The form closes even when guardar rejects the default-bank check. FormClosing then asks
+        ' Close runs even when guardar rejects the default-bank check. FormClosing then asks
         ' again while changes are pending.
         Me.Close()
     End Sub
