@@ -93,6 +93,8 @@ Public Class MantenimentBancs
     End Sub
     Private Sub MantenimentBancs_FormClosing(sender As System.Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Dim resp As Integer = 0
+        ' A bank row still being edited in the grid holds its edits apart from the table until it is ended.
+        Me.BindingContext(DGVisorBancs.DataSource, DGVisorBancs.DataMember).EndCurrentEdit()
         If DSGralpro.HasChanges Then
             resp = MsgBox("Guardar abans de sortir?", MsgBoxStyle.YesNo)
             ' If guardar rejects the data or the save fails, the changes stay pending and the form
