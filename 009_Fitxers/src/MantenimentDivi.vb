@@ -240,6 +240,7 @@ Public Class MantenimentDivi
                     If Not (lector Is Nothing) Then
                         lector.Close()
                     End If
+                    actualitza = False
                 End If
 
                 If TxtValorCanvi.Text <> "" And TxtSimbol.Text <> "" Then
