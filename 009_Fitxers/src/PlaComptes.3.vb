@@ -233,6 +233,8 @@ Partial Public Class PlaComptes
                                     ' every code starting with it. For 43 that is 43, 430, 4300001
                                     ' and also 4310.
                                     con.ExecutaInsert("delete from placompte where compte like '" & EscapaSql(id) & "%' and nomExercici='" & EscapaSql(GVNomExercici) & "' and IdEmpresa=" & idEmpresa)
+                                Else
+                                    confirmacio = 2
                                 End If
                             End If
                         Catch ex As MySqlException
