@@ -433,10 +433,12 @@ Public Class FiltreComptes
     End Sub
     ''' <summary>
     ''' The default range is the first digit of the first and last rows. The table must hold at
-    ''' least one row, and ds must be a DSMySql.
+    ''' least one row, and ds must be a DSMySql. The form opens its own connection to the database.
     ''' </summary>
     Public Sub New(ByVal ds As DataSet)
         InitializeComponent()
+        con = New UtilitatsBD
+        Rutines = New RutinesUtilitaris(con)
         DsGral = ds
         grupMin = DsGral.placompte.Rows(0).Item("Compte").ToString.Substring(0, 1)
         grupMax = DsGral.placompte.Rows(DsGral.placompte.Rows.Count - 1).Item("Compte").ToString.Substring(0, 1)
