@@ -147,6 +147,40 @@ Namespace ProvesFitxers
             Assert.IsTrue(IsDBNull(Escalar(con, "Select Swift From bancs Where IdEmpresa=9009")))
         End Sub
 
+        ''' <summary>A new bank with no default one, closed with Guardar and Yes to saving: the save is refused, the form
+        ''' stays open with the bank, and it is saved once made the default.</summary>
+        <Test>
+        Public Sub Bancs_TancarAmbElDesarRefusatNoPerdElBancNou()
+            con.ExecutaInsert("Insert Into bancs (CodiBanc, NomBanc, IdEmpresa, PerDefecte) Values (900901, 'Banc prova', 9009, 1)")
+            Dim f = Obre(Of MantenimentBancs)()
+            Dim g = f.DGVisorBancs
+            f.TbtNou.PerformClick()
+            If g.BeginEdit(True) Then g.EditingControl.Text = "Banc nou"
+            Clic(g, "PerDefecte", 0)
+            dialegs.Resposta = DialogResult.Yes
+            f.BtGuardar.PerformClick()
+            Assert.IsTrue(dialegs.Missatges.Any(Function(m) m.Contains("Guardar abans de sortir")))
+            Assert.IsTrue(f.Visible)
+            Clic(g, "PerDefecte", 1)
+            f.BtGuardar.PerformClick()
+            Assert.AreEqual("Banc nou:1,Banc prova:0", Escalar(con, "Select Group_Concat(NomBanc, ':', PerDefecte Order By NomBanc) From bancs Where IdEmpresa=9009"))
+        End Sub
+
+        ''' <summary>A Swift typed into the only bank, not the default one: Guardar refuses and the close asks to save.</summary>
+        <Test>
+        Public Sub Bancs_EdicioDeLaFilaActualRefusadaDemanaDesarEnTancar()
+            con.ExecutaInsert("Insert Into bancs (CodiBanc, NomBanc, IdEmpresa, PerDefecte) Values (900901, 'Banc prova', 9009, 0)")
+            Dim f = Obre(Of MantenimentBancs)()
+            Dim g = f.DGVisorBancs
+            Clic(g, "Swift", 0)
+            If g.BeginEdit(True) Then g.EditingControl.Text = "BACAADAD"
+            dialegs.Resposta = DialogResult.Yes
+            f.BtGuardar.PerformClick()
+            Assert.IsTrue(dialegs.Missatges.Any(Function(m) m.Contains("Guardar abans de sortir")))
+            Assert.IsTrue(f.Visible)
+            Assert.AreEqual("BACAADAD", g.Rows(0).Cells("Swift").Value)
+        End Sub
+
         <Test>
         Public Sub FrmIBAN_AcceptaElValidIRefusaElsErronis()
             Dim f As New frmIBAN
@@ -190,6 +224,21 @@ Namespace ProvesFitxers
             StringAssert.Contains("Dòlar", TextInforme(visor.ImpDivises1))
         End Sub
 
+        ''' <summary>The euro picked in the grid, then a new code typed last and Guardar on the toolbar (the code box keeps
+        ''' the focus): the new currency is inserted and the euro stays.</summary>
+        <Test>
+        Public Sub Divisa_CodiNouEscritDarrerEsDesaComANova()
+            con.ExecutaInsert("Insert Into moneda Values (1, 'EUR', 'Euro', 1, '2026-01-01', 'Masculi', 9009, '9009')")
+            Dim f = Obre(Of MantenimentDivi)()
+            Invoca(f, "DGVDivisa_CellContentClick", f.DGVDivisa, New DataGridViewCellEventArgs(0, 0))
+            f.TxtNomDiv.Text = "Dòlar"
+            f.TxtSimbol.Text = "USD"
+            f.TxtValorCanvi.Text = "1,08"
+            f.txtCodiDivisa.Text = "2"
+            f.GuardarDivisa.PerformClick()
+            Assert.AreEqual("1:Euro,2:Dòlar", Escalar(con, "Select Group_Concat(id, ':', NomMoneda Order By id) From moneda Where IdEmpresa=9009"))
+        End Sub
+
         <Test>
         Public Sub Divisa_UsadaAlMajorNoEsBorra()
             con.ExecutaInsert("Insert Into moneda Values (2, 'USD', 'Dòlar', 1.1, '2026-01-01', 'Masculi', 9009, '9009')")
@@ -223,6 +272,28 @@ Namespace ProvesFitxers
             StringAssert.Contains("43000001", text)
             StringAssert.DoesNotContain("Compte 57", text)
             StringAssert.Contains("Peu 9009", text)
+        End Sub
+
+        ''' <summary>The filter made from a filled chart alone opens on the range of its first and last groups and lists it.</summary>
+        <Test>
+        Public Sub LlistatPlaComptesNomesAmbElDataset_ObreILlista()
+            For Each c In {4L, 43L, 43000001L, 5L, 57L}
+                Prova.Compte(con, c, If(c < 10, 0, CLng(c.ToString().Substring(0, 1))))
+            Next
+            Dim ds As New DSMySql
+            Dim da As New MySql.Data.MySqlClient.MySqlDataAdapter("Select * From placompte Where IdEmpresa=9009 Order By Cast(Compte As Char)", con.myCon)
+            da.Fill(ds, "placompte")
+            Dim f As New FiltreComptes(CType(ds, DataSet))
+            forms.Add(f)
+            f.Show()
+            Espera()
+            StringAssert.Contains("Empresa prova 9009", f.Text)
+            Assert.AreEqual("5", f.TxtCompteMax.Text)
+            f.btnVisualitzar.PerformClick()
+            Espera()
+            Dim visor = Application.OpenForms.OfType(Of ImpInformes)().Single()
+            forms.Add(visor)
+            StringAssert.Contains("43000001", TextInforme(visor.ImpComptes))
         End Sub
 
         ''' <summary>With the optional data, the listing ordered by code lists the accounts from the lowest up.</summary>

@@ -94,6 +94,20 @@ Namespace ProvesFitxers
             Assert.IsNull(Arbre().Nodes.BuscarTag(4300, Nothing), "the node below the top level leaves the tree")
         End Sub
 
+        ''' <summary>OK to deleting an account with unused subaccounts, Cancel to deleting its whole family: nothing is
+        ''' deleted and its node stays in the tree.</summary>
+        <Test>
+        Public Sub EsborrarCompteAmbSubcomptesCancellantLaFamilia_QuedaALArbre()
+            Prova.Compte(con, 43000001, 4300)
+            Obre()
+            EscriuCompte("4300")
+            dialegs.Respostes.Enqueue(DialogResult.OK)
+            dialegs.Respostes.Enqueue(DialogResult.Cancel)
+            Invoca(f, "BorrarDades", "4300")
+            Assert.AreEqual(2L, CLng(Escalar(con, "Select Count(*) From placompte Where IdEmpresa=9009 And Compte Like '4300%'")))
+            Assert.IsNotNull(Arbre().Nodes.BuscarTag(4300, Nothing))
+        End Sub
+
         <Test>
         Public Sub EditarCompte_LArbreMostraLaNovaDesignacio()
             Prova.Compte(con, 43000001, 4300)

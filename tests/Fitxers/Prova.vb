@@ -13,6 +13,8 @@ Namespace ProvesFitxers
 
         Public ReadOnly Missatges As New List(Of String)
         Public Resposta As DialogResult = DialogResult.OK
+        ''' <summary>Answers for the next message boxes, in order; then Resposta.</summary>
+        Public ReadOnly Respostes As New Queue(Of DialogResult)
         Public Accio As Action(Of Form)
         Private WithEvents rellotge As New Timer With {.Interval = 100}
 
@@ -26,7 +28,7 @@ Namespace ProvesFitxers
             For Each f As Form In obertes
                 If f.GetType().Name = "MessageBoxForm" Then
                     Missatges.Add(CStr(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)))
-                    f.DialogResult = Resposta
+                    f.DialogResult = If(Respostes.Count > 0, Respostes.Dequeue(), Resposta)
                 ElseIf f.Modal AndAlso Accio IsNot Nothing Then
                     Accio(f)
                 End If
