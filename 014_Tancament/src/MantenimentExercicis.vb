@@ -611,7 +611,7 @@ Public Class MantenimentExercicis
     End Function
     Private Sub AfegirLinia()
         Try
-            DsGralExercicis.Exercicis.Rows.Add(Nothing, IdEmpresa, DataInici.Value.ToString("yyyy/MM/dd"), DataFinal.Value.ToString("yyyy/MM/dd"), "Obert", "Complert", NomNouExercici).EndEdit()
+            DsGralExercicis.Exercicis.Rows.Add(Nothing, IdEmpresa, DataInici.Value.ToString("yyyy/MM/dd"), DataFinal.Value.ToString("yyyy/MM/dd"), "Obert", "Complert", TxtNomExercici.Text).EndEdit()
         Catch ex As Exception
             Missatge = "No es pot afegir el registre, error: " & ex.Message
         End Try
