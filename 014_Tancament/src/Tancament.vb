@@ -493,11 +493,14 @@ Public Class Tancament
             PRellotge.Refresh()
             LProces.Refresh()
             ' If the exercise row isn't saved, neither the major nor the configuration is written.
+            ' The year and its entries are written in one transaction: a failure keeps neither.
+            Dim trans As MySqlTransaction = con.myCon.BeginTransaction()
             If GuardarEx() Then
                 LProces.Text = "Guardant dades de les operacions en el major."
                 LProces.Refresh()
                 PRellotge.Refresh()
                 If GuardarOp() Then
+                    trans.Commit()
                     LProces.Text = "Guardant dades de configuració d'exercici."
                     PRellotge.Refresh()
                     LProces.Refresh()
@@ -513,9 +516,12 @@ Public Class Tancament
                     End If
 
                 Else
+                    trans.Rollback()
                     Me.Close()
                     MsgBox("No s'actualitzaran les dades de les operacions.")
                 End If
+            Else
+                trans.Rollback()
             End If
         Else
             ' Path without opening entries: the exercise state and configuration dates are saved
