@@ -86,6 +86,50 @@ Namespace ProvesTancament
             Assert.AreEqual("2027-01-01|2027-12-31", Prova.Files(con, "Select Date_Format(IniExercici, '%Y-%m-%d'), Date_Format(FiExercici, '%Y-%m-%d') From configuracio Where IdEmpresa=9111"))
         End Sub
 
+        ''' <summary>Ctrl+S in the closing dialog, whose name box the dialog filled and the user never left, names the new year 2027.</summary>
+        <Test>
+        Public Sub Tancament_CtrlSSenseSortirDelNom_AnomenaLExerciciNou()
+            Any2026()
+            con.ExecutaInsert("Update configuracio Set CompteGuany=Null Where IdEmpresa=9111")
+            Dim f As New Tancament.Tancament()
+            f.TancarAplicacio = False
+            f.passarCon(con)
+            dialegs.Accio = Sub(d As Form)
+                                If TypeOf d Is MantenimentExercicis AndAlso d.Tag Is Nothing Then
+                                    d.Tag = "iniciat"
+                                    Prova.Invoca(d, "MantenimentExercicis_KeyDown", d, New KeyEventArgs(Keys.Control Or Keys.S))
+                                End If
+                            End Sub
+            f.Show()
+            Prova.Espera(1500)
+            Assert.AreEqual("2027", Prova.Files(con, "Select IfNull(NomExercici, 'Null') From exercicis Where IdEmpresa=9111 And DataInici='2027-01-01'"))
+            Assert.AreEqual("Tancat", Prova.Escalar(con, "Select EstatExercici From exercicis Where IdEmpresa=9111 And NomExercici='2026'"))
+        End Sub
+
+        ''' <summary>
+        ''' When the opening entries of 2027 can't be written (the server refuses them, as a failed write
+        ''' midway would), 2026 stays open with its entries, as before the closing.
+        ''' </summary>
+        <Test>
+        Public Sub Tancament_OberturaRefusadaNoTancaLExercici()
+            Any2026()
+            con.ExecutaInsert("Update configuracio Set CompteGuany=Null Where IdEmpresa=9111")
+            con.ExecutaInsert("Create Trigger prova9111 Before Insert On major For Each Row Begin If New.IdEmpresa=9111 And New.NomExercici='2027' Then Signal Sqlstate '45000' Set Message_Text='Escriptura refusada'; End If; End")
+            Try
+                Dim f As New Tancament.Tancament()
+                f.TancarAplicacio = False
+                f.passarCon(con)
+                dialegs.Accio = AddressOf IniciaTancament
+                f.Show()
+                Prova.Espera(1500)
+            Finally
+                con.ExecutaInsert("Drop Trigger prova9111")
+            End Try
+            CollectionAssert.Contains(dialegs.Missatges, "No s'actualitzaran les dades de les operacions.")
+            Assert.AreEqual("Obert", Prova.Escalar(con, "Select EstatExercici From exercicis Where IdEmpresa=9111 And NomExercici='2026'"))
+            Assert.AreEqual(0L, Prova.Escalar(con, "Select Count(*) From major Where IdEmpresa=9111 And NomExercici='2026' And EstatOperacio<>'Diari'"))
+        End Sub
+
         ''' <summary>In a multicurrency company without the exchange gain and loss account the closing is refused and nothing changes.</summary>
         <Test>
         Public Sub Tancament_SenseCompteDePerduesIGuanysDeCanviNoTanca()
