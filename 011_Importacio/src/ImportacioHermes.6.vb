@@ -45,62 +45,63 @@ Partial Public Class ImportacioHermes
 
                 If DsGral.PlaCompte.Rows(cont).RowState = DataRowState.Added Then
                     If sql = "" Then
+                        OrdreInsert.Parameters.Clear()
                         Try
-                            If NullsObj(DsGral.PlaCompte.Rows(cont)("FormaPagament"), 1) < 0 Then
+                            If DsGral.PlaCompte.Rows(cont)("FormaPagament") < 0 Then
                                 DsGral.PlaCompte.Rows(cont)("FormaPagament") = DsGral.PlaCompte.Rows(cont)("FormaPagament") * -1
                                 DsGral.PlaCompte.Rows(cont).EndEdit()
                             End If
                         Catch ex As Exception
                         End Try
-                        sql = "(" & NullsObj(DsGral.PlaCompte.Rows(cont)("Compte"), 1).Replace(" ", "") & ",'" _
-                            & NullsObj(DsGral.PlaCompte.Rows(cont)("Designacio"), 2) & "'," _
+                        sql = "(" & NullsObj(DsGral.PlaCompte.Rows(cont)("Compte"), 1).Replace(" ", "") & "," _
+                            & NullsObj(DsGral.PlaCompte.Rows(cont)("Designacio"), 2) & "," _
                             & NullsObj(DsGral.PlaCompte.Rows(cont)("CompteSuperior"), 1).Replace(" ", "") & "," _
-                            & NullsObj(DsGral.PlaCompte.Rows(cont)("Multi"), 1) & ",'" _
-                            & NullsObj(DsGral.PlaCompte.Rows(cont)("Actiu"), 2) & "','" _
-                            & NullsObj(DsGral.PlaCompte.Rows(cont)("Adreca"), 2) & "','" _
-                            & NullsObj(DsGral.PlaCompte.Rows(cont)("Poblacio"), 2) & "'," _
+                            & NullsObj(DsGral.PlaCompte.Rows(cont)("Multi"), 1) & "," _
+                            & NullsObj(DsGral.PlaCompte.Rows(cont)("Actiu"), 2) & "," _
+                            & NullsObj(DsGral.PlaCompte.Rows(cont)("Adreca"), 2) & "," _
+                            & NullsObj(DsGral.PlaCompte.Rows(cont)("Poblacio"), 2) & "," _
                             & NullsObj(DsGral.PlaCompte.Rows(cont)("Banc"), 1) & "," _
-                            & DsGral.PlaCompte.Rows(cont)("IdEmpresa") & ",'" _
-                            & NullsObj(DsGral.PlaCompte.Rows(cont)("CompteBanc"), 2) & "','" _
+                            & DsGral.PlaCompte.Rows(cont)("IdEmpresa") & "," _
+                            & NullsObj(DsGral.PlaCompte.Rows(cont)("CompteBanc"), 2) & "," _
                             & NullsObj(DsGral.PlaCompte.Rows(cont)("NomExercici"), 2) _
-                            & "',null," _
-                            & NullsObj(DsGral.PlaCompte.Rows(cont)("FormaPagament"), 1) & ",'" _
-                            & NullsObj(DsGral.PlaCompte.Rows(cont)("Telefon"), 2) & "','" _
-                            & NullsObj(DsGral.PlaCompte.Rows(cont)("Mobil"), 2) & "','" _
-                            & NullsObj(DsGral.PlaCompte.Rows(cont)("Fax"), 2) & "','" _
-                            & NullsObj(DsGral.PlaCompte.Rows(cont)("Mail"), 2) & "','" _
-                            & NullsObj(DsGral.PlaCompte.Rows(cont)("Comentari"), 2) & "','" _
-                            & NullsObj(DsGral.PlaCompte.Rows(cont)("NRT"), 2) & "','" _
-                            & NullsObj(DsGral.PlaCompte.Rows(cont)("NomFiscal"), 2) & "')"
+                            & ",null," _
+                            & NullsObj(DsGral.PlaCompte.Rows(cont)("FormaPagament"), 1) & "," _
+                            & NullsObj(DsGral.PlaCompte.Rows(cont)("Telefon"), 2) & "," _
+                            & NullsObj(DsGral.PlaCompte.Rows(cont)("Mobil"), 2) & "," _
+                            & NullsObj(DsGral.PlaCompte.Rows(cont)("Fax"), 2) & "," _
+                            & NullsObj(DsGral.PlaCompte.Rows(cont)("Mail"), 2) & "," _
+                            & NullsObj(DsGral.PlaCompte.Rows(cont)("Comentari"), 2) & "," _
+                            & NullsObj(DsGral.PlaCompte.Rows(cont)("NRT"), 2) & "," _
+                            & NullsObj(DsGral.PlaCompte.Rows(cont)("NomFiscal"), 2) & ")"
 
                     Else
                         Try
-                            If NullsObj(DsGral.PlaCompte.Rows(cont)("FormaPagament"), 1) < 0 Then
+                            If DsGral.PlaCompte.Rows(cont)("FormaPagament") < 0 Then
                                 DsGral.PlaCompte.Rows(cont)("FormaPagament") = DsGral.PlaCompte.Rows(cont)("FormaPagament") * -1
                                 DsGral.PlaCompte.Rows(cont).EndEdit()
                             End If
                         Catch ex As Exception
                         End Try
-                        sql = sql & ", (" & NullsObj(DsGral.PlaCompte.Rows(cont)("Compte"), 1).Replace(" ", "") & ",'" _
-                            & NullsObj(DsGral.PlaCompte.Rows(cont)("Designacio"), 2) & "'," _
+                        sql = sql & ", (" & NullsObj(DsGral.PlaCompte.Rows(cont)("Compte"), 1).Replace(" ", "") & "," _
+                            & NullsObj(DsGral.PlaCompte.Rows(cont)("Designacio"), 2) & "," _
                             & NullsObj(DsGral.PlaCompte.Rows(cont)("CompteSuperior"), 1).Replace(" ", "") & "," _
-                            & NullsObj(DsGral.PlaCompte.Rows(cont)("Multi"), 1) & ",'" _
-                            & NullsObj(DsGral.PlaCompte.Rows(cont)("Actiu"), 2) & "','" _
-                            & NullsObj(DsGral.PlaCompte.Rows(cont)("Adreca"), 2) & "','" _
-                            & NullsObj(DsGral.PlaCompte.Rows(cont)("Poblacio"), 2) & "'," _
+                            & NullsObj(DsGral.PlaCompte.Rows(cont)("Multi"), 1) & "," _
+                            & NullsObj(DsGral.PlaCompte.Rows(cont)("Actiu"), 2) & "," _
+                            & NullsObj(DsGral.PlaCompte.Rows(cont)("Adreca"), 2) & "," _
+                            & NullsObj(DsGral.PlaCompte.Rows(cont)("Poblacio"), 2) & "," _
                             & NullsObj(DsGral.PlaCompte.Rows(cont)("Banc"), 1) & "," _
-                            & DsGral.PlaCompte.Rows(cont)("IdEmpresa") & ",'" _
-                            & NullsObj(DsGral.PlaCompte.Rows(cont)("CompteBanc"), 2) & "','" _
+                            & DsGral.PlaCompte.Rows(cont)("IdEmpresa") & "," _
+                            & NullsObj(DsGral.PlaCompte.Rows(cont)("CompteBanc"), 2) & "," _
                             & NullsObj(DsGral.PlaCompte.Rows(cont)("NomExercici"), 2) _
-                            & "',null," _
-                            & NullsObj(DsGral.PlaCompte.Rows(cont)("FormaPagament"), 1) & ",'" _
-                            & NullsObj(DsGral.PlaCompte.Rows(cont)("Telefon"), 2) & "','" _
-                            & NullsObj(DsGral.PlaCompte.Rows(cont)("Mobil"), 2) & "','" _
-                            & NullsObj(DsGral.PlaCompte.Rows(cont)("Fax"), 2) & "','" _
-                            & NullsObj(DsGral.PlaCompte.Rows(cont)("Mail"), 2) & "','" _
-                            & NullsObj(DsGral.PlaCompte.Rows(cont)("Comentari"), 2) & "','" _
-                            & NullsObj(DsGral.PlaCompte.Rows(cont)("NRT"), 2) & "','" _
-                            & NullsObj(DsGral.PlaCompte.Rows(cont)("NomFiscal"), 2) & "')"
+                            & ",null," _
+                            & NullsObj(DsGral.PlaCompte.Rows(cont)("FormaPagament"), 1) & "," _
+                            & NullsObj(DsGral.PlaCompte.Rows(cont)("Telefon"), 2) & "," _
+                            & NullsObj(DsGral.PlaCompte.Rows(cont)("Mobil"), 2) & "," _
+                            & NullsObj(DsGral.PlaCompte.Rows(cont)("Fax"), 2) & "," _
+                            & NullsObj(DsGral.PlaCompte.Rows(cont)("Mail"), 2) & "," _
+                            & NullsObj(DsGral.PlaCompte.Rows(cont)("Comentari"), 2) & "," _
+                            & NullsObj(DsGral.PlaCompte.Rows(cont)("NRT"), 2) & "," _
+                            & NullsObj(DsGral.PlaCompte.Rows(cont)("NomFiscal"), 2) & ")"
                     End If
                     contReg = contReg + 1
                     If contReg = 50 Then
@@ -201,53 +202,54 @@ Partial Public Class ImportacioHermes
 
                 If DsGral2.LlibreMajor.Rows(cont).RowState = DataRowState.Added Then
                     If sql = "" Then
+                        OrdreInsert.Parameters.Clear()
                         sql = "(" & NullsObj(DsGral2.LlibreMajor.Rows(cont)("Operacio"), 1) & "," _
-                            & NullsObj(DsGral2.LlibreMajor.Rows(cont)("Apunt"), 1) & ",'" _
-                            & NullsObj(DsGral2.LlibreMajor.Rows(cont)("Dates"), 2) & "','" _
-                            & DsGral2.LlibreMajor.Rows(cont)("Moneda") & "'," _
-                            & NullsObj(DsGral2.LlibreMajor.Rows(cont)("Canvi"), 1) & ",'" _
-                            & DsGral2.LlibreMajor.Rows(cont)("Compte").ToString.Replace(" ", "") & "','" _
-                            & NullsObj(DsGral2.LlibreMajor.Rows(cont)("Clau"), 2) & "'," _
-                            & NullsObj(DsGral2.LlibreMajor.Rows(cont)("Debit"), 1) & ",'" _
-                            & NullsObj(DsGral2.LlibreMajor.Rows(cont)("Venciment"), 2) & "','" _
-                            & NullsObj(DsGral2.LlibreMajor.Rows(cont)("EstatOperacio"), 2) & "','" _
-                            & NullsObj(DsGral2.LlibreMajor.Rows(cont)("Usuari"), 2) & "'," _
-                            & NullsObj(DsGral2.LlibreMajor.Rows(cont)("Credit"), 1) & ",'" _
-                            & NullsObj(DsGral2.LlibreMajor.Rows(cont)("NomExercici"), 2) & "','" _
-                            & NullsObj(DsGral2.LlibreMajor.Rows(cont)("CentreCost"), 2) & "',Null,'" _
-                            & NullsObj(DsGral2.LlibreMajor.Rows(cont)("Concepte"), 2) & "','" _
-                            & NullsObj(DsGral2.LlibreMajor.Rows(cont)("Conciliat"), 2) & "','" _
-                            & NullsObj(DsGral2.LlibreMajor.Rows(cont)("DescCompte"), 2) & "'," _
+                            & NullsObj(DsGral2.LlibreMajor.Rows(cont)("Apunt"), 1) & "," _
+                            & NullsObj(DsGral2.LlibreMajor.Rows(cont)("Dates"), 2) & "," _
+                            & NullsObj(DsGral2.LlibreMajor.Rows(cont)("Moneda"), 2) & "," _
+                            & NullsObj(DsGral2.LlibreMajor.Rows(cont)("Canvi"), 1) & "," _
+                            & NullsObj(DsGral2.LlibreMajor.Rows(cont)("Compte").ToString.Replace(" ", ""), 2) & "," _
+                            & NullsObj(DsGral2.LlibreMajor.Rows(cont)("Clau"), 2) & "," _
+                            & NullsObj(DsGral2.LlibreMajor.Rows(cont)("Debit"), 1) & "," _
+                            & NullsObj(DsGral2.LlibreMajor.Rows(cont)("Venciment"), 2) & "," _
+                            & NullsObj(DsGral2.LlibreMajor.Rows(cont)("EstatOperacio"), 2) & "," _
+                            & NullsObj(DsGral2.LlibreMajor.Rows(cont)("Usuari"), 2) & "," _
+                            & NullsObj(DsGral2.LlibreMajor.Rows(cont)("Credit"), 1) & "," _
+                            & NullsObj(DsGral2.LlibreMajor.Rows(cont)("NomExercici"), 2) & "," _
+                            & NullsObj(DsGral2.LlibreMajor.Rows(cont)("CentreCost"), 2) & ",Null," _
+                            & NullsObj(DsGral2.LlibreMajor.Rows(cont)("Concepte"), 2) & "," _
+                            & NullsObj(DsGral2.LlibreMajor.Rows(cont)("Conciliat"), 2) & "," _
+                            & NullsObj(DsGral2.LlibreMajor.Rows(cont)("DescCompte"), 2) & "," _
                             & NullsObj(DsGral2.LlibreMajor.Rows(cont)("Import"), 1) & "," _
                             & DsGral2.LlibreMajor.Rows(cont)("IdEmpresa") & "," _
                             & NullsObj(DsGral2.LlibreMajor.Rows(cont)("ContConci"), 1) & "," _
-                            & NullsObj(DsGral2.LlibreMajor.Rows(cont)("NumAmortitzacio"), 1) & ",'" _
-                            & NullsObj(DsGral2.LlibreMajor.Rows(cont)("Document"), 2) & "'" & "," _
+                            & NullsObj(DsGral2.LlibreMajor.Rows(cont)("NumAmortitzacio"), 1) & "," _
+                            & NullsObj(DsGral2.LlibreMajor.Rows(cont)("Document"), 2) & "," _
                             & NullsObj(DsGral2.LlibreMajor.Rows(cont)("IGIValor"), 1) & "," _
                             & NullsObj(DsGral2.LlibreMajor.Rows(cont)("BaseImponible"), 1) & ")"
                     Else
                         sql = sql & ", (" & NullsObj(DsGral2.LlibreMajor.Rows(cont)("Operacio"), 1) _
-                            & "," & NullsObj(DsGral2.LlibreMajor.Rows(cont)("Apunt"), 1) & ",'" _
-                            & NullsObj(DsGral2.LlibreMajor.Rows(cont)("Dates"), 2) & "','" _
-                            & DsGral2.LlibreMajor.Rows(cont)("Moneda") & "'," _
-                            & NullsObj(DsGral2.LlibreMajor.Rows(cont)("Canvi"), 1) & ",'" _
-                            & DsGral2.LlibreMajor.Rows(cont)("Compte").ToString.Replace(" ", "") & "','" _
-                            & NullsObj(DsGral2.LlibreMajor.Rows(cont)("Clau"), 2) & "'," _
-                            & NullsObj(DsGral2.LlibreMajor.Rows(cont)("Debit"), 1) & ",'" _
-                            & NullsObj(DsGral2.LlibreMajor.Rows(cont)("Venciment"), 2) & "','" _
-                            & NullsObj(DsGral2.LlibreMajor.Rows(cont)("EstatOperacio"), 2) & "','" _
-                            & NullsObj(DsGral2.LlibreMajor.Rows(cont)("Usuari"), 2) & "'," _
-                            & NullsObj(DsGral2.LlibreMajor.Rows(cont)("Credit"), 1) & ",'" _
-                            & NullsObj(DsGral2.LlibreMajor.Rows(cont)("NomExercici"), 2) & "','" _
-                            & NullsObj(DsGral2.LlibreMajor.Rows(cont)("CentreCost"), 2) & "',Null,'" _
-                            & NullsObj(DsGral2.LlibreMajor.Rows(cont)("Concepte"), 2) & "','" _
-                            & NullsObj(DsGral2.LlibreMajor.Rows(cont)("Conciliat"), 2) & "','" _
-                            & NullsObj(DsGral2.LlibreMajor.Rows(cont)("DescCompte"), 2) & "'," _
+                            & "," & NullsObj(DsGral2.LlibreMajor.Rows(cont)("Apunt"), 1) & "," _
+                            & NullsObj(DsGral2.LlibreMajor.Rows(cont)("Dates"), 2) & "," _
+                            & NullsObj(DsGral2.LlibreMajor.Rows(cont)("Moneda"), 2) & "," _
+                            & NullsObj(DsGral2.LlibreMajor.Rows(cont)("Canvi"), 1) & "," _
+                            & NullsObj(DsGral2.LlibreMajor.Rows(cont)("Compte").ToString.Replace(" ", ""), 2) & "," _
+                            & NullsObj(DsGral2.LlibreMajor.Rows(cont)("Clau"), 2) & "," _
+                            & NullsObj(DsGral2.LlibreMajor.Rows(cont)("Debit"), 1) & "," _
+                            & NullsObj(DsGral2.LlibreMajor.Rows(cont)("Venciment"), 2) & "," _
+                            & NullsObj(DsGral2.LlibreMajor.Rows(cont)("EstatOperacio"), 2) & "," _
+                            & NullsObj(DsGral2.LlibreMajor.Rows(cont)("Usuari"), 2) & "," _
+                            & NullsObj(DsGral2.LlibreMajor.Rows(cont)("Credit"), 1) & "," _
+                            & NullsObj(DsGral2.LlibreMajor.Rows(cont)("NomExercici"), 2) & "," _
+                            & NullsObj(DsGral2.LlibreMajor.Rows(cont)("CentreCost"), 2) & ",Null," _
+                            & NullsObj(DsGral2.LlibreMajor.Rows(cont)("Concepte"), 2) & "," _
+                            & NullsObj(DsGral2.LlibreMajor.Rows(cont)("Conciliat"), 2) & "," _
+                            & NullsObj(DsGral2.LlibreMajor.Rows(cont)("DescCompte"), 2) & "," _
                             & NullsObj(DsGral2.LlibreMajor.Rows(cont)("Import"), 1) & "," _
                             & DsGral2.LlibreMajor.Rows(cont)("IdEmpresa") & "," _
                             & NullsObj(DsGral2.LlibreMajor.Rows(cont)("ContConci"), 1) & "," _
-                            & NullsObj(DsGral2.LlibreMajor.Rows(cont)("NumAmortitzacio"), 1) & ",'" _
-                            & NullsObj(DsGral2.LlibreMajor.Rows(cont)("Document"), 2) & "'" & "," _
+                            & NullsObj(DsGral2.LlibreMajor.Rows(cont)("NumAmortitzacio"), 1) & "," _
+                            & NullsObj(DsGral2.LlibreMajor.Rows(cont)("Document"), 2) & "," _
                             & NullsObj(DsGral2.LlibreMajor.Rows(cont)("IGIValor"), 1) & "," _
                             & NullsObj(DsGral2.LlibreMajor.Rows(cont)("BaseImponible"), 1) & ")"
                     End If

@@ -20,7 +20,9 @@ Partial Public Class ImportacioHermes
                 LProcesActual.Text = "Guardant el llibre major."
                 LProcesActual.Refresh()
                 ConsultaInstr = "Insert into major(`Operacio`,`Apunt`,`Dates`,`Moneda`,`Canvi`,`Compte`,`Clau`,`Debit`,`Venciment`,`EstatOperacio`,`Usuari`,`Credit`,`NomExercici`,`CentreCost`,`Id`,`Concepte`,`Conciliat`,`DescCompte`,`Import`,`IdEmpresa`,`ContConci`,`NumAmortitzacio`,`Document`,`IGIValor`, `BaseImponible`)Values " + ConsultaInstr
-                con.ExecutaInsert(ConsultaInstr)
+                OrdreInsert.Connection = con.myCon
+                OrdreInsert.CommandText = ConsultaInstr
+                OrdreInsert.ExecuteNonQuery()
             Catch ex As Exception
                 LProcesActual.Text = "" : LProcesActual.Refresh()
                 MsgBox(ex.Message)
@@ -103,7 +105,9 @@ Partial Public Class ImportacioHermes
                 LProcesActual.Text = "Guardant el llibre major."
                 LProcesActual.Refresh()
                 ConsultaInstr = "Insert into placompte " & StrCamps & " Values" + ConsultaInstr
-                con.ExecutaInsert(ConsultaInstr)
+                OrdreInsert.Connection = con.myCon
+                OrdreInsert.CommandText = ConsultaInstr
+                OrdreInsert.ExecuteNonQuery()
             Catch ex As Exception
                 MsgBox(ex.Message)
                 Exit Sub
@@ -515,31 +519,35 @@ Partial Public Class ImportacioHermes
 #End Region
 
 #End Region
+    ''' <summary>
+    ''' Adds obj to OrdreInsert as a new parameter and returns the parameter's name, written in the
+    ''' insert in place of the value: Tipus 1 a number (Null when empty), Tipus 2 a text ('' when empty).
+    ''' </summary>
     Private Function NullsObj(ByVal obj As Object, ByVal Tipus As Integer) As String
-        Dim RetDada As String = ""
+        Dim RetDada As Object = ""
         Try
             Select Case Tipus
                 Case 1
                     Try
-                        If obj Is DBNull.Value Then RetDada = "Null" Else RetDada = obj.ToString.Replace(",", ".")
+                        If obj Is DBNull.Value Then RetDada = DBNull.Value Else RetDada = obj
                     Catch ex As Exception
-                        RetDada = "Null"
+                        RetDada = DBNull.Value
                     End Try
                 Case 2
                     If obj Is DBNull.Value Then
                         RetDada = ""
                     Else
                         Try
-                            If String.IsNullOrEmpty(CStr(obj)) Then RetDada = "" Else RetDada = CStr(obj).Replace("\", "\\").Replace("'", "\'").Replace("´", "\´").Replace("`", "\`")
+                            If String.IsNullOrEmpty(CStr(obj)) Then RetDada = "" Else RetDada = CStr(obj)
                         Catch ex As Exception
                             RetDada = ""
                         End Try
                     End If
             End Select
         Catch ex As Exception
-            RetDada = "Null"
+            RetDada = DBNull.Value
         End Try
-        Return RetDada
+        Return OrdreInsert.Parameters.AddWithValue("@p" & OrdreInsert.Parameters.Count, RetDada).ParameterName
     End Function
 
 #Region "Importacio Exercicis"

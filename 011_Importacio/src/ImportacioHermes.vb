@@ -272,6 +272,7 @@ Partial Public Class ImportacioHermes
     Dim CBConfiguracio As MySqlCommandBuilder
     Dim CBBalancAP, CBBalancAP7, CBBalancAP8, CBBalancAP9, CBBalancAP10 As MySqlCommandBuilder
     Dim CBPeriodes As MySqlCommandBuilder
+    Dim OrdreInsert As New MySqlCommand 'els valors dels inserts de placompte i major, com a paràmetres (NullsObj)
     Dim ds As New DsGeneral
     Dim RecuperacioOk As Boolean = False
     Dim HiHaMoneda, hihaConceptes, hihaComptes As Boolean
