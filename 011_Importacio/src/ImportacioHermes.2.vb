@@ -71,8 +71,8 @@ Partial Public Class ImportacioHermes
                 End Try
                 missatgeSortirOKOI = False
                 ' When fiscal years exist, the year picker is shown and the chosen year's dates
-                ' are written to configuracio below. When there are none, the application closes
-                ' here without writing dates.
+                ' are written to configuracio when the user picks it. When there are none, the
+                ' application closes here without writing dates.
                 If omplirDsExercici() Then
                     Me.LExercici.Visible = True
                     Me.CBExercicis.Visible = True
@@ -81,6 +81,8 @@ Partial Public Class ImportacioHermes
                     Me.LProcesActual.Refresh()
                     ' The chosen year is written by CBExercicis_SelectedIndexChanged.
                     Me.CBExercicis.SelectedIndex = -1
+                    ' Mono keeps the first year's text, and opening the list would pick the year it matches.
+                    Me.CBExercicis.Text = ""
                     Me.Cursor = Cursors.Default
                     Exit Sub
 
