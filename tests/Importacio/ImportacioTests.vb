@@ -98,6 +98,53 @@ Namespace ProvesImportacio
             Assert.AreEqual(New Date(2026, 12, 31), Prova.Escalar(con, "Select FiExercici From configuracio Where IdEmpresa=9111"))
         End Sub
 
+        ''' <summary>Exports company 9111 and restores it from that file through the form, up to the year picker.</summary>
+        Private Function Recupera() As ImportacioHermes
+            Dim fitxer As String = IO.Path.Combine(carpeta, "Empresa9111.XML")
+            Assert.IsTrue(New ExportarEmpresa(con).exportarOk(fitxer, Prova.Emp))
+            Dim f As New ImportacioHermes()
+            f.passarCon(con)
+            f.Show()
+            Prova.Espera()
+            dialegs.Accio = Sub(d As Form) Prova.TriaFitxer(f.ObrirFitxerDialog, fitxer)
+            Prova.Invoca(f, "recuperaEmpresa", "")
+            Prova.Espera()
+            Assert.IsTrue(f.CBExercicis.Visible)
+            Return f
+        End Function
+
+        ''' <summary>With two fiscal years in the file the restore waits for the user's pick, also while the list is open, and sets the picked year.</summary>
+        <Test>
+        Public Sub Recuperar_EscriuLExerciciTriat()
+            Dades()
+            con.ExecutaInsert("Insert Into exercicis (IdEmpresa, DataInici, DataFinal, EstatExercici, Tipus, NomExercici) Values (9111, '2025-01-01', '2025-12-31', 'Tancat', 'Complert', '2025')")
+            Dim f As ImportacioHermes = Recupera()
+            f.CBExercicis.DroppedDown = True
+            Prova.Espera()
+            Assert.AreEqual(-1, f.CBExercicis.SelectedIndex, "Opening the list picks no year")
+            f.CBExercicis.DroppedDown = False
+            f.CBExercicis.SelectedIndex = f.CBExercicis.FindStringExact("2025")
+            Prova.Espera()
+
+            Assert.AreEqual(New Date(2025, 1, 1), Prova.Escalar(con, "Select IniExercici From configuracio Where IdEmpresa=9111"))
+            Assert.AreEqual(New Date(2025, 12, 31), Prova.Escalar(con, "Select FiExercici From configuracio Where IdEmpresa=9111"))
+            Assert.AreEqual("2025", GlobalVars.GV.GVNomExercici)
+        End Sub
+
+        ''' <summary>Loading the official balance layouts again, after the company's rows are gone, leaves each table empty.</summary>
+        <Test>
+        Public Sub CarregarBalancosOficials_SegonaCarrega()
+            Dim f As New ImportacioHermes()
+            f.passarCon(con)
+            For Each n As String In {"7", "8", "9", "10"}
+                con.ExecutaInsert("Insert Into balancap" & n & " (Grup1, Intitulat, ComptesPositius, NomExercici, IdEmpresa) Values ('A', 'Actiu', '2', '2026', 9111)")
+                Assert.IsTrue(CBool(Prova.Invoca(f, "omplirDsBalancAP" & n)))
+                con.ExecutaInsert("Delete From balancap" & n & " Where IdEmpresa=9111")
+                Prova.Invoca(f, "omplirDsBalancAP" & n)
+                Assert.AreEqual(0, CType(Prova.Camp(f, "DsBalancAP" & n), DataSet).Tables("BalancAP" & n).Rows.Count, "balancap" & n)
+            Next
+        End Sub
+
         ''' <summary>A SuEnlace.DAT record: 254 spaces with each (position, text) written over them.</summary>
         Private Shared Function Registre(ParamArray camps As Object()) As String
             Dim r As Char() = Space(254).ToCharArray()
