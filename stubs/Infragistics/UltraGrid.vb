@@ -710,6 +710,15 @@ Namespace Infragistics.Win.UltraWinGrid
         Protected Overrides Function ProcessDataGridViewKey(e As KeyEventArgs) As Boolean
             If e.KeyCode = Keys.Down AndAlso CurrentCellAddress.Y = MyBase.Rows.Count - 1 AndAlso AddRowAllowed Then Return PerformAction(UltraGridAction.BelowCell)
             If e.KeyCode = Keys.Tab AndAlso Not e.Control Then Return ProcessDialogKey(e.KeyData)
+            ' Mono's grid removes the selected rows on Delete without UserDeletingRow: they go through
+            ' DeleteRows here, so BeforeRowsDeleted and its prompt come first.
+            If e.KeyCode = Keys.Delete AndAlso AllowUserToDeleteRows Then
+                Dim esborrar = SelectedRows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow).Select(Function(r) RowFromDgv(r.Index)).Where(Function(r) r IsNot Nothing).ToArray()
+                If esborrar.Length > 0 Then
+                    DeleteRows(esborrar, True)
+                    Return True
+                End If
+            End If
             Return MyBase.ProcessDataGridViewKey(e)
         End Function
 
