@@ -444,14 +444,6 @@ Namespace ProvesDiariMajor
             Return f
         End Function
 
-        ''' <summary>A key on a control as Mono's message loop hands it on: key down, then key up.</summary>
-        Private Sub Tecla(ByVal control As Control, ByVal tecla As Keys)
-            For Each missatge As Integer In {&H100, &H101}
-                Dim m As Message = Message.Create(control.Handle, missatge, New IntPtr(tecla), IntPtr.Zero)
-                If Not control.PreProcessMessage(m) Then GetType(Control).GetMethod("WndProc", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(control, {m})
-            Next
-        End Sub
-
         ''' <summary>Whether the grid draws a tick (dark pixels) in row fila's tick box.</summary>
         Private Function Marcada(ByVal graella As DataGridView, ByVal fila As Integer) As Boolean
             Dim r As Drawing.Rectangle = graella.GetCellDisplayRectangle(graella.Columns("MarcarFila").Index, fila, False)
