@@ -84,17 +84,22 @@ Namespace Verificacio
             CollectionAssert.AreEqual({3L, 4L}, New NumsLliuresMajor(con).numerosLliures())
         End Sub
 
+        ''' <summary>ProgConfig's GuardarDadesTaula overload that takes the dataset and the table name.</summary>
+        Private Function GuardarDadesTaula(ByVal ds As DataSetGeneral.DatasetGral, ByVal taula As String) As Boolean
+            Dim guarda = GetType(ProgConfig).GetMethod("GuardarDadesTaula", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing,
+                                                        {GetType(DataSetGeneral.DatasetGral).MakeByRefType, GetType(String).MakeByRefType}, Nothing)
+            Dim f As New ProgConfig()
+            f.passarCon(con)
+            Return CBool(guarda.Invoke(f, New Object() {ds, taula}))
+        End Function
+
         <Test>
         Public Sub GuardarDadesTaula_LoadsOnlyTheLastYearOfTheFileComparingYearsAsNumbers()
             Dim ds As New DataSetGeneral.DatasetGral()
             ds.FitxersOperacions.Rows.Add(1, 1, "a.pdf", "/x", 1, "9")
             ds.FitxersOperacions.Rows.Add(2, 2, "b.pdf", "/x", 1, "10")
             ds.FitxersOperacions.Rows.Add(3, 3, "c.pdf", "/x", 1, "10")
-            Dim guarda = GetType(ProgConfig).GetMethod("GuardarDadesTaula", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing,
-                                                        {GetType(DataSetGeneral.DatasetGral).MakeByRefType, GetType(String).MakeByRefType}, Nothing)
-            Dim f As New ProgConfig()
-            f.passarCon(con)
-            Assert.IsTrue(CBool(guarda.Invoke(f, New Object() {ds, "fitxersoperacions"})))
+            Assert.IsTrue(GuardarDadesTaula(ds, "fitxersoperacions"))
             Assert.AreEqual("9016 b.pdf,9016 c.pdf", Escalar(con, "Select group_concat(concat(NomExercici, ' ', NomFitxer) order by NomFitxer) From fitxersoperacions Where IdEmpresa=9016"))
         End Sub
 
@@ -103,11 +108,7 @@ Namespace Verificacio
             con.ExecutaInsert("Insert Into concepte (Clau, Concepte, IdEmpresa, NomExercici) Values ('VELL', 'Concepte vell', 9016, '9016')")
             Dim ds As New DataSetGeneral.DatasetGral()
             ds.Conceptes.Rows.Add("NOU", "Concepte nou", 0, "57200001", "", 0, 1, 0, 0, "", 1, 1, "1", 0)
-            Dim guarda = GetType(ProgConfig).GetMethod("GuardarDadesTaula", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing,
-                                                        {GetType(DataSetGeneral.DatasetGral).MakeByRefType, GetType(String).MakeByRefType}, Nothing)
-            Dim f As New ProgConfig()
-            f.passarCon(con)
-            Assert.IsTrue(CBool(guarda.Invoke(f, New Object() {ds, "conceptes"})))
+            Assert.IsTrue(GuardarDadesTaula(ds, "conceptes"))
             Assert.AreEqual("NOU Concepte nou", Escalar(con, "Select group_concat(concat(Clau, ' ', Concepte)) From concepte Where IdEmpresa=9016 And NomExercici='9016'"))
         End Sub
 
