@@ -128,8 +128,8 @@ Partial Public Class CreacioBalanc
         End If
     End Sub
     ''' <summary>
-    ''' Letters and symbols are discarded. Only digits and dots are recorded in txttemp1, which is
-    ''' what the dot expansion works from.
+    ''' Letters and symbols are discarded. Digits and dots are also recorded in txttemp1; the dot
+    ''' expansion on leaving works from the box's text.
     ''' </summary>
     Private Sub TxtCompteMin_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TxtCompteMin.KeyPress
         If Char.IsLetter(e.KeyChar) Or Char.IsSymbol(e.KeyChar) Then e.KeyChar = ChrW(0)
@@ -147,9 +147,9 @@ Partial Public Class CreacioBalanc
         End If
     End Sub
     Private Sub TxtCompteMin_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtCompteMin.LostFocus
-        ' Expands the dot shorthand into zeros using the keystrokes collected since focus arrived.
-        ' txttemp1 is then cleared so the next visit starts empty.
-        Me.txttemp1 = Me.txttemp1.Replace(".", Me.establirZeros(Me.txttemp1.Replace(" ", "")))
+        ' Expands the dot shorthand in the box's text into zeros. txttemp1 is then cleared so the
+        ' next visit starts empty.
+        Me.txttemp1 = Me.TxtCompteMin.Text.Replace(".", Me.establirZeros(Me.TxtCompteMin.Text.Replace(" ", "")))
 
         If Not String.IsNullOrEmpty(Me.txttemp1.Replace(" ", "")) Then
             TxtCompteMin.Text = Me.txttemp1.Replace(" ", "")
@@ -195,7 +195,7 @@ Partial Public Class CreacioBalanc
     ''' </summary>
     Private Sub TxtCompteMax_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtCompteMax.LostFocus
 
-        Me.txttemp2 = Me.txttemp2.Replace(".", Me.establirZeros(Me.txttemp2.Replace(" ", "")))
+        Me.txttemp2 = Me.TxtCompteMax.Text.Replace(".", Me.establirZeros(Me.TxtCompteMax.Text.Replace(" ", "")))
         If Not String.IsNullOrEmpty(Me.txttemp2.Replace(" ", "")) Then
             TxtCompteMax.Text = Me.txttemp2.Replace(" ", "")
         End If
