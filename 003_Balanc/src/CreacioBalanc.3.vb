@@ -159,7 +159,7 @@ Partial Public Class CreacioBalanc
 
         If Not String.IsNullOrEmpty(Me.TxtCompteMin.Text.Replace(" ", "")) Then TxtCompteMin.Text = Me.TxtCompteMin.Text.Replace(" ", "")
         If Me.TxtCompteMin.Text.Replace(" ", "") <> "" Then
-            If Me.DsGral.Placompte.FindByCompte(CLng(Me.TxtCompteMin.Text.Replace(" ", ""))) IsNot Nothing Then
+            If IsNumeric(Me.TxtCompteMin.Text.Replace(" ", "")) AndAlso Me.DsGral.Placompte.FindByCompte(CLng(Me.TxtCompteMin.Text.Replace(" ", ""))) IsNot Nothing Then
                 ' When no upper bound is set yet, the range collapses to this single account.
                 If String.IsNullOrEmpty(Me.TxtCompteMax.Text.Replace(" ", "")) Then
                     Me.TxtCompteMax.Text = Me.TxtCompteMin.Text.Replace(" ", "")
@@ -204,7 +204,7 @@ Partial Public Class CreacioBalanc
 
         If Not String.IsNullOrEmpty(Me.TxtCompteMax.Text.Replace(" ", "")) Then TxtCompteMax.Text = Me.TxtCompteMax.Text.Replace(" ", "")
         If Me.TxtCompteMax.Text.Replace(" ", "") <> "" Then
-            If Me.DsGral.Placompte.FindByCompte(CLng(Me.TxtCompteMax.Text.Replace(" ", ""))) Is Nothing Then
+            If Not IsNumeric(Me.TxtCompteMax.Text.Replace(" ", "")) OrElse Me.DsGral.Placompte.FindByCompte(CLng(Me.TxtCompteMax.Text.Replace(" ", ""))) Is Nothing Then
                 MsgBox("Compte inexistent")
                 Me.TxtCompteMax.Text = ""
                 Me.TxtCompteMax.Focus()
