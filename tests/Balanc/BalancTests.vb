@@ -321,6 +321,23 @@ Namespace ProvesBalanc
         End Sub
 
         <Test>
+        Public Sub CompteMinim_AfegirUnaXifraAlCompteCarregat_GuardaElCompteEscrit()
+            Definicio("PROVA", 2)
+            Dim f As New CreacioBalanc(con)
+            Espera()
+            f.CbBalanc.Visible = True
+            f.CbBalanc.SelectedIndex = f.CbBalanc.FindStringExact("PROVA")
+            Espera()
+            f.TxtCompteMin.Focus()
+            f.TxtCompteMin.SelectionStart = f.TxtCompteMin.TextLength
+            Tecleja(f.TxtCompteMin, "0")
+            f.TxtTitol.Focus()
+            Espera()
+            Assert.AreEqual("10", f.TxtCompteMin.Text)
+            Assert.AreEqual("Compte 10", f.TxtDescComp1.Text)
+        End Sub
+
+        <Test>
         Public Sub CompteMaxim_AmbUnEspaiDavant_InclouElsSubcomptes()
             Dim f As ExecucioBalanc = Execucio(Definicio("ESPAI", 2))
             f.TxtCompteMax.Text = " 4"
@@ -341,6 +358,14 @@ Namespace ProvesBalanc
             Assert.AreEqual(560, Import(Fila(taula, "57"), "SD"))
         End Sub
 #End Region
+
+        ''' <summary>Keys typed into a box, as Mono's message loop hands on each character.</summary>
+        Private Sub Tecleja(ByVal control As Control, ByVal text As String)
+            For Each c As Char In text
+                Dim m As Message = Message.Create(control.Handle, &H102, New IntPtr(AscW(c)), IntPtr.Zero)
+                GetType(Control).GetMethod("WndProc", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(control, {m})
+            Next
+        End Sub
 
         ''' <summary>The DataSet a stand-in report was given.</summary>
         Private Function DadesInforme(ByVal informe As CrystalDecisions.CrystalReports.Engine.ReportDocument) As DataSet
