@@ -338,6 +338,18 @@ Namespace ProvesBalanc
         End Sub
 
         <Test>
+        Public Sub CompteMinim_NomesUnaComa_EsUnCompteInexistent()
+            Dim f As New CreacioBalanc(con)
+            Espera()
+            f.TxtCompteMin.Focus()
+            Tecleja(f.TxtCompteMin, ",")
+            f.TxtTitol.Focus()
+            Espera()
+            Assert.AreEqual("", f.TxtCompteMin.Text)
+            Assert.That(dialegs.Missatges.Single(), Does.Contain("Compte inexistent"))
+        End Sub
+
+        <Test>
         Public Sub CompteMaxim_AmbUnEspaiDavant_InclouElsSubcomptes()
             Dim f As ExecucioBalanc = Execucio(Definicio("ESPAI", 2))
             f.TxtCompteMax.Text = " 4"
