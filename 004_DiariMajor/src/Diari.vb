@@ -717,7 +717,7 @@ Public Class Diari
         ' × 100 / rate. The amount is import, else a non-zero debit, else credit. Example: 10 at
         ' rate 5 gives 200.
         EASql.Text = "Select Operacio, Apunt, Dates, Moneda, Canvi, Compte, Clau, Debit, Venciment, EstatOperacio, Usuari, Credit, NomExercici, CentreCost, id, Concepte, Conciliat, DescCompte, Import, IdEmpresa, ContConci, NumAmortitzacio, Document, ImportMultiM, IGIValor, if( IgiValor is not null and  baseImponible is null, (coalesce(import,if(debit=0,null,debit),credit)*100/IgiValor),baseImponible) As BaseImponible " &
-                " From major a Where a.NomExercici='" & GV.GVNomExercici & "' and (" & Sql & ") And " &
+                " From major a Where a.NomExercici='" & GV.GVNomExercici & "'" & If(Sql = "", "", " and (" & Sql & ")") & " And " &
                 "(a.NomExercici='" & GV.GVNomExercici & "' And a.IdEmpresa=" & GV.GVIdEmpresa & ") and (a.EstatOperacio='Diari' or a.EstatOperacio='Tancat') Order by a.Operacio"
         Me.Close()
 
