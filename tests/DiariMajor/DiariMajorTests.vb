@@ -285,6 +285,16 @@ Namespace ProvesDiariMajor
         End Sub
 
         <Test>
+        Public Sub Diari_ModificarSenseCapFiltre_LaConsultaLlistaTotElDiari()
+            Dim caixa As New ControlsNetHermes.G2MaskedTextBox()
+            Dim f As Diari = Obre(New Diari(con, True, caixa))
+            f.TxtOpMin.Text = ""
+            f.TxtOpMax.Text = ""
+            f.BTGraellaApunts.PerformClick()
+            Assert.AreEqual(8, CInt(Escalar("Select count(*) From (" & caixa.Text & ") t")))
+        End Sub
+
+        <Test>
         Public Sub Diari_FiltreDeDiari_NomesConceptesDeLEmpresa()
             ' Another company's concept 1 belongs to journal 2: it must not bring in key 1 here.
             con.ExecutaInsert("Insert Into concepte (Clau, Concepte, Diari, IdEmpresa, NomExercici) Values ('1', 'Altra', 2, 9904, '9904')")
