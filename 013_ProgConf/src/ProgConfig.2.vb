@@ -18,7 +18,7 @@ Partial Public Class ProgConfig
         omplirDScomptes("")
         If Not String.IsNullOrEmpty(TXTComptesIVendes.Text.Replace(" ", "")) Then
 
-            Dim aj As New AjudesPetites.AjudaCompte(con, "Select * From placompte Where NomExercici='" & GlobalVars.GV.GVNomExercici & "' and idEmpresa=" & GlobalVars.GV.GVIdEmpresa & " And cast(Compte as char) like'" & MySqlHelper.EscapeString(TXTComptesIVendes.Text.Replace(" ", "")) & "%'", CInt(TXTComptesIVendes.Text.Replace(" ", "")))
+            Dim aj As New AjudesPetites.AjudaCompte(con, "Select * From placompte Where NomExercici='" & GlobalVars.GV.GVNomExercici & "' and idEmpresa=" & GlobalVars.GV.GVIdEmpresa & " And cast(Compte as char) like'" & MySqlHelper.EscapeString(TXTComptesIVendes.Text.Replace(" ", "")) & "%'", TXTComptesIVendes.Text.Replace(" ", ""))
 
             aj.ShowDialog()
 
@@ -75,7 +75,7 @@ Partial Public Class ProgConfig
         omplirDScomptes("")
         If Not String.IsNullOrEmpty(TXTCompteIGIDespesesBanc.Text.Replace(" ", "")) Then
 
-            Dim aj As New AjudesPetites.AjudaCompte(con, "Select * From placompte Where NomExercici='" & GlobalVars.GV.GVNomExercici & "' and idEmpresa=" & GlobalVars.GV.GVIdEmpresa & " And cast(Compte as char) like'" & MySqlHelper.EscapeString(TXTCompteIGIDespesesBanc.Text.Replace(" ", "")) & "%'", CInt(TXTCompteIGIDespesesBanc.Text.Replace(" ", "")))
+            Dim aj As New AjudesPetites.AjudaCompte(con, "Select * From placompte Where NomExercici='" & GlobalVars.GV.GVNomExercici & "' and idEmpresa=" & GlobalVars.GV.GVIdEmpresa & " And cast(Compte as char) like'" & MySqlHelper.EscapeString(TXTCompteIGIDespesesBanc.Text.Replace(" ", "")) & "%'", TXTCompteIGIDespesesBanc.Text.Replace(" ", ""))
 
             aj.ShowDialog()
 
@@ -132,7 +132,7 @@ Partial Public Class ProgConfig
         omplirDScomptes("")
         If Not String.IsNullOrEmpty(TXTComptesIVendes3.Text.Replace(" ", "")) Then
 
-            Dim aj As New AjudesPetites.AjudaCompte(con, "Select * From placompte Where NomExercici='" & GlobalVars.GV.GVNomExercici & "' and idEmpresa=" & GlobalVars.GV.GVIdEmpresa & " And cast(Compte as char) like'" & MySqlHelper.EscapeString(TXTComptesIVendes3.Text.Replace(" ", "")) & "%'", CInt(TXTComptesIVendes3.Text.Replace(" ", "")))
+            Dim aj As New AjudesPetites.AjudaCompte(con, "Select * From placompte Where NomExercici='" & GlobalVars.GV.GVNomExercici & "' and idEmpresa=" & GlobalVars.GV.GVIdEmpresa & " And cast(Compte as char) like'" & MySqlHelper.EscapeString(TXTComptesIVendes3.Text.Replace(" ", "")) & "%'", TXTComptesIVendes3.Text.Replace(" ", ""))
 
             aj.ShowDialog()
 
