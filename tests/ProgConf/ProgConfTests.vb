@@ -70,6 +70,21 @@ Namespace Verificacio
         End Sub
 
         <Test>
+        Public Sub CompteIVendesSearch_WithAMinusSignOnly_OpensTheHelp()
+            Dim f = Obre()
+            f.TabControl1.SelectedTab = f.TabPage2
+            f.TXTComptesIVendes.Text = "-"
+            Dim ajuda As Form = Nothing
+            Using d As New ProvesDiariMajor.Dialegs With {.Accio = Sub(a)
+                                                                        ajuda = a
+                                                                        a.DialogResult = DialogResult.Cancel
+                                                                    End Sub}
+                f.BTCompteIVendes.PerformClick()
+            End Using
+            Assert.IsInstanceOf(Of AjudesPetites.AjudaCompte)(ajuda)
+        End Sub
+
+        <Test>
         Public Sub SubsCompte_ReplacesAnAccountOnlyByOneOfThePlan()
             Apunt(1, "57200001") : Apunt(2, "57200001")
             Dim s As New SubsCompte(con, 0)
