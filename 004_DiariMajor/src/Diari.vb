@@ -1058,7 +1058,7 @@ Public Class Diari
         Dim FrmAc As AjudesPetites.AjudaCompte
         Call OmplirdsPlaCompte("")
         If Not String.IsNullOrEmpty(txtCodi.Text.Replace(" ", "")) Then
-            FrmAc = New AjudesPetites.AjudaCompte(con, "Select * From placompte Where NomExercici='" & GV.GVNomExercici & "' and idEmpresa=" & GV.GVIdEmpresa & " And cast(Compte as char) like'" & MySqlHelper.EscapeString(txtCodi.Text.Replace(" ", "")) & "%'", CInt(txtCodi.Text.Replace(" ", "")))
+            FrmAc = New AjudesPetites.AjudaCompte(con, "Select * From placompte Where NomExercici='" & GV.GVNomExercici & "' and idEmpresa=" & GV.GVIdEmpresa & " And cast(Compte as char) like'" & MySqlHelper.EscapeString(txtCodi.Text.Replace(" ", "")) & "%'", txtCodi.Text.Replace(" ", ""))
             FrmAc.ShowDialog()
             If DsGeneral.PlaCompte.FindByCompte(AjudesPetites.Valors.getCompte()) IsNot Nothing Then
                 txtCodi.Text = DsGeneral.PlaCompte.FindByCompte(AjudesPetites.Valors.getCompte()).Compte
