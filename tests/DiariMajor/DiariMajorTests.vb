@@ -295,6 +295,19 @@ Namespace ProvesDiariMajor
         End Sub
 
         <Test>
+        Public Sub Diari_AjudaDeCompteAmbNomesUnGuio_ObreLAjuda()
+            Dim f As Diari = Obre(New Diari(con))
+            f.TxtCompte.Text = "-"
+            Dim ajuda As Form = Nothing
+            dialegs.Accio = Sub(d As Form)
+                                ajuda = d
+                                d.DialogResult = DialogResult.Cancel
+                            End Sub
+            Invoca(f, "ajudaCompte", f.TxtCompte, f.TxtDescCompte)
+            Assert.IsInstanceOf(Of AjudesPetites.AjudaCompte)(ajuda)
+        End Sub
+
+        <Test>
         Public Sub Diari_FiltreDeDiari_NomesConceptesDeLEmpresa()
             ' Another company's concept 1 belongs to journal 2: it must not bring in key 1 here.
             con.ExecutaInsert("Insert Into concepte (Clau, Concepte, Diari, IdEmpresa, NomExercici) Values ('1', 'Altra', 2, 9904, '9904')")
