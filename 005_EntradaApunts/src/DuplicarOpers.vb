@@ -67,7 +67,7 @@ Public Class DuplicarOpers
             MsgBox("L'exercici corresponent a la data introduida no existeix o està tancat, no es pot continuar")
             Exit Sub
         End If
-        If dataPeriode(dtpData.Value) Then
+        If dataPeriode(dtpData.Value, ExerciciFinal) Then
             MsgBox("La data seleccionada està dins del príode tancat")
             dtpData.Focus()
             Exit Sub
@@ -249,13 +249,13 @@ Public Class DuplicarOpers
 
         Return valor
     End Function
-    Private Function dataPeriode(ByVal d As DateTime) As Boolean
+    Private Function dataPeriode(ByVal d As DateTime, ByVal nomExercici As String) As Boolean
         Dim Dades As New DataSetGeneral.DatasetGral
         Try
 
-            Dim DTM As New MySqlDataAdapter("Select * from periodes where idempresa=" & GVIdEmpresa & " AND NomExercici='" & NullsObj(GVNomExercici, 2) & "'", con.myCon)
+            Dim DTM As New MySqlDataAdapter("Select * from periodes where idempresa=" & GVIdEmpresa & " AND NomExercici='" & NullsObj(nomExercici, 2) & "'", con.myCon)
             If DTM.Fill(Dades, "Periodes") > 0 Then
-                ' Only the first period row of the current exercise GVNomExercici is compared. The
+                ' Only the first period row of the exercise nomExercici is compared. The
                 ' date is closed when DataInici <= d <= DataFinal. A query error counts as not
                 ' closed.
                 If CDate(Dades.Periodes.Rows(0).Item("DataInici")) <= d And CDate(Dades.Periodes.Rows(0).Item("DataFinal")) >= d Then
