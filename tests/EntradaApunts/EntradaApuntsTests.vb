@@ -40,7 +40,7 @@ Namespace ProvesEntradaApunts
         End Sub
 
         Public Sub Esborra()
-            For Each t As String In {"major", "bancs", "opepredefi", "marcaopepredefi", "venciment", "fitxersoperacions", "centrecostos", "concepte", "placompte", "moneda", "exercicis", "configuracio"}
+            For Each t As String In {"major", "periodes", "bancs", "opepredefi", "marcaopepredefi", "venciment", "fitxersoperacions", "centrecostos", "concepte", "placompte", "moneda", "exercicis", "configuracio"}
                 con.ExecutaInsert("Delete From " & t & " Where IdEmpresa=9005")
             Next
             con.ExecutaInsert("Delete From usuaris Where Codi_Usuari=9005")
@@ -292,6 +292,19 @@ Namespace ProvesEntradaApunts
             d.btnDuplicar.PerformClick()
             Assert.AreEqual(8, d.lastOperacioDup, String.Join("|", e.Missatges))
             Assert.AreEqual(2L, CLng(e.Valor("Select count(*) From major Where IdEmpresa=9005 And Operacio=8 And Dates='20/03/2025' And EstatOperacio='Diari' And Document='DupliOp.7'")))
+        End Sub
+
+        <Test>
+        Public Sub Duplicar_NoEscriuAlPeriodeTancatDeLExerciciDeLaData()
+            e.con.ExecutaInsert("Insert Into major (Operacio, Apunt, Dates, Moneda, Canvi, Compte, Clau, Debit, EstatOperacio, NomExercici, Concepte, IdEmpresa) Values (7, 1, '10/02/2025', '1', 1, '6290001', 'L', 40, 'Diari', '9005', 'Reparacio', 9005)")
+            e.con.ExecutaInsert("Insert Into exercicis (IdEmpresa, DataInici, DataFinal, EstatExercici, Tipus, NomExercici) Values (9005, '2026-01-01', '2026-12-31', 'Obert', 'Complert', '9006')")
+            e.con.ExecutaInsert("Insert Into periodes (IdEmpresa, NomExercici, DataInici, DataFinal) Values (9005, '9006', '2026-01-01', '2026-03-31')")
+            Dim d As New DuplicarOpers(e.con, "7", "Prova", 600, 400)
+            d.Show()
+            d.dtpData.Value = #2/20/2026#
+            d.btnDuplicar.PerformClick()
+            Assert.IsTrue(e.Missatges.Exists(Function(m) m.Contains("tancat")), String.Join("|", e.Missatges))
+            Assert.AreEqual(0L, CLng(e.Valor("Select count(*) From major Where IdEmpresa=9005 And NomExercici='9006'")))
         End Sub
 
         <Test>
