@@ -210,7 +210,7 @@ Public Class RecuperacioPredefinida
             Ope = CInt(fila.Cells.Item(0).Value)
             'Totes les condicions per validar que es pot recuperar la linia correctament.
             If Dates.Value.ToString("yyyy/MM/dd") >= CDate(DsGral.OpePredefi.Select("Operacio=" & Ope, "Compte")(0).Item("Dates")).ToString("yyyy/MM/dd") And Dates.Value.ToString("yyyy/MM/dd") <= CDate(DsGral.OpePredefi.Select("Operacio=" & Ope, "Compte")(0).Item("DataMax")).ToString("yyyy/MM/dd") Then
-                If Ope > 0 Then Marca()
+                If Ope > 0 And result Then Marca()
             End If
         Next
         Return result
