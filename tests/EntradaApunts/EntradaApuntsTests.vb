@@ -267,6 +267,25 @@ Namespace ProvesEntradaApunts
         End Sub
 
         <Test>
+        Public Sub Recuperacio_RefusadaPelDiariEsPotTornarARecuperar()
+            Predefinida()
+            e.con.ExecutaInsert("Create Trigger prova9005 Before Insert On major For Each Row Begin If New.IdEmpresa=9005 Then Signal Sqlstate '45000' Set Message_Text='Escriptura refusada'; End If; End")
+            Try
+                Dim r As New RecuperacioPredefinida()
+                r.passarCon(e.con)
+                Application.DoEvents()
+                r.BTOk.PerformClick()
+            Finally
+                e.con.ExecutaInsert("Drop Trigger prova9005")
+            End Try
+            Dim f As New RecuperacioPredefinida()
+            f.passarCon(e.con)
+            Application.DoEvents()
+            f.BTOk.PerformClick()
+            Assert.AreEqual(2L, CLng(e.Valor("Select count(*) From major Where IdEmpresa=9005 And Usuari='Predefinides'")))
+        End Sub
+
+        <Test>
         Public Sub Recuperacio_CadaPredefinidaEsUnaOperacioAmbLesSevesLinies()
             Predefinida()
             e.con.ExecutaInsert("Insert Into opepredefi (Operacio, Apunt, Dates, DataMax, Moneda, Canvi, Compte, Clau, Debit, Credit, EstatOperacio, Usuari, NomExercici, Concepte, DescCompte, IdEmpresa) Values " &
