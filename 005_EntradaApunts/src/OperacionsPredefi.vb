@@ -288,7 +288,7 @@ Partial Public Class OperacionsPredef
     Private Sub posarDates()
         Dim j As Integer = 0
         For i As Integer = 0 To DsMajorEdit.OpePredefi.Rows.Count - 1
-
+            If DsMajorEdit.OpePredefi.Rows(i).RowState = DataRowState.Deleted Then Continue For
             DsMajorEdit.OpePredefi.Rows(i).Item("Dates") = DtFecha.Value
             DsMajorEdit.OpePredefi.Rows(i).EndEdit()
 
@@ -304,6 +304,7 @@ Partial Public Class OperacionsPredef
 
 
         For i As Integer = 0 To DsMajorEdit.OpePredefi.Rows.Count - 1
+            If DsMajorEdit.OpePredefi.Rows(i).RowState = DataRowState.Deleted Then Continue For
             If DsMajorEdit.OpePredefi.Rows.Item(i).Item("DataMax") < DtFecha.Value Then
                 DsMajorEdit.OpePredefi.Rows(i).Item("DataMax") = DtFecha.Value
                 DsMajorEdit.OpePredefi.Rows(i).EndEdit()
