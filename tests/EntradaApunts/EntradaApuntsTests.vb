@@ -412,6 +412,21 @@ Namespace ProvesEntradaApunts
         End Sub
 
         <Test>
+        Public Sub Predefinida_LiniaBorradaIDataNovaEsDesa()
+            Predefinida()
+            Dim f As New OperacionsPredef()
+            f.passarCon(e.con)
+            f.Show()
+            Application.DoEvents()
+            f.TBTUltim.PerformClick()
+            f.DGVEditable.Rows(1).Delete()
+            f.DtFecha.Value = #2/1/2025#
+            e.Invoca(f, "DtFecha_Validated", f.DtFecha, EventArgs.Empty)
+            f.TBTGuardar.PerformClick()
+            Assert.AreEqual("01/02/2025", e.Valor("Select group_concat(Dates) From opepredefi Where IdEmpresa=9005"))
+        End Sub
+
+        <Test>
         Public Sub PagCobr_ExtracteObreLesLiniesAlVisor()
             e.con.ExecutaInsert("Insert Into major (Operacio, Apunt, Dates, Moneda, Canvi, Compte, Clau, Debit, Credit, EstatOperacio, Usuari, NomExercici, Concepte, DescCompte, IdEmpresa) Values " &
                                 "(5, 1, '10/02/2025', '1', 1, '4300001', 'L', 121, Null, 'Diari', 'P', '9005', 'Factura 5', 'Client prova', 9005)")
