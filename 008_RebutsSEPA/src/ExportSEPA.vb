@@ -282,7 +282,7 @@ Public Class ExportSEPA
         res = ""
         For ix As Integer = 1 To Len(clau)
             ' Letters are upper-cased first so lowercase NRT characters also map to 10..35. Any
-            ' other character is copied as it is, and if it is not a digit, CDbl throws and
+            ' other character is copied as it is, and if it is not a digit, CDec throws and
             ' generaSEPAxml reports the error.
             Dim lletra As String = UCase(Mid(clau, ix, 1))
             If arrLlet.ContainsKey(lletra) Then
@@ -291,7 +291,7 @@ Public Class ExportSEPA
                 res = res & lletra
             End If
         Next
-        Dim np As Double = CDbl(res)
+        Dim np As Decimal = CDec(res)
         ' Mod binds tighter than subtraction, so this is 98 - (np Mod 97). For NRT "X1" and
         ' country "ES", clau "X1ES00" becomes "331142800", the remainder is 29 and the check
         ' digits are 69, giving "ES69000X1".
