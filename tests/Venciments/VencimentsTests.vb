@@ -216,6 +216,8 @@ Namespace ProvesVenciments
 
         <Test>
         Public Sub Remesa_SEPA_EscriuUnPain008AmbUnGrupPerData()
+            ' An NRT written with its country in front gives more than 16 digits for the mod 97.
+            con.ExecutaInsert("Update empreses Set CIF='AD L-701234-X' Where Codi_Empresa=9015")
             Venciment(con, 43000001, "15/04/2026", 100, 0)
             Venciment(con, 43000002, "15/04/2026", 50.5, 0)
             Venciment(con, 43000001, "30/04/2026", 25, 0)
@@ -236,6 +238,7 @@ Namespace ProvesVenciments
             Assert.AreEqual({"2", "1"}, grups.Select(Function(g) g.Element(ns + "NbOfTxs").Value).ToArray())
             Assert.AreEqual({"150.50", "25.00"}, grups.Select(Function(g) g.Element(ns + "CtrlSum").Value).ToArray())
             Assert.AreEqual(175.5D, Suma(doc, ns, "InstdAmt"))
+            Assert.AreEqual("AD97000ADL701234X", doc.Descendants(ns + "CdtrSchmeId").Descendants(ns + "Othr").First().Element(ns + "Id").Value)
             Assert.IsTrue(dialegs.Missatges.Any(Function(m) m.Contains(IO.Path.GetFileName(nom))))
 
             ' frmGeneraApunts (together): one operation, the customers credited and the bank debited.
