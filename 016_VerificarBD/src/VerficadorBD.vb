@@ -349,6 +349,7 @@ Public Class VerficadorBD
         Dim ToInsert As String = ""
         Dim Fitxer As Boolean = False
         Dim FitxerString As String = "\OpcionsMenuValid.XML"
+        Dim Tr As MySql.Data.MySqlClient.MySqlTransaction = Nothing
         ' The Personalitzats file takes precedence when that folder exists. If the folder exists
         ' but has no file, the method exits without using the root file.
         If My.Computer.FileSystem.DirectoryExists(My.Application.Info.DirectoryPath + "\Personalitzats") Then
@@ -377,6 +378,8 @@ Public Class VerficadorBD
                 Exit Sub
             End Try
 
+            ' The delete and the insert commit together, so a refused insert keeps the old menu.
+            Tr = con.myCon.BeginTransaction
             Try
                 ' Every row except number 999 is replaced by the contents of the XML file.
                 con.ExecutaInsert("delete from opcionsmenu where numopcio <> 999")
@@ -396,13 +399,18 @@ Public Class VerficadorBD
                 Next
             Catch ex As Exception
                 MsgBox("No s'ha pogut verificar la taula opcions menú.")
+                Tr.Rollback()
+                Exit Sub
             End Try
 
             ' All rows go in one multi-row INSERT whose value order must match the opcionsmenu
             ' columns: IdOpc, NumOpcio, Catala, two NULLs, NomForm. If the XML has no rows,
             ' nothing is inserted, but the old rows were already deleted.
             If Not ToInsert = "" Then con.ExecutaInsert("INSERT INTO opcionsmenu VALUES" + ToInsert)
+            Tr.Commit()
         Catch ex As Exception
+            If Not Tr Is Nothing Then Tr.Rollback()
+            MsgBox("No s'ha pogut verificar la taula opcions menú.")
         End Try
     End Sub
 
