@@ -78,6 +78,19 @@ Namespace Verificacio
             Assert.AreEqual(1, CInt(Escalar(con, "Select count(*) From information_schema.columns Where table_schema='" & Prova & "' And table_name='configuracio' And column_name='Balancos'")))
         End Sub
 
+        ''' <summary>A menu the database refuses (an own option, kept as number 999, has the id of a new option) leaves the menu it had, and says so.</summary>
+        <Test>
+        Public Sub VerificarTBD_KeepsTheMenuWhenTheNewMenuCannotBeInserted()
+            con.ExecutaInsert("Create Database " & Prova)
+            Verifica()
+            con.ExecutaInsert("Update " & Prova & ".opcionsmenu Set NumOpcio=999, Catala='Opció pròpia' Where IdOpc=802")
+            Dim menu = "Select group_concat(concat(IdOpc, ' ', Catala) order by IdOpc) From " & Prova & ".opcionsmenu"
+            Dim abans = Escalar(con, menu)
+            Verifica()
+            Assert.AreEqual(abans, Escalar(con, menu))
+            Assert.AreEqual(1, r.Missatges.Count)
+        End Sub
+
         <Test>
         Public Sub VerificarTBD_CreatesAndAddsAByteColumnAsAnUnsignedTinyint()
             Dim verifica = Sub()
