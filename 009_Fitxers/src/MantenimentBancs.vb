@@ -522,6 +522,7 @@ Public Class MantenimentBancs
                     DSGralpro.AcceptChanges()
 
                 Catch ex As Exception
+                    MsgBox("No s'han pogut desar els bancs: " & ex.Message)
                 End Try
             End If
             canviarColorGridCelda()
