@@ -181,6 +181,18 @@ Namespace ProvesFitxers
             Assert.AreEqual("BACAADAD", g.Rows(0).Cells("Swift").Value)
         End Sub
 
+        ''' <summary>A bank deleted elsewhere while the form shows it, then edited here: Ctrl+S says the banks were not saved.</summary>
+        <Test>
+        Public Sub Bancs_DesarQueFallaHoDiu()
+            con.ExecutaInsert("Insert Into bancs (CodiBanc, NomBanc, IdEmpresa, PerDefecte) Values (900901, 'Banc prova', 9009, 1)")
+            Dim f = Obre(Of MantenimentBancs)()
+            con.ExecutaInsert("Delete From bancs Where IdEmpresa=9009")
+            f.DGVisorBancs.Rows(0).Cells("Swift").Value = "BACAADAD"
+            Invoca(f, "MantenimentBancs_KeyDown", f, New KeyEventArgs(Keys.Control Or Keys.S))
+            Espera()
+            Assert.IsTrue(dialegs.Missatges.Any(Function(m) m.Contains("No s'han pogut desar els bancs")))
+        End Sub
+
         <Test>
         Public Sub FrmIBAN_AcceptaElValidIRefusaElsErronis()
             Dim f As New frmIBAN
