@@ -364,6 +364,9 @@ Partial Public Class ImportacioExterior
                 Try
                     con.ExecutaInsert("Insert into major " & campos & " Values " & sSqlIns)
                 Catch ex As Exception
+                    For iInc As Int32 = ix - iNumIns + 1 To ix
+                        If ds.Tables("LlibreMajor").Rows(iInc).RowState <> DataRowState.Deleted Then incidenciaMajor(ds.Tables("LlibreMajor").Rows(iInc), 0)
+                    Next
                 End Try
                 sSqlIns = ""
                 iNumIns = 0
@@ -375,6 +378,9 @@ Partial Public Class ImportacioExterior
             Try
                 con.ExecutaInsert("Insert into major " & campos & "  Values " & sSqlIns)
             Catch ex As Exception
+                For iInc As Int32 = ds.Tables("LlibreMajor").Rows.Count - iNumIns To ds.Tables("LlibreMajor").Rows.Count - 1
+                    If ds.Tables("LlibreMajor").Rows(iInc).RowState <> DataRowState.Deleted Then incidenciaMajor(ds.Tables("LlibreMajor").Rows(iInc), 0)
+                Next
             End Try
         End If
         Return Coutput
