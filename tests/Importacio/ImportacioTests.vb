@@ -336,6 +336,33 @@ Namespace ProvesImportacio
         End Sub
 
         ''' <summary>
+        ''' A G2Hermes XML whose ledger lines the database refuses (a tax rate of NaN) posts none of them:
+        ''' they go to the incidents file, which the incidents form shows.
+        ''' </summary>
+        <Test>
+        Public Sub ImportacioExterior_ApuntsRebutjatsVanAIncidencies()
+            PlaBase()
+            Dim apunt = Function(compte As String, camps As String) "<LlibreMajor><Operacio>1</Operacio><Dates>10/03/2026</Dates><Compte>" & compte &
+                "</Compte><Concepte>Factura F0003</Concepte><IdEmpresa>9111</IdEmpresa><Moneda>1</Moneda>" & camps & "</LlibreMajor>"
+            IO.File.WriteAllText(IO.Path.Combine(carpeta, "G2Hermes9111.XML"), "<NewDataSet>" & apunt("43000001", "<Debit>121</Debit>") &
+                apunt("70000000", "<Credit>100</Credit>") & apunt("47700000", "<Credit>21</Credit><IGIValor>NaN</IGIValor>") & "</NewDataSet>")
+            Dim mostrades As Integer
+            dialegs.Accio = Sub(d As Form)
+                                If TypeOf d Is IncidenciesImportacio Then
+                                    mostrades = CType(Prova.Camp(d, "DsInci"), DsGeneral).LlibreMajor.Rows.Count
+                                    CType(d, IncidenciesImportacio).BTTancar.PerformClick()
+                                End If
+                            End Sub
+            Importa()
+
+            Assert.AreEqual(0L, Prova.Escalar(con, "Select Count(*) From major Where IdEmpresa=9111"))
+            Assert.AreEqual(3, mostrades)
+            Dim inci As New DataSet
+            inci.ReadXml(IO.Path.Combine(carpeta, "IncidenciesG2Hermes9111.XML"))
+            Assert.AreEqual(3, inci.Tables("LlibreMajor").Rows.Count)
+        End Sub
+
+        ''' <summary>
         ''' The tax line of a purchase invoice goes to the purchase tax account, or to the import tax
         ''' account when its Impreso is 06.
         ''' </summary>
