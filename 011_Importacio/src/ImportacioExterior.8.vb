@@ -76,6 +76,12 @@ Partial Public Class ImportacioExterior
 
         ReDim FlagDelete(ds.Tables("Venciment").Select("Operacio=" & c & NumOp.Replace(" ", "").TrimStart("0") & c, "").Length)
         For Each dr As DataRow In ds.Tables("Venciment").Select("Operacio=" & c & NumOp.Replace(" ", "").TrimStart("0") & c, "")
+            ' This runs once per ledger line of the operation: due dates that an earlier call already
+            ' saved are skipped, as FiltrarVencimentSol skips them.
+            If dr("VRecuperat") IsNot DBNull.Value Then
+                i = i + 1
+                Continue For
+            End If
             LProces.Refresh()
             PRellotge.Refresh()
             BEstat.Refresh()
