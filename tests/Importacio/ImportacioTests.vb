@@ -214,6 +214,23 @@ Namespace ProvesImportacio
             Assert.AreEqual("43000001|15/05/2026|50,25", Prova.Files(con, "Select compte, Data, Import From venciment Where IdEmpresa=9111"))
         End Sub
 
+        ''' <summary>A SuEnlace.DAT invoice paid in two instalments saves each instalment once.</summary>
+        <Test>
+        Public Sub ImportacioExterior_FacturaEnDosVenciments()
+            PlaBase()
+            Dim venciment = Function(data As String, import As String) Registre(1, "5", 2, "09111", 7, data, 15, "V", 16, "43000001", 28, "Client u",
+                                                                               58, "C", 59, "F0001", 70, "Venciment F0001", 100, import, 114, "20260310", 253, "E", 254, "N")
+            IO.File.WriteAllLines(IO.Path.Combine(carpeta, "suenlace.DAT"), {
+                Registre(1, "5", 2, "09111", 7, "20260310", 15, "1", 16, "43000001", 28, "Client u", 58, "1", 59, "F0001", 69, "I", 70, "Factura F0001",
+                         100, "D", 101, "+0000000121.00", 253, "E", 254, "N"),
+                Registre(1, "5", 2, "09111", 7, "20260310", 15, "9", 16, "70000000", 28, "Vendes", 58, "1", 59, "F0001", 69, "U", 70, "Factura F0001",
+                         100, "H", 101, "+0000000121.00", 253, "E", 254, "N"),
+                venciment("20260415", "+0000000060.00"), venciment("20260515", "+0000000061.00")})
+            Importa()
+
+            Assert.AreEqual("15/04/2026|60" & vbLf & "15/05/2026|61", Prova.Files(con, "Select Data, Import From venciment Where IdEmpresa=9111 Order By id"))
+        End Sub
+
         ''' <summary>A SuEnlace.DAT invoice whose tax line has a blank rate and a blank base imports all its lines, the tax without either.</summary>
         <Test>
         Public Sub ImportacioExterior_SuEnlaceDatSenseTipusNiBase()
