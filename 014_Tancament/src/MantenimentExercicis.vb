@@ -895,7 +895,7 @@ Public Class MantenimentExercicis
         'vacia text box
         TxtNomExercici.Text = ""
         NomNouExercici = ""
-        SiONoDuplicacio = False
+        SiONoDuplicacio = DsGralExercicis.Exercicis.Rows.Count > 0
         Missatge = ""
         'torna a les fechar per defecte
         DataInici.Value = DateTime.Today
