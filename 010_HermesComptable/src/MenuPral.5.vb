@@ -273,8 +273,8 @@ Partial Public Class MenuPral
 
     Private Sub fMantExercicis_ExerciciCreat() Handles fMantExercicis.ExerciciCreat
         actualitzaExercicisEmpresa(GV.GVIdEmpresa)
-        ' The new year is looked up by the name in GV.GVNomExercici. If no row matches, 0 is
-        ' assigned.
+        ' The year in GV.GVNomExercici is looked up by name: the current one, or the new one when it
+        ' is the company's only year. If no row matches, 0 is assigned.
         CBSELExercicis.SelectedValue = CLng(getIdExercici(GV.GVNomExercici))
     End Sub
 

@@ -678,7 +678,7 @@ Public Class MantenimentExercicis
 
                 DtExercici.Update(DsGralExercicis, "Exercicis")
                 DsGralExercicis.Exercicis.AcceptChanges()
-                con.ExecutaInsert("Update configuracio Set IniExercici='" & DataInici.Value.ToString("yyyy/MM/dd") & "',FiExercici='" & DataFinal.Value.ToString("yyyy/MM/dd") & "' Where IdEmpresa=" & GVIdEmpresa)
+                If TxtNomExercici.Text = GVNomExercici Then con.ExecutaInsert("Update configuracio Set IniExercici='" & DataInici.Value.ToString("yyyy/MM/dd") & "',FiExercici='" & DataFinal.Value.ToString("yyyy/MM/dd") & "' Where IdEmpresa=" & GVIdEmpresa)
                 ' A modal dialog (closing mode) gets its result in FormClosing, from ExTanca; Mono closes
                 ' it as soon as DialogResult is set, before ExTanca is.
                 If Not Modal Then DialogResult = Windows.Forms.DialogResult.Yes
