@@ -190,6 +190,7 @@ Namespace ProvesTancament
             Assert.AreEqual(1L, Prova.Escalar(con, "Select Count(*) From moneda Where IdEmpresa=9111 And NomExercici='2027'"))
             Assert.AreEqual("Cobrament", Prova.Escalar(con, "Select Concepte From concepte Where IdEmpresa=9111 And NomExercici='2027'"))
             Assert.AreEqual("Actiu", Prova.Escalar(con, "Select Intitulat From balancap9 Where IdEmpresa=9111 And NomExercici='2027'"))
+            Assert.AreEqual("2026-01-01|2026-12-31", Prova.Files(con, "Select Date_Format(IniExercici, '%Y-%m-%d'), Date_Format(FiExercici, '%Y-%m-%d') From configuracio Where IdEmpresa=9111"), "the current year's dates stay configured")
             Prova.Apunt(con, 1, 1, "10/02/2027", "43000001", "5", "Null", "2027")
 
             Dim copies As String = IO.Path.Combine(My.Application.Info.DirectoryPath, "EmpSuprimides")
@@ -205,12 +206,24 @@ Namespace ProvesTancament
             Assert.AreEqual(0L, Prova.Escalar(con, "Select Count(*) From placompte Where IdEmpresa=9111 And NomExercici='2027'"))
             Assert.AreEqual(4L, Prova.Escalar(con, "Select Count(*) From major Where IdEmpresa=9111 And NomExercici='2026'"))
             Assert.AreEqual(buides, Prova.Escalar(con, "Select Count(*) From exercicis Where IdEmpresa Is Null"), "no blank row of the grid is saved")
+            Assert.AreEqual("2026-01-01|2026-12-31", Prova.Files(con, "Select Date_Format(IniExercici, '%Y-%m-%d'), Date_Format(FiExercici, '%Y-%m-%d') From configuracio Where IdEmpresa=9111"), "not the deleted year's dates")
             Dim copia As String = IO.Directory.GetFiles(copies).OrderBy(Function(n) IO.File.GetLastWriteTime(n)).Last()
             Assert.AreEqual(abans + 1, IO.Directory.GetFiles(copies).Length)
             Dim xml As New DataSet
             xml.ReadXml(copia)
             Assert.AreEqual(5, xml.Tables("LlibreMajor").Rows.Count)
             IO.File.Delete(copia)
+        End Sub
+
+        ''' <summary>After New (Ctrl+N), an existing year typed in the name box is loaded.</summary>
+        <Test>
+        Public Sub MantenimentExercicis_DespresDeNouCarregaUnExerciciExistent()
+            Dim f = Exercicis()
+            Prova.Invoca(f, "MantenimentExercicis_KeyDown", f, New KeyEventArgs(Keys.Control Or Keys.N))
+            f.TxtNomExercici.Text = "2026"
+            Prova.Invoca(f, "TxtNomExercici_LostFocus", f, EventArgs.Empty)
+            Assert.AreEqual(New Date(2026, 1, 1), f.DataInici.Value)
+            Assert.AreEqual(New Date(2026, 12, 31), f.DataFinal.Value)
         End Sub
 
         ''' <summary>The rename dialog gives Yes and the new name only after the password check.</summary>
