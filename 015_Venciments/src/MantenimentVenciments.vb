@@ -1361,7 +1361,7 @@ Public Class MantenimentVenciments
     ''' grid. It is recomputed after every sort.
     ''' </summary>
     Private Sub DGVisor_Sorted(ByVal sender As Object, ByVal e As System.EventArgs) Handles DGVisor.Sorted
-        omplirColFPDsGral()
+        omplirColFPInfo()
     End Sub
 
     Private Sub obrirCalc()
