@@ -637,7 +637,7 @@ Public Class MantenimentVenciments
         Catch ex As Exception
 
         End Try
-        omplirColFPDsGral()
+        omplirColFPInfo()
         rbPagatSi.Checked = False
         rbPagatNo.Checked = True
         carregarFiltres()
