@@ -1320,10 +1320,13 @@ Public Class MantenimentVenciments
     End Sub
 
     ''' <summary>
-    ''' Leaving the currency combo applies the chosen currency to the list.
+    ''' Leaving the currency combo applies the chosen currency to the list, unless a row is being
+    ''' edited: the reload would drop the row that agafarDades looks up by Id.
     ''' </summary>
     Private Sub CbDivises_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles CbDivises.LostFocus
-        omplirDsVenciments()
+        If Not esModificacio And idVenciment = 0 Then
+            omplirDsVenciments()
+        End If
     End Sub
     ''' <summary>
     ''' Obrir la calculadora
