@@ -119,6 +119,24 @@ Namespace ProvesVenciments
             Assert.AreEqual(1L, Quants("Select Count(*) From venciment Where id=" & a & " And Debit=100 And Import=100"))
         End Sub
 
+        ''' <summary>A concept edited in the list stays a pending change when a column is sorted and Nou is pressed, and is saved.</summary>
+        <Test>
+        Public Sub MantenimentVenciments_OrdenarINouGuardenLEdicioDeLaLlista()
+            Dim a = Venciment(con, 43000001, "10/02/2026", 100, 0)
+            Venciment(con, 43000002, "11/02/2026", 200, 0)
+            Dim f = Obre(Of MantenimentVenciments)()
+            Dim fila = f.DGVisor.Rows.Cast(Of DataGridViewRow).First(Function(r) a.Equals(r.Cells("Id").Value))
+            f.DGVisor.CurrentCell = fila.Cells("ConcepteDataGridViewTextBoxColumn")
+            f.DGVisor.BeginEdit(True)
+            f.DGVisor.EditingControl.Text = "Fra 10"
+            Clic(f.DGVisor, "CompteDGV", -1)
+            Espera()
+            f.TBTNou.PerformClick()
+            f.TBTGuardar.PerformClick()
+            Espera()
+            Assert.AreEqual(1L, Quants("Select Count(*) From venciment Where id=" & a & " And Concepte='Fra 10'"))
+        End Sub
+
         <Test>
         Public Sub VisuaVenciment_DonaAlVisorElsVencimentsDelRangIElCompteMaxim()
             Venciment(con, 43000001, "10/02/2026", 100, 0)
