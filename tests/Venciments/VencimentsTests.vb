@@ -137,6 +137,25 @@ Namespace ProvesVenciments
             Assert.AreEqual(1L, Quants("Select Count(*) From venciment Where id=" & a & " And Concepte='Fra 10'"))
         End Sub
 
+        ''' <summary>Another currency chosen for the due date being edited, and the combo left, is saved on that due date.</summary>
+        <Test>
+        Public Sub MantenimentVenciments_CanviaLaDivisaDelVencimentEditat()
+            con.ExecutaInsert("Update configuracio Set Multimoneda=1 Where IdEmpresa=9015")
+            con.ExecutaInsert("Insert Into moneda (id, Simbol, NomMoneda, Valor, IdEmpresa, NomExercici) Values (2, 'USD', 'Dolar', 1, 9015, '9015')")
+            Dim a = Venciment(con, 43000001, "10/02/2026", 100, 0)
+            Dim f = Obre(Of MantenimentVenciments)()
+            Dim fila = f.DGVisor.Rows.Cast(Of DataGridViewRow).First(Function(r) a.Equals(r.Cells("Id").Value))
+            f.DGVisor.CurrentCell = fila.Cells("CompteDGV")
+            Invoca(f, "DGVisor_CellMouseDoubleClick", f.DGVisor, New DataGridViewCellMouseEventArgs(0, fila.Index, 0, 0, New MouseEventArgs(MouseButtons.Left, 2, 0, 0, 0)))
+            f.CbDivises.Focus()
+            f.CbDivises.SelectedValue = 2L
+            f.TxtConcepte.Focus()
+            Espera()
+            f.TBTGuardar.PerformClick()
+            Espera()
+            Assert.AreEqual(1L, Quants("Select Count(*) From venciment Where id=" & a & " And Divisa=2"))
+        End Sub
+
         <Test>
         Public Sub VisuaVenciment_DonaAlVisorElsVencimentsDelRangIElCompteMaxim()
             Venciment(con, 43000001, "10/02/2026", 100, 0)
