@@ -128,18 +128,11 @@ Partial Public Class CreacioBalanc
         End If
     End Sub
     ''' <summary>
-    ''' Letters and symbols are discarded. Digits and dots are also recorded in txttemp1; the dot
-    ''' expansion on leaving works from the box's text.
+    ''' Letters and symbols are discarded; the dot expansion on leaving works from the box's text.
     ''' </summary>
     Private Sub TxtCompteMin_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TxtCompteMin.KeyPress
         If Char.IsLetter(e.KeyChar) Or Char.IsSymbol(e.KeyChar) Then e.KeyChar = ChrW(0)
 
-        If e.KeyChar = "." Then
-            e.KeyChar() = "."
-            Me.txttemp1 &= e.KeyChar
-        ElseIf Char.IsNumber(e.KeyChar) Then
-            Me.txttemp1 &= e.KeyChar
-        End If
         ' A space is not typed. It opens the account lookup instead.
         If e.KeyChar = " " Then
             e.KeyChar = ChrW(0)
@@ -147,8 +140,7 @@ Partial Public Class CreacioBalanc
         End If
     End Sub
     Private Sub TxtCompteMin_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtCompteMin.LostFocus
-        ' Expands the dot shorthand in the box's text into zeros. txttemp1 is then cleared so the
-        ' next visit starts empty.
+        ' Expands the dot shorthand in the box's text into zeros.
         Me.txttemp1 = Me.TxtCompteMin.Text.Replace(".", Me.establirZeros(Me.TxtCompteMin.Text.Replace(" ", "")))
 
         If Not String.IsNullOrEmpty(Me.txttemp1.Replace(" ", "")) Then
@@ -177,12 +169,6 @@ Partial Public Class CreacioBalanc
     Private Sub TxtCompteMax_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TxtCompteMax.KeyPress
         If Char.IsLetter(e.KeyChar) Or Char.IsSymbol(e.KeyChar) Then e.KeyChar = ChrW(0)
 
-        If e.KeyChar = "." Then
-            e.KeyChar() = "."
-            Me.txttemp2 &= e.KeyChar
-        ElseIf Char.IsNumber(e.KeyChar) Then
-            Me.txttemp2 &= e.KeyChar
-        End If
         If e.KeyChar = " " Then
             e.KeyChar = ChrW(0)
             ajudacompteMax()
