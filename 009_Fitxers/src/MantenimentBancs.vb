@@ -623,8 +623,8 @@ Public Class MantenimentBancs
 
                 ' The column is ReadOnly, so the toggle is done here. Checking one row clears all
                 ' others, so at most one default remains. Unchecking can leave none, and guardar
-                ' then refuses to save.
-                DGVisorBancs.Rows(e.RowIndex).Cells("PerDefecte").Value = Not DGVisorBancs.Rows(e.RowIndex).Cells("PerDefecte").Value
+                ' then refuses to save. A NULL PerDefecte counts as not default, as in canviarColorGridCelda.
+                DGVisorBancs.Rows(e.RowIndex).Cells("PerDefecte").Value = Not (DGVisorBancs.Rows(e.RowIndex).Cells("PerDefecte").Value IsNot DBNull.Value AndAlso CBool(DGVisorBancs.Rows(e.RowIndex).Cells("PerDefecte").Value))
 
                 If CBool(DGVisorBancs.Rows(e.RowIndex).Cells("PerDefecte").Value) Then
 
