@@ -600,8 +600,9 @@ Public Class MantenimentBancs
 
     Private Sub DGVisorBancs_CellBeginEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellCancelEventArgs) Handles DGVisorBancs.CellBeginEdit
         ' Column index 4 is the IBAN column (Compte) in the designer order. Reordering the columns
-        ' changes which column opens frmIBAN.
-        If e.ColumnIndex = 4 Then : Dim f As New frmIBAN : f.preShow(DGVisorBancs.Rows(e.RowIndex).Cells("DGVNomBanc").Value.ToString, e.RowIndex, DGVisorBancs) : End If
+        ' changes which column opens frmIBAN. A row with no bank behind it (a name of Nothing, not DBNull) opens
+        ' none: frmIBAN could not write its code there.
+        If e.ColumnIndex = 4 AndAlso DGVisorBancs.Rows(e.RowIndex).Cells("DGVNomBanc").Value IsNot Nothing Then : Dim f As New frmIBAN : f.preShow(DGVisorBancs.Rows(e.RowIndex).Cells("DGVNomBanc").Value.ToString, e.RowIndex, DGVisorBancs) : End If
     End Sub
 
     Private Sub DGVisorBancs_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DGVisorBancs.CellContentClick
