@@ -24,13 +24,18 @@ Partial Public Class Amortitzacions
 
     Private Sub TxtValorB_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtValorB.LostFocus
         ' With no comma present, each dot becomes a comma, so "1.5" turns into "1,5" and is then
-        ' shown as "1,50000" with five decimals. Text that already has a comma is left as typed.
+        ' shown as "1,50000" with five decimals. Text that already has a comma is left as typed,
+        ' and so is text that is not a number.
         If Me.TxtValorB.Text.Contains(",") = False Then
             TxtValorB.Text = Me.TxtValorB.Text.Replace(".", ",")
         End If
 
         If String.IsNullOrEmpty(Me.TxtValorB.Text) = False Then
-            Me.TxtValorB.Text = CDbl(Me.TxtValorB.Text).ToString("#0.00000")
+            Try
+                Me.TxtValorB.Text = CDbl(Me.TxtValorB.Text).ToString("#0.00000")
+            Catch ex As Exception
+
+            End Try
         End If
 
         If UGAmortitzacions.Rows.Count > 0 Then
