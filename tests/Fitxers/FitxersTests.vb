@@ -93,6 +93,33 @@ Namespace ProvesFitxers
             Assert.AreEqual("Banc nou", Escalar(con, "Select Group_Concat(NomBanc) From bancs Where IdEmpresa=9009 And PerDefecte<>0"))
         End Sub
 
+        ''' <summary>A bank stored with no PerDefecte value is made the default one with a click on its Def. box and saved.</summary>
+        <Test>
+        Public Sub Bancs_BancSensePerDefecteEsFaPerDefecte()
+            con.ExecutaInsert("Insert Into bancs (CodiBanc, NomBanc, IdEmpresa, PerDefecte) Values (900901, 'Banc prova', 9009, Null)")
+            Dim f = Obre(Of MantenimentBancs)()
+            Invoca(f, "DGVisorBancs_CellContentClick", f.DGVisorBancs, New DataGridViewCellEventArgs(f.DGVisorBancs.Columns("PerDefecte").Index, 0))
+            f.BtGuardar.PerformClick()
+            Assert.AreNotEqual(0L, CLng(Escalar(con, "Select PerDefecte From bancs Where IdEmpresa=9009")))
+        End Sub
+
+        ''' <summary>With no bank yet, a key on the IBAN cell of the blank row the grid leaves below the new bank fails nothing.</summary>
+        <Test>
+        Public Sub Bancs_TeclaALIBANDeLaFilaBuidaNoFalla()
+            Dim f = Obre(Of MantenimentBancs)()
+            Dim g = f.DGVisorBancs
+            dialegs.Accio = Sub(d As Form)
+                                If TypeOf d Is frmIBAN Then CType(d, frmIBAN).btnOk.PerformClick()
+                            End Sub
+            Clic(g, "CompteDataGridViewTextBoxColumn", g.NewRowIndex)
+            ' Down onto the blank row Mono's grid left with no bank behind it.
+            Dim buida = g.Rows.Cast(Of DataGridViewRow)().Last(Function(r) r.DataBoundItem Is Nothing AndAlso Not r.IsNewRow).Index
+            Do While g.CurrentCell.RowIndex < buida
+                Tecla(g, Keys.Down)
+            Loop
+            Assert.DoesNotThrow(Sub() g.BeginEdit(True))
+        End Sub
+
         ''' <summary>Two banks typed into the new row with mouse and keys as under Mono, the second made default: only the two are saved.</summary>
         <Test>
         Public Sub Bancs_DosBancsEntratsALaFilaNovaEsDesen()
