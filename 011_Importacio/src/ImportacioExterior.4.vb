@@ -270,6 +270,9 @@ Partial Public Class ImportacioExterior
             If Not .Contains("BaseImponible") Then
                 .Add("BaseImponible")
             End If
+            If Not .Contains("Concepte") Then
+                .Add("Concepte")
+            End If
 
         End With
 
