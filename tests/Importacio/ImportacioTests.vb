@@ -379,6 +379,20 @@ Namespace ProvesImportacio
             Assert.AreEqual(3, inci.Tables("LlibreMajor").Rows.Count)
         End Sub
 
+        ''' <summary>A G2Hermes XML whose ledger lines carry no concept posts them, without a concept.</summary>
+        <Test>
+        Public Sub ImportacioExterior_ApuntsSenseConcepte()
+            PlaBase()
+            Dim apunt = Function(compte As String, camps As String) "<LlibreMajor><Operacio>1</Operacio><Dates>10/03/2026</Dates><Compte>" & compte &
+                "</Compte><IdEmpresa>9111</IdEmpresa><Moneda>1</Moneda>" & camps & "</LlibreMajor>"
+            IO.File.WriteAllText(IO.Path.Combine(carpeta, "G2Hermes9111.XML"), "<NewDataSet>" & apunt("43000001", "<Debit>121</Debit>") &
+                apunt("70000000", "<Credit>121</Credit>") & "</NewDataSet>")
+            Importa()
+
+            Assert.AreEqual("43000001|121||" & vbLf & "70000000||121|",
+                            Prova.Files(con, "Select Compte, Debit, Credit, Concepte From major Where IdEmpresa=9111 Order By Apunt"))
+        End Sub
+
         ''' <summary>
         ''' The tax line of a purchase invoice goes to the purchase tax account, or to the import tax
         ''' account when its Impreso is 06.
