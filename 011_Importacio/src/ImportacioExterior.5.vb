@@ -266,6 +266,7 @@ Partial Public Class ImportacioExterior
                         End If
                     Catch ex As Exception
                         OkRetorn = False
+                        incidenciaPlaCompte(ds.Tables("PlaCompte").Rows(i), 0)
                         Dim compteImportat() As DataRow = DsImportPlaCompte.PlaCompte.Select("Compte='" & ds.Tables("PlaCompte").Rows(i).Item("Compte").ToString.Replace(" ", "") & "'", "")
                         If compteImportat.Length > 0 Then compteImportat(0).Delete()
                     End Try
