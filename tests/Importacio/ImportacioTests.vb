@@ -393,6 +393,27 @@ Namespace ProvesImportacio
                             Prova.Files(con, "Select Compte, Debit, Credit, Concepte From major Where IdEmpresa=9111 Order By Apunt"))
         End Sub
 
+        ''' <summary>A new account of a G2Hermes XML that the database refuses goes to the incidents file.</summary>
+        <Test>
+        Public Sub ImportacioExterior_CompteNouRefusatVaAIncidencies()
+            PlaBase()
+            con.ExecutaInsert("Create Trigger prova9111 Before Insert On placompte For Each Row Begin If New.IdEmpresa=9111 Then Signal Sqlstate '45000' Set Message_Text='Escriptura refusada'; End If; End")
+            dialegs.Accio = Sub(d As Form)
+                                If TypeOf d Is IncidenciesImportacio Then CType(d, IncidenciesImportacio).BTTancar.PerformClick()
+                            End Sub
+            Try
+                IO.File.WriteAllText(IO.Path.Combine(carpeta, "G2Hermes9111.XML"),
+                                     "<NewDataSet><PlaCompte><Compte>43000002</Compte><Designacio>Client dos</Designacio><IdEmpresa>9111</IdEmpresa></PlaCompte></NewDataSet>")
+                Importa()
+            Finally
+                con.ExecutaInsert("Drop Trigger prova9111")
+            End Try
+
+            Dim inci As New DataSet
+            inci.ReadXml(IO.Path.Combine(carpeta, "IncidenciesG2Hermes9111.XML"))
+            Assert.AreEqual("43000002", inci.Tables("PlaCompte").Rows(0)("Compte").ToString)
+        End Sub
+
         ''' <summary>
         ''' The tax line of a purchase invoice goes to the purchase tax account, or to the import tax
         ''' account when its Impreso is 06.
