@@ -214,6 +214,7 @@ Partial Public Class ImportacioExterior
                 Try
                     con.ExecutaInsert(SqlPlaC)
                 Catch ex As Exception
+                    MsgBox(ex.Message)
                 End Try
             End If
         End If
