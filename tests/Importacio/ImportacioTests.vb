@@ -393,6 +393,22 @@ Namespace ProvesImportacio
                             Prova.Files(con, "Select Compte, Debit, Credit, Concepte From major Where IdEmpresa=9111 Order By Apunt"))
         End Sub
 
+        ''' <summary>An account of a G2Hermes XML whose update the database refuses is not saved, and the import says why.</summary>
+        <Test>
+        Public Sub ImportacioExterior_CompteRefusatEsMostra()
+            PlaBase()
+            con.ExecutaInsert("Create Trigger prova9111 Before Update On placompte For Each Row Begin If New.IdEmpresa=9111 Then Signal Sqlstate '45000' Set Message_Text='Escriptura refusada'; End If; End")
+            Try
+                IO.File.WriteAllText(IO.Path.Combine(carpeta, "G2Hermes9111.XML"),
+                                     "<NewDataSet><PlaCompte><Compte>43000001</Compte><Designacio>Client nou nom</Designacio><IdEmpresa>9111</IdEmpresa></PlaCompte></NewDataSet>")
+                Importa()
+            Finally
+                con.ExecutaInsert("Drop Trigger prova9111")
+            End Try
+
+            Assert.IsTrue(dialegs.Missatges.Any(Function(m) m.Contains("Escriptura refusada")), String.Join(vbLf, dialegs.Missatges))
+        End Sub
+
         ''' <summary>A new account of a G2Hermes XML that the database refuses goes to the incidents file.</summary>
         <Test>
         Public Sub ImportacioExterior_CompteNouRefusatVaAIncidencies()
