@@ -202,6 +202,7 @@ Partial Public Class ImportacioExterior
             Catch ex As Exception
                 Me.LProces.Text = ""
                 Me.LProces.Refresh()
+                MsgBox(ex.Message)
 
                 Exit Sub
             End Try
