@@ -75,6 +75,8 @@ Partial Public Class ImportacioExterior
         'Recorregut del vencimnet.
 
         ReDim FlagDelete(ds.Tables("Venciment").Select("Operacio=" & c & NumOp.Replace(" ", "").TrimStart("0") & c, "").Length)
+        ' A copy of each due date written into error_, for the incidents if the insert is refused.
+        Dim pendents As DataTable = ds.Tables("Venciment").Clone()
         For Each dr As DataRow In ds.Tables("Venciment").Select("Operacio=" & c & NumOp.Replace(" ", "").TrimStart("0") & c, "")
             ' This runs once per ledger line of the operation: due dates that an earlier call already
             ' saved are skipped, as FiltrarVencimentSol skips them.
@@ -294,6 +296,7 @@ Partial Public Class ImportacioExterior
                     If String.IsNullOrEmpty(error_.Replace(" ", "")) Then
                         Try
                             error_ = GetValuesVenciment(dr, False)
+                            pendents.ImportRow(dr)
                             If flagConteTipus = False Then
                                 dr.Delete()
                             End If
@@ -302,6 +305,7 @@ Partial Public Class ImportacioExterior
                     Else
                         Try
                             error_ = error_ + GetValuesVenciment(dr, True)
+                            pendents.ImportRow(dr)
                             If flagConteTipus = False Then
                                 dr.Delete()
                             End If
@@ -329,6 +333,9 @@ Partial Public Class ImportacioExterior
                 Catch ex As Exception
                 End Try
             Catch ex As Exception
+                For Each p As DataRow In pendents.Rows
+                    If error_.Contains(GetValuesVenciment(p, False)) Then incidenciaVenciment(p, 0)
+                Next
             End Try
             error_ = ""
         End If
