@@ -77,7 +77,9 @@ Partial Public Class ImportacioExterior
         ReDim FlagDelete(ds.Tables("Venciment").Select("Operacio=" & c & NumOp.Replace(" ", "").TrimStart("0") & c, "").Length)
         ' A copy of each due date written into error_, for the incidents if the insert is refused.
         Dim pendents As DataTable = ds.Tables("Venciment").Clone()
-        For Each dr As DataRow In ds.Tables("Venciment").Select("Operacio=" & c & NumOp.Replace(" ", "").TrimStart("0") & c, "")
+        ' The rows as FlagDelete numbers them: rows deleted on the way leave a later Select shorter.
+        Dim filesOp() As DataRow = ds.Tables("Venciment").Select("Operacio=" & c & NumOp.Replace(" ", "").TrimStart("0") & c, "")
+        For Each dr As DataRow In filesOp
             ' This runs once per ledger line of the operation: due dates that an earlier call already
             ' saved are skipped, as FiltrarVencimentSol skips them.
             If dr("VRecuperat") IsNot DBNull.Value Then
@@ -343,7 +345,7 @@ Partial Public Class ImportacioExterior
             For i = FlagDelete.Length - 1 To 0 Step -1
                 If FlagDelete(i) = True Then
                     Try
-                        ds.Tables("Venciment").Select("Operacio=" & c & NumOp.Replace(" ", "").TrimStart("0") & c, "")(i).Delete()
+                        filesOp(i).Delete()
                     Catch ex As Exception
                     End Try
                 End If
