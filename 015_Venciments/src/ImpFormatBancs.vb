@@ -730,14 +730,14 @@ Public Class ImpFormatBancs
             Try
 
                 TotalTramesa += Ds.Venciments.Rows(idx)("Credit")
-                If Ds.Venciments.Rows(idx)("Credit").ToString.Contains(",") Then
-                    ' A value whose text has a comma is formatted with two decimals, and all
-                    ' separators are stripped to give cents. For example 1234,5 gives "123450",
-                    ' which is padded to "000000123450" (12 digits).
+                If Ds.Venciments.Rows(idx)("Credit").ToString.Contains(Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator) Then
+                    ' A value whose text has the culture's decimal separator is formatted with two
+                    ' decimals, and all separators are stripped to give cents. For example 1234,5
+                    ' gives "123450", which is padded to "000000123450" (12 digits).
                     Sentencia &= concatenar0(CDec(Ds.Venciments.Rows(idx)("Credit")).ToString("N2").Replace(",", "").Replace(".", ""), 12)
                 Else
-                    ' With no comma, the value is taken as whole units: "150" is padded to 10
-                    ' digits and "00" is added, giving "000000015000".
+                    ' With no decimal separator, the value is taken as whole units: "150" is padded
+                    ' to 10 digits and "00" is added, giving "000000015000".
                     Sentencia &= concatenar0(Ds.Venciments.Rows(idx)("Credit").ToString.Replace(".", "").Replace(",", ""), 10) & "00"
                 End If
             Catch ex As Exception
@@ -747,7 +747,7 @@ Public Class ImpFormatBancs
             Try
 
                 TotalTramesa += Ds.Venciments.Rows(idx)("Debit")
-                If Ds.Venciments.Rows(idx)("Debit").ToString.Contains(",") Then
+                If Ds.Venciments.Rows(idx)("Debit").ToString.Contains(Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator) Then
                     Sentencia &= concatenar0(CDec(Ds.Venciments.Rows(idx)("Debit")).ToString("N2").Replace(",", "").Replace(".", ""), 12)
                 Else
                     Sentencia &= concatenar0(Ds.Venciments.Rows(idx)("Debit").ToString.Replace(".", "").Replace(",", ""), 10) & "00"
