@@ -307,6 +307,26 @@ Namespace ProvesVenciments
             Assert.AreEqual(0.0, CDbl(Escalar(con, "Select Sum(Coalesce(Debit,0)-Coalesce(Credit,0)) From major Where IdEmpresa=9015")))
         End Sub
 
+        ''' <summary>Where the decimal separator is a dot (en-GB also has dd/MM/yyyy), record 2 gives an amount with cents in cents.</summary>
+        <Test>
+        Public Sub Remesa_ABA_ImportAmbCentimsIPuntDecimal()
+            Venciment(con, 43000002, "16/04/2026", 50.5, 0)
+            Dim cultura = Threading.Thread.CurrentThread.CurrentCulture
+            Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-GB")
+            Try
+                Dim f = Obre(Of Remesa)()
+                MarcaTot(f)
+                TriaBanc(901501)
+                f.btnABA.PerformClick()
+                Espera()
+            Finally
+                Threading.Thread.CurrentThread.CurrentCulture = cultura
+            End Try
+
+            Dim linies = IO.File.ReadAllText(Fitxer("BANCU_")).Split({vbCrLf}, StringSplitOptions.RemoveEmptyEntries)
+            StringAssert.Contains("AD 000000005050", linies(1))
+        End Sub
+
         <Test>
         Public Sub VisuaXecs_ImprimeixAmbElFormatDelBancIMarcaElsXecs()
             Venciment(con, 40000003, "05/05/2026", 0, 300)
