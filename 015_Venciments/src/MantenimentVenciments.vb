@@ -1456,7 +1456,8 @@ Public Class MantenimentVenciments
     End Sub
 
     Private Sub TxtCompte_MouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles TxtCompte.MouseDoubleClick
-        Dim plac As New Fitxers.PlaComptes(con, CInt(TxtCompte.Text), True)
+        ' An empty box passes 0, which PlaComptes takes as no account.
+        Dim plac As New Fitxers.PlaComptes(con, If(TxtCompte.Text = "", 0, CInt(TxtCompte.Text)), True)
         plac.StartPosition = FormStartPosition.CenterParent
         plac.ShowDialog()
         omplirDs()
