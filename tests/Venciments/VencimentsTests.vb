@@ -82,6 +82,20 @@ Namespace ProvesVenciments
             Assert.AreEqual(1L, Quants("Select Count(*) From venciment Where IdEmpresa=9015"))
         End Sub
 
+        ''' <summary>A double-click on the empty account box opens the chart of accounts with no account.</summary>
+        <Test>
+        Public Sub MantenimentVenciments_DobleClicAlCompteBuitObreElPlaDeComptes()
+            Dim f = Obre(Of MantenimentVenciments)()
+            Dim pla As Form = Nothing
+            dialegs.Accio = Sub(d As Form)
+                                pla = d
+                                d.Close()
+                            End Sub
+            f.TxtCompte.Text = ""
+            Invoca(f, "TxtCompte_MouseDoubleClick", f.TxtCompte, New MouseEventArgs(MouseButtons.Left, 2, 0, 0, 0))
+            Assert.IsInstanceOf(Of Fitxers.PlaComptes)(pla)
+        End Sub
+
         ''' <summary>Borrar deletes the due date selected in the list and saves no row the user did not fill.</summary>
         <Test>
         Public Sub MantenimentVenciments_BorrarEsborraNomesElVencimentTriat()
