@@ -675,8 +675,14 @@ Public Class RecuperacioPredefinida
                 Else
                     ContOpeMax = DsGralMajor.LlibreMajor.Compute("MAX(Operacio)", "")
                 End If
-                RecuperarAmor(omplirdsMarcaAmo())
-                resultat(1) = guardarMajor()
+                ' The month marks are written before the lines: both stay only when the journal takes the lines.
+                Dim tr As MySqlTransaction = con.myCon.BeginTransaction()
+                Try
+                    RecuperarAmor(omplirdsMarcaAmo())
+                    resultat(1) = guardarMajor()
+                Finally
+                    If resultat(1) Then tr.Commit() Else tr.Rollback()
+                End Try
 
             End If
             Cursor.Current = Cursors.Default
