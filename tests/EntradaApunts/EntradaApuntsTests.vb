@@ -40,7 +40,7 @@ Namespace ProvesEntradaApunts
         End Sub
 
         Public Sub Esborra()
-            For Each t As String In {"major", "periodes", "bancs", "opepredefi", "marcaopepredefi", "venciment", "fitxersoperacions", "centrecostos", "concepte", "placompte", "moneda", "exercicis", "configuracio"}
+            For Each t As String In {"major", "periodes", "bancs", "opepredefi", "marcaopepredefi", "amortitzacions", "marcaamortitzacions", "venciment", "fitxersoperacions", "centrecostos", "concepte", "placompte", "moneda", "exercicis", "configuracio"}
                 con.ExecutaInsert("Delete From " & t & " Where IdEmpresa=9005")
             Next
             con.ExecutaInsert("Delete From usuaris Where Codi_Usuari=9005")
@@ -283,6 +283,27 @@ Namespace ProvesEntradaApunts
             Application.DoEvents()
             f.BTOk.PerformClick()
             Assert.AreEqual(2L, CLng(e.Valor("Select count(*) From major Where IdEmpresa=9005 And Usuari='Predefinides'")))
+        End Sub
+
+        <Test>
+        Public Sub Recuperacio_AmortitzacioRefusadaPelDiariEsPotTornarARecuperar()
+            e.con.ExecutaInsert("Insert Into amortitzacions (NumAmortitzacio, Apunt, Dates, DataMax, Moneda, Canvi, Compte, Clau, Debit, Credit, Imports, EstatOperacio, Usuari, NomExercici, Concepte, DescCompte, IdEmpresa, Valor, QuantitatMesos, CuotaMensual, Parada) Values " &
+                                "(1, 1, '01/01/2025', '31/12/2025', '1', 1, '6290001', 'L', 100, Null, 100, 'Diari', 'P', '9005', 'Amortitzacio', 'Despeses', 9005, 1200, 12, 100, 0), " &
+                                "(1, 2, '01/01/2025', '31/12/2025', '1', 1, '5720001', 'L', Null, 100, 100, 'Diari', 'P', '9005', 'Amortitzacio', 'Banc prova', 9005, 1200, 12, 100, 0)")
+            e.con.ExecutaInsert("Create Trigger prova9005 Before Insert On major For Each Row Begin If New.IdEmpresa=9005 Then Signal Sqlstate '45000' Set Message_Text='Escriptura refusada'; End If; End")
+            Try
+                Dim r As New RecuperacioPredefinida()
+                r.passarCon(e.con)
+                Application.DoEvents()
+                r.BTOk.PerformClick()
+            Finally
+                e.con.ExecutaInsert("Drop Trigger prova9005")
+            End Try
+            Dim f As New RecuperacioPredefinida()
+            f.passarCon(e.con)
+            Application.DoEvents()
+            f.BTOk.PerformClick()
+            Assert.AreEqual(2L, CLng(e.Valor("Select count(*) From major Where IdEmpresa=9005 And NumAmortitzacio=1 And Dates='30/06/2025'")))
         End Sub
 
         <Test>
