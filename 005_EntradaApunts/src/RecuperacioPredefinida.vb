@@ -662,7 +662,13 @@ Public Class RecuperacioPredefinida
         End If
         If CBRecuperarOperacions.Checked Then
             Cursor.Current = Cursors.WaitCursor
-            resultat(0) = RecuperarOp()
+            ' The due dates are written before the lines: both stay only when the journal takes the lines.
+            Dim trOp As MySqlTransaction = con.myCon.BeginTransaction()
+            Try
+                resultat(0) = RecuperarOp()
+            Finally
+                If resultat(0) Then trOp.Commit() Else trOp.Rollback()
+            End Try
             Cursor.Current = Cursors.Default
         Else
             resultat(0) = False
