@@ -286,6 +286,27 @@ Namespace ProvesEntradaApunts
         End Sub
 
         <Test>
+        Public Sub Recuperacio_RefusadaPelDiariNoDeixaElVenciment()
+            e.con.ExecutaInsert("Insert Into opepredefi (Operacio, Apunt, Dates, DataMax, Moneda, Canvi, Compte, Clau, Debit, Credit, Venciment, EstatOperacio, Usuari, NomExercici, Concepte, DescCompte, IdEmpresa) Values " &
+                                "(1, 1, '01/01/2025', '31/12/2025', '1', 1, '4300001', 'L', 60, Null, 'X', 'Diari', 'P', '9005', 'Quota client', 'Client prova', 9005), " &
+                                "(1, 2, '01/01/2025', '31/12/2025', '1', 1, '5720001', 'L', Null, 60, Null, 'Diari', 'P', '9005', 'Quota client', 'Banc prova', 9005)")
+            e.con.ExecutaInsert("Create Trigger prova9005 Before Insert On major For Each Row Begin If New.IdEmpresa=9005 Then Signal Sqlstate '45000' Set Message_Text='Escriptura refusada'; End If; End")
+            Try
+                Dim r As New RecuperacioPredefinida()
+                r.passarCon(e.con)
+                Application.DoEvents()
+                r.BTOk.PerformClick()
+            Finally
+                e.con.ExecutaInsert("Drop Trigger prova9005")
+            End Try
+            Dim f As New RecuperacioPredefinida()
+            f.passarCon(e.con)
+            Application.DoEvents()
+            f.BTOk.PerformClick()
+            Assert.AreEqual(1L, CLng(e.Valor("Select count(*) From venciment Where IdEmpresa=9005 And Debit=60")))
+        End Sub
+
+        <Test>
         Public Sub Recuperacio_AmortitzacioRefusadaPelDiariEsPotTornarARecuperar()
             e.con.ExecutaInsert("Insert Into amortitzacions (NumAmortitzacio, Apunt, Dates, DataMax, Moneda, Canvi, Compte, Clau, Debit, Credit, Imports, EstatOperacio, Usuari, NomExercici, Concepte, DescCompte, IdEmpresa, Valor, QuantitatMesos, CuotaMensual, Parada) Values " &
                                 "(1, 1, '01/01/2025', '31/12/2025', '1', 1, '6290001', 'L', 100, Null, 100, 'Diari', 'P', '9005', 'Amortitzacio', 'Despeses', 9005, 1200, 12, 100, 0), " &
