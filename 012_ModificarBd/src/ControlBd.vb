@@ -119,9 +119,10 @@ Public Class ControlBd
             verificador.passarCon(con)
             verificador.verificarTBD()
         Catch ex As Exception
-            ' The error is reported but not rethrown, so con may stay Nothing and the later steps
-            ' fail inside their own handlers.
+            ' The error is reported and the upgrade stops here, so it is not reported as completed
+            ' and the in-progress flag stays set in the status file.
             MsgBox("Error verificant la base de dades, degut a: " & ex.Message, MsgBoxStyle.Critical)
+            System.Diagnostics.Process.GetCurrentProcess().Kill()
         End Try
     End Sub
     ''' <summary>
