@@ -299,6 +299,7 @@ Public Class GestioUsuaris
                         Lector.Close()
                     End If
 
+                    SelIdioNivell()
                     Me.con.ExecutaInsert("Update usuaris Set " & _
                                          "Codi_Usuari=" & CType(cod, String) & _
                                          ", Nom_Usuari=" & ClFiltraSql.FltrNulls(ClFiltraSql.fltrSql(TxtNom.Text)) & _
@@ -460,7 +461,7 @@ Public Class GestioUsuaris
 
     Public Sub SelIdioNivell()
 
-        If LlIdioma.SelectedText = "" Then
+        If LlIdioma.SelectedIndex = -1 Then
             LlIdioma.SelectedIndex = 0
             LlIdioma.SelectAll()
         End If
