@@ -151,6 +151,20 @@ Namespace Principal
             CollectionAssert.Contains(d.Missatges, "L'usuari de l'actualt sessió no és un usuari administrador.")
             Assert.AreEqual(0L, Escalar(con, "Select count(*) From usuaris Where Codi_Usuari=9011"))
         End Sub
+
+        <Test>
+        Public Sub GestioUsuaris_UpdateWithNoTextSelectedInTheCombosKeepsLevelAndLanguage()
+            con.ExecutaInsert("Insert Into usuaris Values (9011, 'Altre', 'x', '2-Administrador', 'A', 'Castella')")
+            Dim g As New GestioUsuaris()
+            g.passarCon(con)
+            Application.DoEvents()
+            g.OmplirDadesUsr("Select Codi_Usuari, Nom_Usuari, Pwd, Nivell_Usuari, Alies, Idioma From usuaris Where Codi_Usuari=9011")
+            g.LlNivell.SelectionLength = 0
+            g.LlIdioma.SelectionLength = 0
+            Invoca(g, "TBTGuardar_Click", g, EventArgs.Empty)
+            CollectionAssert.Contains(d.Missatges, "Usuari actualitzat correctament.")
+            Assert.AreEqual("2-Administrador/Castella", Escalar(con, "Select concat(ifnull(Nivell_Usuari, 'NULL'), '/', Idioma) From usuaris Where Codi_Usuari=9011"))
+        End Sub
     End Class
 
 End Namespace
