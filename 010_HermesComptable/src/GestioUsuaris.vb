@@ -680,6 +680,8 @@ Public Class GestioUsuaris
 
         If txtCodiUsr.Text <> "" Then
             cod = CInt(Replace(txtCodiUsr.Text, " ", ""))
+        Else
+            cod = -1
         End If
 
     End Sub
