@@ -165,6 +165,25 @@ Namespace Principal
             CollectionAssert.Contains(d.Missatges, "Usuari actualitzat correctament.")
             Assert.AreEqual("2-Administrador/Castella", Escalar(con, "Select concat(ifnull(Nivell_Usuari, 'NULL'), '/', Idioma) From usuaris Where Codi_Usuari=9011"))
         End Sub
+
+        <Test>
+        Public Sub GestioUsuaris_DeleteOnTheFormASaveClearedDeletesNoUser()
+            con.ExecutaInsert("Insert Into usuaris Values (9011, 'Altre', 'x', '1-Normal', 'A', 'Catala')")
+            d.Accio = Sub(f)
+                          If TypeOf f Is ValidacioUsrTasques.UsrValidacio Then
+                              f.Controls.OfType(Of TextBox)().First().Text = "clau901010"
+                              Invoca(f, "BTAcceptar_Click", f, EventArgs.Empty)
+                          End If
+                      End Sub
+            Dim g As New GestioUsuaris()
+            g.passarCon(con)
+            Application.DoEvents()
+            g.OmplirDadesUsr("Select Codi_Usuari, Nom_Usuari, Pwd, Nivell_Usuari, Alies, Idioma From usuaris Where Codi_Usuari=9011")
+            Invoca(g, "TBTGuardar_Click", g, EventArgs.Empty)
+            Assert.AreEqual("", g.txtCodiUsr.Text)
+            Invoca(g, "TBTBorrar_Click", g, EventArgs.Empty)
+            Assert.AreEqual(1L, Escalar(con, "Select count(*) From usuaris Where Codi_Usuari=9011"))
+        End Sub
     End Class
 
 End Namespace
