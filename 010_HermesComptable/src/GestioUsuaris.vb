@@ -289,6 +289,11 @@ Public Class GestioUsuaris
 
             If TxtPwd.Text <> "" And TxtNom.Text <> "" Then
 
+                If TxtPwd.Text <> TxtVPwd.Text Then
+                    MsgBox("Les contrasenyes no coincideixen.")
+                    Exit Function
+                End If
+
                 If LlNivell.SelectedText = "" And LlIdioma.SelectedText = "" Then
 
                     If TxtAlies.Text = "" Then
