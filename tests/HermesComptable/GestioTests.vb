@@ -167,6 +167,19 @@ Namespace Principal
         End Sub
 
         <Test>
+        Public Sub GestioUsuaris_UpdateRefusesDifferentPasswords()
+            con.ExecutaInsert("Insert Into usuaris Values (9011, 'Altre', 'x', '1-Normal', 'A', 'Catala')")
+            Dim g As New GestioUsuaris()
+            g.passarCon(con)
+            Application.DoEvents()
+            g.OmplirDadesUsr("Select Codi_Usuari, Nom_Usuari, Pwd, Nivell_Usuari, Alies, Idioma From usuaris Where Codi_Usuari=9011")
+            g.TxtPwd.Text = "nova"
+            Invoca(g, "TBTGuardar_Click", g, EventArgs.Empty)
+            CollectionAssert.Contains(d.Missatges, "Les contrasenyes no coincideixen.")
+            Assert.AreEqual("x", Escalar(con, "Select Pwd From usuaris Where Codi_Usuari=9011"))
+        End Sub
+
+        <Test>
         Public Sub GestioUsuaris_DeleteOnTheFormASaveClearedDeletesNoUser()
             con.ExecutaInsert("Insert Into usuaris Values (9011, 'Altre', 'x', '1-Normal', 'A', 'Catala')")
             d.Accio = Sub(f)
