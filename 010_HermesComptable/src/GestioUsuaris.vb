@@ -283,7 +283,9 @@ Public Class GestioUsuaris
             Lector.Close()
         End If
 
-        Me.cod = CInt(txtCodiUsr.Text)
+        If IsNumeric(txtCodiUsr.Text) Then
+            Me.cod = CInt(txtCodiUsr.Text)
+        End If
 
         If comprovarUsrExisteix(cod) Then
 
