@@ -180,6 +180,17 @@ Namespace Principal
         End Sub
 
         <Test>
+        Public Sub GestioUsuaris_SavingAgainAfterASaveAsksForTheFields()
+            Dim g As New GestioUsuaris()
+            g.passarCon(con)
+            Application.DoEvents()
+            Invoca(g, "TBTGuardar_Click", g, EventArgs.Empty)
+            CollectionAssert.Contains(d.Missatges, "Usuari actualitzat correctament.")
+            Invoca(g, "TBTGuardar_Click", g, EventArgs.Empty)
+            CollectionAssert.Contains(d.Missatges, "Els camps de nom, codi, i contrasenya no es poden deixar sense omplir.")
+        End Sub
+
+        <Test>
         Public Sub GestioUsuaris_DeleteOnTheFormASaveClearedDeletesNoUser()
             con.ExecutaInsert("Insert Into usuaris Values (9011, 'Altre', 'x', '1-Normal', 'A', 'Catala')")
             d.Accio = Sub(f)
