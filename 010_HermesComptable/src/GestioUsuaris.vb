@@ -408,7 +408,7 @@ Public Class GestioUsuaris
         insertaNou = False
         LlNivell.SelectAll()
 
-        If TxtNom.Text <> "" And TxtPwd.Text <> "" And txtCodiUsr.Text <> "" Then
+        If TxtNom.Text <> "" And TxtPwd.Text <> "" And IsNumeric(txtCodiUsr.Text) Then
 
             If TxtAlies.Text = "" Then
                 TxtAlies.Text = txtCodiUsr.Text & "-" & TxtNom.Text
@@ -574,7 +574,7 @@ Public Class GestioUsuaris
             borrarAct = True
 
 
-            If txtCodiUsr.Text <> "" Then
+            If IsNumeric(txtCodiUsr.Text) Then
                 cod = CInt(Replace(txtCodiUsr.Text, " ", ""))
             End If
 
@@ -636,7 +636,7 @@ Public Class GestioUsuaris
 
         If nouAct And txtCodiUsr.Text <> "" Then
 
-            If txtCodiUsr.Text <> "" Then
+            If IsNumeric(txtCodiUsr.Text) Then
                 cod = CInt(Replace(txtCodiUsr.Text, " ", ""))
             End If
 
@@ -685,7 +685,7 @@ Public Class GestioUsuaris
 
     Private Sub txtCodiUsr_TextChanged(sender As Object, e As System.EventArgs) Handles txtCodiUsr.TextChanged
 
-        If txtCodiUsr.Text <> "" Then
+        If IsNumeric(txtCodiUsr.Text) Then
             cod = CInt(Replace(txtCodiUsr.Text, " ", ""))
         Else
             cod = -1
