@@ -180,6 +180,23 @@ Namespace Principal
         End Sub
 
         <Test>
+        Public Sub GestioUsuaris_RefusesACodeThatIsNotANumber()
+            Dim g As New GestioUsuaris()
+            g.passarCon(con)
+            Application.DoEvents()
+            Invoca(g, "NouUsuari_Click", g, EventArgs.Empty)
+            Dim usuaris As Object = Escalar(con, "Select count(*) From usuaris")
+            g.TxtNom.Focus()
+            g.TxtNom.Text = "Nou"
+            g.TxtPwd.Text = "p"
+            g.TxtVPwd.Text = "p"
+            g.txtCodiUsr.Text = "-"
+            Invoca(g, "TBTGuardar_Click", g, EventArgs.Empty)
+            CollectionAssert.Contains(d.Missatges, "Els camps de nom, codi, i contrasenya no es poden deixar sense omplir.")
+            Assert.AreEqual(usuaris, Escalar(con, "Select count(*) From usuaris"))
+        End Sub
+
+        <Test>
         Public Sub GestioUsuaris_SavingAgainAfterASaveAsksForTheFields()
             Dim g As New GestioUsuaris()
             g.passarCon(con)
