@@ -266,9 +266,8 @@ Namespace ProvesEntradaApunts
             Assert.AreEqual(2L, CLng(e.Valor("Select count(*) From major Where IdEmpresa=9005")))
         End Sub
 
-        <Test>
-        Public Sub Recuperacio_RefusadaPelDiariEsPotTornarARecuperar()
-            Predefinida()
+        ''' <summary>A recovery that the journal refuses, then one that it takes.</summary>
+        Private Sub RecuperaRefusadaPelDiariIDespres()
             e.con.ExecutaInsert("Create Trigger prova9005 Before Insert On major For Each Row Begin If New.IdEmpresa=9005 Then Signal Sqlstate '45000' Set Message_Text='Escriptura refusada'; End If; End")
             Try
                 Dim r As New RecuperacioPredefinida()
@@ -282,28 +281,16 @@ Namespace ProvesEntradaApunts
             f.passarCon(e.con)
             Application.DoEvents()
             f.BTOk.PerformClick()
-            Assert.AreEqual(2L, CLng(e.Valor("Select count(*) From major Where IdEmpresa=9005 And Usuari='Predefinides'")))
         End Sub
 
         <Test>
-        Public Sub Recuperacio_RefusadaPelDiariNoDeixaElVenciment()
-            e.con.ExecutaInsert("Insert Into opepredefi (Operacio, Apunt, Dates, DataMax, Moneda, Canvi, Compte, Clau, Debit, Credit, Venciment, EstatOperacio, Usuari, NomExercici, Concepte, DescCompte, IdEmpresa) Values " &
-                                "(1, 1, '01/01/2025', '31/12/2025', '1', 1, '4300001', 'L', 60, Null, 'X', 'Diari', 'P', '9005', 'Quota client', 'Client prova', 9005), " &
-                                "(1, 2, '01/01/2025', '31/12/2025', '1', 1, '5720001', 'L', Null, 60, Null, 'Diari', 'P', '9005', 'Quota client', 'Banc prova', 9005)")
-            e.con.ExecutaInsert("Create Trigger prova9005 Before Insert On major For Each Row Begin If New.IdEmpresa=9005 Then Signal Sqlstate '45000' Set Message_Text='Escriptura refusada'; End If; End")
-            Try
-                Dim r As New RecuperacioPredefinida()
-                r.passarCon(e.con)
-                Application.DoEvents()
-                r.BTOk.PerformClick()
-            Finally
-                e.con.ExecutaInsert("Drop Trigger prova9005")
-            End Try
-            Dim f As New RecuperacioPredefinida()
-            f.passarCon(e.con)
-            Application.DoEvents()
-            f.BTOk.PerformClick()
-            Assert.AreEqual(1L, CLng(e.Valor("Select count(*) From venciment Where IdEmpresa=9005 And Debit=60")))
+        Public Sub Recuperacio_RefusadaPelDiariEsPotTornarARecuperar()
+            Predefinida()
+            e.con.ExecutaInsert("Update opepredefi Set Venciment='X' Where IdEmpresa=9005 And Apunt=1")
+            RecuperaRefusadaPelDiariIDespres()
+            Assert.AreEqual(2L, CLng(e.Valor("Select count(*) From major Where IdEmpresa=9005 And Usuari='Predefinides'")))
+            ' The due date written before the refused lines went with them.
+            Assert.AreEqual(1L, CLng(e.Valor("Select count(*) From venciment Where IdEmpresa=9005")))
         End Sub
 
         <Test>
@@ -311,19 +298,7 @@ Namespace ProvesEntradaApunts
             e.con.ExecutaInsert("Insert Into amortitzacions (NumAmortitzacio, Apunt, Dates, DataMax, Moneda, Canvi, Compte, Clau, Debit, Credit, Imports, EstatOperacio, Usuari, NomExercici, Concepte, DescCompte, IdEmpresa, Valor, QuantitatMesos, CuotaMensual, Parada) Values " &
                                 "(1, 1, '01/01/2025', '31/12/2025', '1', 1, '6290001', 'L', 100, Null, 100, 'Diari', 'P', '9005', 'Amortitzacio', 'Despeses', 9005, 1200, 12, 100, 0), " &
                                 "(1, 2, '01/01/2025', '31/12/2025', '1', 1, '5720001', 'L', Null, 100, 100, 'Diari', 'P', '9005', 'Amortitzacio', 'Banc prova', 9005, 1200, 12, 100, 0)")
-            e.con.ExecutaInsert("Create Trigger prova9005 Before Insert On major For Each Row Begin If New.IdEmpresa=9005 Then Signal Sqlstate '45000' Set Message_Text='Escriptura refusada'; End If; End")
-            Try
-                Dim r As New RecuperacioPredefinida()
-                r.passarCon(e.con)
-                Application.DoEvents()
-                r.BTOk.PerformClick()
-            Finally
-                e.con.ExecutaInsert("Drop Trigger prova9005")
-            End Try
-            Dim f As New RecuperacioPredefinida()
-            f.passarCon(e.con)
-            Application.DoEvents()
-            f.BTOk.PerformClick()
+            RecuperaRefusadaPelDiariIDespres()
             Assert.AreEqual(2L, CLng(e.Valor("Select count(*) From major Where IdEmpresa=9005 And NumAmortitzacio=1 And Dates='30/06/2025'")))
         End Sub
 
