@@ -46,6 +46,8 @@ Partial Public Class ImportacioExterior
         End If
 
         ReDim ac(ds.Tables("Venciment").Rows.Count)
+        ' A copy of each due date written into linia, for the incidents if the insert is refused.
+        Dim pendents As DataTable = ds.Tables("Venciment").Clone()
         If ds.Tables("Venciment").Rows.Count > 0 Then
             LProces.Text = "Filtrant els venciments"
             LProces.Refresh()
@@ -224,6 +226,7 @@ Partial Public Class ImportacioExterior
                         ds.Tables("Venciment").Rows(c).EndEdit()
                         If Not ac(c) Then
                             j += 1
+                            pendents.ImportRow(ds.Tables("Venciment").Rows(c))
                             If String.IsNullOrEmpty(linia.Replace(" ", "")) Then
                                 linia = GetValuesVenciment(ds.Tables("Venciment").Rows(c), False)
                                 Try
@@ -245,7 +248,14 @@ Partial Public Class ImportacioExterior
                             End If
                         End If
                         If j = 50 Then
-                            con.ExecutaInsert("Insert into venciment (id, compte, Data, Operacio, Apunt, Concepte, Debit, Credit, Xec, Clau, DescCompte, Divisa, Import, IdEmpresa, FormaPagament, NomExercici) Values" & linia)
+                            Try
+                                con.ExecutaInsert("Insert into venciment (id, compte, Data, Operacio, Apunt, Concepte, Debit, Credit, Xec, Clau, DescCompte, Divisa, Import, IdEmpresa, FormaPagament, NomExercici) Values" & linia)
+                            Catch ex As Exception
+                                For Each p As DataRow In pendents.Rows
+                                    If linia.Contains(GetValuesVenciment(p, False)) Then incidenciaVenciment(p, 0)
+                                Next
+                            End Try
+                            pendents.Clear()
                             linia = ""
                             j = 0
                         End If
@@ -253,7 +263,13 @@ Partial Public Class ImportacioExterior
             End Select
         Next
         If Not String.IsNullOrEmpty(linia.Replace(" ", "")) Then
-            con.ExecutaInsert("Insert into venciment (id, compte, Data, Operacio, Apunt, Concepte, Debit, Credit, Xec, Clau, DescCompte, Divisa, Import, IdEmpresa, FormaPagament, NomExercici) Values" & linia)
+            Try
+                con.ExecutaInsert("Insert into venciment (id, compte, Data, Operacio, Apunt, Concepte, Debit, Credit, Xec, Clau, DescCompte, Divisa, Import, IdEmpresa, FormaPagament, NomExercici) Values" & linia)
+            Catch ex As Exception
+                For Each p As DataRow In pendents.Rows
+                    If linia.Contains(GetValuesVenciment(p, False)) Then incidenciaVenciment(p, 0)
+                Next
+            End Try
         End If
 
         'Eliminem els bols
