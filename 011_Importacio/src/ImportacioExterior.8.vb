@@ -89,7 +89,7 @@ Partial Public Class ImportacioExterior
             LProces.Refresh()
             PRellotge.Refresh()
             BEstat.Refresh()
-            Select Case dr("FormaPagament")
+            Select Case dr("FormaPagament").ToString
                 Case "10"
                 Case "11"
                 Case "12"
