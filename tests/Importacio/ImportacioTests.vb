@@ -451,6 +451,35 @@ Namespace ProvesImportacio
             Assert.AreEqual("43000001|15/04/2026", String.Join("|", inci.Tables("Venciment").Rows(0)("Compte"), inci.Tables("Venciment").Rows(0)("Data")))
         End Sub
 
+        ''' <summary>A G2Hermes XML of due dates alone whose due date the database refuses (an amount of NaN) sends it to the incidents file.</summary>
+        <Test>
+        Public Sub ImportacioExterior_VencimentSolRebutjatVaAIncidencies()
+            PlaBase()
+            IO.File.WriteAllText(IO.Path.Combine(carpeta, "G2Hermes9111.XML"), "<NewDataSet><Venciment><Compte>43000001</Compte><Data>15/04/2026</Data><Operacio>0</Operacio>" &
+                "<Concepte>Factura F0005</Concepte><Debit>121</Debit><Xec>0</Xec><Clau>V</Clau><Import>NaN</Import><IdEmpresa>9111</IdEmpresa>" &
+                "<FormaPagament>20</FormaPagament><TipoRegistro>V</TipoRegistro></Venciment></NewDataSet>")
+            dialegs.Accio = Sub(d As Form) If TypeOf d Is IncidenciesImportacio Then CType(d, IncidenciesImportacio).BTTancar.PerformClick()
+            Importa()
+
+            Dim inci As New DataSet
+            inci.ReadXml(IO.Path.Combine(carpeta, "IncidenciesG2Hermes9111.XML"))
+            Assert.AreEqual("43000001|15/04/2026", String.Join("|", inci.Tables("Venciment").Rows(0)("Compte"), inci.Tables("Venciment").Rows(0)("Data")))
+        End Sub
+
+        ''' <summary>A G2Hermes XML invoice whose due date has no payment method saves the due date, as a transfer.</summary>
+        <Test>
+        Public Sub ImportacioExterior_VencimentSenseFormaPagament()
+            PlaBase()
+            Dim apunt = Function(compte As String, camps As String) "<LlibreMajor><Operacio>1</Operacio><Dates>10/03/2026</Dates><Compte>" & compte &
+                "</Compte><Concepte>Factura F0006</Concepte><IdEmpresa>9111</IdEmpresa><Moneda>1</Moneda>" & camps & "</LlibreMajor>"
+            IO.File.WriteAllText(IO.Path.Combine(carpeta, "G2Hermes9111.XML"), "<NewDataSet>" & apunt("43000001", "<Debit>121</Debit>") &
+                apunt("70000000", "<Credit>121</Credit>") & "<Venciment><Compte>43000001</Compte><Data>15/04/2026</Data><Operacio>1</Operacio>" &
+                "<Concepte>Factura F0006</Concepte><Debit>121</Debit><Xec>0</Xec><Clau>V</Clau><Import>121</Import><IdEmpresa>9111</IdEmpresa></Venciment></NewDataSet>")
+            Importa()
+
+            Assert.AreEqual("43000001|15/04/2026|121|20", Prova.Files(con, "Select compte, Data, Import, FormaPagament From venciment Where IdEmpresa=9111"))
+        End Sub
+
         ''' <summary>
         ''' The tax line of a purchase invoice goes to the purchase tax account, or to the import tax
         ''' account when its Impreso is 06.
