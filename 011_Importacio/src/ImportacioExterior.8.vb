@@ -335,9 +335,7 @@ Partial Public Class ImportacioExterior
                 Catch ex As Exception
                 End Try
             Catch ex As Exception
-                For Each p As DataRow In pendents.Rows
-                    If error_.Contains(GetValuesVenciment(p, False)) Then incidenciaVenciment(p, 0)
-                Next
+                VencimentsRefusatsAIncidencies(error_, pendents)
             End Try
             error_ = ""
         End If

@@ -251,9 +251,7 @@ Partial Public Class ImportacioExterior
                             Try
                                 con.ExecutaInsert("Insert into venciment (id, compte, Data, Operacio, Apunt, Concepte, Debit, Credit, Xec, Clau, DescCompte, Divisa, Import, IdEmpresa, FormaPagament, NomExercici) Values" & linia)
                             Catch ex As Exception
-                                For Each p As DataRow In pendents.Rows
-                                    If linia.Contains(GetValuesVenciment(p, False)) Then incidenciaVenciment(p, 0)
-                                Next
+                                VencimentsRefusatsAIncidencies(linia, pendents)
                             End Try
                             pendents.Clear()
                             linia = ""
@@ -266,9 +264,7 @@ Partial Public Class ImportacioExterior
             Try
                 con.ExecutaInsert("Insert into venciment (id, compte, Data, Operacio, Apunt, Concepte, Debit, Credit, Xec, Clau, DescCompte, Divisa, Import, IdEmpresa, FormaPagament, NomExercici) Values" & linia)
             Catch ex As Exception
-                For Each p As DataRow In pendents.Rows
-                    If linia.Contains(GetValuesVenciment(p, False)) Then incidenciaVenciment(p, 0)
-                Next
+                VencimentsRefusatsAIncidencies(linia, pendents)
             End Try
         End If
 
@@ -289,6 +285,16 @@ Partial Public Class ImportacioExterior
 
     End Sub
 
+
+    ''' <summary>
+    ''' Sends to the incidents the due dates of pendents whose values are still in the refused insert's
+    ''' text: FiltrarVencimentV2 takes some out of it on the way.
+    ''' </summary>
+    Private Sub VencimentsRefusatsAIncidencies(ByVal insert As String, ByVal pendents As DataTable)
+        For Each p As DataRow In pendents.Rows
+            If insert.Contains(GetValuesVenciment(p, False)) Then incidenciaVenciment(p, 0)
+        Next
+    End Sub
 
     Private Function GetValuesVenciment(ByVal row As DataRow, ByVal AddSeparador As Boolean) As String
         Dim linia As String
