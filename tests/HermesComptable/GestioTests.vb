@@ -52,18 +52,23 @@ Namespace Principal
                             Escalar(con, "Select count(*) From menuempresausuari m, empresausuari e Where m.IdUsrEmp=e.IdOpcions_Prohibides And e.Codi_Usuari=9011 And e.Codi_Empresa=9011"))
         End Sub
 
-        <Test>
-        Public Sub GestioUsuaris_DeletesAUserOfTwoCompaniesAfterThePasswordButNeverUser53()
-            con.ExecutaInsert("Insert Into usuaris Values (9011, 'Esborrar', 'x', '1-Normal', 'E', 'Catala')")
-            con.ExecutaInsert("Insert Into empresausuari (Codi_Empresa, Codi_Usuari) Values (9010, 9011), (9011, 9011)")
-            con.ExecutaInsert("Insert Into menuempresausuari (IdUsrEmp, IdOpc) Select IdOpcions_Prohibides, 1 From empresausuari Where Codi_Usuari=9011")
-            Dim claus As String = CStr(Escalar(con, "Select group_concat(IdOpcions_Prohibides) From empresausuari Where Codi_Usuari=9011"))
+        ''' <summary>The admin confirmation that a delete asks for is answered with the session user's password.</summary>
+        Private Sub DonaLaClauALaValidacio()
             d.Accio = Sub(f)
                           If TypeOf f Is ValidacioUsrTasques.UsrValidacio Then
                               f.Controls.OfType(Of TextBox)().First().Text = "clau901010"
                               Invoca(f, "BTAcceptar_Click", f, EventArgs.Empty)
                           End If
                       End Sub
+        End Sub
+
+        <Test>
+        Public Sub GestioUsuaris_DeletesAUserOfTwoCompaniesAfterThePasswordButNeverUser53()
+            con.ExecutaInsert("Insert Into usuaris Values (9011, 'Esborrar', 'x', '1-Normal', 'E', 'Catala')")
+            con.ExecutaInsert("Insert Into empresausuari (Codi_Empresa, Codi_Usuari) Values (9010, 9011), (9011, 9011)")
+            con.ExecutaInsert("Insert Into menuempresausuari (IdUsrEmp, IdOpc) Select IdOpcions_Prohibides, 1 From empresausuari Where Codi_Usuari=9011")
+            Dim claus As String = CStr(Escalar(con, "Select group_concat(IdOpcions_Prohibides) From empresausuari Where Codi_Usuari=9011"))
+            DonaLaClauALaValidacio()
             Dim g As New GestioUsuaris()
             g.passarCon(con)
             Application.DoEvents()
@@ -210,12 +215,7 @@ Namespace Principal
         <Test>
         Public Sub GestioUsuaris_DeleteOnTheFormASaveClearedDeletesNoUser()
             con.ExecutaInsert("Insert Into usuaris Values (9011, 'Altre', 'x', '1-Normal', 'A', 'Catala')")
-            d.Accio = Sub(f)
-                          If TypeOf f Is ValidacioUsrTasques.UsrValidacio Then
-                              f.Controls.OfType(Of TextBox)().First().Text = "clau901010"
-                              Invoca(f, "BTAcceptar_Click", f, EventArgs.Empty)
-                          End If
-                      End Sub
+            DonaLaClauALaValidacio()
             Dim g As New GestioUsuaris()
             g.passarCon(con)
             Application.DoEvents()

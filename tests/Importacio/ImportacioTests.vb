@@ -162,6 +162,12 @@ Namespace ProvesImportacio
             Prova.Espera()
         End Sub
 
+        ''' <summary>A ledger line of operation 1 of a G2Hermes XML; an empty concept leaves out its element.</summary>
+        Private Function LiniaMajor(ByVal compte As String, ByVal concepte As String, ByVal camps As String) As String
+            Return "<LlibreMajor><Operacio>1</Operacio><Dates>10/03/2026</Dates><Compte>" & compte & "</Compte>" &
+                If(concepte = "", "", "<Concepte>" & concepte & "</Concepte>") & "<IdEmpresa>9111</IdEmpresa><Moneda>1</Moneda>" & camps & "</LlibreMajor>"
+        End Function
+
         Private Sub PlaBase()
             For Each c In {4, 43, 7, 70, 47}
                 Prova.Compte(con, c, 0, "Grup " & c)
@@ -359,10 +365,8 @@ Namespace ProvesImportacio
         <Test>
         Public Sub ImportacioExterior_ApuntsRebutjatsVanAIncidencies()
             PlaBase()
-            Dim apunt = Function(compte As String, camps As String) "<LlibreMajor><Operacio>1</Operacio><Dates>10/03/2026</Dates><Compte>" & compte &
-                "</Compte><Concepte>Factura F0003</Concepte><IdEmpresa>9111</IdEmpresa><Moneda>1</Moneda>" & camps & "</LlibreMajor>"
-            IO.File.WriteAllText(IO.Path.Combine(carpeta, "G2Hermes9111.XML"), "<NewDataSet>" & apunt("43000001", "<Debit>121</Debit>") &
-                apunt("70000000", "<Credit>100</Credit>") & apunt("47700000", "<Credit>21</Credit><IGIValor>NaN</IGIValor>") & "</NewDataSet>")
+            IO.File.WriteAllText(IO.Path.Combine(carpeta, "G2Hermes9111.XML"), "<NewDataSet>" & LiniaMajor("43000001", "Factura F0003", "<Debit>121</Debit>") &
+                LiniaMajor("70000000", "Factura F0003", "<Credit>100</Credit>") & LiniaMajor("47700000", "Factura F0003", "<Credit>21</Credit><IGIValor>NaN</IGIValor>") & "</NewDataSet>")
             Dim mostrades As Integer
             dialegs.Accio = Sub(d As Form)
                                 If TypeOf d Is IncidenciesImportacio Then
@@ -383,10 +387,8 @@ Namespace ProvesImportacio
         <Test>
         Public Sub ImportacioExterior_ApuntsSenseConcepte()
             PlaBase()
-            Dim apunt = Function(compte As String, camps As String) "<LlibreMajor><Operacio>1</Operacio><Dates>10/03/2026</Dates><Compte>" & compte &
-                "</Compte><IdEmpresa>9111</IdEmpresa><Moneda>1</Moneda>" & camps & "</LlibreMajor>"
-            IO.File.WriteAllText(IO.Path.Combine(carpeta, "G2Hermes9111.XML"), "<NewDataSet>" & apunt("43000001", "<Debit>121</Debit>") &
-                apunt("70000000", "<Credit>121</Credit>") & "</NewDataSet>")
+            IO.File.WriteAllText(IO.Path.Combine(carpeta, "G2Hermes9111.XML"), "<NewDataSet>" & LiniaMajor("43000001", "", "<Debit>121</Debit>") &
+                LiniaMajor("70000000", "", "<Credit>121</Credit>") & "</NewDataSet>")
             Importa()
 
             Assert.AreEqual("43000001|121||" & vbLf & "70000000||121|",
@@ -437,10 +439,8 @@ Namespace ProvesImportacio
         <Test>
         Public Sub ImportacioExterior_VencimentRebutjatVaAIncidencies()
             PlaBase()
-            Dim apunt = Function(compte As String, camps As String) "<LlibreMajor><Operacio>1</Operacio><Dates>10/03/2026</Dates><Compte>" & compte &
-                "</Compte><Concepte>Factura F0004</Concepte><IdEmpresa>9111</IdEmpresa><Moneda>1</Moneda>" & camps & "</LlibreMajor>"
-            IO.File.WriteAllText(IO.Path.Combine(carpeta, "G2Hermes9111.XML"), "<NewDataSet>" & apunt("43000001", "<Debit>121</Debit>") &
-                apunt("70000000", "<Credit>121</Credit>") & "<Venciment><Compte>43000001</Compte><Data>15/04/2026</Data><Operacio>1</Operacio>" &
+            IO.File.WriteAllText(IO.Path.Combine(carpeta, "G2Hermes9111.XML"), "<NewDataSet>" & LiniaMajor("43000001", "Factura F0004", "<Debit>121</Debit>") &
+                LiniaMajor("70000000", "Factura F0004", "<Credit>121</Credit>") & "<Venciment><Compte>43000001</Compte><Data>15/04/2026</Data><Operacio>1</Operacio>" &
                 "<Concepte>Factura F0004</Concepte><Debit>121</Debit><Xec>0</Xec><Clau>V</Clau><Import>NaN</Import><IdEmpresa>9111</IdEmpresa><FormaPagament>20</FormaPagament></Venciment></NewDataSet>")
             dialegs.Accio = Sub(d As Form) If TypeOf d Is IncidenciesImportacio Then CType(d, IncidenciesImportacio).BTTancar.PerformClick()
             Importa()
@@ -470,10 +470,8 @@ Namespace ProvesImportacio
         <Test>
         Public Sub ImportacioExterior_VencimentSenseFormaPagament()
             PlaBase()
-            Dim apunt = Function(compte As String, camps As String) "<LlibreMajor><Operacio>1</Operacio><Dates>10/03/2026</Dates><Compte>" & compte &
-                "</Compte><Concepte>Factura F0006</Concepte><IdEmpresa>9111</IdEmpresa><Moneda>1</Moneda>" & camps & "</LlibreMajor>"
-            IO.File.WriteAllText(IO.Path.Combine(carpeta, "G2Hermes9111.XML"), "<NewDataSet>" & apunt("43000001", "<Debit>121</Debit>") &
-                apunt("70000000", "<Credit>121</Credit>") & "<Venciment><Compte>43000001</Compte><Data>15/04/2026</Data><Operacio>1</Operacio>" &
+            IO.File.WriteAllText(IO.Path.Combine(carpeta, "G2Hermes9111.XML"), "<NewDataSet>" & LiniaMajor("43000001", "Factura F0006", "<Debit>121</Debit>") &
+                LiniaMajor("70000000", "Factura F0006", "<Credit>121</Credit>") & "<Venciment><Compte>43000001</Compte><Data>15/04/2026</Data><Operacio>1</Operacio>" &
                 "<Concepte>Factura F0006</Concepte><Debit>121</Debit><Xec>0</Xec><Clau>V</Clau><Import>121</Import><IdEmpresa>9111</IdEmpresa></Venciment></NewDataSet>")
             Importa()
 

@@ -37,13 +37,6 @@ Namespace Verificacio
             IO.File.WriteAllText(IO.Path.Combine(carpeta, nom), "<?xml version=""1.0"" encoding=""utf-8""?><Versions><Versio>" & versio & "</Versio><Data>2026/12/01</Data><FlagError></FlagError></Versions>")
         End Sub
 
-        Private Function Finestres(ByVal titol As String) As String()
-            Dim cerca = Process.Start(New ProcessStartInfo("xdotool", "search --name """ & titol & """") With {.UseShellExecute = False, .RedirectStandardOutput = True})
-            Dim ids = cerca.StandardOutput.ReadToEnd().Split(CChar(vbLf)).Where(Function(f) f.Trim() <> "").ToArray()
-            cerca.WaitForExit()
-            Return ids
-        End Function
-
         Private Function Inicia(ByVal exe As String, ByVal ParamArray seccions As String()) As Process
             configs(exe) = Configura(exe, seccions)
             Return Executa(exe, instal.Replace(" ", "#"))
@@ -82,38 +75,24 @@ Namespace Verificacio
             End Try
         End Sub
 
-        <Test>
-        Public Sub ActualitzadorVersio_StartsModificarBdThatVerifiesTheDatabaseCopiesTheControlFileAndClearsTheDownloadFolder()
+        ''' <summary>
+        ''' Runs prova against a scratch database, which ModificarBd.exe of the install folder is set to, with
+        ''' the NRT of the installation in place and the files of the output folder that instalats takes
+        ''' copied into the install folder; then puts the NRT back and drops the scratch database.
+        ''' </summary>
+        Private Sub AmbBaseDeProva(ByVal instalats As Func(Of String, Boolean), ByVal prova As Action(Of UtilitatsBD))
             ControlVersio(descarrega, "10.2", "ControlVersio.xml")
             Dim con As New UtilitatsBD()
             Dim nrt As Object = Escalar(con, "Select NRT From configuracio Where IdEmpresa=0")
             Try
-                ' The database is a scratch one where only configuracio exists; the NRT of the installation is there.
                 con.ExecutaInsert("Drop Database If Exists " & VerificarBDTests.Prova)
                 con.ExecutaInsert("Create Database " & VerificarBDTests.Prova)
-                con.ExecutaInsert("Create Table " & VerificarBDTests.Prova & ".configuracio Like configuracio")
-                con.ExecutaInsert("Insert Into " & VerificarBDTests.Prova & ".configuracio (Multimoneda, IdEmpresa) Values (0, 0)")
                 con.ExecutaInsert("Update configuracio Set NRT='90169016' Where IdEmpresa=0")
-                ' The installed program: the updater starts the ModificarBd.exe of the install folder.
                 configs("ModificarBd.exe") = Configura("ModificarBd.exe", "ModificarBd.My.MySettings", "RutaDescarrega", descarrega, "ClassesBd.My.MySettings", "BaseDades", VerificarBDTests.Prova)
-                For Each fitxer In IO.Directory.GetFiles(Bin).Where(Function(f) f.EndsWith(".dll") OrElse f.Contains(".exe") OrElse f.EndsWith("OpcionsMenuValid.XML"))
+                For Each fitxer In IO.Directory.GetFiles(Bin).Where(instalats)
                     IO.File.Copy(fitxer, IO.Path.Combine(instal, IO.Path.GetFileName(fitxer)))
                 Next
-                Dim p = Inicia("ActualitzadorVersio.exe", "ActualitzadorVersio.My.MySettings", "RutaDescarrega", descarrega)
-                Try
-                    Assert.IsTrue(ResponFinestra("Actualitzaci", 90))
-                    Assert.IsTrue(p.WaitForExit(20000))
-                Finally
-                    If Not p.HasExited Then p.Kill()
-                End Try
-                StringAssert.Contains("<Versio>10.2</Versio>", IO.File.ReadAllText(IO.Path.Combine(instal, "ControlVersio.XML")))
-                StringAssert.DoesNotContain("en curs", IO.File.ReadAllText(IO.Path.Combine(instal, "ControlVersio.XML")))
-                Assert.AreEqual("nou", IO.File.ReadAllText(IO.Path.Combine(instal, "nou.dll")))
-                Assert.IsFalse(IO.Directory.Exists(descarrega))
-                Assert.AreEqual(31, CInt(Escalar(con, "Select count(*) From information_schema.tables Where table_schema='" & VerificarBDTests.Prova & "' And table_name In (" & VerificarBDTests.Taules & ")")))
-                ' The menu comes from OpcionsMenuValid.XML of the program folder.
-                Assert.AreEqual(40, CInt(Escalar(con, "Select count(*) From " & VerificarBDTests.Prova & ".opcionsmenu")))
-                Assert.AreEqual(instal & "/Balancos", Escalar(con, "Select Balancos From " & VerificarBDTests.Prova & ".configuracio Where IdEmpresa=0"))
+                prova(con)
             Finally
                 con.ExecutaInsert("Update configuracio Set NRT=" & If(IsDBNull(nrt), "NULL", "'" & nrt.ToString & "'") & " Where IdEmpresa=0")
                 con.ExecutaInsert("Drop Database If Exists " & VerificarBDTests.Prova)
@@ -122,43 +101,49 @@ Namespace Verificacio
         End Sub
 
         <Test>
+        Public Sub ActualitzadorVersio_StartsModificarBdThatVerifiesTheDatabaseCopiesTheControlFileAndClearsTheDownloadFolder()
+            ' The installed program: the updater starts the ModificarBd.exe of the install folder.
+            AmbBaseDeProva(Function(f) f.EndsWith(".dll") OrElse f.Contains(".exe") OrElse f.EndsWith("OpcionsMenuValid.XML"),
+                Sub(con)
+                    ' The database is a scratch one where only configuracio exists; the NRT of the installation is there.
+                    con.ExecutaInsert("Create Table " & VerificarBDTests.Prova & ".configuracio Like configuracio")
+                    con.ExecutaInsert("Insert Into " & VerificarBDTests.Prova & ".configuracio (Multimoneda, IdEmpresa) Values (0, 0)")
+                    Dim p = Inicia("ActualitzadorVersio.exe", "ActualitzadorVersio.My.MySettings", "RutaDescarrega", descarrega)
+                    Try
+                        Assert.IsTrue(ResponFinestra("Actualitzaci", 90))
+                        Assert.IsTrue(p.WaitForExit(20000))
+                    Finally
+                        If Not p.HasExited Then p.Kill()
+                    End Try
+                    StringAssert.Contains("<Versio>10.2</Versio>", IO.File.ReadAllText(IO.Path.Combine(instal, "ControlVersio.XML")))
+                    StringAssert.DoesNotContain("en curs", IO.File.ReadAllText(IO.Path.Combine(instal, "ControlVersio.XML")))
+                    Assert.AreEqual("nou", IO.File.ReadAllText(IO.Path.Combine(instal, "nou.dll")))
+                    Assert.IsFalse(IO.Directory.Exists(descarrega))
+                    Assert.AreEqual(31, CInt(Escalar(con, "Select count(*) From information_schema.tables Where table_schema='" & VerificarBDTests.Prova & "' And table_name In (" & VerificarBDTests.Taules & ")")))
+                    ' The menu comes from OpcionsMenuValid.XML of the program folder.
+                    Assert.AreEqual(40, CInt(Escalar(con, "Select count(*) From " & VerificarBDTests.Prova & ".opcionsmenu")))
+                    Assert.AreEqual(instal & "/Balancos", Escalar(con, "Select Balancos From " & VerificarBDTests.Prova & ".configuracio Where IdEmpresa=0"))
+                End Sub)
+        End Sub
+
+        <Test>
         Public Sub ModificarBd_StopsWithoutReportingSuccessWhenTheVerificationFails()
-            ControlVersio(descarrega, "10.2", "ControlVersio.xml")
-            Dim con As New UtilitatsBD()
-            Dim nrt As Object = Escalar(con, "Select NRT From configuracio Where IdEmpresa=0")
-            Try
-                con.ExecutaInsert("Drop Database If Exists " & VerificarBDTests.Prova)
-                con.ExecutaInsert("Create Database " & VerificarBDTests.Prova)
-                con.ExecutaInsert("Update configuracio Set NRT='90169016' Where IdEmpresa=0")
-                configs("ModificarBd.exe") = Configura("ModificarBd.exe", "ModificarBd.My.MySettings", "RutaDescarrega", descarrega, "ClassesBd.My.MySettings", "BaseDades", VerificarBDTests.Prova)
-                ' The install folder lacks ProgConf.dll, which the verification loads to fill the balance tables.
-                For Each fitxer In IO.Directory.GetFiles(Bin).Where(Function(f) (f.EndsWith(".dll") AndAlso Not f.EndsWith("ProgConf.dll")) OrElse f.Contains(".exe"))
-                    IO.File.Copy(fitxer, IO.Path.Combine(instal, IO.Path.GetFileName(fitxer)))
-                Next
-                ' A message box of an earlier test in this process can have left a window of the same title.
-                Dim abans = Finestres("ModificarBd")
-                Dim p = Process.Start(New ProcessStartInfo("mono", """" & IO.Path.Combine(instal, "ModificarBd.exe") & """ " & instal.Replace(" ", "#")) With {.UseShellExecute = False})
-                Try
-                    Dim avis As String = Nothing
-                    For i As Integer = 1 To 180
-                        avis = Finestres("ModificarBd").Except(abans).FirstOrDefault()
-                        If avis IsNot Nothing Then Exit For
-                        Threading.Thread.Sleep(500)
-                    Next
-                    Assert.IsNotNull(avis)
-                    Process.Start(New ProcessStartInfo("xdotool", "key --window " & avis & " Return") With {.UseShellExecute = False}).WaitForExit()
-                    Assert.IsTrue(p.WaitForExit(20000))
-                Finally
-                    If Not p.HasExited Then p.Kill()
-                End Try
-                StringAssert.Contains("<Versio>4.2</Versio>", IO.File.ReadAllText(IO.Path.Combine(instal, "ControlVersio.XML")))
-                StringAssert.Contains("en curs", IO.File.ReadAllText(IO.Path.Combine(instal, "ControlVersio.XML")))
-                Assert.IsTrue(IO.Directory.Exists(descarrega))
-            Finally
-                con.ExecutaInsert("Update configuracio Set NRT=" & If(IsDBNull(nrt), "NULL", "'" & nrt.ToString & "'") & " Where IdEmpresa=0")
-                con.ExecutaInsert("Drop Database If Exists " & VerificarBDTests.Prova)
-                con.TancaCon()
-            End Try
+            ' The install folder lacks ProgConf.dll, which the verification loads to fill the balance tables.
+            AmbBaseDeProva(Function(f) (f.EndsWith(".dll") AndAlso Not f.EndsWith("ProgConf.dll")) OrElse f.Contains(".exe"),
+                Sub(con)
+                    ' A message box of an earlier test in this process can have left a window of the same title.
+                    Dim abans = Finestres("ModificarBd")
+                    Dim p = Process.Start(New ProcessStartInfo("mono", """" & IO.Path.Combine(instal, "ModificarBd.exe") & """ " & instal.Replace(" ", "#")) With {.UseShellExecute = False})
+                    Try
+                        Assert.IsTrue(ResponFinestra("ModificarBd", 90, abans))
+                        Assert.IsTrue(p.WaitForExit(20000))
+                    Finally
+                        If Not p.HasExited Then p.Kill()
+                    End Try
+                    StringAssert.Contains("<Versio>4.2</Versio>", IO.File.ReadAllText(IO.Path.Combine(instal, "ControlVersio.XML")))
+                    StringAssert.Contains("en curs", IO.File.ReadAllText(IO.Path.Combine(instal, "ControlVersio.XML")))
+                    Assert.IsTrue(IO.Directory.Exists(descarrega))
+                End Sub)
         End Sub
 
         <Test>

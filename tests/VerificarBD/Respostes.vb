@@ -75,15 +75,23 @@ Namespace Verificacio
             Return Process.Start(inici)
         End Function
 
-        ''' <summary>Waits for a window whose title holds the text, then presses Return on it. False if none came.</summary>
-        Public Function ResponFinestra(ByVal titol As String, ByVal segons As Integer) As Boolean
+        ''' <summary>The ids of the windows whose title holds the text.</summary>
+        Public Function Finestres(ByVal titol As String) As String()
+            Dim cerca = Process.Start(New ProcessStartInfo("xdotool", "search --name """ & titol & """") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+            Dim ids = cerca.StandardOutput.ReadToEnd().Split(CChar(vbLf)).Where(Function(f) f.Trim() <> "").ToArray()
+            cerca.WaitForExit()
+            Return ids
+        End Function
+
+        ''' <summary>
+        ''' Waits for a window whose title holds the text, other than those of abans, then presses Return on
+        ''' it. False if none came.
+        ''' </summary>
+        Public Function ResponFinestra(ByVal titol As String, ByVal segons As Integer, Optional ByVal abans As String() = Nothing) As Boolean
             For i As Integer = 1 To segons * 2
-                Dim cerca As New ProcessStartInfo("xdotool", "search --name """ & titol & """") With {.UseShellExecute = False, .RedirectStandardOutput = True}
-                Dim p = Process.Start(cerca)
-                Dim finestra = p.StandardOutput.ReadToEnd().Trim()
-                p.WaitForExit()
-                If finestra <> "" Then
-                    Process.Start(New ProcessStartInfo("xdotool", "key --window " & finestra.Split(CChar(vbLf))(0) & " Return") With {.UseShellExecute = False}).WaitForExit()
+                Dim finestra = Finestres(titol).Except(If(abans, New String() {})).FirstOrDefault()
+                If finestra IsNot Nothing Then
+                    Process.Start(New ProcessStartInfo("xdotool", "key --window " & finestra & " Return") With {.UseShellExecute = False}).WaitForExit()
                     Return True
                 End If
                 Threading.Thread.Sleep(500)
